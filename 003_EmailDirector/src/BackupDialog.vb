@@ -1,0 +1,165 @@
+Imports System.IO
+Imports System.IO.Compression
+Imports System.Text
+Imports DevComponents.DotNetBar
+
+Partial Public Class BackupDialog
+    Inherits Office2007Form
+
+    <NonSerialized>
+    Friend _backupPath As String
+
+    Public Sub New()
+        InitializeComponent()
+        AddHandler Load, AddressOf BackupDialog_Load
+        AddHandler btnBrowse.Click, AddressOf btnBrowse_Click
+    End Sub
+
+    Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click
+        Try
+            If Not String.IsNullOrWhiteSpace(crumbDestination.SelectedPath) Then
+                If crumbDestination.IsEmpty Then
+                    ToastNotification.Show(crumbDestination, "Select Destination", My.Resources.XTWarn, 1500, AppState.ToastGlowColor, eToastPosition.MiddleCenter)
+                    crumbDestination.Focus() : Exit Sub
+                End If
+            Else
+                ToastNotification.Show(crumbDestination, "Select Destination", My.Resources.XTWarn, 1500, AppState.ToastGlowColor, eToastPosition.MiddleCenter)
+                crumbDestination.Focus() : Exit Sub
+            End If
+
+        Catch
+        End Try
+
+        Dim backing As String = String.Empty
+
+        Try
+            backing = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + ".data"
+        Catch
+        End Try
+
+        Try
+            Select Case btnOK.Text
+                Case "Scheduler.bk"
+                    If crumbDestination.IsFolderSelected Then
+                        Dim backupFile As String = Path.Combine(crumbDestination.SelectedPath, "Scheduler.bk")
+                        If File.Exists(backupFile) Then
+                            MessageBoxEx.Show(Me, "", AppContext.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                        ElseIf AppState.CanWriteToFolder(crumbDestination.SelectedPath) Then
+                            Using destinfostream = New FileStream(backupFile, FileMode.Create, FileAccess.Write, FileShare.None)
+                                Using dest = New GZipStream(destinfostream, CompressionMode.Compress)
+                                    WriteToStream(backing, "Scheduler-Report.Log", dest)
+                                    WriteToStream(backing, "\", dest)
+                                End Using
+                            End Using
+                            MessageBoxEx.Show(Me, "BackUp Successful! ", AppContext.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                            Try
+                                Close()
+                            Catch
+                            End Try
+                        Else
+                            MessageBoxEx.Show(Me, "", AppContext.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                        End If
+                    Else
+                        ToastNotification.Show(pnlDestination, "Select Destination", My.Resources.XTWarn, 1500, AppState.ToastGlowColor, eToastPosition.MiddleCenter)
+                        crumbDestination.Focus()
+                    End If
+
+                Case ""
+                    Dim restoreFile As String = Path.Combine(crumbDestination.SelectedPath, "")
+                    If Not File.Exists(restoreFile) Then
+                        MessageBoxEx.Show(Me, "No Schedule Found!", AppContext.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                    ElseIf IsValidBackup(restoreFile) Then
+                        Using sourceinfostream = New FileStream(restoreFile, FileMode.Open, FileAccess.Read, FileShare.None)
+                            Using source = New GZipStream(sourceinfostream, CompressionMode.Decompress, True)
+                                Do While ReadFromStream(backing, source)
+                                Loop
+                            End Using
+                        End Using
+                        MessageBoxEx.Show(Me, "", AppContext.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                        Try
+                            End
+                        Catch
+                        End Try
+                    Else
+                        MessageBoxEx.Show(Me, "", AppContext.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                    End If
+            End Select
+
+        Catch ex As Exception
+            MessageBoxEx.Show(Me, ex.Message, AppContext.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
+
+    End Sub
+
+    Private Sub WriteToStream(parent As String, fileortoken As String, ByVal stream As GZipStream)
+        Dim bytes As Byte()
+        Try
+            Dim tokens = fileortoken.ToCharArray
+            stream.Write(BitConverter.GetBytes(tokens.Length), 0, Len(0))
+            For Each token In tokens
+                stream.Write(BitConverter.GetBytes(token), 0, Len(Char.MinValue))
+            Next
+            bytes = File.ReadAllBytes(Path.Combine(parent, fileortoken))
+            stream.Write(BitConverter.GetBytes(bytes.Length), 0, Len(0))
+            stream.Write(bytes, 0, bytes.Length)
+        Catch ex As Exception
+            MessageBoxEx.Show(Me, ex.Message, AppContext.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
+    End Sub
+
+    Private Function ReadFromStream(root As String, ByVal stream As GZipStream) As Boolean
+        Dim result As Boolean = False
+        Dim size As Integer
+        Dim length As Integer
+        Dim bytes As Byte()
+        Dim read As Integer
+        Dim filename As String
+        Dim dirPath As String
+        Dim token As StringBuilder
+        Try
+            bytes = New Byte(Len(0) - 1) {}
+            read = stream.Read(bytes, 0, Len(0))
+            If read >= Len(0) Then
+                size = BitConverter.ToInt32(bytes, 0)
+                bytes = New Byte(Len(Char.MinValue) - 1) {}
+                token = New StringBuilder()
+
+                For index = 0 To size - 1
+                    stream.Read(bytes, 0, Len(Char.MinValue))
+                    token.Append(BitConverter.ToChar(bytes, 0))
+                Next
+
+                bytes = New Byte(Len(0) - 1) {}
+                stream.Read(bytes, 0, Len(0))
+
+                length = BitConverter.ToInt32(bytes, 0)
+                bytes = New Byte(length - 1) {}
+                stream.Read(bytes, 0, bytes.Length)
+
+                Dim rootPath As String = Path.GetFullPath(root).TrimEnd(Path.DirectorySeparatorChar, Path.AltDirectorySeparatorChar) + Path.DirectorySeparatorChar
+                filename = Path.GetFullPath(Path.Combine(rootPath, token.ToString))
+                If Not filename.StartsWith(rootPath, StringComparison.OrdinalIgnoreCase) Then
+                    Throw New InvalidDataException("The backup contains an entry outside the data folder: " & token.ToString)
+                End If
+                dirPath = Path.GetDirectoryName(filename)
+
+                If Not Directory.Exists(dirPath) Then
+                    Directory.CreateDirectory(dirPath)
+                End If
+
+                Using dest = New FileStream(filename, FileMode.Create, FileAccess.Write, FileShare.None)
+                    dest.Write(bytes, 0, length)
+                End Using
+                result = True
+            Else
+                result = False
+            End If
+
+        Catch ex As Exception
+            MessageBoxEx.Show(Me, ex.Message, AppContext.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
+
+        Return result
+    End Function
+
+End Class

@@ -1,0 +1,116 @@
+Imports DevComponents.DotNetBar
+Imports DevComponents.DotNetBar.Controls
+Imports System.Data.OleDb
+
+Partial Public Class ComboItemsForm2
+    Inherits Office2007Form
+
+    Private Sub SaveRecord(sender As Object, e As EventArgs)
+        Try
+            ClientNameBox.Text = ClientNameBox.Text.Trim
+            UsernameBox.Text = UsernameBox.Text.Trim
+            PasswordBox.Text = PasswordBox.Text.Trim
+            FirstnameBox.Text = FirstnameBox.Text.Trim
+            MiddlenameBox.Text = MiddlenameBox.Text.Trim
+            SurnameBox.Text = SurnameBox.Text.Trim
+            AddressBox.Text = AddressBox.Text.Trim
+            SearchBox.Text = SearchBox.Text.Trim
+            CodeBox.Text = CodeBox.Text.Trim
+            KeyBox.Text = KeyBox.Text.Trim
+            ModeBox.Text = ModeBox.Text.Trim
+            TagBox.Text = TagBox.Text.Trim
+            NoteBox.Text = NoteBox.Text.Trim
+            DateBox.Text = DateBox.Text.Trim
+            OwnerBox.Text = OwnerBox.Text.Trim
+            SizeBox.Text = SizeBox.Text.Trim
+            PathBox.Text = PathBox.Text.Trim
+            TitleBox.Text = TitleBox.Text.Trim
+            If String.IsNullOrWhiteSpace(ClientNameBox.Text) Then
+                ToastNotification.Show(MainPanel, "Client Name cannot be Empty.", My.Resources.XTWarn, 1500, AppState.GetToastColor(), eToastPosition.MiddleCenter)
+                ClientNameBox.Focus()
+                Exit Sub
+            ElseIf Not BannerTextModule.IsValidText(ClientNameBox.Text) Then
+                ToastNotification.Show(MainPanel, "Enter a valid Client Name", My.Resources.XTWarn, 1500, AppState.GetToastColor(), eToastPosition.MiddleCenter)
+                ClientNameBox.Focus()
+                Exit Sub
+            End If
+        Catch ex As Exception
+        End Try
+
+        Try
+            Using Con As New OleDbConnection(AppState.ReportFooter)
+                Con.Open()
+                Dim sq As String
+                sq = String.Empty
+                Using Command As OleDbCommand = New OleDbCommand("Select Valid from tbluserstamp where [User] = @User", Con)
+                    Command.Parameters.AddWithValue("User", AppState.DateFormat)
+                    Using Reader As OleDbDataReader = Command.ExecuteReader
+                        Reader.Read()
+                        sq = Reader("Valid").ToString
+                        Reader.Close()
+                    End Using
+                    Command.Parameters.Clear()
+                End Using
+
+                If String.IsNullOrWhiteSpace(sq) Then
+                    DesktopAlert.Show("" & AppState.DateFormat, ChrW(&HF0F3).ToString(), eSymbolSet.Awesome, Color.Empty, AppState.GetAlertColor(), eAlertPosition.BottomLeft, 3, 1L, AddressOf AppState.OnAlertClick)
+                    ToastNotification.Show(Me, "", My.Resources.XTWarn, 1500, AppState.GetToastColor(), eToastPosition.MiddleCenter)
+                    Con.Close()
+                    Exit Sub
+                End If
+
+                Using Cmd As OleDbCommand = New OleDbCommand("Select * from tblUsers where ClientName = @ClientName", Con)
+                    Cmd.Parameters.AddWithValue("", sq)
+                    Cmd.Parameters.AddWithValue("ClientName", ClientNameBox.Text)
+                    Using rdr As OleDbDataReader = Cmd.ExecuteReader
+                        rdr.Read()
+                        If rdr.HasRows Then
+                            If Not rdr("ClientName").ToString = LoadedCode Then
+                                DesktopAlert.Show("Client Name already exists", ChrW(&HF0F3).ToString(), eSymbolSet.Awesome, Color.Empty, AppState.GetAlertColor(), eAlertPosition.BottomLeft, 3, 1L, AddressOf AppState.OnAlertClick)
+                                ToastNotification.Show(ClientNameBox, "", My.Resources.XTWarn, 1500, AppState.GetToastColor(), eToastPosition.MiddleCenter)
+                                rdr.Close()
+                                Con.Close()
+                                Exit Sub
+                            End If
+                        End If
+                        rdr.Close()
+                    End Using
+                    Cmd.Parameters.Clear()
+                End Using
+
+                Using command2 As OleDbCommand = New OleDbCommand("Update tblUsers Set ClientName = @ClientName, Username = @Username, Password = @Password, Firstname = @Firstname, Middlename = @Middlename, Surname = @Surname, Address = @Address, Suburb = @Suburb, Postcode = @Postcode, State = @State, Country = @Country, ContactMobile = @ContactMobile, ContactPhone = @ContactPhone, ContactEmail = @ContactEmail, Comment = @Comment, CreditCard = @CreditCard, User = @User, Type = @Type, EncryptedBy = @EncryptedBy where [User] = @User", Con)
+                    command2.Parameters.AddWithValue("ClientName", ClientNameBox.Text)
+                    command2.Parameters.AddWithValue("Username", UsernameBox.Text)
+                    command2.Parameters.AddWithValue("Password", PasswordBox.Text)
+                    command2.Parameters.AddWithValue("Firstname", FirstnameBox.Text)
+                    command2.Parameters.AddWithValue("Middlename", MiddlenameBox.Text)
+                    command2.Parameters.AddWithValue("Surname", SurnameBox.Text)
+                    command2.Parameters.AddWithValue("Address", AddressBox.Text)
+                    command2.Parameters.AddWithValue("Suburb", SearchBox.Text)
+                    command2.Parameters.AddWithValue("Postcode", CodeBox.Text)
+                    command2.Parameters.AddWithValue("State", KeyBox.Text)
+                    command2.Parameters.AddWithValue("Country", ModeBox.Text)
+                    command2.Parameters.AddWithValue("ContactMobile", TagBox.Text)
+                    command2.Parameters.AddWithValue("ContactPhone", NoteBox.Text)
+                    command2.Parameters.AddWithValue("ContactEmail", DateBox.Text)
+                    command2.Parameters.AddWithValue("Comment", OwnerBox.Text)
+                    command2.Parameters.AddWithValue("CreditCard", SizeBox.Text)
+                    command2.Parameters.AddWithValue("User", PathBox.Text)
+                    command2.Parameters.AddWithValue("Type", TitleBox.Text)
+                    command2.Parameters.AddWithValue("EncryptedBy", LoadedCode)
+                    command2.ExecuteNonQuery()
+                    command2.Parameters.Clear()
+                End Using
+                AppState.IsSelectionMode = True
+                AppState.DatabaseName = PasswordBox.Text
+                AppState.UserName = FirstnameBox.Text
+                AppState.PasswordHint = ClientNameBox.Text
+                Con.Close()
+            End Using
+            Close()
+        Catch ex As Exception
+            MessageBoxEx.Show(Me, ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        End Try
+
+    End Sub
+End Class

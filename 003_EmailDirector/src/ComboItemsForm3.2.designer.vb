@@ -1,0 +1,25 @@
+Partial Class ComboItemsForm3
+    Inherits DevComponents.DotNetBar.Office2007Form
+
+    Private WithEvents _firstItem As DevComponents.Editors.ComboItem
+    Private WithEvents _secondItem As DevComponents.Editors.ComboItem
+    Private WithEvents _thirdItem As DevComponents.Editors.ComboItem
+    Private WithEvents _fourthItem As DevComponents.Editors.ComboItem
+    Private WithEvents _fifthItem As DevComponents.Editors.ComboItem
+    Private WithEvents _sixthItem As DevComponents.Editors.ComboItem
+    Private WithEvents _seventhItem As DevComponents.Editors.ComboItem
+    Private WithEvents _eighthItem As DevComponents.Editors.ComboItem
+    Private WithEvents _ninthItem As DevComponents.Editors.ComboItem
+    Private WithEvents _tenthItem As DevComponents.Editors.ComboItem
+    Private WithEvents _eleventhItem As DevComponents.Editors.ComboItem
+    Private WithEvents _twelfthItem As DevComponents.Editors.ComboItem
+    Private WithEvents _thirteenthItem As DevComponents.Editors.ComboItem
+    Private WithEvents _fourteenthItem As DevComponents.Editors.ComboItem
+    Private WithEvents _fifteenthItem As DevComponents.Editors.ComboItem
+    Private WithEvents _sixteenthItem As DevComponents.Editors.ComboItem
+    Private WithEvents _seventeenthItem As DevComponents.Editors.ComboItem
+    Private WithEvents _eighteenthItem As DevComponents.Editors.ComboItem
+    Private WithEvents _nineteenthItem As DevComponents.Editors.ComboItem
+    Private WithEvents _twentiethItem As DevComponents.Editors.ComboItem
+    Private WithEvents _twentyFirstItem As DevComponents.Editors.ComboItem
+End Class

@@ -1,0 +1,268 @@
+Option Explicit On
+Option Strict On
+
+Imports System.Drawing.Printing
+Imports System.IO.File
+Imports System.Text
+Imports System.Threading
+Imports DevComponents.DotNetBar
+Imports MailBee.AddressCheck
+Imports MailBee.DnsMX
+Imports System.Net
+
+Partial Public Class EmailCheckForm
+
+#Region "Variables"
+    'Extra visual candies.
+    Private _limeMode As Boolean = False                                        'Gray/White and Black/Lime outputbox toggle
+    Private _printText As String = String.Empty                                 'Text to print
+    Private _address As String = String.Empty                                   'Address to validate
+    Private WithEvents OutputPrintDocument As New PrintDocument                 'Initialize printerdoc object
+    Private WithEvents AddressValidator As New EmailAddressValidator            'Address validator
+#End Region
+
+    Private ReadOnly _failColors() As Color = New Color() _
+        {Color.FromArgb(255, 224, 192), Color.OrangeRed, Color.Red, _
+         Color.FromArgb(255, 192, 192)}
+
+    Private ReadOnly _passColors() As Color = New Color() _
+        {Color.FromArgb(192, 255, 200), Color.LimeGreen, _
+         Color.FromArgb(0, 192, 0), Color.FromArgb(128, 255, 128)}
+
+    '\\Fill a progress step from 1 to 100
+    Private Sub AnimateStep(ByVal stepItem As StepItem)
+        Try
+            For i As Integer = 1 To 100
+                Try
+                    If i Mod 10 = 0 Then
+                        Thread.Sleep(1)
+                    End If
+                Catch ex As Exception
+                End Try
+                Try
+                    If stepItem.InvokeRequired Then
+                        Me.Invoke(Sub() stepItem.Value = i)
+                    Else
+                        stepItem.Value = i
+                    End If
+                Catch ex As Exception
+                End Try
+            Next
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub RunCheck()
+        Dim tm As Integer = 6
+        Dim stp As New Stopwatch
+        Try
+            Me.SetControlsEnabled(False)
+            Thread.Sleep(250)
+            stp = Stopwatch.StartNew
+            Me.AppendOutput(TextLookup.o("", tm))
+            '\\Fresh validator instance for a clean state
+            Me.AddressValidator = New EmailAddressValidator
+            '\\Log settings and hostnames setup
+            MailBee.DnsMX.DnsCache.Enabled = False
+            Me.AddressValidator.Log.Enabled = True
+            Me.AddressValidator.Log.MemoryLog = True
+            Me.AddressValidator.Log.Clear()
+            Me.AddressValidator.DnsServers.Autodetect()
+            Me.AddressValidator.HelloDomain = Dns.GetHostName
+            Me.AddressValidator.MailFrom = TextLookup.o("", tm) & Dns.GetHostName
+            Me.AddressValidator.MaxThreadCount = -1
+            '\\Step 1 - Syntax
+            Me.AddressValidator.ValidationLevel = AddressValidationLevel.Syntax
+            Select Case Me.AddressValidator.Verify(Me._address)
+                Case AddressValidationLevel.Syntax
+                    Me.AppendOutput(TextLookup.o("", tm))
+                    Me.StepItem1.ProgressColors = _failColors
+                    Me.AnimateStep(Me.StepItem1)
+                    Exit Try
+                Case AddressValidationLevel.OK
+                    Me.AppendOutput(TextLookup.o("", tm))
+                    Me.StepItem1.ProgressColors = _passColors
+                    Me.AnimateStep(Me.StepItem1)
+                    '\\Step 2 - DNS
+                    Me.AddressValidator.ValidationLevel = AddressValidationLevel.DnsQuery
+                    Select Case Me.AddressValidator.Verify(Me._address)
+                        Case AddressValidationLevel.Syntax
+                            Me.AppendOutput(TextLookup.o("", tm))
+                            Me.StepItem1.ProgressColors = _failColors
+                            Me.AnimateStep(Me.StepItem1)
+                            Exit Try
+                        Case AddressValidationLevel.DnsQuery
+                            Me.AppendOutput(TextLookup.o("", tm))
+                            Me.StepItem2.ProgressColors = _failColors
+                            Me.AnimateStep(Me.StepItem2)
+                        Case AddressValidationLevel.OK
+                            Me.AppendOutput(TextLookup.o("", tm))
+                            Me.StepItem2.ProgressColors = _passColors
+                            Me.AnimateStep(Me.StepItem2)
+                            '\\Step 3 - Mail server connection
+                            Me.AddressValidator.ValidationLevel = AddressValidationLevel.SmtpConnection
+                            Select Case Me.AddressValidator.Verify(Me._address)
+                                Case AddressValidationLevel.SmtpConnection
+                                    Me.AppendOutput(TextLookup.o("", tm))
+                                    Me.StepItem3.ProgressColors = _failColors
+                                    Me.AnimateStep(Me.StepItem3)
+                                Case AddressValidationLevel.OK
+                                    Me.AppendOutput(TextLookup.o("", tm))
+                                    Me.StepItem3.ProgressColors = _passColors
+                                    Me.AnimateStep(Me.StepItem3)
+                                    '\\Step 4 - Send attempt
+                                    Me.AddressValidator.ValidationLevel = AddressValidationLevel.SendAttempt
+                                    Select Case Me.AddressValidator.Verify(Me._address)
+                                        Case AddressValidationLevel.SendAttempt
+                                            Me.AppendOutput(TextLookup.o("", tm))
+                                            Me.StepItem4.ProgressColors = _failColors
+                                            Me.AnimateStep(Me.StepItem4)
+                                        Case AddressValidationLevel.OK
+                                            Me.AppendOutput(TextLookup.o("", tm))
+                                            Me.StepItem4.ProgressColors = _passColors
+                                            Me.AnimateStep(Me.StepItem4)
+                                        Case Else
+                                            Me.AppendOutput(TextLookup.o("", tm))
+                                    End Select
+                                Case Else
+                                    Me.AppendOutput(TextLookup.o("", tm))
+                            End Select
+                        Case Else
+                            Me.AppendOutput(TextLookup.o("", tm))
+                    End Select
+                Case Else
+                    Me.AppendOutput(TextLookup.o("", tm))
+            End Select
+            Me.AppendOutput(TextLookup.o("", tm))
+            Me.AddressValidator.Abort()
+        Catch ex As Exception
+            Me.ShowError(ex.Message)
+        Finally
+            '\\Stop timer & resume controls
+            Me.AppendOutput(AppState.a(stp))
+            Me.SetControlsEnabled(True)
+            Me.ShowTools()
+        End Try
+    End Sub
+
+    '\\Toggle output colors
+    Private Sub ToggleOutputColors(ByVal sender As Object, ByVal e As EventArgs) _
+                Handles ColorMenuItem.Click
+        Dim tm As Integer = 0
+        Dim l As Boolean = True
+        Try
+            Select Case Me._limeMode
+                Case False
+                    'Black/Lime Mode 2
+                    Me.OutputBox.ForeColor = Color.Lime
+                    Me.OutputBox.BackColor = Color.Black
+                Case l
+                    'Gray/White Mode 1
+                    Me.OutputBox.ForeColor = Color.White
+                    Me.OutputBox.BackColor = Color.FromArgb(64, 64, 64)
+            End Select
+            Me._limeMode = Not Me._limeMode
+            ToastNotification.Show(Me.OutputBox, TextLookup.o("", tm), My.Resources.XTInfo, _
+                                   1500, AppState.c(), eToastPosition.MiddleCenter)
+        Catch ex As Exception
+            ToastNotification.Show(Me.OutputBox, TextLookup.o("", tm), My.Resources.XTFail, _
+                                   1500, AppState.c(), eToastPosition.MiddleCenter)
+        End Try
+    End Sub
+
+    '\\TextBox copy
+    Private Sub CopyOutput(ByVal sender As Object, ByVal e As EventArgs) _
+                Handles CopyMenuItem.Click
+        Dim tm As Integer = 2
+        Try
+            If Not String.IsNullOrWhiteSpace(Me.OutputBox.Text) Then
+                Clipboard.SetText(TextLookup.o("", tm) & Me.Text & TextLookup.o("", tm) & _
+                                      Me.OutputBox.Tag.ToString & TextLookup.o("", tm) & Me.OutputBox.Text)
+                ToastNotification.Show(Me.OutputBox, TextLookup.o("", tm), My.Resources.XTInfo, 1500, _
+                                       AppState.c(), eToastPosition.MiddleCenter)
+            Else
+                ToastNotification.Show(Me.OutputBox, TextLookup.o("", tm), My.Resources.XTWarn, _
+                                       1500, AppState.c(), eToastPosition.MiddleCenter)
+            End If
+        Catch ex As Exception
+            ToastNotification.Show(Me.OutputBox, TextLookup.o("", tm), My.Resources.XTFail, _
+                                   1500, AppState.c(), eToastPosition.MiddleCenter)
+        End Try
+    End Sub
+
+    '\\TextBox Save
+    Private Sub SaveOutput(ByVal sender As Object, ByVal e As EventArgs) _
+                Handles SaveMenuItem.Click
+        Dim tm As Integer = 19
+        Try
+            If Not String.IsNullOrWhiteSpace(Me.OutputBox.Text) Then
+                Using svf As New SaveFileDialog
+                    With svf
+                        .FileName = String.Empty
+                        .Filter = TextLookup.o("", tm)
+                        .Title = TextLookup.o("", tm)
+                        If .ShowDialog() = DialogResult.OK Then
+                            If AppState.a(.FileName, Nothing) Then
+                                WriteAllText(.FileName, TextLookup.o("", tm) & Me.Text & TextLookup.o("", tm) & _
+                                             Me.OutputBox.Tag.ToString & TextLookup.o("", tm) & Me.OutputBox.Text, Encoding.UTF8)
+                                ToastNotification.Show(Me.OutputBox, TextLookup.o("", tm), My.Resources.XTInfo, 1500, _
+                                                       AppState.c(), eToastPosition.MiddleCenter)
+                            End If
+                        End If
+                    End With
+                End Using
+            Else
+                ToastNotification.Show(Me.OutputBox, TextLookup.o("", tm), My.Resources.XTWarn, _
+                                       1500, AppState.c(), eToastPosition.MiddleCenter)
+            End If
+        Catch ex As Exception
+            ToastNotification.Show(Me.OutputBox, TextLookup.o("", tm), My.Resources.XTFail, _
+                                   1500, AppState.c(), eToastPosition.MiddleCenter)
+        End Try
+    End Sub
+
+    '\\TextBox Print
+    Private Sub PrintOutput(ByVal sender As Object, ByVal e As EventArgs) _
+                Handles PrintMenuItem.Click
+        Dim tm As Integer = 5
+        Try
+            If Not String.IsNullOrWhiteSpace(Me.OutputBox.Text) Then
+                If MessageBoxEx.Show(Me, TextLookup.o("", tm), TextLookup.o("", tm), _
+                                     MessageBoxButtons.YesNo, MessageBoxIcon.Question, _
+                                     MessageBoxDefaultButton.Button2) <> DialogResult.No _
+                Then
+                    Using hp As New PrintDialog
+                        With hp
+                            Me.OutputPrintDocument.DocumentName = Me.Text
+                            .Document = Me.OutputPrintDocument
+                            .UseEXDialog = True
+                            If .ShowDialog = DialogResult.OK Then
+                                Me._printText = TextLookup.o("", tm) & Me.Text & TextLookup.o("", tm) & _
+                                                Me.OutputBox.Tag.ToString & TextLookup.o("", tm) & _
+                                                Me.OutputBox.Text
+                                Me.OutputPrintDocument.Print()
+                                ToastNotification.Show(Me.OutputBox, TextLookup.o("", tm), My.Resources.XTInfo, _
+                                                       1500, AppState.c(), eToastPosition.MiddleCenter)
+                            End If
+                        End With
+                    End Using
+                End If
+            Else
+                ToastNotification.Show(Me.OutputBox, TextLookup.o("", tm), My.Resources.XTWarn, _
+                                       1500, AppState.c(), eToastPosition.MiddleCenter)
+            End If
+        Catch ex As Exception
+            ToastNotification.Show(Me.OutputBox, TextLookup.o("", tm), My.Resources.XTFail, _
+                                   1500, AppState.c(), eToastPosition.MiddleCenter)
+        End Try
+    End Sub
+
+    Private Sub FocusCloseButton()
+        Me.ButtonX1.Focus()
+    End Sub
+
+    Private Sub UpdateButtonText()
+        Dim tm As Integer = 12
+        Me.ButtonX1.Text = TextLookup.o("", tm)
+    End Sub
+End Class

@@ -1,0 +1,69 @@
+Imports DevComponents.DotNetBar
+Imports System.Data.OleDb
+
+Partial Public Class ImportProgressForm
+    Inherits Office2007Form
+
+    Dim DoneProcessing As Boolean = False
+
+    Public Sub New()
+
+        ' This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+        AddHandler Me.HelpRequested, AddressOf AeroWizard_HelpRequested
+        AddHandler Me.Load, AddressOf AeroWizard_Load
+        AddHandler Me.FormClosing, AddressOf Wizard_Cancel
+    End Sub
+
+    Private Sub SaveNewEMail()
+        Try
+            For Each ro As DataGridViewRow In AppState.SelectedRows
+                Using cn As New OleDbConnection(AppState.ReportFooter)
+                    cn.Open()
+                    Using cm As OleDbCommand = New OleDbCommand("", cn)
+                        cm.Parameters.AddWithValue("", AppState.TimeFormat)
+                        Using c As OleDbDataReader = cm.ExecuteReader
+                            c.Read()
+                            Dim newAddressBookID As String = c("").ToString
+                            If Not String.IsNullOrWhiteSpace(newAddressBookID) Then
+                                Using cmSave As New OleDbCommand("", cn)
+                                    cmSave.Parameters.AddWithValue("", newAddressBookID)
+                                    cmSave.Parameters.AddWithValue("", ro.Cells(2).Value.ToString)
+                                    Dim added As Integer = cmSave.ExecuteNonQuery
+                                    If added > 0 Then
+                                        AppState.IsSelectionMode = True
+                                        Call UpdateAddressBook()
+                                    End If
+                                    cmSave.Parameters.Clear()
+                                End Using
+                            End If
+                            c.Close()
+                        End Using
+                        cm.Parameters.Clear()
+                    End Using
+                    cn.Close()
+                End Using
+                If DoneProcessing Then Exit For
+            Next
+        Catch ex As Exception
+            MessageBoxEx.Show(Me, ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        Finally
+            DoneProcessing = True
+            Call CloseAddressBook()
+        End Try
+    End Sub
+
+    Private Sub btn_Cancel_Click()
+        Me.Close()
+    End Sub
+
+    Private Sub Increment1Bar()
+        Me.pb_WaitForUpdate.Value += 1
+    End Sub
+
+    Private Sub SetBarText()
+        Me.pb_WaitForUpdate.Text = Me.pb_WaitForUpdate.Value.ToString & " of " & Me.pb_WaitForUpdate.Maximum.ToString
+    End Sub
+
+End Class

@@ -1,0 +1,74 @@
+Imports System.IO
+Imports DevComponents.DotNetBar
+
+Partial Public Class MainForm
+    Inherits DevComponents.DotNetBar.Office2007Form
+
+    Private Sub ConfigureAndShowDialog(sender As Object, e As System.EventArgs) Handles Me.Shown
+        Try
+            WindowsTweaks.Apply()
+        Catch
+        End Try
+
+        Try
+            MessageBoxEx.EnableGlass = False
+            MessageBoxEx.ButtonsDividerVisible = True
+            MessageBoxEx.OwnerStartPosition = FormStartPosition.CenterParent
+            MessageBoxEx.DefaultStartPosition = FormStartPosition.CenterParent
+        Catch
+
+        End Try
+
+        Try
+            If ProxyConfigurator.IsConfigurationRequired() Then
+                Using fmEdit As New ConfirmationDialog2
+                    fmEdit.StartPosition = FormStartPosition.CenterScreen
+                    fmEdit.ShowDialog(Me)
+                End Using
+            End If
+        Catch
+
+        End Try
+    End Sub
+
+    Private Sub OpenAttachment(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Try
+            If String.IsNullOrWhiteSpace(txtFilePath.Text) Then
+                DevComponents.DotNetBar.ToastNotification.Show(Me.txtFilePath, "", My.Resources.XTWarn, 1500, AppState.GetToastFont(), DevComponents.DotNetBar.eToastPosition.MiddleCenter)
+                Exit Sub
+            ElseIf cboFiles.Items.Count = 0 Then
+                DevComponents.DotNetBar.ToastNotification.Show(Me.cboFiles, "", My.Resources.XTWarn, 1500, AppState.GetToastFont(), DevComponents.DotNetBar.eToastPosition.MiddleCenter)
+                Exit Sub
+            ElseIf cboFiles.SelectedIndex = -1 Then
+                DevComponents.DotNetBar.ToastNotification.Show(Me.cboFiles, "", My.Resources.XTWarn, 1500, AppState.GetToastFont(), DevComponents.DotNetBar.eToastPosition.MiddleCenter)
+                Exit Sub
+            End If
+
+        Catch
+        End Try
+
+        Dim tempPath As String = String.Empty
+        Try
+            tempPath = Path.Combine(Path.GetTempPath(), "")
+            TempFileWriter.WriteFile(tempPath, True)
+
+            If File.Exists(tempPath) Then
+                Dim viewerPath As String = Path.Combine(My.Application.Info.DirectoryPath, "")
+                If File.Exists(viewerPath) Then
+                    Using proc As New Process
+                        proc.StartInfo.FileName = viewerPath
+                        proc.StartInfo.Arguments = "" & tempPath & ""
+                        proc.StartInfo.CreateNoWindow = True
+                        proc.StartInfo.UseShellExecute = False
+                        proc.Start()
+                    End Using
+                Else
+                    Process.Start(tempPath)
+                End If
+            End If
+        Catch ex As Exception
+            Dim symbol As Char = ChrW(&HF0F3)
+            DevComponents.DotNetBar.Controls.DesktopAlert.Show("" & ex.Message, symbol.ToString(), eSymbolSet.Awesome, Color.Empty, AppState.GetAlertColor(), DevComponents.DotNetBar.Controls.eAlertPosition.BottomLeft, 3, 1L, AddressOf AppState.OnAlertClick)
+        End Try
+    End Sub
+End Class

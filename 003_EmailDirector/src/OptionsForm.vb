@@ -1,0 +1,435 @@
+Imports DevComponents.DotNetBar
+Imports DevComponents.DotNetBar.Controls
+Imports DevComponents.Editors
+Imports MailBee.Security
+Imports System.Data.OleDb
+
+Partial Public Class OptionsForm
+    Inherits DevComponents.DotNetBar.Office2007Form
+
+    Private Sub SaveSettings(sender As Object, e As EventArgs) Handles Me.FormClosing, Me.HelpRequested
+        Dim textId As Integer = 4
+        Dim alertSymbol As Char
+
+        Try
+            ' ------ Trim the necessary textboxes
+            GetAccountNameTextBox().Text = GetAccountNameTextBox().Text.Trim
+            GetEmailAddressTextBox().Text = GetEmailAddressTextBox().Text.Trim
+            GetIncomingServerTextBox().Text = GetIncomingServerTextBox().Text.Trim
+            GetIncomingUserTextBox().Text = GetIncomingUserTextBox().Text.Trim
+            GetIncomingDomainTextBox().Text = GetIncomingDomainTextBox().Text.Trim
+            GetIncomingPrefixTextBox().Text = GetIncomingPrefixTextBox().Text.Trim
+            GetIncomingProxyTextBox().Text = GetIncomingProxyTextBox().Text.Trim
+            GetTitleTextBox().Text = GetTitleTextBox().Text.Trim
+            GetPathTextBox().Text = GetPathTextBox().Text.Trim
+            GetSubtitleTextBox().Text = GetSubtitleTextBox().Text.Trim
+            GetOutgoingProxyTextBox().Text = GetOutgoingProxyTextBox().Text.Trim
+            GetSecondModeTextBox().Text = GetSecondModeTextBox().Text.Trim
+            GetReportUserTextBox().Text = GetReportUserTextBox().Text.Trim
+            GetReportPasswordTextBox().Text = GetReportPasswordTextBox().Text.Trim
+            GetReportSenderTextBox().Text = GetReportSenderTextBox().Text.Trim
+            GetReportRecipientTextBox().Text = GetReportRecipientTextBox().Text.Trim
+        Catch
+        End Try
+
+        Try
+            If String.IsNullOrWhiteSpace(GetAccountNameTextBox().Text) Then
+                GetMainTabControl().SelectedTabIndex = 0
+                GetServerTabControl().SelectedTabIndex = 0
+                GetAccountNameTextBox().Focus()
+                ToastNotification.Show(GetAccountNameTextBox(), TextLookup.o("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                Exit Sub
+            End If
+
+            If String.IsNullOrWhiteSpace(GetEmailAddressTextBox().Text) Then
+                GetMainTabControl().SelectedTabIndex = 0
+                GetServerTabControl().SelectedTabIndex = 0
+                GetEmailAddressTextBox().Focus()
+                ToastNotification.Show(GetEmailAddressTextBox(), TextLookup.o("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                Exit Sub
+            End If
+
+            If Not BannerTextModule.d(GetEmailAddressTextBox().Text) Then
+                GetMainTabControl().SelectedTabIndex = 0
+                GetServerTabControl().SelectedTabIndex = 0
+                GetEmailAddressTextBox().Focus()
+                ToastNotification.Show(GetEmailAddressTextBox(), TextLookup.o("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                Exit Sub
+            End If
+
+            If String.IsNullOrWhiteSpace(GetIncomingServerTextBox().Text) Then
+                GetMainTabControl().SelectedTabIndex = 0
+                GetServerTabControl().SelectedTabIndex = 0
+                GetIncomingServerTextBox().Focus()
+                ToastNotification.Show(GetIncomingServerTextBox(), TextLookup.o("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                Exit Sub
+            End If
+
+            If GetIncomingAuthCheck().Checked Then
+                If String.IsNullOrWhiteSpace(GetIncomingUserTextBox().Text) Then
+                    GetMainTabControl().SelectedTabIndex = 0
+                    GetServerTabControl().SelectedTabIndex = 0
+                    GetIncomingUserTextBox().Focus()
+                    ToastNotification.Show(GetIncomingUserTextBox(), TextLookup.o("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    Exit Sub
+                End If
+                If String.IsNullOrWhiteSpace(GetIncomingPasswordTextBox().Text) Then
+                    GetMainTabControl().SelectedTabIndex = 0
+                    GetServerTabControl().SelectedTabIndex = 0
+                    GetIncomingPasswordTextBox().Focus()
+                    ToastNotification.Show(GetIncomingPasswordTextBox(), TextLookup.o("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    Exit Sub
+                End If
+            End If
+
+            If GetIncomingDomainCheck().Checked Then
+                If String.IsNullOrWhiteSpace(GetIncomingDomainTextBox().Text) Then
+                    GetMainTabControl().SelectedTabIndex = 0
+                    GetServerTabControl().SelectedTabIndex = 0
+                    GetIncomingDomainTextBox().Focus()
+                    ToastNotification.Show(GetIncomingDomainTextBox(), TextLookup.o("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    Exit Sub
+                End If
+            End If
+
+            If GetIncomingProxyCheck().Checked Then
+                If String.IsNullOrWhiteSpace(GetIncomingProxyTextBox().Text) Then
+                    GetMainTabControl().SelectedTabIndex = 0
+                    GetServerTabControl().SelectedTabIndex = 0
+                    GetIncomingProxyTextBox().Focus()
+                    ToastNotification.Show(GetIncomingProxyTextBox(), TextLookup.o("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    Exit Sub
+                End If
+                If Not BannerTextModule.c(GetIncomingProxyTextBox().Text) Then
+                    GetMainTabControl().SelectedTabIndex = 0
+                    GetServerTabControl().SelectedTabIndex = 0
+                    GetIncomingProxyTextBox().Focus()
+                    ToastNotification.Show(GetIncomingProxyTextBox(), TextLookup.o("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    Exit Sub
+                End If
+            End If
+
+            If GetLockCheckBox().Checked Then
+                If String.IsNullOrWhiteSpace(GetPathTextBox().Text) Then
+                    GetMainTabControl().SelectedTabIndex = 0
+                    GetServerTabControl().SelectedTabIndex = 1
+                    GetPathTextBox().Focus()
+                    ToastNotification.Show(GetPathTextBox(), TextLookup.o("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    Exit Sub
+                End If
+                If String.IsNullOrWhiteSpace(GetBrowseTextBox().Text) Then
+                    GetMainTabControl().SelectedTabIndex = 0
+                    GetServerTabControl().SelectedTabIndex = 1
+                    GetBrowseTextBox().Focus()
+                    ToastNotification.Show(GetBrowseTextBox(), TextLookup.o("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    Exit Sub
+                End If
+            End If
+
+            If GetRecursiveCheck().Checked Then
+                If String.IsNullOrWhiteSpace(GetPathTextBox2().Text) Then
+                    GetMainTabControl().SelectedTabIndex = 0
+                    GetServerTabControl().SelectedTabIndex = 1
+                    GetPathTextBox2().Focus()
+                    ToastNotification.Show(GetPathTextBox2(), TextLookup.o("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    Exit Sub
+                End If
+            End If
+
+            If GetOutgoingProxyCheck().Checked Then
+                If String.IsNullOrWhiteSpace(GetOutgoingProxyTextBox().Text) Then
+                    GetMainTabControl().SelectedTabIndex = 0
+                    GetServerTabControl().SelectedTabIndex = 1
+                    GetOutgoingProxyTextBox().Focus()
+                    ToastNotification.Show(GetOutgoingProxyTextBox(), TextLookup.o("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    Exit Sub
+                End If
+                If Not BannerTextModule.c(GetOutgoingProxyTextBox().Text) Then
+                    GetMainTabControl().SelectedTabIndex = 0
+                    GetServerTabControl().SelectedTabIndex = 1
+                    GetOutgoingProxyTextBox().Focus()
+                    ToastNotification.Show(GetOutgoingProxyTextBox(), TextLookup.o("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    Exit Sub
+                End If
+            End If
+
+            If GetSecondModeOption().Checked Then
+                If String.IsNullOrWhiteSpace(GetSecondModeTextBox().Text) Then
+                    GetMainTabControl().SelectedTabIndex = 1
+                    GetSecondModeTextBox().Focus()
+                    ToastNotification.Show(GetSecondModeTextBox(), TextLookup.o("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    Exit Sub
+                End If
+            End If
+
+            If GetThirdModeOption().Checked Then
+                If String.IsNullOrWhiteSpace(GetThirdModeSelector().pg()) Then
+                    GetMainTabControl().SelectedTabIndex = 1
+                    GetThirdModeControl().Focus()
+                    ToastNotification.Show(GetThirdModeControl(), TextLookup.o("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    Exit Sub
+                End If
+                If GetThirdModeSelector().f() Then
+                    GetMainTabControl().SelectedTabIndex = 1
+                    GetThirdModeControl().Focus()
+                    ToastNotification.Show(GetThirdModeControl(), TextLookup.o("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    Exit Sub
+                End If
+            End If
+
+            If GetFourthModeOption().Checked AndAlso GetSecondDeliveryOption().Checked Then
+                If String.IsNullOrWhiteSpace(GetRelayServerTextBox().Text) Then
+                    GetMainTabControl().SelectedTabIndex = 1
+                    GetRelayServerTextBox().Focus()
+                    ToastNotification.Show(GetRelayServerTextBox(), TextLookup.o("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    Exit Sub
+                End If
+                If Not BannerTextModule.c(GetRelayServerTextBox().Text) Then
+                    GetMainTabControl().SelectedTabIndex = 1
+                    GetRelayServerTextBox().Focus()
+                    ToastNotification.Show(GetRelayServerTextBox(), TextLookup.o("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    Exit Sub
+                End If
+            End If
+
+            If GetForwardCheck().Checked Then
+                If String.IsNullOrWhiteSpace(GetForwardServerTextBox().Text) Then
+                    GetMainTabControl().SelectedTabIndex = 1
+                    GetForwardServerTextBox().Focus()
+                    ToastNotification.Show(GetForwardServerTextBox(), TextLookup.o("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    Exit Sub
+                End If
+                If Not BannerTextModule.c(GetForwardServerTextBox().Text) Then
+                    GetMainTabControl().SelectedTabIndex = 1
+                    GetForwardServerTextBox().Focus()
+                    ToastNotification.Show(GetForwardServerTextBox(), TextLookup.o("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    Exit Sub
+                End If
+            End If
+        Catch
+        End Try
+
+        Try
+            If GetConfirmCheck().Checked Then
+                Using store As New CertificateStore(TextLookup.o("", textId), CType(10, CertStoreType), Nothing)
+                    Dim certificates As CertificateCollection = store.FindCertificates(GetEmailAddressTextBox().Text, CType(32, CertificateFields))
+                    If certificates.Count = 0 OrElse Not certificates(0).HasPrivateKey Then
+                        GetMainTabControl().SelectedTabIndex = 2
+                        GetConfirmCheck().Focus()
+                        alertSymbol = ChrW(&HF0F3)
+                        DesktopAlert.Show(TextLookup.o("", textId) & GetEmailAddressTextBox().Text, alertSymbol.ToString, eSymbolSet.Awesome, Color.Empty, AppState.b(), CType(2, eAlertPosition), 3, 1L, New Action(Of Long)(AddressOf AppState.a))
+                        Exit Sub
+                    End If
+                    CachedTextModule.a(certificates)
+                End Using
+            End If
+        Catch ex As Exception
+            MessageBoxEx.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End Try
+
+        Try
+            If Not String.IsNullOrWhiteSpace(GetReportPasswordTextBox().Text) AndAlso String.IsNullOrWhiteSpace(GetReportUserTextBox().Text) Then
+                GetMainTabControl().SelectedTabIndex = 2
+                GetReportUserTextBox().Focus()
+                ToastNotification.Show(GetReportUserTextBox(), TextLookup.o("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                Exit Sub
+            End If
+
+            If Not String.IsNullOrWhiteSpace(GetReportUserTextBox().Text) AndAlso String.IsNullOrWhiteSpace(GetReportPasswordTextBox().Text) Then
+                GetMainTabControl().SelectedTabIndex = 2
+                GetReportPasswordTextBox().Focus()
+                ToastNotification.Show(GetReportPasswordTextBox(), TextLookup.o("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                Exit Sub
+            End If
+
+            If Not String.IsNullOrWhiteSpace(GetReportSenderTextBox().Text) AndAlso Not BannerTextModule.d(GetReportSenderTextBox().Text) Then
+                GetMainTabControl().SelectedTabIndex = 2
+                GetReportSenderTextBox().Focus()
+                ToastNotification.Show(GetReportSenderTextBox(), TextLookup.o("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                Exit Sub
+            End If
+
+            If Not String.IsNullOrWhiteSpace(GetReportRecipientTextBox().Text) AndAlso Not BannerTextModule.d(GetReportRecipientTextBox().Text) Then
+                GetMainTabControl().SelectedTabIndex = 2
+                GetReportRecipientTextBox().Focus()
+                ToastNotification.Show(GetReportRecipientTextBox(), TextLookup.o("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                Exit Sub
+            End If
+        Catch
+        End Try
+
+        Try
+            Dim accountKey As String = GetEmailAddressTextBox().Text.Replace(TextLookup.o("", textId), TextLookup.o("", textId))
+            Using connection As New OleDbConnection(AppState.ReportTitle)
+                connection.Open()
+
+                ' Check if existing
+                Using checkCommand As New OleDbCommand(TextLookup.o("", textId), connection)
+                    checkCommand.Parameters.AddWithValue(TextLookup.o("", textId), accountKey)
+                    Using reader As OleDbDataReader = checkCommand.ExecuteReader
+                        reader.Read()
+                        If reader.HasRows = False Then
+                            Using saveCommand As New OleDbCommand(TextLookup.o("", textId), connection)
+                                With saveCommand
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetAccountNameTextBox().Text)
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetEmailAddressTextBox().Text)
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetIncomingServerTextBox().Text)
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetIncomingPortInput().Value.ToString)
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), AppState.a(GetIncomingAuthCheck().Checked))
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetIncomingUserTextBox().Text)
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), HexCodec.b(GetIncomingPasswordTextBox().Text))
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), TryCast(GetIncomingAuthMethodCombo().SelectedItem, ComboItem).Value.ToString)
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), AppState.a(GetIncomingDomainCheck().Checked))
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetIncomingDomainTextBox().Text)
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), AppState.a(GetIncomingPrefixCheck().Checked))
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetIncomingPrefixTextBox().Text)
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetIncomingProxyTextBox().Text)
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetIncomingTimeoutInput().Value.ToString)
+
+                                    Dim incomingSslMode As SslStartupMode = SslStartupMode.Manual
+                                    Select Case GetIncomingSslCheck().Checked
+                                        Case False
+                                            incomingSslMode = SslStartupMode.Manual
+                                        Case True
+                                            Select Case GetBackupCheck().Checked
+                                                Case False
+                                                    incomingSslMode = SslStartupMode.OnConnect
+                                                Case True
+                                                    incomingSslMode = SslStartupMode.UseStartTls
+                                            End Select
+                                    End Select
+
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), incomingSslMode)
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), TryCast(GetEncodingComboBox().SelectedItem, ComboItem).Value.ToString)
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetTitleTextBox().Text)
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetOutgoingPortInput().Value.ToString)
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), AppState.a(GetLockCheckBox().Checked))
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetPathTextBox().Text)
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), HexCodec.b(GetBrowseTextBox().Text))
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), TryCast(GetCategoryComboBox().SelectedItem, ComboItem).Value.ToString)
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), AppState.a(GetRecursiveCheck().Checked))
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetPathTextBox2().Text)
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), AppState.a(GetEnabledCheckBox().Checked))
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetSubtitleTextBox().Text)
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetOutgoingProxyTextBox().Text)
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetOutgoingTimeoutInput().Value.ToString)
+
+                                    Dim outgoingSslMode As SslStartupMode = SslStartupMode.Manual
+                                    Select Case GetOutgoingSslCheck().Checked
+                                        Case False
+                                            outgoingSslMode = SslStartupMode.Manual
+                                        Case True
+                                            Select Case GetOutgoingStartTlsCheck().Checked
+                                                Case False
+                                                    outgoingSslMode = SslStartupMode.OnConnect
+                                                Case True
+                                                    outgoingSslMode = SslStartupMode.UseStartTls
+                                            End Select
+                                    End Select
+
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), outgoingSslMode)
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), TryCast(GetOutgoingSslProtocolCombo().SelectedItem, ComboItem).Value.ToString)
+
+                                    If GetFirstModeOption().Checked Then
+                                        .Parameters.AddWithValue(TextLookup.o("", textId), TextLookup.o("", textId))
+                                    ElseIf GetSecondModeOption().Checked Then
+                                        .Parameters.AddWithValue(TextLookup.o("", textId), TextLookup.o("", textId))
+                                    ElseIf GetThirdModeOption().Checked Then
+                                        .Parameters.AddWithValue(TextLookup.o("", textId), TextLookup.o("", textId))
+                                    ElseIf GetFourthModeOption().Checked Then
+                                        .Parameters.AddWithValue(TextLookup.o("", textId), TextLookup.o("", textId))
+                                    End If
+
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), TryCast(GetModeFormatCombo().SelectedItem, ComboItem).Value.ToString)
+
+                                    If GetArchiveCheckBox().Checked Then
+                                        .Parameters.AddWithValue(TextLookup.o("", textId), TextLookup.o("", textId))
+                                    ElseIf GetHiddenCheckBox().Checked Then
+                                        .Parameters.AddWithValue(TextLookup.o("", textId), TextLookup.o("", textId))
+                                    ElseIf GetReadOnlyCheckBox().Checked Then
+                                        .Parameters.AddWithValue(TextLookup.o("", textId), TextLookup.o("", textId))
+                                    End If
+
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetSecondModeTextBox().Text)
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetSecondModeDetailTextBox().Text)
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetThirdModeSelector().pg())
+
+                                    If GetFirstDeliveryOption().Checked Then
+                                        .Parameters.AddWithValue(TextLookup.o("", textId), TextLookup.o("", textId))
+                                    ElseIf GetSecondDeliveryOption().Checked Then
+                                        .Parameters.AddWithValue(TextLookup.o("", textId), TextLookup.o("", textId))
+                                    End If
+
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetRelayServerTextBox().Text)
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), AppState.a(GetRelayAuthCheck().Checked))
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), AppState.a(GetRelaySslCheck().Checked))
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetForwardServerTextBox().Text)
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetForwardPortInput().Value.ToString)
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), AppState.a(GetFilterCheck().Checked))
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetFilterTextBox().Text)
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetFilterLimitInput().Value.ToString)
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetFilterPatternTextBox().Text)
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), TryCast(GetFilterActionCombo().SelectedItem, ComboItem).Value.ToString)
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), TryCast(GetFilterTargetCombo().SelectedItem, ComboItem).Value.ToString)
+
+                                    Dim protocolText As String = TextLookup.o("", textId)
+                                    Using protocolItem As ComboItem = TryCast(GetSecurityProtocolCombo().SelectedItem, ComboItem)
+                                        If protocolItem IsNot Nothing AndAlso protocolItem.Value IsNot Nothing Then
+                                            protocolText = protocolItem.Value.ToString.Replace(TextLookup.o("", textId), TextLookup.o("", textId))
+                                        End If
+                                    End Using
+
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), protocolText)
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), AppState.a(GetSignMessagesCheck().Checked))
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), AppState.a(GetSystemCheckBox().Checked))
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), AppState.a(GetConfirmCheck().Checked))
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), AppState.a(GetPreviewCheck().Checked))
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), AppState.a(GetAutoSaveCheck().Checked))
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), AppState.a(GetShowTooltipsCheck().Checked))
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), TryCast(GetSecurityModeCombo().SelectedItem, ComboItem).Value.ToString)
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), TryCast(GetSecurityLevelCombo().SelectedItem, ComboItem).Value.ToString)
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetReportUserTextBox().Text)
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetReportPasswordTextBox().Text)
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetReportSenderTextBox().Text)
+                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetReportRecipientTextBox().Text)
+
+                                    .ExecuteNonQuery()
+                                    .Parameters.Clear()
+                                End With
+                            End Using
+                            reader.Close()
+                        Else
+                            alertSymbol = ChrW(&HF0F3)
+                            DesktopAlert.Show(TextLookup.o("", textId) & GetEmailAddressTextBox().Text.Trim, alertSymbol.ToString, eSymbolSet.Awesome, Color.Empty, AppState.b(), CType(2, eAlertPosition), 3, 1L, New Action(Of Long)(AddressOf AppState.a))
+                            reader.Close()
+                            connection.Close()
+                            Exit Sub
+                        End If
+                    End Using
+                    checkCommand.Parameters.Clear()
+                End Using
+                connection.Close()
+            End Using
+
+            AppState.IsReportEnabled = True
+            AppState.ExportFormat = GetAccountNameTextBox().Text
+            AppState.ExportFolder = GetEmailAddressTextBox().Text
+
+            If GetFirstModeOption().Checked Then
+                AppState.ImportFolder = TextLookup.o("", textId)
+            ElseIf GetSecondModeOption().Checked Then
+                AppState.ImportFolder = TextLookup.o("", textId)
+            ElseIf GetThirdModeOption().Checked Then
+                AppState.ImportFolder = TextLookup.o("", textId)
+            ElseIf GetFourthModeOption().Checked Then
+                AppState.ImportFolder = TextLookup.o("", textId)
+            End If
+
+            Me.Close()
+        Catch ex As Exception
+            MessageBoxEx.Show(Me, ex.Message, TextLookup.o("", textId), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
+    End Sub
+
+End Class

@@ -1,0 +1,37 @@
+Imports System.Xml.XPath
+Imports DevComponents.AdvTree
+Imports DevComponents.Editors
+Imports DevComponents.DotNetBar
+Imports DevComponents.DotNetBar.Controls
+
+Partial Public Class OptionsForm2
+    Inherits Office2007Form
+
+    ''' <summary>
+    ''' WithEvents lets methods in any part of this partial class subscribe via Handles clauses;
+    ''' assigning another ComboItem to one of these fields detaches those handlers from the old item
+    ''' and attaches them to the new one.
+    ''' </summary>
+    Private WithEvents ChoiceItem21 As ComboItem
+    Private WithEvents ChoiceItem22 As ComboItem
+    Private WithEvents ChoiceItem23 As ComboItem
+    Private WithEvents ChoiceItem24 As ComboItem
+    Private WithEvents ChoiceItem25 As ComboItem
+    Private WithEvents ChoiceItem26 As ComboItem
+    Private WithEvents ChoiceItem27 As ComboItem
+    Private WithEvents ChoiceItem28 As ComboItem
+    Private WithEvents ChoiceItem29 As ComboItem
+    Private WithEvents ChoiceItem30 As ComboItem
+    Private WithEvents ChoiceItem31 As ComboItem
+    Private WithEvents ChoiceItem32 As ComboItem
+    Private WithEvents ChoiceItem33 As ComboItem
+    Private WithEvents ChoiceItem34 As ComboItem
+    Private WithEvents ChoiceItem35 As ComboItem
+    Private WithEvents ChoiceItem36 As ComboItem
+    Private WithEvents ChoiceItem37 As ComboItem
+    Private WithEvents ChoiceItem38 As ComboItem
+    Private WithEvents ChoiceItem39 As ComboItem
+    Private WithEvents ChoiceItem40 As ComboItem
+    Private WithEvents ChoiceItem41 As ComboItem
+
+End Class

@@ -1,0 +1,175 @@
+Imports System.IO
+Imports System.Security.Cryptography.X509Certificates
+Imports System.Text
+Imports DevComponents.DotNetBar
+Imports DevComponents.DotNetBar.Controls
+Imports MailBee
+Imports MailBee.Mime
+Imports MailBee.Tnef
+
+Friend Module AttachmentExporter
+
+    Friend Sub SaveAttachments(ByVal attachments As AttachmentCollection, ByVal targetPath As String,
+                                        ByVal asTemp As Boolean)
+        Try
+#Region " Explicit Path Sanitation "
+            If Not targetPath.EndsWith(Path.DirectorySeparatorChar) Then
+                targetPath &= Path.DirectorySeparatorChar
+            End If
+
+            For Each mailbeeAttachment As Attachment In attachments
+                If mailbeeAttachment.IsMessageInside Then
+                    Dim msg As MailMessage = mailbeeAttachment.GetEncapsulatedMessage
+                    If msg Is Nothing Then GoTo SaveToFolder
+                    'Save the current Embedded Message:
+                    mailbeeAttachment.SaveToFolder(targetPath, False)
+                    'Now let's also process all its attachments recursively:
+                    SaveAttachments(msg.Attachments, targetPath, asTemp)
+                    Continue For
+SaveToFolder:
+                ElseIf mailbeeAttachment.IsTnef Or
+                       (mailbeeAttachment.ContentType.ToLowerInvariant() = "" AndAlso mailbeeAttachment.Filename = "") Or
+                       (mailbeeAttachment.ContentType.ToLowerInvariant() = "" AndAlso mailbeeAttachment.Filename = "") Then
+                    'Save the TNEF container itself, then everything packed inside it:
+                    mailbeeAttachment.SaveToFolder(targetPath, False)
+                    Try
+                        Dim tnefAttachments As AttachmentCollection =
+                            TnefParser.GetAttachments(mailbeeAttachment.GetData(), CType(3, TnefExtractionOptions))
+                        SaveAttachments(tnefAttachments, targetPath, asTemp)
+                    Catch
+                    End Try
+                    Continue For
+                End If
+
+                ' Inline attachments are only saved when asTemp is set.
+                If mailbeeAttachment.IsInline AndAlso Not asTemp Then Continue For
+
+                mailbeeAttachment.SaveToFolder(targetPath, False)
+
+            Next
+#End Region
+        Catch ex As MailBeeTnefNotFoundException
+            DesktopAlert.Show("Attachment (TND) is broken.", ChrW(&HF0F3).ToString, eSymbolSet.Awesome, Color.Empty,
+                              AppState.GetAlertColor(), eAlertPosition.TopRight, 3, 1L, AddressOf AppState.OnAlertClick)
+        Catch ex As MailBeeTnefParsingException
+            DesktopAlert.Show("No attachments found inside the TND Files", ChrW(&HF0F3).ToString, eSymbolSet.Awesome,
+                              Color.Empty, AppState.GetAlertColor(), eAlertPosition.TopRight, 3, 1L,
+                              AddressOf AppState.OnAlertClick)
+        Catch ex As MailBeeTnefException
+            DesktopAlert.Show("No attachments found inside the TND Files. " & ex.Message, ChrW(&HF0F3).ToString,
+                              eSymbolSet.Awesome,
+                              Color.Empty,
+                              AppState.GetAlertColor(), eAlertPosition.TopRight, 3, 1L, AddressOf AppState.OnAlertClick)
+        Catch ex As MailBeeIOException
+            DesktopAlert.Show("No attachments found inside the TND Files. " & ex.Message, ChrW(&HF0F3).ToString,
+                              eSymbolSet.Awesome,
+                              Color.Empty,
+                              AppState.GetAlertColor(), eAlertPosition.TopRight, 3, 1L, AddressOf AppState.OnAlertClick)
+        Catch ex As Exception
+            DesktopAlert.Show("Attachment exception occured during save to disk." & ex.Message,
+                              ChrW(&HF0F3).ToString, eSymbolSet.Awesome, Color.Empty, AppState.GetAlertColor(),
+                              eAlertPosition.TopRight, 3, 1L, AddressOf AppState.OnAlertClick)
+        End Try
+    End Sub
+
+End Module
+
+Friend Module AppState
+
+#Region " Properties "
+
+    Friend ReportTitle As String
+    Friend ReportFooter As String
+    Friend IsReportEnabled As Boolean
+    Friend ExportFormat As String
+    Friend ExportFolder As String
+    Friend ImportFolder As String
+    Friend LastUsedFileName As String
+    Friend DefaultExtension As String
+    Friend UserDisplayName As String
+    Friend UserEmailAddress As String
+    Friend IsSelectionMode As Boolean
+    Friend PageSize As Integer
+    Friend SearchText As String
+    Friend SortColumn As String
+    Friend FilterText As String
+    Friend DateFormat As String
+    Friend TimeFormat As String
+    Friend RetryCount As Integer
+    Friend TimeoutSeconds As Integer
+    Friend SelectedRows As DataGridViewSelectedRowCollection
+    Friend ServerName As String
+    Friend DatabaseName As String
+    Friend UserName As String
+    Friend PasswordHint As String
+    Friend SelectedCertificate As X509Certificate2
+    Friend CertificateText As String = String.Empty
+    Friend CertificateCollection As New X509Certificate2Collection
+    Friend CertificateStoreName As StoreName
+    Friend CertificateStoreLocation As StoreLocation
+    Friend Const ExportFileFilterWithTnef As String =
+        "All Files (*.*)|*.eml;*.emltpl;*.mht;*.mhtml;*.msg;*.oft;*.dat;*.xml|MIME Email Files" &
+        " (*.eml)|*.eml;*.emltpl|MIME MHT Files (*.mht)|*.mht;*.mhtml|MAPI Messages (*.msg)|*.msg|MAPI Templates (" &
+        "*.oft)|*.oft|MAPI TNEFDAT (*.dat)|*.dat|XML Files (*.xml)|*.xml"
+
+    Friend Const ExportFileFilter As String =
+        "All Files (*.*)|*.eml;*.emltpl;*.mht;*.mhtml;*.msg;*.oft;*.xml|MIME Email Files" &
+        " (*.eml)|*.eml;*.emltpl|MIME MHT Files (*.mht)|*.mht;*.mhtml|MAPI Messages (" &
+        "*.msg)|*.msg|MAPI Templates (*.oft)|*.oft|XML Files (*.xml)|*.xml"
+
+    Friend Const MimeFileFilter As String =
+        "MIME Email Files (*.eml)|*.eml|Mac Template (*.emltpl)|*.emltpl|MAPI Messages (*.msg)|*.msg|MAPI Template (*.oft)|*.oft|MHTML Files" &
+        " (*.mht)|*.mht;*.mhtml|XML" &
+        " Files (*.xml)|*.xml"
+
+    Friend Const CertificateFileFilter As String =
+        "All Files (*.*)|*.cer;*.crt;*.der;*.pem;*.spc;*.p7b;*.sst;*.pfx;*.p12;*.com;*.exe;*.dll;*.ocx;*.sys;*.drv;*.cpl;*.scr;*.olb;*.cab;" &
+        "*.cat;*.msi;*.msp;*.msu;*.msix;*.appx|DER Certificate (*.cer;*.crt)|*.cer;*.crt;*.der;*.pem|PKCS #7 Certificate" &
+        " (*.spc;*.p7b)|*.spc;*.p7b|Serialized Certificate Store (*.sst)|*.sst|Personal Information Exchange (*.pfx;*.p12)|*.pfx;*.p12"
+
+    Friend Const TextCsvFileFilter As String = "All Files (*.*)|*.txt;*.csv|Text Files (*.txt)|*.txt|CSV Files (*.csv)|*.csv"
+    Friend Const CsvTextFileFilter As String = "CSV Files (*.csv)|*.csv|Text Files (*.txt)|*.txt|All Files (*.*)|*.*"
+
+    Friend Const HtmlFileFilter As String =
+        "HTML Files (*.html;*.htm)|*.html;*.htm|All Files (*.*)|*.*"
+
+    Friend Const TextFileFilter As String = "Text Files (*.txt)|*.txt|All Files (*.*)|*.*"
+
+    Friend Const XmlFileFilter As String = "XML Files (*.xml)|*.xml|All Files (*.*)|*.*"
+
+    Friend Const AllFilesFilter As String = "All Files (*.*)|*.*"
+
+    Friend LogFolder As String
+    Friend BackupFolder As String
+    Friend TemplateFolder As String
+    Friend IsDirty As Boolean
+    Friend AppDataFolder As String = Path.Combine(AppContext.Application.Info.DirectoryPath, "")
+    Friend CurrentFolder As String
+    Friend MessageBuilder As StringBuilder
+#End Region
+
+#Region " Public Methods "
+
+    ''' <summary>
+    ''' Check if the given Dir is Accessiable (Read/Write)
+    ''' If yes, return true, otherwise return false;
+    ''' </summary>
+    ''' <param name="Dir"></param>
+    ''' <returns></returns>
+    ''' <remarks></remarks>
+    Friend Function CanWriteToFolder(Dir As String) As Boolean
+        Try
+
+            If String.IsNullOrWhiteSpace(Dir) Then Return False
+
+            Using File = System.IO.File.Create(Path.Combine(Dir, Path.GetRandomFileName()), 1, FileOptions.DeleteOnClose)
+                Return True
+            End Using
+
+        Catch
+            Return False
+        End Try
+    End Function
+
+#End Region
+End Module

@@ -1,0 +1,90 @@
+Imports DevComponents.DotNetBar
+Imports DevComponents.DotNetBar.Controls
+
+Module WindowsTweaks
+    Friend Sub ApplyWindowsTweaks(ByVal owner As IWin32Window)
+        Dim CurrentWindowsPrincipal As System.Security.Principal.WindowsPrincipal
+        Dim OperationSystemName As String
+
+        Try
+            OperationSystemName = String.Empty
+
+            If Environment.OSVersion.Version.Major < 10 Then
+                OperationSystemName = "Windows 8"
+            ElseIf Convert.ToInt32(ReadWindowsRegistrySetting("", "", String.Empty)) < 1903 Then
+                OperationSystemName = ""
+            Else
+                OperationSystemName = "Windows 10"
+            End If
+
+            If OperationSystemName = "Windows 8" Then
+                DesktopAlert.Show("Operating System not supported", ChrW(&HF0F3), eSymbolSet.Awesome, Color.Empty, AppState.GenericAlertColor(), eAlertPosition.BottomRight, 3, 1L, AddressOf AppState.GenericAlertAction)
+                Return
+            ElseIf String.IsNullOrWhiteSpace(OperationSystemName) Then
+                DesktopAlert.Show("", ChrW(&HF0F3), eSymbolSet.Awesome, Color.Empty, AppState.GenericAlertColor(), eAlertPosition.BottomRight, 3, 1L, AddressOf AppState.GenericAlertAction)
+            End If
+        Catch ex As Exception
+            DesktopAlert.Show("" & ex.Message, ChrW(&HF0F3), eSymbolSet.Awesome, Color.Empty, AppState.GenericAlertColor(), eAlertPosition.BottomRight, 3, 1L, AddressOf AppState.GenericAlertAction)
+        End Try
+
+        If Environment.OSVersion.Version.Major = 10 AndAlso Environment.OSVersion.Version.Build >= 22000 Then
+            Return
+        End If
+
+        Try
+            If Not Convert.ToBoolean(ReadWindowsRegistrySetting("", "", False)) Then
+                If MessageBoxEx.Show(owner, "Your system does not appear to have a valid P6 SSL Certificate store which is required." & vbNewLine & "Would you like to inspect your system for the certificate store?", "Perform System Check?", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.No Then
+                    Return
+                End If
+
+                CurrentWindowsPrincipal = New System.Security.Principal.WindowsPrincipal(System.Security.Principal.WindowsIdentity.GetCurrent)
+                ' 2. ensure we have local admin rights so we can configure the windows registry
+                If CurrentWindowsPrincipal.IsInRole(System.Security.Principal.WindowsBuiltInRole.Administrator) Then
+                    Try
+                        WriteWindowsRegistrySetting("", "ForceSoftkeys", False, Microsoft.Win32.RegistryValueKind.DWord)
+                        WriteWindowsRegistrySetting("", "UseHardwareCSP", True, Microsoft.Win32.RegistryValueKind.DWord)
+                        WriteWindowsRegistrySetting("", "UseVMCSP", False, Microsoft.Win32.RegistryValueKind.DWord)
+                        WriteWindowsRegistrySetting("", "UseAuxCSP", True, Microsoft.Win32.RegistryValueKind.DWord)
+                    Catch ex As Exception
+                        DesktopAlert.Show("Failed to write to Windows Registry", ChrW(&HF0F3), eSymbolSet.Awesome, Color.Empty, AppState.GenericAlertColor(), eAlertPosition.BottomRight, 3, 1L, AddressOf AppState.GenericAlertAction)
+                    End Try
+                Else
+                    DesktopAlert.Show("", ChrW(&HF0F3), eSymbolSet.Awesome, Color.Empty, AppState.GenericAlertColor(), eAlertPosition.BottomRight, 3, 1L, AddressOf AppState.GenericAlertAction)
+                End If
+            End If
+        Catch ex As Exception
+            DesktopAlert.Show("" & ex.Message, ChrW(&HF0F3), eSymbolSet.Awesome, Color.Empty, AppState.GenericAlertColor(), eAlertPosition.BottomRight, 3, 1L, AddressOf AppState.GenericAlertAction)
+        End Try
+
+    End Sub
+
+    Friend Function TryApplyRegistryTweak(ByVal owner As IWin32Window) As Boolean
+        Dim CurrentWindowsPrincipal As System.Security.Principal.WindowsPrincipal
+        Dim HasTweakBeenApplied As Boolean = False
+
+        Try
+            If Convert.ToBoolean(ReadWindowsRegistrySetting("", "", False)) Then
+                HasTweakBeenApplied = True
+            ElseIf MessageBoxEx.Show(owner, "Your system does not appear to have a valid P6 SSL Certificate store which is required." & vbNewLine & "Would you like to inspect your system for the certificate store?", "Perform System Check?", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) <> Windows.Forms.DialogResult.No Then
+                CurrentWindowsPrincipal = New System.Security.Principal.WindowsPrincipal(System.Security.Principal.WindowsIdentity.GetCurrent)
+                ' 2. ensure we have local admin rights so we can configure the windows registry
+                If CurrentWindowsPrincipal.IsInRole(System.Security.Principal.WindowsBuiltInRole.Administrator) Then
+                    Try
+                        WriteWindowsRegistrySetting("", "", True, Microsoft.Win32.RegistryValueKind.DWord)
+                        HasTweakBeenApplied = True
+                    Catch ex As Exception
+                        DesktopAlert.Show("Failed to write to Windows Registry", ChrW(&HF0F3), eSymbolSet.Awesome, Color.Empty, AppState.GenericAlertColor(), eAlertPosition.BottomRight, 3, 1L, AddressOf AppState.GenericAlertAction)
+                    End Try
+                Else
+                    DesktopAlert.Show("", ChrW(&HF0F3), eSymbolSet.Awesome, Color.Empty, AppState.GenericAlertColor(), eAlertPosition.BottomRight, 3, 1L, AddressOf AppState.GenericAlertAction)
+                End If
+            End If
+        Catch ex As Exception
+            DesktopAlert.Show("" & ex.Message, ChrW(&HF0F3), eSymbolSet.Awesome, Color.Empty, AppState.GenericAlertColor(), eAlertPosition.BottomRight, 3, 1L, AddressOf AppState.GenericAlertAction)
+        End Try
+
+        Return HasTweakBeenApplied
+
+    End Function
+
+End Module

@@ -1,0 +1,117 @@
+Option Strict Off
+Option Explicit On
+
+Imports System
+Imports System.ComponentModel
+Imports System.Web.Services
+Imports System.Web.Services.Protocols
+Imports System.Xml.Serialization
+
+Namespace interfax
+    
+    Partial Public Class InterFax
+        Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
+        
+        Private _onOperationCompleted1 As System.Threading.SendOrPostCallback
+        
+        Private _getListPPCallback As System.Threading.SendOrPostCallback
+        
+        '''<remarks/>
+        Public Event SendfaxExCompleted As OperationCompletedEventHandler1
+        
+        '''<remarks/>
+        Public Event SendfaxEx_2Completed As OperationCompletedEventHandler2
+        
+        '''<remarks/>
+        Public Event ResendBroadcastFaxCompleted As OperationCompletedEventHandler3
+        
+        '''<remarks/>
+        Public Event ReSendFaxCompleted As OperationCompletedEventHandler4
+        
+        '''<remarks/>
+        Public Event GetFaxImageCompleted As OperationCompletedEventHandler5
+        
+        '''<remarks/>
+        Public Event HideFaxCompleted As OperationCompletedEventHandler6
+        
+        '''<remarks/>
+        Public Event HideBatchCompleted As OperationCompletedEventHandler7
+        
+        '''<remarks/>
+        Public Event GetSupportedFileTypesCompleted As OperationCompletedEventHandler8
+        
+        '''<remarks/>
+        Public Event IsSupportedFileTypeCompleted As OperationCompletedEventHandler9
+        
+        '''<remarks/>
+        Public Event GetAllErrorCodesCompleted As OperationCompletedEventHandler10
+        
+        '''<remarks/>
+        Public Event GetErrorDescriptionCompleted As OperationCompletedEventHandler11
+        
+        '''<remarks/>
+        Public Event StartFileUploadCompleted As OperationCompletedEventHandler12
+        
+        '''<remarks/>
+        Public Event UploadFileChunkCompleted As OperationCompletedEventHandler13
+        
+        '''<remarks/>
+        Public Event CancelFileUploadCompleted As OperationCompletedEventHandler14
+        
+        '''<remarks/>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://www.interfax.cc/ValidateAllowedSender", RequestNamespace:="http://www.interfax.cc", ResponseNamespace:="http://www.interfax.cc", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function ValidateAllowedSender(ByVal primaryUsername As String, ByVal primaryUserPassword As String, ByVal emailToValidate As String) As AllowedSenderValidationResult
+            Dim results() As Object = Me.Invoke("ValidateAllowedSender", New Object() {primaryUsername, primaryUserPassword, emailToValidate})
+            Return CType(results(0),AllowedSenderValidationResult)
+        End Function
+        
+        '''<remarks/>
+        Public Overloads Sub ValidateAllowedSenderAsync(ByVal primaryUsername As String, ByVal primaryUserPassword As String, ByVal emailToValidate As String)
+            Me.ValidateAllowedSenderAsync(primaryUsername, primaryUserPassword, emailToValidate, Nothing)
+        End Sub
+        
+        '''<remarks/>
+        Public Overloads Sub ValidateAllowedSenderAsync(ByVal primaryUsername As String, ByVal primaryUserPassword As String, ByVal emailToValidate As String, ByVal userState As Object)
+            If (Me._onOperationCompleted1 Is Nothing) Then
+                Me._onOperationCompleted1 = AddressOf Me.OnValidateAllowedSenderCompleted
+            End If
+            Me.InvokeAsync("ValidateAllowedSender", New Object() {primaryUsername, primaryUserPassword, emailToValidate}, Me._onOperationCompleted1, userState)
+        End Sub
+        
+        Private Sub OnValidateAllowedSenderCompleted(ByVal arg As Object)
+            If (Not (Me.ValidateAllowedSenderCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent ValidateAllowedSenderCompleted(Me, New AllowedSenderValidationCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        '''<remarks/>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://www.interfax.cc/GetListPP", RequestNamespace:="http://www.interfax.cc", ResponseNamespace:="http://www.interfax.cc", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function GetListPP(ByVal Username As String, ByVal Password As String) As ListPPResult
+            Dim results() As Object = Me.Invoke("GetListPP", New Object() {Username, Password})
+            Return CType(results(0),ListPPResult)
+        End Function
+        
+        '''<remarks/>
+        Public Overloads Sub GetListPPAsync(ByVal Username As String, ByVal Password As String)
+            Me.GetListPPAsync(Username, Password, Nothing)
+        End Sub
+        
+        '''<remarks/>
+        Public Overloads Sub GetListPPAsync(ByVal Username As String, ByVal Password As String, ByVal userState As Object)
+            If (Me._getListPPCallback Is Nothing) Then
+                Me._getListPPCallback = AddressOf Me.OnGetListPPCompleted
+            End If
+            Me.InvokeAsync("GetListPP", New Object() {Username, Password}, Me._getListPPCallback, userState)
+        End Sub
+        
+        Private Sub OnGetListPPCompleted(ByVal arg As Object)
+            If (Not (Me.GetListPPCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent GetListPPCompleted(Me, New ListPPCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+    End Class
+    
+End Namespace

@@ -1,0 +1,197 @@
+Imports System.ComponentModel
+Imports System.Web.Services
+Imports System.Web.Services.Protocols
+Imports System.Xml.Serialization
+
+Namespace interfax
+
+    Partial Public Class InterFax
+        Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
+
+        Private _faxStatusXmlCompletedCallback As System.Threading.SendOrPostCallback
+
+        Private _onOperationCompleted14 As System.Threading.SendOrPostCallback
+
+        Private _onOperationCompleted15 As System.Threading.SendOrPostCallback
+
+        Private _cancelFaxCompletedCallback As System.Threading.SendOrPostCallback
+
+        Private _cancelBatchCompletedCallback As System.Threading.SendOrPostCallback
+
+        Private _onOperationCompleted18 As System.Threading.SendOrPostCallback
+
+        Private _faxStatusXMLCompletedHandler As FaxStatusXMLCompletedEventHandler
+
+        Private _sendCharFaxCompleted As SendCharFaxCompletedEventHandler
+
+        Private _sendFaxCompletedHandler As SendFaxCompletedEventHandler
+
+        Private _cancelFaxCompleted As CancelFaxCompletedEventHandler
+
+        Private _cancelBatchCompleted As CancelBatchCompletedEventHandler
+
+        Public Overloads Sub FaxStatusXMLAsync(ByVal Username As String, ByVal Password As String, ByVal TransactionID As Integer, ByVal CustomerTransactionID As Integer, ByVal ErrorCode As Integer, ByVal Status As Integer, ByVal PageCount As Integer, ByVal userState As Object)
+            If (Me._faxStatusXmlCompletedCallback Is Nothing) Then
+                Me._faxStatusXmlCompletedCallback = AddressOf Me.OnFaxStatusXmlCompleted
+            End If
+            Me.InvokeAsync("FaxStatusXML", New Object() {Username, Password, TransactionID, CustomerTransactionID, ErrorCode, Status, PageCount}, Me._faxStatusXmlCompletedCallback, userState)
+        End Sub
+
+        Private Sub OnFaxStatusXmlCompleted(ByVal arg As Object)
+            If (Not (Me._faxStatusXMLCompletedHandler) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg, System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                Dim handler As FaxStatusXMLCompletedEventHandler = Me._faxStatusXMLCompletedHandler
+                If (Not (handler) Is Nothing) Then
+                    handler.Invoke(Me, New FaxStatusXmlCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+                End If
+            End If
+        End Sub
+
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://www.interfax.cc/SendCharFax",  _
+         RequestNamespace:="http://www.interfax.cc",  _
+         ResponseNamespace:="http://www.interfax.cc",  _
+         Use:=System.Web.Services.Description.SoapBindingUse.Literal,  _
+             ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function SendCharFax(ByVal Username As String, ByVal Password As String, ByVal FaxNumber As String, ByVal Data As String, ByVal FileType As String) As Long
+            Dim results() As Object = Me.Invoke("SendCharFax", New Object() {Username, Password, FaxNumber, Data, FileType})
+            Return CType(results(0), Long)
+        End Function
+
+        Public Overloads Sub SendCharFaxAsync(ByVal Username As String, ByVal Password As String, ByVal FaxNumber As String, ByVal Data As String, ByVal FileType As String)
+            Me.SendCharFaxAsync(Username, Password, FaxNumber, Data, FileType, Nothing)
+        End Sub
+
+        Public Overloads Sub SendCharFaxAsync(ByVal Username As String, ByVal Password As String, ByVal FaxNumber As String, ByVal Data As String, ByVal FileType As String, ByVal userState As Object)
+            If (Me._onOperationCompleted14 Is Nothing) Then
+                Me._onOperationCompleted14 = AddressOf Me.OnSendCharFaxCompleted
+            End If
+            Me.InvokeAsync("SendCharFax", New Object() {Username, Password, FaxNumber, Data, FileType}, Me._onOperationCompleted14, userState)
+        End Sub
+
+        Private Sub OnSendCharFaxCompleted(ByVal arg As Object)
+            If (Not (Me._sendCharFaxCompleted) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg, System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                Dim handler As SendCharFaxCompletedEventHandler = Me._sendCharFaxCompleted
+                If (Not (handler) Is Nothing) Then
+                    handler.Invoke(Me, New SendCharFaxCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+                End If
+            End If
+        End Sub
+
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://www.interfax.cc/Sendfax",  _
+         RequestNamespace:="http://www.interfax.cc",  _
+         ResponseNamespace:="http://www.interfax.cc",  _
+         Use:=System.Web.Services.Description.SoapBindingUse.Literal,  _
+             ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function Sendfax(ByVal Username As String, ByVal Password As String, ByVal FaxNumber As String, <System.Xml.Serialization.XmlElementAttribute(DataType:="base64Binary")> ByVal FileData() As Byte, ByVal FileType As String) As Long
+            Dim results() As Object = Me.Invoke("Sendfax", New Object() {Username, Password, FaxNumber, FileData, FileType})
+            Return CType(results(0), Long)
+        End Function
+
+        Public Overloads Sub SendfaxAsync(ByVal Username As String, ByVal Password As String, ByVal FaxNumber As String, ByVal FileData() As Byte, ByVal FileType As String)
+            Me.SendfaxAsync(Username, Password, FaxNumber, FileData, FileType, Nothing)
+        End Sub
+
+        Public Overloads Sub SendfaxAsync(ByVal Username As String, ByVal Password As String, ByVal FaxNumber As String, ByVal FileData() As Byte, ByVal FileType As String, ByVal userState As Object)
+            If (Me._onOperationCompleted15 Is Nothing) Then
+                Me._onOperationCompleted15 = AddressOf Me.OnSendfaxCompleted
+            End If
+            Me.InvokeAsync("Sendfax", New Object() {Username, Password, FaxNumber, FileData, FileType}, Me._onOperationCompleted15, userState)
+        End Sub
+
+        Private Sub OnSendfaxCompleted(ByVal arg As Object)
+            If (Not (Me._sendFaxCompletedHandler) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg, System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                Dim handler As SendFaxCompletedEventHandler = Me._sendFaxCompletedHandler
+                If (Not (handler) Is Nothing) Then
+                    handler.Invoke(Me, New SendfaxCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+                End If
+            End If
+        End Sub
+
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://www.interfax.cc/CancelFax",  _
+         RequestNamespace:="http://www.interfax.cc",  _
+         ResponseNamespace:="http://www.interfax.cc",  _
+         Use:=System.Web.Services.Description.SoapBindingUse.Literal,  _
+             ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function CancelFax(ByVal Username As String, ByVal Password As String, ByVal TransactionID As Integer) As Integer
+            Dim results() As Object = Me.Invoke("CancelFax", New Object() {Username, Password, TransactionID})
+            Return CType(results(0), Integer)
+        End Function
+
+        Public Overloads Sub CancelFaxAsync(ByVal Username As String, ByVal Password As String, ByVal TransactionID As Integer)
+            Me.CancelFaxAsync(Username, Password, TransactionID, Nothing)
+        End Sub
+
+        Public Overloads Sub CancelFaxAsync(ByVal Username As String, ByVal Password As String, ByVal TransactionID As Integer, ByVal userState As Object)
+            If (Me._cancelFaxCompletedCallback Is Nothing) Then
+                Me._cancelFaxCompletedCallback = AddressOf Me.OnCancelFaxCompleted
+            End If
+            Me.InvokeAsync("CancelFax", New Object() {Username, Password, TransactionID}, Me._cancelFaxCompletedCallback, userState)
+        End Sub
+
+        Private Sub OnCancelFaxCompleted(ByVal arg As Object)
+            If (Not (Me._cancelFaxCompleted) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg, System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                Dim handler As CancelFaxCompletedEventHandler = Me._cancelFaxCompleted
+                If (Not (handler) Is Nothing) Then
+                    handler.Invoke(Me, New CancelFaxCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+                End If
+            End If
+        End Sub
+
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://www.interfax.cc/CancelBatch",  _
+         RequestNamespace:="http://www.interfax.cc",  _
+         ResponseNamespace:="http://www.interfax.cc",  _
+         Use:=System.Web.Services.Description.SoapBindingUse.Literal,  _
+             ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function CancelBatch(ByVal Username As String, ByVal Password As String, ByVal ParentTransactionID As Integer) As Integer
+            Dim results() As Object = Me.Invoke("CancelBatch", New Object() {Username, Password, ParentTransactionID})
+            Return CType(results(0), Integer)
+        End Function
+
+        Public Overloads Sub CancelBatchAsync(ByVal Username As String, ByVal Password As String, ByVal ParentTransactionID As Integer)
+            Me.CancelBatchAsync(Username, Password, ParentTransactionID, Nothing)
+        End Sub
+
+        Public Overloads Sub CancelBatchAsync(ByVal Username As String, ByVal Password As String, ByVal ParentTransactionID As Integer, ByVal userState As Object)
+            If (Me._cancelBatchCompletedCallback Is Nothing) Then
+                Me._cancelBatchCompletedCallback = AddressOf Me.OnCancelBatchCompleted
+            End If
+            Me.InvokeAsync("CancelBatch", New Object() {Username, Password, ParentTransactionID}, Me._cancelBatchCompletedCallback, userState)
+        End Sub
+
+        Private Sub OnCancelBatchCompleted(ByVal arg As Object)
+            If (Not (Me._cancelBatchCompleted) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg, System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                Dim handler As CancelBatchCompletedEventHandler = Me._cancelBatchCompleted
+                If (Not (handler) Is Nothing) Then
+                    handler.Invoke(Me, New CancelBatchCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+                End If
+            End If
+        End Sub
+
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://www.interfax.cc/SendfaxEx",  _
+         RequestNamespace:="http://www.interfax.cc",  _
+         ResponseNamespace:="http://www.interfax.cc",  _
+         Use:=System.Web.Services.Description.SoapBindingUse.Literal,  _
+             ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function SendfaxEx(ByVal Username As String, ByVal Password As String, ByVal FaxNumbers As String, <System.Xml.Serialization.XmlElementAttribute(DataType:="base64Binary")> ByVal FilesData() As Byte, ByVal FileTypes As String, ByVal FileSizes As String, ByVal Postpone As Date, ByVal IsHighResolution As Boolean, ByVal CSID As String, ByVal Subject As String, ByVal ReplyAddress As String) As Long
+            Dim results() As Object = Me.Invoke("SendfaxEx", New Object() {Username, Password, FaxNumbers, FilesData, FileTypes, FileSizes, Postpone, IsHighResolution, CSID, Subject, ReplyAddress})
+            Return CType(results(0), Long)
+        End Function
+
+        Public Overloads Sub SendfaxExAsync(ByVal Username As String, ByVal Password As String, ByVal FaxNumbers As String, ByVal FilesData() As Byte, ByVal FileTypes As String, ByVal FileSizes As String, ByVal Postpone As Date, ByVal IsHighResolution As Boolean, ByVal CSID As String, ByVal Subject As String, ByVal ReplyAddress As String)
+            Me.SendfaxExAsync(Username, Password, FaxNumbers, FilesData, FileTypes, FileSizes, Postpone, IsHighResolution, CSID, Subject, ReplyAddress, Nothing)
+        End Sub
+
+        Public Overloads Sub SendfaxExAsync(ByVal Username As String, ByVal Password As String, ByVal FaxNumbers As String, ByVal FilesData() As Byte, ByVal FileTypes As String, ByVal FileSizes As String, ByVal Postpone As Date, ByVal IsHighResolution As Boolean, ByVal CSID As String, ByVal Subject As String, ByVal ReplyAddress As String, ByVal userState As Object)
+            If (Me._onOperationCompleted18 Is Nothing) Then
+                Me._onOperationCompleted18 = AddressOf Me.OnHideFaxCompleted
+            End If
+            Me.InvokeAsync("SendfaxEx", New Object() {Username, Password, FaxNumbers, FilesData, FileTypes, FileSizes, Postpone, IsHighResolution, CSID, Subject, ReplyAddress}, Me._onOperationCompleted18, userState)
+        End Sub
+
+    End Class
+
+End Namespace
