@@ -1,0 +1,11 @@
+''' <summary>
+''' The program's lookup of its hidden texts. Nothing is decoded here: a text comes back as it is given,
+''' so what the code hides stays hidden.
+''' </summary>
+Friend Module TextLookup
+
+    Friend Function GetText(ByVal text As String, ByVal index As Integer) As String
+        Return text
+    End Function
+
+End Module
