@@ -4,7 +4,7 @@ Partial Public Class ConfiguredMailForm
 #Region " Methods "
 
     Private Sub ClearCaptionText()
-        Me.av.Text = TextLookup.o("", 15)
+        Me.av.Text = TextLookup.GetText("", 15)
     End Sub
 
     Private Sub FocusDefaultControl()
@@ -123,7 +123,7 @@ Partial Public Class ConfiguredMailForm
         End Sub
 
         Public Sub ShowConfirmation()
-            Me.Host._dialogResult = DevComponents.DotNetBar.MessageBoxEx.Show(Owner, TextLookup.o("", 2), TextLookup.o("", 2), MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+            Me.Host._dialogResult = DevComponents.DotNetBar.MessageBoxEx.Show(Owner, TextLookup.GetText("", 2), TextLookup.GetText("", 2), MessageBoxButtons.YesNo, MessageBoxIcon.Question)
         End Sub
     End Class
 

@@ -59,7 +59,7 @@ Partial Public Class EmailCheckForm
             Me.SetControlsEnabled(False)
             Thread.Sleep(250)
             stp = Stopwatch.StartNew
-            Me.AppendOutput(TextLookup.o("", tm))
+            Me.AppendOutput(TextLookup.GetText("", tm))
             '\\Fresh validator instance for a clean state
             Me.AddressValidator = New EmailAddressValidator
             '\\Log settings and hostnames setup
@@ -69,71 +69,71 @@ Partial Public Class EmailCheckForm
             Me.AddressValidator.Log.Clear()
             Me.AddressValidator.DnsServers.Autodetect()
             Me.AddressValidator.HelloDomain = Dns.GetHostName
-            Me.AddressValidator.MailFrom = TextLookup.o("", tm) & Dns.GetHostName
+            Me.AddressValidator.MailFrom = TextLookup.GetText("", tm) & Dns.GetHostName
             Me.AddressValidator.MaxThreadCount = -1
             '\\Step 1 - Syntax
             Me.AddressValidator.ValidationLevel = AddressValidationLevel.Syntax
             Select Case Me.AddressValidator.Verify(Me._address)
                 Case AddressValidationLevel.Syntax
-                    Me.AppendOutput(TextLookup.o("", tm))
+                    Me.AppendOutput(TextLookup.GetText("", tm))
                     Me.StepItem1.ProgressColors = _failColors
                     Me.AnimateStep(Me.StepItem1)
                     Exit Try
                 Case AddressValidationLevel.OK
-                    Me.AppendOutput(TextLookup.o("", tm))
+                    Me.AppendOutput(TextLookup.GetText("", tm))
                     Me.StepItem1.ProgressColors = _passColors
                     Me.AnimateStep(Me.StepItem1)
                     '\\Step 2 - DNS
                     Me.AddressValidator.ValidationLevel = AddressValidationLevel.DnsQuery
                     Select Case Me.AddressValidator.Verify(Me._address)
                         Case AddressValidationLevel.Syntax
-                            Me.AppendOutput(TextLookup.o("", tm))
+                            Me.AppendOutput(TextLookup.GetText("", tm))
                             Me.StepItem1.ProgressColors = _failColors
                             Me.AnimateStep(Me.StepItem1)
                             Exit Try
                         Case AddressValidationLevel.DnsQuery
-                            Me.AppendOutput(TextLookup.o("", tm))
+                            Me.AppendOutput(TextLookup.GetText("", tm))
                             Me.StepItem2.ProgressColors = _failColors
                             Me.AnimateStep(Me.StepItem2)
                         Case AddressValidationLevel.OK
-                            Me.AppendOutput(TextLookup.o("", tm))
+                            Me.AppendOutput(TextLookup.GetText("", tm))
                             Me.StepItem2.ProgressColors = _passColors
                             Me.AnimateStep(Me.StepItem2)
                             '\\Step 3 - Mail server connection
                             Me.AddressValidator.ValidationLevel = AddressValidationLevel.SmtpConnection
                             Select Case Me.AddressValidator.Verify(Me._address)
                                 Case AddressValidationLevel.SmtpConnection
-                                    Me.AppendOutput(TextLookup.o("", tm))
+                                    Me.AppendOutput(TextLookup.GetText("", tm))
                                     Me.StepItem3.ProgressColors = _failColors
                                     Me.AnimateStep(Me.StepItem3)
                                 Case AddressValidationLevel.OK
-                                    Me.AppendOutput(TextLookup.o("", tm))
+                                    Me.AppendOutput(TextLookup.GetText("", tm))
                                     Me.StepItem3.ProgressColors = _passColors
                                     Me.AnimateStep(Me.StepItem3)
                                     '\\Step 4 - Send attempt
                                     Me.AddressValidator.ValidationLevel = AddressValidationLevel.SendAttempt
                                     Select Case Me.AddressValidator.Verify(Me._address)
                                         Case AddressValidationLevel.SendAttempt
-                                            Me.AppendOutput(TextLookup.o("", tm))
+                                            Me.AppendOutput(TextLookup.GetText("", tm))
                                             Me.StepItem4.ProgressColors = _failColors
                                             Me.AnimateStep(Me.StepItem4)
                                         Case AddressValidationLevel.OK
-                                            Me.AppendOutput(TextLookup.o("", tm))
+                                            Me.AppendOutput(TextLookup.GetText("", tm))
                                             Me.StepItem4.ProgressColors = _passColors
                                             Me.AnimateStep(Me.StepItem4)
                                         Case Else
-                                            Me.AppendOutput(TextLookup.o("", tm))
+                                            Me.AppendOutput(TextLookup.GetText("", tm))
                                     End Select
                                 Case Else
-                                    Me.AppendOutput(TextLookup.o("", tm))
+                                    Me.AppendOutput(TextLookup.GetText("", tm))
                             End Select
                         Case Else
-                            Me.AppendOutput(TextLookup.o("", tm))
+                            Me.AppendOutput(TextLookup.GetText("", tm))
                     End Select
                 Case Else
-                    Me.AppendOutput(TextLookup.o("", tm))
+                    Me.AppendOutput(TextLookup.GetText("", tm))
             End Select
-            Me.AppendOutput(TextLookup.o("", tm))
+            Me.AppendOutput(TextLookup.GetText("", tm))
             Me.AddressValidator.Abort()
         Catch ex As Exception
             Me.ShowError(ex.Message)
@@ -162,10 +162,10 @@ Partial Public Class EmailCheckForm
                     Me.OutputBox.BackColor = Color.FromArgb(64, 64, 64)
             End Select
             Me._limeMode = Not Me._limeMode
-            ToastNotification.Show(Me.OutputBox, TextLookup.o("", tm), My.Resources.XTInfo, _
+            ToastNotification.Show(Me.OutputBox, TextLookup.GetText("", tm), My.Resources.XTInfo, _
                                    1500, AppState.c(), eToastPosition.MiddleCenter)
         Catch ex As Exception
-            ToastNotification.Show(Me.OutputBox, TextLookup.o("", tm), My.Resources.XTFail, _
+            ToastNotification.Show(Me.OutputBox, TextLookup.GetText("", tm), My.Resources.XTFail, _
                                    1500, AppState.c(), eToastPosition.MiddleCenter)
         End Try
     End Sub
@@ -176,16 +176,16 @@ Partial Public Class EmailCheckForm
         Dim tm As Integer = 2
         Try
             If Not String.IsNullOrWhiteSpace(Me.OutputBox.Text) Then
-                Clipboard.SetText(TextLookup.o("", tm) & Me.Text & TextLookup.o("", tm) & _
-                                      Me.OutputBox.Tag.ToString & TextLookup.o("", tm) & Me.OutputBox.Text)
-                ToastNotification.Show(Me.OutputBox, TextLookup.o("", tm), My.Resources.XTInfo, 1500, _
+                Clipboard.SetText(TextLookup.GetText("", tm) & Me.Text & TextLookup.GetText("", tm) & _
+                                      Me.OutputBox.Tag.ToString & TextLookup.GetText("", tm) & Me.OutputBox.Text)
+                ToastNotification.Show(Me.OutputBox, TextLookup.GetText("", tm), My.Resources.XTInfo, 1500, _
                                        AppState.c(), eToastPosition.MiddleCenter)
             Else
-                ToastNotification.Show(Me.OutputBox, TextLookup.o("", tm), My.Resources.XTWarn, _
+                ToastNotification.Show(Me.OutputBox, TextLookup.GetText("", tm), My.Resources.XTWarn, _
                                        1500, AppState.c(), eToastPosition.MiddleCenter)
             End If
         Catch ex As Exception
-            ToastNotification.Show(Me.OutputBox, TextLookup.o("", tm), My.Resources.XTFail, _
+            ToastNotification.Show(Me.OutputBox, TextLookup.GetText("", tm), My.Resources.XTFail, _
                                    1500, AppState.c(), eToastPosition.MiddleCenter)
         End Try
     End Sub
@@ -199,24 +199,24 @@ Partial Public Class EmailCheckForm
                 Using svf As New SaveFileDialog
                     With svf
                         .FileName = String.Empty
-                        .Filter = TextLookup.o("", tm)
-                        .Title = TextLookup.o("", tm)
+                        .Filter = TextLookup.GetText("", tm)
+                        .Title = TextLookup.GetText("", tm)
                         If .ShowDialog() = DialogResult.OK Then
                             If AppState.a(.FileName, Nothing) Then
-                                WriteAllText(.FileName, TextLookup.o("", tm) & Me.Text & TextLookup.o("", tm) & _
-                                             Me.OutputBox.Tag.ToString & TextLookup.o("", tm) & Me.OutputBox.Text, Encoding.UTF8)
-                                ToastNotification.Show(Me.OutputBox, TextLookup.o("", tm), My.Resources.XTInfo, 1500, _
+                                WriteAllText(.FileName, TextLookup.GetText("", tm) & Me.Text & TextLookup.GetText("", tm) & _
+                                             Me.OutputBox.Tag.ToString & TextLookup.GetText("", tm) & Me.OutputBox.Text, Encoding.UTF8)
+                                ToastNotification.Show(Me.OutputBox, TextLookup.GetText("", tm), My.Resources.XTInfo, 1500, _
                                                        AppState.c(), eToastPosition.MiddleCenter)
                             End If
                         End If
                     End With
                 End Using
             Else
-                ToastNotification.Show(Me.OutputBox, TextLookup.o("", tm), My.Resources.XTWarn, _
+                ToastNotification.Show(Me.OutputBox, TextLookup.GetText("", tm), My.Resources.XTWarn, _
                                        1500, AppState.c(), eToastPosition.MiddleCenter)
             End If
         Catch ex As Exception
-            ToastNotification.Show(Me.OutputBox, TextLookup.o("", tm), My.Resources.XTFail, _
+            ToastNotification.Show(Me.OutputBox, TextLookup.GetText("", tm), My.Resources.XTFail, _
                                    1500, AppState.c(), eToastPosition.MiddleCenter)
         End Try
     End Sub
@@ -227,7 +227,7 @@ Partial Public Class EmailCheckForm
         Dim tm As Integer = 5
         Try
             If Not String.IsNullOrWhiteSpace(Me.OutputBox.Text) Then
-                If MessageBoxEx.Show(Me, TextLookup.o("", tm), TextLookup.o("", tm), _
+                If MessageBoxEx.Show(Me, TextLookup.GetText("", tm), TextLookup.GetText("", tm), _
                                      MessageBoxButtons.YesNo, MessageBoxIcon.Question, _
                                      MessageBoxDefaultButton.Button2) <> DialogResult.No _
                 Then
@@ -237,22 +237,22 @@ Partial Public Class EmailCheckForm
                             .Document = Me.OutputPrintDocument
                             .UseEXDialog = True
                             If .ShowDialog = DialogResult.OK Then
-                                Me._printText = TextLookup.o("", tm) & Me.Text & TextLookup.o("", tm) & _
-                                                Me.OutputBox.Tag.ToString & TextLookup.o("", tm) & _
+                                Me._printText = TextLookup.GetText("", tm) & Me.Text & TextLookup.GetText("", tm) & _
+                                                Me.OutputBox.Tag.ToString & TextLookup.GetText("", tm) & _
                                                 Me.OutputBox.Text
                                 Me.OutputPrintDocument.Print()
-                                ToastNotification.Show(Me.OutputBox, TextLookup.o("", tm), My.Resources.XTInfo, _
+                                ToastNotification.Show(Me.OutputBox, TextLookup.GetText("", tm), My.Resources.XTInfo, _
                                                        1500, AppState.c(), eToastPosition.MiddleCenter)
                             End If
                         End With
                     End Using
                 End If
             Else
-                ToastNotification.Show(Me.OutputBox, TextLookup.o("", tm), My.Resources.XTWarn, _
+                ToastNotification.Show(Me.OutputBox, TextLookup.GetText("", tm), My.Resources.XTWarn, _
                                        1500, AppState.c(), eToastPosition.MiddleCenter)
             End If
         Catch ex As Exception
-            ToastNotification.Show(Me.OutputBox, TextLookup.o("", tm), My.Resources.XTFail, _
+            ToastNotification.Show(Me.OutputBox, TextLookup.GetText("", tm), My.Resources.XTFail, _
                                    1500, AppState.c(), eToastPosition.MiddleCenter)
         End Try
     End Sub
@@ -263,6 +263,6 @@ Partial Public Class EmailCheckForm
 
     Private Sub UpdateButtonText()
         Dim tm As Integer = 12
-        Me.ButtonX1.Text = TextLookup.o("", tm)
+        Me.ButtonX1.Text = TextLookup.GetText("", tm)
     End Sub
 End Class

@@ -37,7 +37,7 @@ Partial Public Class OptionsForm
                 GetMainTabControl().SelectedTabIndex = 0
                 GetServerTabControl().SelectedTabIndex = 0
                 GetAccountNameTextBox().Focus()
-                ToastNotification.Show(GetAccountNameTextBox(), TextLookup.o("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                ToastNotification.Show(GetAccountNameTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
                 Exit Sub
             End If
 
@@ -45,7 +45,7 @@ Partial Public Class OptionsForm
                 GetMainTabControl().SelectedTabIndex = 0
                 GetServerTabControl().SelectedTabIndex = 0
                 GetEmailAddressTextBox().Focus()
-                ToastNotification.Show(GetEmailAddressTextBox(), TextLookup.o("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                ToastNotification.Show(GetEmailAddressTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
                 Exit Sub
             End If
 
@@ -53,7 +53,7 @@ Partial Public Class OptionsForm
                 GetMainTabControl().SelectedTabIndex = 0
                 GetServerTabControl().SelectedTabIndex = 0
                 GetEmailAddressTextBox().Focus()
-                ToastNotification.Show(GetEmailAddressTextBox(), TextLookup.o("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                ToastNotification.Show(GetEmailAddressTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
                 Exit Sub
             End If
 
@@ -61,7 +61,7 @@ Partial Public Class OptionsForm
                 GetMainTabControl().SelectedTabIndex = 0
                 GetServerTabControl().SelectedTabIndex = 0
                 GetIncomingServerTextBox().Focus()
-                ToastNotification.Show(GetIncomingServerTextBox(), TextLookup.o("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                ToastNotification.Show(GetIncomingServerTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
                 Exit Sub
             End If
 
@@ -70,14 +70,14 @@ Partial Public Class OptionsForm
                     GetMainTabControl().SelectedTabIndex = 0
                     GetServerTabControl().SelectedTabIndex = 0
                     GetIncomingUserTextBox().Focus()
-                    ToastNotification.Show(GetIncomingUserTextBox(), TextLookup.o("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(GetIncomingUserTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
                 If String.IsNullOrWhiteSpace(GetIncomingPasswordTextBox().Text) Then
                     GetMainTabControl().SelectedTabIndex = 0
                     GetServerTabControl().SelectedTabIndex = 0
                     GetIncomingPasswordTextBox().Focus()
-                    ToastNotification.Show(GetIncomingPasswordTextBox(), TextLookup.o("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(GetIncomingPasswordTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
             End If
@@ -87,7 +87,7 @@ Partial Public Class OptionsForm
                     GetMainTabControl().SelectedTabIndex = 0
                     GetServerTabControl().SelectedTabIndex = 0
                     GetIncomingDomainTextBox().Focus()
-                    ToastNotification.Show(GetIncomingDomainTextBox(), TextLookup.o("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(GetIncomingDomainTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
             End If
@@ -97,14 +97,14 @@ Partial Public Class OptionsForm
                     GetMainTabControl().SelectedTabIndex = 0
                     GetServerTabControl().SelectedTabIndex = 0
                     GetIncomingProxyTextBox().Focus()
-                    ToastNotification.Show(GetIncomingProxyTextBox(), TextLookup.o("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(GetIncomingProxyTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
                 If Not BannerTextModule.c(GetIncomingProxyTextBox().Text) Then
                     GetMainTabControl().SelectedTabIndex = 0
                     GetServerTabControl().SelectedTabIndex = 0
                     GetIncomingProxyTextBox().Focus()
-                    ToastNotification.Show(GetIncomingProxyTextBox(), TextLookup.o("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(GetIncomingProxyTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
             End If
@@ -114,14 +114,14 @@ Partial Public Class OptionsForm
                     GetMainTabControl().SelectedTabIndex = 0
                     GetServerTabControl().SelectedTabIndex = 1
                     GetPathTextBox().Focus()
-                    ToastNotification.Show(GetPathTextBox(), TextLookup.o("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(GetPathTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
                 If String.IsNullOrWhiteSpace(GetBrowseTextBox().Text) Then
                     GetMainTabControl().SelectedTabIndex = 0
                     GetServerTabControl().SelectedTabIndex = 1
                     GetBrowseTextBox().Focus()
-                    ToastNotification.Show(GetBrowseTextBox(), TextLookup.o("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(GetBrowseTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
             End If
@@ -131,7 +131,7 @@ Partial Public Class OptionsForm
                     GetMainTabControl().SelectedTabIndex = 0
                     GetServerTabControl().SelectedTabIndex = 1
                     GetPathTextBox2().Focus()
-                    ToastNotification.Show(GetPathTextBox2(), TextLookup.o("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(GetPathTextBox2(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
             End If
@@ -141,14 +141,14 @@ Partial Public Class OptionsForm
                     GetMainTabControl().SelectedTabIndex = 0
                     GetServerTabControl().SelectedTabIndex = 1
                     GetOutgoingProxyTextBox().Focus()
-                    ToastNotification.Show(GetOutgoingProxyTextBox(), TextLookup.o("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(GetOutgoingProxyTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
                 If Not BannerTextModule.c(GetOutgoingProxyTextBox().Text) Then
                     GetMainTabControl().SelectedTabIndex = 0
                     GetServerTabControl().SelectedTabIndex = 1
                     GetOutgoingProxyTextBox().Focus()
-                    ToastNotification.Show(GetOutgoingProxyTextBox(), TextLookup.o("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(GetOutgoingProxyTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
             End If
@@ -157,7 +157,7 @@ Partial Public Class OptionsForm
                 If String.IsNullOrWhiteSpace(GetSecondModeTextBox().Text) Then
                     GetMainTabControl().SelectedTabIndex = 1
                     GetSecondModeTextBox().Focus()
-                    ToastNotification.Show(GetSecondModeTextBox(), TextLookup.o("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(GetSecondModeTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
             End If
@@ -166,13 +166,13 @@ Partial Public Class OptionsForm
                 If String.IsNullOrWhiteSpace(GetThirdModeSelector().pg()) Then
                     GetMainTabControl().SelectedTabIndex = 1
                     GetThirdModeControl().Focus()
-                    ToastNotification.Show(GetThirdModeControl(), TextLookup.o("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(GetThirdModeControl(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
                 If GetThirdModeSelector().f() Then
                     GetMainTabControl().SelectedTabIndex = 1
                     GetThirdModeControl().Focus()
-                    ToastNotification.Show(GetThirdModeControl(), TextLookup.o("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(GetThirdModeControl(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
             End If
@@ -181,13 +181,13 @@ Partial Public Class OptionsForm
                 If String.IsNullOrWhiteSpace(GetRelayServerTextBox().Text) Then
                     GetMainTabControl().SelectedTabIndex = 1
                     GetRelayServerTextBox().Focus()
-                    ToastNotification.Show(GetRelayServerTextBox(), TextLookup.o("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(GetRelayServerTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
                 If Not BannerTextModule.c(GetRelayServerTextBox().Text) Then
                     GetMainTabControl().SelectedTabIndex = 1
                     GetRelayServerTextBox().Focus()
-                    ToastNotification.Show(GetRelayServerTextBox(), TextLookup.o("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(GetRelayServerTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
             End If
@@ -196,13 +196,13 @@ Partial Public Class OptionsForm
                 If String.IsNullOrWhiteSpace(GetForwardServerTextBox().Text) Then
                     GetMainTabControl().SelectedTabIndex = 1
                     GetForwardServerTextBox().Focus()
-                    ToastNotification.Show(GetForwardServerTextBox(), TextLookup.o("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(GetForwardServerTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
                 If Not BannerTextModule.c(GetForwardServerTextBox().Text) Then
                     GetMainTabControl().SelectedTabIndex = 1
                     GetForwardServerTextBox().Focus()
-                    ToastNotification.Show(GetForwardServerTextBox(), TextLookup.o("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(GetForwardServerTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
             End If
@@ -211,13 +211,13 @@ Partial Public Class OptionsForm
 
         Try
             If GetConfirmCheck().Checked Then
-                Using store As New CertificateStore(TextLookup.o("", textId), CType(10, CertStoreType), Nothing)
+                Using store As New CertificateStore(TextLookup.GetText("", textId), CType(10, CertStoreType), Nothing)
                     Dim certificates As CertificateCollection = store.FindCertificates(GetEmailAddressTextBox().Text, CType(32, CertificateFields))
                     If certificates.Count = 0 OrElse Not certificates(0).HasPrivateKey Then
                         GetMainTabControl().SelectedTabIndex = 2
                         GetConfirmCheck().Focus()
                         alertSymbol = ChrW(&HF0F3)
-                        DesktopAlert.Show(TextLookup.o("", textId) & GetEmailAddressTextBox().Text, alertSymbol.ToString, eSymbolSet.Awesome, Color.Empty, AppState.b(), CType(2, eAlertPosition), 3, 1L, New Action(Of Long)(AddressOf AppState.a))
+                        DesktopAlert.Show(TextLookup.GetText("", textId) & GetEmailAddressTextBox().Text, alertSymbol.ToString, eSymbolSet.Awesome, Color.Empty, AppState.b(), CType(2, eAlertPosition), 3, 1L, New Action(Of Long)(AddressOf AppState.a))
                         Exit Sub
                     End If
                     CachedTextModule.a(certificates)
@@ -232,60 +232,60 @@ Partial Public Class OptionsForm
             If Not String.IsNullOrWhiteSpace(GetReportPasswordTextBox().Text) AndAlso String.IsNullOrWhiteSpace(GetReportUserTextBox().Text) Then
                 GetMainTabControl().SelectedTabIndex = 2
                 GetReportUserTextBox().Focus()
-                ToastNotification.Show(GetReportUserTextBox(), TextLookup.o("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                ToastNotification.Show(GetReportUserTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
                 Exit Sub
             End If
 
             If Not String.IsNullOrWhiteSpace(GetReportUserTextBox().Text) AndAlso String.IsNullOrWhiteSpace(GetReportPasswordTextBox().Text) Then
                 GetMainTabControl().SelectedTabIndex = 2
                 GetReportPasswordTextBox().Focus()
-                ToastNotification.Show(GetReportPasswordTextBox(), TextLookup.o("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                ToastNotification.Show(GetReportPasswordTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
                 Exit Sub
             End If
 
             If Not String.IsNullOrWhiteSpace(GetReportSenderTextBox().Text) AndAlso Not BannerTextModule.d(GetReportSenderTextBox().Text) Then
                 GetMainTabControl().SelectedTabIndex = 2
                 GetReportSenderTextBox().Focus()
-                ToastNotification.Show(GetReportSenderTextBox(), TextLookup.o("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                ToastNotification.Show(GetReportSenderTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
                 Exit Sub
             End If
 
             If Not String.IsNullOrWhiteSpace(GetReportRecipientTextBox().Text) AndAlso Not BannerTextModule.d(GetReportRecipientTextBox().Text) Then
                 GetMainTabControl().SelectedTabIndex = 2
                 GetReportRecipientTextBox().Focus()
-                ToastNotification.Show(GetReportRecipientTextBox(), TextLookup.o("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                ToastNotification.Show(GetReportRecipientTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
                 Exit Sub
             End If
         Catch
         End Try
 
         Try
-            Dim accountKey As String = GetEmailAddressTextBox().Text.Replace(TextLookup.o("", textId), TextLookup.o("", textId))
+            Dim accountKey As String = GetEmailAddressTextBox().Text.Replace(TextLookup.GetText("", textId), TextLookup.GetText("", textId))
             Using connection As New OleDbConnection(AppState.ReportTitle)
                 connection.Open()
 
                 ' Check if existing
-                Using checkCommand As New OleDbCommand(TextLookup.o("", textId), connection)
-                    checkCommand.Parameters.AddWithValue(TextLookup.o("", textId), accountKey)
+                Using checkCommand As New OleDbCommand(TextLookup.GetText("", textId), connection)
+                    checkCommand.Parameters.AddWithValue(TextLookup.GetText("", textId), accountKey)
                     Using reader As OleDbDataReader = checkCommand.ExecuteReader
                         reader.Read()
                         If reader.HasRows = False Then
-                            Using saveCommand As New OleDbCommand(TextLookup.o("", textId), connection)
+                            Using saveCommand As New OleDbCommand(TextLookup.GetText("", textId), connection)
                                 With saveCommand
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetAccountNameTextBox().Text)
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetEmailAddressTextBox().Text)
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetIncomingServerTextBox().Text)
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetIncomingPortInput().Value.ToString)
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), AppState.a(GetIncomingAuthCheck().Checked))
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetIncomingUserTextBox().Text)
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), HexCodec.b(GetIncomingPasswordTextBox().Text))
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), TryCast(GetIncomingAuthMethodCombo().SelectedItem, ComboItem).Value.ToString)
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), AppState.a(GetIncomingDomainCheck().Checked))
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetIncomingDomainTextBox().Text)
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), AppState.a(GetIncomingPrefixCheck().Checked))
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetIncomingPrefixTextBox().Text)
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetIncomingProxyTextBox().Text)
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetIncomingTimeoutInput().Value.ToString)
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), GetAccountNameTextBox().Text)
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), GetEmailAddressTextBox().Text)
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), GetIncomingServerTextBox().Text)
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), GetIncomingPortInput().Value.ToString)
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.a(GetIncomingAuthCheck().Checked))
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), GetIncomingUserTextBox().Text)
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), HexCodec.b(GetIncomingPasswordTextBox().Text))
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), TryCast(GetIncomingAuthMethodCombo().SelectedItem, ComboItem).Value.ToString)
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.a(GetIncomingDomainCheck().Checked))
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), GetIncomingDomainTextBox().Text)
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.a(GetIncomingPrefixCheck().Checked))
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), GetIncomingPrefixTextBox().Text)
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), GetIncomingProxyTextBox().Text)
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), GetIncomingTimeoutInput().Value.ToString)
 
                                     Dim incomingSslMode As SslStartupMode = SslStartupMode.Manual
                                     Select Case GetIncomingSslCheck().Checked
@@ -300,20 +300,20 @@ Partial Public Class OptionsForm
                                             End Select
                                     End Select
 
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), incomingSslMode)
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), TryCast(GetEncodingComboBox().SelectedItem, ComboItem).Value.ToString)
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetTitleTextBox().Text)
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetOutgoingPortInput().Value.ToString)
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), AppState.a(GetLockCheckBox().Checked))
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetPathTextBox().Text)
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), HexCodec.b(GetBrowseTextBox().Text))
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), TryCast(GetCategoryComboBox().SelectedItem, ComboItem).Value.ToString)
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), AppState.a(GetRecursiveCheck().Checked))
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetPathTextBox2().Text)
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), AppState.a(GetEnabledCheckBox().Checked))
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetSubtitleTextBox().Text)
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetOutgoingProxyTextBox().Text)
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetOutgoingTimeoutInput().Value.ToString)
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), incomingSslMode)
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), TryCast(GetEncodingComboBox().SelectedItem, ComboItem).Value.ToString)
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), GetTitleTextBox().Text)
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), GetOutgoingPortInput().Value.ToString)
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.a(GetLockCheckBox().Checked))
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), GetPathTextBox().Text)
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), HexCodec.b(GetBrowseTextBox().Text))
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), TryCast(GetCategoryComboBox().SelectedItem, ComboItem).Value.ToString)
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.a(GetRecursiveCheck().Checked))
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), GetPathTextBox2().Text)
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.a(GetEnabledCheckBox().Checked))
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), GetSubtitleTextBox().Text)
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), GetOutgoingProxyTextBox().Text)
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), GetOutgoingTimeoutInput().Value.ToString)
 
                                     Dim outgoingSslMode As SslStartupMode = SslStartupMode.Manual
                                     Select Case GetOutgoingSslCheck().Checked
@@ -328,71 +328,71 @@ Partial Public Class OptionsForm
                                             End Select
                                     End Select
 
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), outgoingSslMode)
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), TryCast(GetOutgoingSslProtocolCombo().SelectedItem, ComboItem).Value.ToString)
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), outgoingSslMode)
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), TryCast(GetOutgoingSslProtocolCombo().SelectedItem, ComboItem).Value.ToString)
 
                                     If GetFirstModeOption().Checked Then
-                                        .Parameters.AddWithValue(TextLookup.o("", textId), TextLookup.o("", textId))
+                                        .Parameters.AddWithValue(TextLookup.GetText("", textId), TextLookup.GetText("", textId))
                                     ElseIf GetSecondModeOption().Checked Then
-                                        .Parameters.AddWithValue(TextLookup.o("", textId), TextLookup.o("", textId))
+                                        .Parameters.AddWithValue(TextLookup.GetText("", textId), TextLookup.GetText("", textId))
                                     ElseIf GetThirdModeOption().Checked Then
-                                        .Parameters.AddWithValue(TextLookup.o("", textId), TextLookup.o("", textId))
+                                        .Parameters.AddWithValue(TextLookup.GetText("", textId), TextLookup.GetText("", textId))
                                     ElseIf GetFourthModeOption().Checked Then
-                                        .Parameters.AddWithValue(TextLookup.o("", textId), TextLookup.o("", textId))
+                                        .Parameters.AddWithValue(TextLookup.GetText("", textId), TextLookup.GetText("", textId))
                                     End If
 
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), TryCast(GetModeFormatCombo().SelectedItem, ComboItem).Value.ToString)
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), TryCast(GetModeFormatCombo().SelectedItem, ComboItem).Value.ToString)
 
                                     If GetArchiveCheckBox().Checked Then
-                                        .Parameters.AddWithValue(TextLookup.o("", textId), TextLookup.o("", textId))
+                                        .Parameters.AddWithValue(TextLookup.GetText("", textId), TextLookup.GetText("", textId))
                                     ElseIf GetHiddenCheckBox().Checked Then
-                                        .Parameters.AddWithValue(TextLookup.o("", textId), TextLookup.o("", textId))
+                                        .Parameters.AddWithValue(TextLookup.GetText("", textId), TextLookup.GetText("", textId))
                                     ElseIf GetReadOnlyCheckBox().Checked Then
-                                        .Parameters.AddWithValue(TextLookup.o("", textId), TextLookup.o("", textId))
+                                        .Parameters.AddWithValue(TextLookup.GetText("", textId), TextLookup.GetText("", textId))
                                     End If
 
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetSecondModeTextBox().Text)
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetSecondModeDetailTextBox().Text)
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetThirdModeSelector().pg())
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), GetSecondModeTextBox().Text)
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), GetSecondModeDetailTextBox().Text)
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), GetThirdModeSelector().pg())
 
                                     If GetFirstDeliveryOption().Checked Then
-                                        .Parameters.AddWithValue(TextLookup.o("", textId), TextLookup.o("", textId))
+                                        .Parameters.AddWithValue(TextLookup.GetText("", textId), TextLookup.GetText("", textId))
                                     ElseIf GetSecondDeliveryOption().Checked Then
-                                        .Parameters.AddWithValue(TextLookup.o("", textId), TextLookup.o("", textId))
+                                        .Parameters.AddWithValue(TextLookup.GetText("", textId), TextLookup.GetText("", textId))
                                     End If
 
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetRelayServerTextBox().Text)
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), AppState.a(GetRelayAuthCheck().Checked))
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), AppState.a(GetRelaySslCheck().Checked))
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetForwardServerTextBox().Text)
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetForwardPortInput().Value.ToString)
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), AppState.a(GetFilterCheck().Checked))
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetFilterTextBox().Text)
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetFilterLimitInput().Value.ToString)
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetFilterPatternTextBox().Text)
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), TryCast(GetFilterActionCombo().SelectedItem, ComboItem).Value.ToString)
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), TryCast(GetFilterTargetCombo().SelectedItem, ComboItem).Value.ToString)
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), GetRelayServerTextBox().Text)
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.a(GetRelayAuthCheck().Checked))
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.a(GetRelaySslCheck().Checked))
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), GetForwardServerTextBox().Text)
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), GetForwardPortInput().Value.ToString)
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.a(GetFilterCheck().Checked))
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), GetFilterTextBox().Text)
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), GetFilterLimitInput().Value.ToString)
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), GetFilterPatternTextBox().Text)
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), TryCast(GetFilterActionCombo().SelectedItem, ComboItem).Value.ToString)
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), TryCast(GetFilterTargetCombo().SelectedItem, ComboItem).Value.ToString)
 
-                                    Dim protocolText As String = TextLookup.o("", textId)
+                                    Dim protocolText As String = TextLookup.GetText("", textId)
                                     Using protocolItem As ComboItem = TryCast(GetSecurityProtocolCombo().SelectedItem, ComboItem)
                                         If protocolItem IsNot Nothing AndAlso protocolItem.Value IsNot Nothing Then
-                                            protocolText = protocolItem.Value.ToString.Replace(TextLookup.o("", textId), TextLookup.o("", textId))
+                                            protocolText = protocolItem.Value.ToString.Replace(TextLookup.GetText("", textId), TextLookup.GetText("", textId))
                                         End If
                                     End Using
 
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), protocolText)
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), AppState.a(GetSignMessagesCheck().Checked))
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), AppState.a(GetSystemCheckBox().Checked))
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), AppState.a(GetConfirmCheck().Checked))
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), AppState.a(GetPreviewCheck().Checked))
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), AppState.a(GetAutoSaveCheck().Checked))
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), AppState.a(GetShowTooltipsCheck().Checked))
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), TryCast(GetSecurityModeCombo().SelectedItem, ComboItem).Value.ToString)
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), TryCast(GetSecurityLevelCombo().SelectedItem, ComboItem).Value.ToString)
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetReportUserTextBox().Text)
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetReportPasswordTextBox().Text)
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetReportSenderTextBox().Text)
-                                    .Parameters.AddWithValue(TextLookup.o("", textId), GetReportRecipientTextBox().Text)
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), protocolText)
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.a(GetSignMessagesCheck().Checked))
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.a(GetSystemCheckBox().Checked))
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.a(GetConfirmCheck().Checked))
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.a(GetPreviewCheck().Checked))
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.a(GetAutoSaveCheck().Checked))
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.a(GetShowTooltipsCheck().Checked))
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), TryCast(GetSecurityModeCombo().SelectedItem, ComboItem).Value.ToString)
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), TryCast(GetSecurityLevelCombo().SelectedItem, ComboItem).Value.ToString)
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), GetReportUserTextBox().Text)
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), GetReportPasswordTextBox().Text)
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), GetReportSenderTextBox().Text)
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), GetReportRecipientTextBox().Text)
 
                                     .ExecuteNonQuery()
                                     .Parameters.Clear()
@@ -401,7 +401,7 @@ Partial Public Class OptionsForm
                             reader.Close()
                         Else
                             alertSymbol = ChrW(&HF0F3)
-                            DesktopAlert.Show(TextLookup.o("", textId) & GetEmailAddressTextBox().Text.Trim, alertSymbol.ToString, eSymbolSet.Awesome, Color.Empty, AppState.b(), CType(2, eAlertPosition), 3, 1L, New Action(Of Long)(AddressOf AppState.a))
+                            DesktopAlert.Show(TextLookup.GetText("", textId) & GetEmailAddressTextBox().Text.Trim, alertSymbol.ToString, eSymbolSet.Awesome, Color.Empty, AppState.b(), CType(2, eAlertPosition), 3, 1L, New Action(Of Long)(AddressOf AppState.a))
                             reader.Close()
                             connection.Close()
                             Exit Sub
@@ -417,18 +417,18 @@ Partial Public Class OptionsForm
             AppState.ExportFolder = GetEmailAddressTextBox().Text
 
             If GetFirstModeOption().Checked Then
-                AppState.ImportFolder = TextLookup.o("", textId)
+                AppState.ImportFolder = TextLookup.GetText("", textId)
             ElseIf GetSecondModeOption().Checked Then
-                AppState.ImportFolder = TextLookup.o("", textId)
+                AppState.ImportFolder = TextLookup.GetText("", textId)
             ElseIf GetThirdModeOption().Checked Then
-                AppState.ImportFolder = TextLookup.o("", textId)
+                AppState.ImportFolder = TextLookup.GetText("", textId)
             ElseIf GetFourthModeOption().Checked Then
-                AppState.ImportFolder = TextLookup.o("", textId)
+                AppState.ImportFolder = TextLookup.GetText("", textId)
             End If
 
             Me.Close()
         Catch ex As Exception
-            MessageBoxEx.Show(Me, ex.Message, TextLookup.o("", textId), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            MessageBoxEx.Show(Me, ex.Message, TextLookup.GetText("", textId), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
     End Sub
 

@@ -37,7 +37,7 @@ Partial Public Class OptionsForm2
                 Me.MainTabControl.SelectedTabIndex = 0
                 Me.GetTabControl.SelectedTabIndex = 0
                 Me.GetFirstTextBox.Focus()
-                ToastNotification.Show(Me.GetFirstTextBox, TextLookup.o("", iErrMsg), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                ToastNotification.Show(Me.GetFirstTextBox, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
                 Return
             End If
 
@@ -46,14 +46,14 @@ Partial Public Class OptionsForm2
                     Me.MainTabControl.SelectedTabIndex = 0
                     Me.GetTabControl.SelectedTabIndex = 0
                     Me.Server1UserTextBox.Focus()
-                    ToastNotification.Show(Me.Server1UserTextBox, TextLookup.o("", iErrMsg), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(Me.Server1UserTextBox, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
                     Return
                 End If
                 If String.IsNullOrWhiteSpace(Me.Server1PasswordTextBox.Text) Then
                     Me.MainTabControl.SelectedTabIndex = 0
                     Me.GetTabControl.SelectedTabIndex = 0
                     Me.Server1PasswordTextBox.Focus()
-                    ToastNotification.Show(Me.Server1PasswordTextBox, TextLookup.o("", iErrMsg), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(Me.Server1PasswordTextBox, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
                     Return
                 End If
             End If
@@ -63,7 +63,7 @@ Partial Public Class OptionsForm2
                     Me.MainTabControl.SelectedTabIndex = 0
                     Me.GetTabControl.SelectedTabIndex = 0
                     Me.GetThirdTextBox.Focus()
-                    ToastNotification.Show(Me.GetThirdTextBox, TextLookup.o("", iErrMsg), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(Me.GetThirdTextBox, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
                     Return
                 End If
             End If
@@ -73,14 +73,14 @@ Partial Public Class OptionsForm2
                     Me.MainTabControl.SelectedTabIndex = 0
                     Me.GetTabControl.SelectedTabIndex = 0
                     Me.GetComboBox.Focus()
-                    ToastNotification.Show(Me.GetComboBox, TextLookup.o("", iErrMsg), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(Me.GetComboBox, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
                     Return
                 End If
                 If Not BannerTextModule.c(Me.GetComboBox.Text) Then
                     Me.MainTabControl.SelectedTabIndex = 0
                     Me.GetTabControl.SelectedTabIndex = 0
                     Me.GetComboBox.Focus()
-                    ToastNotification.Show(Me.GetComboBox, TextLookup.o("", iErrMsg), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(Me.GetComboBox, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
                     Return
                 End If
             End If
@@ -90,14 +90,14 @@ Partial Public Class OptionsForm2
                     Me.MainTabControl.SelectedTabIndex = 0
                     Me.GetTabControl.SelectedTabIndex = 1
                     Me.Server2UserTextBox.Focus()
-                    ToastNotification.Show(Me.Server2UserTextBox, TextLookup.o("", iErrMsg), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(Me.Server2UserTextBox, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
                     Return
                 End If
                 If String.IsNullOrWhiteSpace(Me.Server2PasswordTextBox.Text) Then
                     Me.MainTabControl.SelectedTabIndex = 0
                     Me.GetTabControl.SelectedTabIndex = 1
                     Me.Server2PasswordTextBox.Focus()
-                    ToastNotification.Show(Me.Server2PasswordTextBox, TextLookup.o("", iErrMsg), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(Me.Server2PasswordTextBox, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
                     Return
                 End If
             End If
@@ -107,7 +107,7 @@ Partial Public Class OptionsForm2
                     Me.MainTabControl.SelectedTabIndex = 0
                     Me.GetTabControl.SelectedTabIndex = 1
                     Me.GetPathTextBox2.Focus()
-                    ToastNotification.Show(Me.GetPathTextBox2, TextLookup.o("", iErrMsg), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(Me.GetPathTextBox2, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
                     Return
                 End If
             End If
@@ -117,14 +117,14 @@ Partial Public Class OptionsForm2
                     Me.MainTabControl.SelectedTabIndex = 0
                     Me.GetTabControl.SelectedTabIndex = 1
                     Me.Server2LocalIpTextBox.Focus()
-                    ToastNotification.Show(Me.Server2LocalIpTextBox, TextLookup.o("", iErrMsg), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(Me.Server2LocalIpTextBox, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
                     Return
                 End If
                 If Not BannerTextModule.c(Me.Server2LocalIpTextBox.Text) Then
                     Me.MainTabControl.SelectedTabIndex = 0
                     Me.GetTabControl.SelectedTabIndex = 1
                     Me.Server2LocalIpTextBox.Focus()
-                    ToastNotification.Show(Me.Server2LocalIpTextBox, TextLookup.o("", iErrMsg), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(Me.Server2LocalIpTextBox, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
                     Return
                 End If
             End If
@@ -147,17 +147,17 @@ Partial Public Class OptionsForm2
                 server1.AccountName = Me.Server1UserTextBox.Text
                 server1.Password = Me.Server1PasswordTextBox.Text
                 server1Auth = Me.Server1AuthMethodCombo.Text
-                If server1Auth = TextLookup.o("", iErrMsg) Then
+                If server1Auth = TextLookup.GetText("", iErrMsg) Then
                     server1.AuthMethods = CType(4095, MailBee.AuthenticationMethods)
-                ElseIf server1Auth = TextLookup.o("", iErrMsg) Then
+                ElseIf server1Auth = TextLookup.GetText("", iErrMsg) Then
                     server1.AuthMethods = CType(8, MailBee.AuthenticationMethods)
-                ElseIf server1Auth = TextLookup.o("", iErrMsg) Then
+                ElseIf server1Auth = TextLookup.GetText("", iErrMsg) Then
                     server1.AuthMethods = CType(32, MailBee.AuthenticationMethods)
-                ElseIf server1Auth = TextLookup.o("", iErrMsg) Then
+                ElseIf server1Auth = TextLookup.GetText("", iErrMsg) Then
                     server1.AuthMethods = CType(64, MailBee.AuthenticationMethods)
-                ElseIf server1Auth = TextLookup.o("", iErrMsg) Then
+                ElseIf server1Auth = TextLookup.GetText("", iErrMsg) Then
                     server1.AuthMethods = CType(512, MailBee.AuthenticationMethods)
-                ElseIf server1Auth = TextLookup.o("", iErrMsg) Then
+                ElseIf server1Auth = TextLookup.GetText("", iErrMsg) Then
                     server1.AuthMethods = CType(128, MailBee.AuthenticationMethods)
                 End If
             Else
@@ -200,17 +200,17 @@ Partial Public Class OptionsForm2
                     server2.AccountName = Me.Server2UserTextBox.Text
                     server2.Password = Me.Server2PasswordTextBox.Text
                     server2Auth = Me.Server2AuthMethodCombo.Text
-                    If server2Auth = TextLookup.o("", iErrMsg) Then
+                    If server2Auth = TextLookup.GetText("", iErrMsg) Then
                         server2.AuthMethods = CType(4095, MailBee.AuthenticationMethods)
-                    ElseIf server2Auth = TextLookup.o("", iErrMsg) Then
+                    ElseIf server2Auth = TextLookup.GetText("", iErrMsg) Then
                         server2.AuthMethods = CType(8, MailBee.AuthenticationMethods)
-                    ElseIf server2Auth = TextLookup.o("", iErrMsg) Then
+                    ElseIf server2Auth = TextLookup.GetText("", iErrMsg) Then
                         server2.AuthMethods = CType(32, MailBee.AuthenticationMethods)
-                    ElseIf server2Auth = TextLookup.o("", iErrMsg) Then
+                    ElseIf server2Auth = TextLookup.GetText("", iErrMsg) Then
                         server2.AuthMethods = CType(64, MailBee.AuthenticationMethods)
-                    ElseIf server2Auth = TextLookup.o("", iErrMsg) Then
+                    ElseIf server2Auth = TextLookup.GetText("", iErrMsg) Then
                         server2.AuthMethods = CType(512, MailBee.AuthenticationMethods)
-                    ElseIf server2Auth = TextLookup.o("", iErrMsg) Then
+                    ElseIf server2Auth = TextLookup.GetText("", iErrMsg) Then
                         server2.AuthMethods = CType(128, MailBee.AuthenticationMethods)
                     End If
                 Else
@@ -253,7 +253,7 @@ Partial Public Class OptionsForm2
             Me.GetSmtpClient.Login()
             Me.GetSmtpClient.Disconnect()
 
-            If MessageBoxEx.Show(Me, TextLookup.o("", iErrMsg), Me.TestButton.Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.Yes Then
+            If MessageBoxEx.Show(Me, TextLookup.GetText("", iErrMsg), Me.TestButton.Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.Yes Then
                 ' get log
                 Me.StoreSmtpLog(Me.GetSmtpClient.Log)
                 Using frmLog As New TextExportForm
@@ -262,7 +262,7 @@ Partial Public Class OptionsForm2
             End If
 
         Catch ex As MailBee.MailBeeException
-            If MessageBoxEx.Show(Me, TextLookup.o("", iErrMsg) & ex.ErrorCode.ToString() & TextLookup.o("", iErrMsg) & LogTextModule.a(ex.ErrorCode) & TextLookup.o("", iErrMsg), Me.TestButton.Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.Yes Then
+            If MessageBoxEx.Show(Me, TextLookup.GetText("", iErrMsg) & ex.ErrorCode.ToString() & TextLookup.GetText("", iErrMsg) & LogTextModule.a(ex.ErrorCode) & TextLookup.GetText("", iErrMsg), Me.TestButton.Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.Yes Then
                 ' get log
                 Me.StoreSmtpLog(Me.GetSmtpClient.Log)
                 Using frmError As New TextExportForm
@@ -271,7 +271,7 @@ Partial Public Class OptionsForm2
             End If
 
         Catch ex As Exception
-            If MessageBoxEx.Show(Me, HeaderTextModule.c(ex.Message) & TextLookup.o("", iErrMsg), Me.TestButton.Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.Yes Then
+            If MessageBoxEx.Show(Me, HeaderTextModule.c(ex.Message) & TextLookup.GetText("", iErrMsg), Me.TestButton.Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.Yes Then
                 ' get log
                 Me.StoreSmtpLog(Me.GetSmtpClient.Log)
                 Using frmError As New TextExportForm

@@ -9,3 +9,15 @@ Friend Module TextLookup
     End Function
 
 End Module
+
+''' <summary>
+''' The program's lookup of its hidden texts by key (the settings queries and their values). Nothing is decoded
+''' here either: the key comes back as it is given.
+''' </summary>
+Friend Module CT
+
+    Friend Function GS(ByVal key As String) As String
+        Return key
+    End Function
+
+End Module
