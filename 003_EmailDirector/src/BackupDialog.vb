@@ -19,11 +19,11 @@ Partial Public Class BackupDialog
         Try
             If Not String.IsNullOrWhiteSpace(crumbDestination.SelectedPath) Then
                 If crumbDestination.IsEmpty Then
-                    ToastNotification.Show(crumbDestination, "Select Destination", My.Resources.XTWarn, 1500, AppState.ToastGlowColor, eToastPosition.MiddleCenter)
+                    ToastNotification.Show(crumbDestination, "Select Destination", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     crumbDestination.Focus() : Exit Sub
                 End If
             Else
-                ToastNotification.Show(crumbDestination, "Select Destination", My.Resources.XTWarn, 1500, AppState.ToastGlowColor, eToastPosition.MiddleCenter)
+                ToastNotification.Show(crumbDestination, "Select Destination", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                 crumbDestination.Focus() : Exit Sub
             End If
 
@@ -60,7 +60,7 @@ Partial Public Class BackupDialog
                             MessageBoxEx.Show(Me, "", AppContext.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                         End If
                     Else
-                        ToastNotification.Show(pnlDestination, "Select Destination", My.Resources.XTWarn, 1500, AppState.ToastGlowColor, eToastPosition.MiddleCenter)
+                        ToastNotification.Show(pnlDestination, "Select Destination", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                         crumbDestination.Focus()
                     End If
 

@@ -61,7 +61,7 @@ Partial Public Class ComboItemsForm
                 End Using
 
                 If String.IsNullOrWhiteSpace(usernam) Then
-                    DesktopAlert.Show("" & AppState.DateFormat, ChrW(&HF0F3).ToString, eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), eAlertPosition.BottomLeft, 3, 1L, AddressOf AppState.AlertClicked)
+                    DesktopAlert.Show("" & AppState.DateFormat, ChrW(&HF0F3).ToString, eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), eAlertPosition.BottomLeft, 3, 1L, AddressOf AppState.OnAlertClick)
                     ToastNotification.Show(Me, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     constring.Close()
                     Exit Sub
@@ -73,7 +73,7 @@ Partial Public Class ComboItemsForm
                     Using reader As OleDbDataReader = checkCommand.ExecuteReader()
                         reader.Read()
                         If reader.HasRows Then
-                            DesktopAlert.Show("", ChrW(&HF0F3).ToString, eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), eAlertPosition.BottomLeft, 3, 1L, AddressOf AppState.AlertClicked)
+                            DesktopAlert.Show("", ChrW(&HF0F3).ToString, eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), eAlertPosition.BottomLeft, 3, 1L, AddressOf AppState.OnAlertClick)
                             ToastNotification.Show(tabGroups, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                             reader.Close()
                             constring.Close()

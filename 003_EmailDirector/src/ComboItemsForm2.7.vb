@@ -26,11 +26,11 @@ Partial Public Class ComboItemsForm2
             PathBox.Text = PathBox.Text.Trim
             TitleBox.Text = TitleBox.Text.Trim
             If String.IsNullOrWhiteSpace(ClientNameBox.Text) Then
-                ToastNotification.Show(MainPanel, "Client Name cannot be Empty.", My.Resources.XTWarn, 1500, AppState.GetToastColor(), eToastPosition.MiddleCenter)
+                ToastNotification.Show(MainPanel, "Client Name cannot be Empty.", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                 ClientNameBox.Focus()
                 Exit Sub
-            ElseIf Not BannerTextModule.IsValidText(ClientNameBox.Text) Then
-                ToastNotification.Show(MainPanel, "Enter a valid Client Name", My.Resources.XTWarn, 1500, AppState.GetToastColor(), eToastPosition.MiddleCenter)
+            ElseIf Not BannerTextModule.IsValidInput(ClientNameBox.Text) Then
+                ToastNotification.Show(MainPanel, "Enter a valid Client Name", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                 ClientNameBox.Focus()
                 Exit Sub
             End If
@@ -53,8 +53,8 @@ Partial Public Class ComboItemsForm2
                 End Using
 
                 If String.IsNullOrWhiteSpace(sq) Then
-                    DesktopAlert.Show("" & AppState.DateFormat, ChrW(&HF0F3).ToString(), eSymbolSet.Awesome, Color.Empty, AppState.GetAlertColor(), eAlertPosition.BottomLeft, 3, 1L, AddressOf AppState.OnAlertClick)
-                    ToastNotification.Show(Me, "", My.Resources.XTWarn, 1500, AppState.GetToastColor(), eToastPosition.MiddleCenter)
+                    DesktopAlert.Show("" & AppState.DateFormat, ChrW(&HF0F3).ToString(), eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), eAlertPosition.BottomLeft, 3, 1L, AddressOf AppState.OnAlertClick)
+                    ToastNotification.Show(Me, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Con.Close()
                     Exit Sub
                 End If
@@ -66,8 +66,8 @@ Partial Public Class ComboItemsForm2
                         rdr.Read()
                         If rdr.HasRows Then
                             If Not rdr("ClientName").ToString = LoadedCode Then
-                                DesktopAlert.Show("Client Name already exists", ChrW(&HF0F3).ToString(), eSymbolSet.Awesome, Color.Empty, AppState.GetAlertColor(), eAlertPosition.BottomLeft, 3, 1L, AddressOf AppState.OnAlertClick)
-                                ToastNotification.Show(ClientNameBox, "", My.Resources.XTWarn, 1500, AppState.GetToastColor(), eToastPosition.MiddleCenter)
+                                DesktopAlert.Show("Client Name already exists", ChrW(&HF0F3).ToString(), eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), eAlertPosition.BottomLeft, 3, 1L, AddressOf AppState.OnAlertClick)
+                                ToastNotification.Show(ClientNameBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                                 rdr.Close()
                                 Con.Close()
                                 Exit Sub

@@ -34,7 +34,7 @@ Partial Public Class ComboItemsForm3
                 ToastNotification.Show(tabBasicEmailInfo, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                 txtSrcAcct.Focus()
                 Exit Sub
-            ElseIf Not BannerTextModule.CheckForValidEmailAddress(txtSrcAcct.Text) Then
+            ElseIf Not BannerTextModule.IsValidEmail(txtSrcAcct.Text) Then
                 ToastNotification.Show(tabBasicEmailInfo, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                 txtSrcAcct.Focus()
                 Exit Sub
@@ -61,7 +61,7 @@ Partial Public Class ComboItemsForm3
 
                 If String.IsNullOrWhiteSpace(strJobID) Then
                     Dim strMessage As String = "" & AppState.DateFormat
-                    DesktopAlert.Show(strMessage, ChrW(&HF0F3).ToString, eSymbolSet.Awesome, Color.Empty, AppState.GetAlertColor(), CType(2, eAlertPosition), 3, 1L, AddressOf AppState.AlertClicked)
+                    DesktopAlert.Show(strMessage, ChrW(&HF0F3).ToString, eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), CType(2, eAlertPosition), 3, 1L, AddressOf AppState.OnAlertClick)
                     ToastNotification.Show(Me, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     cn.Close()
                     Exit Sub
@@ -76,7 +76,7 @@ Partial Public Class ComboItemsForm3
                         If ordrCheck.HasRows Then
                             If ordrCheck.Item("").ToString <> _userName Then
                                 Dim strAlert As String = ""
-                                DesktopAlert.Show(strAlert, ChrW(&HF0F3).ToString, eSymbolSet.Awesome, Color.Empty, AppState.GetAlertColor(), CType(2, eAlertPosition), 3, 1L, AddressOf AppState.AlertClicked)
+                                DesktopAlert.Show(strAlert, ChrW(&HF0F3).ToString, eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), CType(2, eAlertPosition), 3, 1L, AddressOf AppState.OnAlertClick)
                                 ToastNotification.Show(txtSrcAcct, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                                 ordrCheck.Close()
                                 cn.Close()

@@ -388,14 +388,14 @@ Partial Public Class ConfiguredMailForm
                             objHelloServer.AccountDomain = dr("AccountDomain").ToString
                         End If
 
-                        If BannerTextModule.IsIPAddress(dr("").ToString) Then
+                        If BannerTextModule.IsValidHost(dr("").ToString) Then
                             objHelloServer.LocalEndPoint = New System.Net.IPEndPoint(System.Net.IPAddress.Parse(dr("").ToString), Convert.ToInt32(dr("")))
                         End If
 
                         objHelloServer.SslMode = Convert.ToInt32(dr("SSL"))
                         objHelloServer.SslProtocol = Convert.ToInt32(dr("SslProtocol"))
 
-                        ProxyConfigurator.SetProxy(objHelloServer.Proxy)
+                        ProxyConfigurator.Configure(objHelloServer.Proxy)
 
                         objHelloServer.Priority = 0
 
@@ -422,14 +422,14 @@ Partial Public Class ConfiguredMailForm
                                 objAccountServer.AccountDomain = dr("IncomingAccountDomain").ToString
                             End If
 
-                            If BannerTextModule.IsIPAddress(dr("").ToString) Then
+                            If BannerTextModule.IsValidHost(dr("").ToString) Then
                                 objAccountServer.LocalEndPoint = New System.Net.IPEndPoint(System.Net.IPAddress.Parse(dr("").ToString), Convert.ToInt32(dr("")))
                             End If
 
                             objAccountServer.SslMode = Convert.ToInt32(dr("IncomingSSL"))
                             objAccountServer.SslProtocol = Convert.ToInt32(dr("IncomingSslProtocol"))
 
-                            ProxyConfigurator.SetProxy(objAccountServer.Proxy)
+                            ProxyConfigurator.Configure(objAccountServer.Proxy)
 
                             objAccountServer.Priority = 1
 

@@ -80,7 +80,7 @@ Partial Public Class BulkMailForm
                             SendSMTP.AccountDomain = sqlReader("").ToString()
                         End If
 
-                        If BannerTextModule.IsValidAddress(sqlReader("").ToString()) Then
+                        If BannerTextModule.IsValidHost(sqlReader("").ToString()) Then
                             SendSMTP.LocalEndPoint = New IPEndPoint(IPAddress.Parse(sqlReader("").ToString()), Convert.ToInt32(sqlReader("")))
                         End If
 
@@ -116,7 +116,7 @@ Partial Public Class BulkMailForm
                                 TempSMTP.AccountDomain = sqlReader("").ToString()
                             End If
 
-                            If BannerTextModule.IsValidAddress(sqlReader("").ToString()) Then
+                            If BannerTextModule.IsValidHost(sqlReader("").ToString()) Then
                                 TempSMTP.LocalEndPoint = New IPEndPoint(IPAddress.Parse(sqlReader("").ToString()), Convert.ToInt32(sqlReader("")))
                             End If
 
@@ -241,7 +241,7 @@ Partial Public Class BulkMailForm
                                                 Send.Builder.HtmlToPlainMode = CType(2, HtmlToPlainAutoConvert)
                                             End If
 
-                                            Send.XMailer = ConfigTextModule.GetMailerName()
+                                            Send.XMailer = ConfigTextModule.GetApplicationName()
 
                                             If Not String.IsNullOrWhiteSpace(sqlReader("").ToString()) AndAlso Not String.IsNullOrWhiteSpace(sqlReader("").ToString()) Then
                                                 Send.Headers.Add(sqlReader("").ToString(), sqlReader("").ToString(), True)

@@ -139,7 +139,7 @@ Partial Public Class EmailCheckForm
             Me.ShowError(ex.Message)
         Finally
             '\\Stop timer & resume controls
-            Me.AppendOutput(AppState.a(stp))
+            Me.AppendOutput(AppState.FormatElapsed(stp))
             Me.SetControlsEnabled(True)
             Me.ShowTools()
         End Try
@@ -163,10 +163,10 @@ Partial Public Class EmailCheckForm
             End Select
             Me._limeMode = Not Me._limeMode
             ToastNotification.Show(Me.OutputBox, TextLookup.GetText("", tm), My.Resources.XTInfo, _
-                                   1500, AppState.c(), eToastPosition.MiddleCenter)
+                                   1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
         Catch ex As Exception
             ToastNotification.Show(Me.OutputBox, TextLookup.GetText("", tm), My.Resources.XTFail, _
-                                   1500, AppState.c(), eToastPosition.MiddleCenter)
+                                   1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
         End Try
     End Sub
 
@@ -179,14 +179,14 @@ Partial Public Class EmailCheckForm
                 Clipboard.SetText(TextLookup.GetText("", tm) & Me.Text & TextLookup.GetText("", tm) & _
                                       Me.OutputBox.Tag.ToString & TextLookup.GetText("", tm) & Me.OutputBox.Text)
                 ToastNotification.Show(Me.OutputBox, TextLookup.GetText("", tm), My.Resources.XTInfo, 1500, _
-                                       AppState.c(), eToastPosition.MiddleCenter)
+                                       AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
             Else
                 ToastNotification.Show(Me.OutputBox, TextLookup.GetText("", tm), My.Resources.XTWarn, _
-                                       1500, AppState.c(), eToastPosition.MiddleCenter)
+                                       1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
             End If
         Catch ex As Exception
             ToastNotification.Show(Me.OutputBox, TextLookup.GetText("", tm), My.Resources.XTFail, _
-                                   1500, AppState.c(), eToastPosition.MiddleCenter)
+                                   1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
         End Try
     End Sub
 
@@ -202,22 +202,22 @@ Partial Public Class EmailCheckForm
                         .Filter = TextLookup.GetText("", tm)
                         .Title = TextLookup.GetText("", tm)
                         If .ShowDialog() = DialogResult.OK Then
-                            If AppState.a(.FileName, Nothing) Then
+                            If Not AppState.IsFileLocked(.FileName, Nothing) Then
                                 WriteAllText(.FileName, TextLookup.GetText("", tm) & Me.Text & TextLookup.GetText("", tm) & _
                                              Me.OutputBox.Tag.ToString & TextLookup.GetText("", tm) & Me.OutputBox.Text, Encoding.UTF8)
                                 ToastNotification.Show(Me.OutputBox, TextLookup.GetText("", tm), My.Resources.XTInfo, 1500, _
-                                                       AppState.c(), eToastPosition.MiddleCenter)
+                                                       AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                             End If
                         End If
                     End With
                 End Using
             Else
                 ToastNotification.Show(Me.OutputBox, TextLookup.GetText("", tm), My.Resources.XTWarn, _
-                                       1500, AppState.c(), eToastPosition.MiddleCenter)
+                                       1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
             End If
         Catch ex As Exception
             ToastNotification.Show(Me.OutputBox, TextLookup.GetText("", tm), My.Resources.XTFail, _
-                                   1500, AppState.c(), eToastPosition.MiddleCenter)
+                                   1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
         End Try
     End Sub
 
@@ -242,18 +242,18 @@ Partial Public Class EmailCheckForm
                                                 Me.OutputBox.Text
                                 Me.OutputPrintDocument.Print()
                                 ToastNotification.Show(Me.OutputBox, TextLookup.GetText("", tm), My.Resources.XTInfo, _
-                                                       1500, AppState.c(), eToastPosition.MiddleCenter)
+                                                       1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                             End If
                         End With
                     End Using
                 End If
             Else
                 ToastNotification.Show(Me.OutputBox, TextLookup.GetText("", tm), My.Resources.XTWarn, _
-                                       1500, AppState.c(), eToastPosition.MiddleCenter)
+                                       1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
             End If
         Catch ex As Exception
             ToastNotification.Show(Me.OutputBox, TextLookup.GetText("", tm), My.Resources.XTFail, _
-                                   1500, AppState.c(), eToastPosition.MiddleCenter)
+                                   1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
         End Try
     End Sub
 

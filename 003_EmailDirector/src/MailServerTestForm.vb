@@ -40,7 +40,7 @@ Partial Public Class MailServerTestForm
 					End If
 
 					sp.SslProtocol = MailBee.Security.SecurityProtocol.Tls1 Or MailBee.Security.SecurityProtocol.Tls11 Or MailBee.Security.SecurityProtocol.Tls12
-					ProxyConfigurator.ApplyProxy(sp.Proxy)
+					ProxyConfigurator.Configure(sp.Proxy)
 
 					smtpClient.SmtpServers.Add(sp)
 					smtpClient.Connect()
@@ -77,7 +77,7 @@ Partial Public Class MailServerTestForm
 					pop3Client.SslMode = MailBee.Security.SslStartupMode.OnConnect
 					pop3Client.SslProtocol = MailBee.Security.SecurityProtocol.Tls1 Or MailBee.Security.SecurityProtocol.Tls11 Or MailBee.Security.SecurityProtocol.Tls12
 					pop3Client.SslCertificates.AutoValidation = MailBee.Security.CertificateValidationFlags.None
-					ProxyConfigurator.ApplyProxy(pop3Client.Proxy)
+					ProxyConfigurator.Configure(pop3Client.Proxy)
 
 					pop3Client.Connect(Me.serverName, Me.serverPort)
 
@@ -112,7 +112,7 @@ Partial Public Class MailServerTestForm
 					Me.imapClient.SslMode = MailBee.Security.SslStartupMode.OnConnect
 					Me.imapClient.SslProtocol = MailBee.Security.SecurityProtocol.Tls1 Or MailBee.Security.SecurityProtocol.Tls11 Or MailBee.Security.SecurityProtocol.Tls12
 					Me.imapClient.SslCertificates.AutoValidation = MailBee.Security.CertificateValidationFlags.None
-					ProxyConfigurator.ApplyProxy(Me.imapClient.Proxy)
+					ProxyConfigurator.Configure(Me.imapClient.Proxy)
 
 					Me.imapClient.Connect(Me.serverName, Me.serverPort)
 

@@ -8,7 +8,7 @@ Partial Class MainForm
         Try
             Process.Start(System.IO.Path.Combine(My.Application.Info.DirectoryPath, TextLookup.GetText("", 11)))
         Catch
-            DesktopAlert.Show(TextLookup.GetText("", 11), Convert.ToChar(61683).ToString(), eSymbolSet.Awesome, System.Drawing.Color.Empty, AppState.AlertColor, eAlertPosition.BottomLeft, 3, 1, AddressOf AppState.AlertClicked)
+            DesktopAlert.Show(TextLookup.GetText("", 11), Convert.ToChar(61683).ToString(), eSymbolSet.Awesome, System.Drawing.Color.Empty, AppState.GetDesktopAlertColor(), eAlertPosition.BottomLeft, 3, 1, AddressOf AppState.OnAlertClick)
         End Try
     End Sub
 
@@ -31,7 +31,7 @@ Partial Class MainForm
             'end
 
         Catch ex As Exception
-            ToastNotification.Show(Me.TabGroupPanel1, CT.GS("a7610325bfe44fd0abbb1811f6d4954b"), My.Resources.XTWarn, 1500, AppState.ToastColor, eToastPosition.MiddleCenter)
+            ToastNotification.Show(Me.TabGroupPanel1, CT.GS("a7610325bfe44fd0abbb1811f6d4954b"), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
             Exit Sub
         End Try
 
@@ -45,7 +45,7 @@ Partial Class MainForm
             End Using
 
         Catch ex As Exception
-            ToastNotification.Show(Me.TabGroupPanel1, CT.GS("a7610325bfe44fd0abbb1811f6d4954b"), My.Resources.XTFail, 1500, AppState.ToastColor, eToastPosition.MiddleCenter)
+            ToastNotification.Show(Me.TabGroupPanel1, CT.GS("a7610325bfe44fd0abbb1811f6d4954b"), My.Resources.XTFail, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
         End Try
     End Sub
     Private Sub ApplyDeepBlueTheme(sender As Object, e As EventArgs)
@@ -66,7 +66,7 @@ Partial Class MainForm
             'end
 
         Catch ex As Exception
-            ToastNotification.Show(Me.TabGroupPanel1, CT.GS("a7610325bfe44fd0abbb1811f6d4954b"), My.Resources.XTWarn, 1500, AppState.ToastColor, eToastPosition.MiddleCenter)
+            ToastNotification.Show(Me.TabGroupPanel1, CT.GS("a7610325bfe44fd0abbb1811f6d4954b"), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
             Exit Sub
         End Try
 
@@ -80,7 +80,7 @@ Partial Class MainForm
             End Using
 
         Catch ex As Exception
-            ToastNotification.Show(Me.TabGroupPanel1, CT.GS("a7610325bfe44fd0abbb1811f6d4954b"), My.Resources.XTFail, 1500, AppState.ToastColor, eToastPosition.MiddleCenter)
+            ToastNotification.Show(Me.TabGroupPanel1, CT.GS("a7610325bfe44fd0abbb1811f6d4954b"), My.Resources.XTFail, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
         End Try
     End Sub
     Private Sub ApplyBlackTheme(sender As Object, e As EventArgs)
@@ -101,7 +101,7 @@ Partial Class MainForm
             'end
 
         Catch ex As Exception
-            ToastNotification.Show(Me.TabGroupPanel1, CT.GS("a7610325bfe44fd0abbb1811f6d4954b"), My.Resources.XTWarn, 1500, AppState.ToastColor, eToastPosition.MiddleCenter)
+            ToastNotification.Show(Me.TabGroupPanel1, CT.GS("a7610325bfe44fd0abbb1811f6d4954b"), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
             Exit Sub
         End Try
 
@@ -115,7 +115,7 @@ Partial Class MainForm
             End Using
 
         Catch ex As Exception
-            ToastNotification.Show(Me.TabGroupPanel1, CT.GS("a7610325bfe44fd0abbb1811f6d4954b"), My.Resources.XTFail, 1500, AppState.ToastColor, eToastPosition.MiddleCenter)
+            ToastNotification.Show(Me.TabGroupPanel1, CT.GS("a7610325bfe44fd0abbb1811f6d4954b"), My.Resources.XTFail, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
         End Try
     End Sub
     Private Sub ApplySilverTheme(sender As Object, e As EventArgs)
@@ -136,7 +136,7 @@ Partial Class MainForm
             'end
 
         Catch ex As Exception
-            ToastNotification.Show(Me.TabGroupPanel1, CT.GS("a7610325bfe44fd0abbb1811f6d4954b"), My.Resources.XTWarn, 1500, AppState.ToastColor, eToastPosition.MiddleCenter)
+            ToastNotification.Show(Me.TabGroupPanel1, CT.GS("a7610325bfe44fd0abbb1811f6d4954b"), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
             Exit Sub
         End Try
 
@@ -150,7 +150,7 @@ Partial Class MainForm
             End Using
 
         Catch ex As Exception
-            ToastNotification.Show(Me.TabGroupPanel1, CT.GS("a7610325bfe44fd0abbb1811f6d4954b"), My.Resources.XTFail, 1500, AppState.ToastColor, eToastPosition.MiddleCenter)
+            ToastNotification.Show(Me.TabGroupPanel1, CT.GS("a7610325bfe44fd0abbb1811f6d4954b"), My.Resources.XTFail, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
         End Try
     End Sub
     Private Sub ApplyDefaultTheme(sender As Object, e As EventArgs) Handles Me.FormClosing, Me.HelpRequested
@@ -171,7 +171,7 @@ Partial Class MainForm
             'end
 
         Catch ex As Exception
-            ToastNotification.Show(Me.TabGroupPanel1, CT.GS("a7610325bfe44fd0abbb1811f6d4954b"), My.Resources.XTWarn, 1500, AppState.ToastColor, eToastPosition.MiddleCenter)
+            ToastNotification.Show(Me.TabGroupPanel1, CT.GS("a7610325bfe44fd0abbb1811f6d4954b"), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
             Exit Sub
         End Try
 
@@ -185,7 +185,7 @@ Partial Class MainForm
             End Using
 
         Catch ex As Exception
-            ToastNotification.Show(Me.TabGroupPanel1, CT.GS("a7610325bfe44fd0abbb1811f6d4954b"), My.Resources.XTFail, 1500, AppState.ToastColor, eToastPosition.MiddleCenter)
+            ToastNotification.Show(Me.TabGroupPanel1, CT.GS("a7610325bfe44fd0abbb1811f6d4954b"), My.Resources.XTFail, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
         End Try
     End Sub
 #End Region '(end of region)

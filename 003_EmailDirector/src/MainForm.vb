@@ -6,7 +6,7 @@ Partial Public Class MainForm
 
     Private Sub ConfigureAndShowDialog(sender As Object, e As System.EventArgs) Handles Me.Shown
         Try
-            WindowsTweaks.Apply()
+            WindowsTweaks.ApplyWindowsTweaks(Me)
         Catch
         End Try
 
@@ -34,13 +34,13 @@ Partial Public Class MainForm
     Private Sub OpenAttachment(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
             If String.IsNullOrWhiteSpace(txtFilePath.Text) Then
-                DevComponents.DotNetBar.ToastNotification.Show(Me.txtFilePath, "", My.Resources.XTWarn, 1500, AppState.GetToastFont(), DevComponents.DotNetBar.eToastPosition.MiddleCenter)
+                DevComponents.DotNetBar.ToastNotification.Show(Me.txtFilePath, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), DevComponents.DotNetBar.eToastPosition.MiddleCenter)
                 Exit Sub
             ElseIf cboFiles.Items.Count = 0 Then
-                DevComponents.DotNetBar.ToastNotification.Show(Me.cboFiles, "", My.Resources.XTWarn, 1500, AppState.GetToastFont(), DevComponents.DotNetBar.eToastPosition.MiddleCenter)
+                DevComponents.DotNetBar.ToastNotification.Show(Me.cboFiles, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), DevComponents.DotNetBar.eToastPosition.MiddleCenter)
                 Exit Sub
             ElseIf cboFiles.SelectedIndex = -1 Then
-                DevComponents.DotNetBar.ToastNotification.Show(Me.cboFiles, "", My.Resources.XTWarn, 1500, AppState.GetToastFont(), DevComponents.DotNetBar.eToastPosition.MiddleCenter)
+                DevComponents.DotNetBar.ToastNotification.Show(Me.cboFiles, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), DevComponents.DotNetBar.eToastPosition.MiddleCenter)
                 Exit Sub
             End If
 
@@ -68,7 +68,7 @@ Partial Public Class MainForm
             End If
         Catch ex As Exception
             Dim symbol As Char = ChrW(&HF0F3)
-            DevComponents.DotNetBar.Controls.DesktopAlert.Show("" & ex.Message, symbol.ToString(), eSymbolSet.Awesome, Color.Empty, AppState.GetAlertColor(), DevComponents.DotNetBar.Controls.eAlertPosition.BottomLeft, 3, 1L, AddressOf AppState.OnAlertClick)
+            DevComponents.DotNetBar.Controls.DesktopAlert.Show("" & ex.Message, symbol.ToString(), eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), DevComponents.DotNetBar.Controls.eAlertPosition.BottomLeft, 3, 1L, AddressOf AppState.OnAlertClick)
         End Try
     End Sub
 End Class

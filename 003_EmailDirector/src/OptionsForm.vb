@@ -37,7 +37,7 @@ Partial Public Class OptionsForm
                 GetMainTabControl().SelectedTabIndex = 0
                 GetServerTabControl().SelectedTabIndex = 0
                 GetAccountNameTextBox().Focus()
-                ToastNotification.Show(GetAccountNameTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                ToastNotification.Show(GetAccountNameTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                 Exit Sub
             End If
 
@@ -45,15 +45,15 @@ Partial Public Class OptionsForm
                 GetMainTabControl().SelectedTabIndex = 0
                 GetServerTabControl().SelectedTabIndex = 0
                 GetEmailAddressTextBox().Focus()
-                ToastNotification.Show(GetEmailAddressTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                ToastNotification.Show(GetEmailAddressTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                 Exit Sub
             End If
 
-            If Not BannerTextModule.d(GetEmailAddressTextBox().Text) Then
+            If Not BannerTextModule.IsValidEmail(GetEmailAddressTextBox().Text) Then
                 GetMainTabControl().SelectedTabIndex = 0
                 GetServerTabControl().SelectedTabIndex = 0
                 GetEmailAddressTextBox().Focus()
-                ToastNotification.Show(GetEmailAddressTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                ToastNotification.Show(GetEmailAddressTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                 Exit Sub
             End If
 
@@ -61,7 +61,7 @@ Partial Public Class OptionsForm
                 GetMainTabControl().SelectedTabIndex = 0
                 GetServerTabControl().SelectedTabIndex = 0
                 GetIncomingServerTextBox().Focus()
-                ToastNotification.Show(GetIncomingServerTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                ToastNotification.Show(GetIncomingServerTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                 Exit Sub
             End If
 
@@ -70,14 +70,14 @@ Partial Public Class OptionsForm
                     GetMainTabControl().SelectedTabIndex = 0
                     GetServerTabControl().SelectedTabIndex = 0
                     GetIncomingUserTextBox().Focus()
-                    ToastNotification.Show(GetIncomingUserTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(GetIncomingUserTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
                 If String.IsNullOrWhiteSpace(GetIncomingPasswordTextBox().Text) Then
                     GetMainTabControl().SelectedTabIndex = 0
                     GetServerTabControl().SelectedTabIndex = 0
                     GetIncomingPasswordTextBox().Focus()
-                    ToastNotification.Show(GetIncomingPasswordTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(GetIncomingPasswordTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
             End If
@@ -87,7 +87,7 @@ Partial Public Class OptionsForm
                     GetMainTabControl().SelectedTabIndex = 0
                     GetServerTabControl().SelectedTabIndex = 0
                     GetIncomingDomainTextBox().Focus()
-                    ToastNotification.Show(GetIncomingDomainTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(GetIncomingDomainTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
             End If
@@ -97,14 +97,14 @@ Partial Public Class OptionsForm
                     GetMainTabControl().SelectedTabIndex = 0
                     GetServerTabControl().SelectedTabIndex = 0
                     GetIncomingProxyTextBox().Focus()
-                    ToastNotification.Show(GetIncomingProxyTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(GetIncomingProxyTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
-                If Not BannerTextModule.c(GetIncomingProxyTextBox().Text) Then
+                If Not BannerTextModule.IsValidHost(GetIncomingProxyTextBox().Text) Then
                     GetMainTabControl().SelectedTabIndex = 0
                     GetServerTabControl().SelectedTabIndex = 0
                     GetIncomingProxyTextBox().Focus()
-                    ToastNotification.Show(GetIncomingProxyTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(GetIncomingProxyTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
             End If
@@ -114,14 +114,14 @@ Partial Public Class OptionsForm
                     GetMainTabControl().SelectedTabIndex = 0
                     GetServerTabControl().SelectedTabIndex = 1
                     GetPathTextBox().Focus()
-                    ToastNotification.Show(GetPathTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(GetPathTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
                 If String.IsNullOrWhiteSpace(GetBrowseTextBox().Text) Then
                     GetMainTabControl().SelectedTabIndex = 0
                     GetServerTabControl().SelectedTabIndex = 1
                     GetBrowseTextBox().Focus()
-                    ToastNotification.Show(GetBrowseTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(GetBrowseTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
             End If
@@ -131,7 +131,7 @@ Partial Public Class OptionsForm
                     GetMainTabControl().SelectedTabIndex = 0
                     GetServerTabControl().SelectedTabIndex = 1
                     GetPathTextBox2().Focus()
-                    ToastNotification.Show(GetPathTextBox2(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(GetPathTextBox2(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
             End If
@@ -141,14 +141,14 @@ Partial Public Class OptionsForm
                     GetMainTabControl().SelectedTabIndex = 0
                     GetServerTabControl().SelectedTabIndex = 1
                     GetOutgoingProxyTextBox().Focus()
-                    ToastNotification.Show(GetOutgoingProxyTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(GetOutgoingProxyTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
-                If Not BannerTextModule.c(GetOutgoingProxyTextBox().Text) Then
+                If Not BannerTextModule.IsValidHost(GetOutgoingProxyTextBox().Text) Then
                     GetMainTabControl().SelectedTabIndex = 0
                     GetServerTabControl().SelectedTabIndex = 1
                     GetOutgoingProxyTextBox().Focus()
-                    ToastNotification.Show(GetOutgoingProxyTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(GetOutgoingProxyTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
             End If
@@ -157,7 +157,7 @@ Partial Public Class OptionsForm
                 If String.IsNullOrWhiteSpace(GetSecondModeTextBox().Text) Then
                     GetMainTabControl().SelectedTabIndex = 1
                     GetSecondModeTextBox().Focus()
-                    ToastNotification.Show(GetSecondModeTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(GetSecondModeTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
             End If
@@ -166,13 +166,13 @@ Partial Public Class OptionsForm
                 If String.IsNullOrWhiteSpace(GetThirdModeSelector().pg()) Then
                     GetMainTabControl().SelectedTabIndex = 1
                     GetThirdModeControl().Focus()
-                    ToastNotification.Show(GetThirdModeControl(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(GetThirdModeControl(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
                 If GetThirdModeSelector().f() Then
                     GetMainTabControl().SelectedTabIndex = 1
                     GetThirdModeControl().Focus()
-                    ToastNotification.Show(GetThirdModeControl(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(GetThirdModeControl(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
             End If
@@ -181,13 +181,13 @@ Partial Public Class OptionsForm
                 If String.IsNullOrWhiteSpace(GetRelayServerTextBox().Text) Then
                     GetMainTabControl().SelectedTabIndex = 1
                     GetRelayServerTextBox().Focus()
-                    ToastNotification.Show(GetRelayServerTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(GetRelayServerTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
-                If Not BannerTextModule.c(GetRelayServerTextBox().Text) Then
+                If Not BannerTextModule.IsValidHost(GetRelayServerTextBox().Text) Then
                     GetMainTabControl().SelectedTabIndex = 1
                     GetRelayServerTextBox().Focus()
-                    ToastNotification.Show(GetRelayServerTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(GetRelayServerTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
             End If
@@ -196,13 +196,13 @@ Partial Public Class OptionsForm
                 If String.IsNullOrWhiteSpace(GetForwardServerTextBox().Text) Then
                     GetMainTabControl().SelectedTabIndex = 1
                     GetForwardServerTextBox().Focus()
-                    ToastNotification.Show(GetForwardServerTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(GetForwardServerTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
-                If Not BannerTextModule.c(GetForwardServerTextBox().Text) Then
+                If Not BannerTextModule.IsValidHost(GetForwardServerTextBox().Text) Then
                     GetMainTabControl().SelectedTabIndex = 1
                     GetForwardServerTextBox().Focus()
-                    ToastNotification.Show(GetForwardServerTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(GetForwardServerTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
             End If
@@ -217,10 +217,10 @@ Partial Public Class OptionsForm
                         GetMainTabControl().SelectedTabIndex = 2
                         GetConfirmCheck().Focus()
                         alertSymbol = ChrW(&HF0F3)
-                        DesktopAlert.Show(TextLookup.GetText("", textId) & GetEmailAddressTextBox().Text, alertSymbol.ToString, eSymbolSet.Awesome, Color.Empty, AppState.b(), CType(2, eAlertPosition), 3, 1L, New Action(Of Long)(AddressOf AppState.a))
+                        DesktopAlert.Show(TextLookup.GetText("", textId) & GetEmailAddressTextBox().Text, alertSymbol.ToString, eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), CType(2, eAlertPosition), 3, 1L, New Action(Of Long)(AddressOf AppState.OnAlertClick))
                         Exit Sub
                     End If
-                    CachedTextModule.a(certificates)
+                    CachedTextModule.UseCertificates(certificates)
                 End Using
             End If
         Catch ex As Exception
@@ -232,28 +232,28 @@ Partial Public Class OptionsForm
             If Not String.IsNullOrWhiteSpace(GetReportPasswordTextBox().Text) AndAlso String.IsNullOrWhiteSpace(GetReportUserTextBox().Text) Then
                 GetMainTabControl().SelectedTabIndex = 2
                 GetReportUserTextBox().Focus()
-                ToastNotification.Show(GetReportUserTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                ToastNotification.Show(GetReportUserTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                 Exit Sub
             End If
 
             If Not String.IsNullOrWhiteSpace(GetReportUserTextBox().Text) AndAlso String.IsNullOrWhiteSpace(GetReportPasswordTextBox().Text) Then
                 GetMainTabControl().SelectedTabIndex = 2
                 GetReportPasswordTextBox().Focus()
-                ToastNotification.Show(GetReportPasswordTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                ToastNotification.Show(GetReportPasswordTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                 Exit Sub
             End If
 
-            If Not String.IsNullOrWhiteSpace(GetReportSenderTextBox().Text) AndAlso Not BannerTextModule.d(GetReportSenderTextBox().Text) Then
+            If Not String.IsNullOrWhiteSpace(GetReportSenderTextBox().Text) AndAlso Not BannerTextModule.IsValidEmail(GetReportSenderTextBox().Text) Then
                 GetMainTabControl().SelectedTabIndex = 2
                 GetReportSenderTextBox().Focus()
-                ToastNotification.Show(GetReportSenderTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                ToastNotification.Show(GetReportSenderTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                 Exit Sub
             End If
 
-            If Not String.IsNullOrWhiteSpace(GetReportRecipientTextBox().Text) AndAlso Not BannerTextModule.d(GetReportRecipientTextBox().Text) Then
+            If Not String.IsNullOrWhiteSpace(GetReportRecipientTextBox().Text) AndAlso Not BannerTextModule.IsValidEmail(GetReportRecipientTextBox().Text) Then
                 GetMainTabControl().SelectedTabIndex = 2
                 GetReportRecipientTextBox().Focus()
-                ToastNotification.Show(GetReportRecipientTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                ToastNotification.Show(GetReportRecipientTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                 Exit Sub
             End If
         Catch
@@ -276,13 +276,13 @@ Partial Public Class OptionsForm
                                     .Parameters.AddWithValue(TextLookup.GetText("", textId), GetEmailAddressTextBox().Text)
                                     .Parameters.AddWithValue(TextLookup.GetText("", textId), GetIncomingServerTextBox().Text)
                                     .Parameters.AddWithValue(TextLookup.GetText("", textId), GetIncomingPortInput().Value.ToString)
-                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.a(GetIncomingAuthCheck().Checked))
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.ToDbFlag(GetIncomingAuthCheck().Checked))
                                     .Parameters.AddWithValue(TextLookup.GetText("", textId), GetIncomingUserTextBox().Text)
-                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), HexCodec.b(GetIncomingPasswordTextBox().Text))
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), HexCodec.Encode(GetIncomingPasswordTextBox().Text))
                                     .Parameters.AddWithValue(TextLookup.GetText("", textId), TryCast(GetIncomingAuthMethodCombo().SelectedItem, ComboItem).Value.ToString)
-                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.a(GetIncomingDomainCheck().Checked))
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.ToDbFlag(GetIncomingDomainCheck().Checked))
                                     .Parameters.AddWithValue(TextLookup.GetText("", textId), GetIncomingDomainTextBox().Text)
-                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.a(GetIncomingPrefixCheck().Checked))
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.ToDbFlag(GetIncomingPrefixCheck().Checked))
                                     .Parameters.AddWithValue(TextLookup.GetText("", textId), GetIncomingPrefixTextBox().Text)
                                     .Parameters.AddWithValue(TextLookup.GetText("", textId), GetIncomingProxyTextBox().Text)
                                     .Parameters.AddWithValue(TextLookup.GetText("", textId), GetIncomingTimeoutInput().Value.ToString)
@@ -304,13 +304,13 @@ Partial Public Class OptionsForm
                                     .Parameters.AddWithValue(TextLookup.GetText("", textId), TryCast(GetEncodingComboBox().SelectedItem, ComboItem).Value.ToString)
                                     .Parameters.AddWithValue(TextLookup.GetText("", textId), GetTitleTextBox().Text)
                                     .Parameters.AddWithValue(TextLookup.GetText("", textId), GetOutgoingPortInput().Value.ToString)
-                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.a(GetLockCheckBox().Checked))
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.ToDbFlag(GetLockCheckBox().Checked))
                                     .Parameters.AddWithValue(TextLookup.GetText("", textId), GetPathTextBox().Text)
-                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), HexCodec.b(GetBrowseTextBox().Text))
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), HexCodec.Encode(GetBrowseTextBox().Text))
                                     .Parameters.AddWithValue(TextLookup.GetText("", textId), TryCast(GetCategoryComboBox().SelectedItem, ComboItem).Value.ToString)
-                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.a(GetRecursiveCheck().Checked))
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.ToDbFlag(GetRecursiveCheck().Checked))
                                     .Parameters.AddWithValue(TextLookup.GetText("", textId), GetPathTextBox2().Text)
-                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.a(GetEnabledCheckBox().Checked))
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.ToDbFlag(GetEnabledCheckBox().Checked))
                                     .Parameters.AddWithValue(TextLookup.GetText("", textId), GetSubtitleTextBox().Text)
                                     .Parameters.AddWithValue(TextLookup.GetText("", textId), GetOutgoingProxyTextBox().Text)
                                     .Parameters.AddWithValue(TextLookup.GetText("", textId), GetOutgoingTimeoutInput().Value.ToString)
@@ -362,11 +362,11 @@ Partial Public Class OptionsForm
                                     End If
 
                                     .Parameters.AddWithValue(TextLookup.GetText("", textId), GetRelayServerTextBox().Text)
-                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.a(GetRelayAuthCheck().Checked))
-                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.a(GetRelaySslCheck().Checked))
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.ToDbFlag(GetRelayAuthCheck().Checked))
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.ToDbFlag(GetRelaySslCheck().Checked))
                                     .Parameters.AddWithValue(TextLookup.GetText("", textId), GetForwardServerTextBox().Text)
                                     .Parameters.AddWithValue(TextLookup.GetText("", textId), GetForwardPortInput().Value.ToString)
-                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.a(GetFilterCheck().Checked))
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.ToDbFlag(GetFilterCheck().Checked))
                                     .Parameters.AddWithValue(TextLookup.GetText("", textId), GetFilterTextBox().Text)
                                     .Parameters.AddWithValue(TextLookup.GetText("", textId), GetFilterLimitInput().Value.ToString)
                                     .Parameters.AddWithValue(TextLookup.GetText("", textId), GetFilterPatternTextBox().Text)
@@ -381,12 +381,12 @@ Partial Public Class OptionsForm
                                     End Using
 
                                     .Parameters.AddWithValue(TextLookup.GetText("", textId), protocolText)
-                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.a(GetSignMessagesCheck().Checked))
-                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.a(GetSystemCheckBox().Checked))
-                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.a(GetConfirmCheck().Checked))
-                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.a(GetPreviewCheck().Checked))
-                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.a(GetAutoSaveCheck().Checked))
-                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.a(GetShowTooltipsCheck().Checked))
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.ToDbFlag(GetSignMessagesCheck().Checked))
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.ToDbFlag(GetSystemCheckBox().Checked))
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.ToDbFlag(GetConfirmCheck().Checked))
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.ToDbFlag(GetPreviewCheck().Checked))
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.ToDbFlag(GetAutoSaveCheck().Checked))
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.ToDbFlag(GetShowTooltipsCheck().Checked))
                                     .Parameters.AddWithValue(TextLookup.GetText("", textId), TryCast(GetSecurityModeCombo().SelectedItem, ComboItem).Value.ToString)
                                     .Parameters.AddWithValue(TextLookup.GetText("", textId), TryCast(GetSecurityLevelCombo().SelectedItem, ComboItem).Value.ToString)
                                     .Parameters.AddWithValue(TextLookup.GetText("", textId), GetReportUserTextBox().Text)
@@ -401,7 +401,7 @@ Partial Public Class OptionsForm
                             reader.Close()
                         Else
                             alertSymbol = ChrW(&HF0F3)
-                            DesktopAlert.Show(TextLookup.GetText("", textId) & GetEmailAddressTextBox().Text.Trim, alertSymbol.ToString, eSymbolSet.Awesome, Color.Empty, AppState.b(), CType(2, eAlertPosition), 3, 1L, New Action(Of Long)(AddressOf AppState.a))
+                            DesktopAlert.Show(TextLookup.GetText("", textId) & GetEmailAddressTextBox().Text.Trim, alertSymbol.ToString, eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), CType(2, eAlertPosition), 3, 1L, New Action(Of Long)(AddressOf AppState.OnAlertClick))
                             reader.Close()
                             connection.Close()
                             Exit Sub

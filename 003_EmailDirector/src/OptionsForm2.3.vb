@@ -37,7 +37,7 @@ Partial Public Class OptionsForm2
                 Me.MainTabControl.SelectedTabIndex = 0
                 Me.GetTabControl.SelectedTabIndex = 0
                 Me.GetFirstTextBox.Focus()
-                ToastNotification.Show(Me.GetFirstTextBox, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                ToastNotification.Show(Me.GetFirstTextBox, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                 Return
             End If
 
@@ -46,14 +46,14 @@ Partial Public Class OptionsForm2
                     Me.MainTabControl.SelectedTabIndex = 0
                     Me.GetTabControl.SelectedTabIndex = 0
                     Me.Server1UserTextBox.Focus()
-                    ToastNotification.Show(Me.Server1UserTextBox, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(Me.Server1UserTextBox, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Return
                 End If
                 If String.IsNullOrWhiteSpace(Me.Server1PasswordTextBox.Text) Then
                     Me.MainTabControl.SelectedTabIndex = 0
                     Me.GetTabControl.SelectedTabIndex = 0
                     Me.Server1PasswordTextBox.Focus()
-                    ToastNotification.Show(Me.Server1PasswordTextBox, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(Me.Server1PasswordTextBox, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Return
                 End If
             End If
@@ -63,7 +63,7 @@ Partial Public Class OptionsForm2
                     Me.MainTabControl.SelectedTabIndex = 0
                     Me.GetTabControl.SelectedTabIndex = 0
                     Me.GetThirdTextBox.Focus()
-                    ToastNotification.Show(Me.GetThirdTextBox, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(Me.GetThirdTextBox, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Return
                 End If
             End If
@@ -73,14 +73,14 @@ Partial Public Class OptionsForm2
                     Me.MainTabControl.SelectedTabIndex = 0
                     Me.GetTabControl.SelectedTabIndex = 0
                     Me.GetComboBox.Focus()
-                    ToastNotification.Show(Me.GetComboBox, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(Me.GetComboBox, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Return
                 End If
-                If Not BannerTextModule.c(Me.GetComboBox.Text) Then
+                If Not BannerTextModule.IsValidHost(Me.GetComboBox.Text) Then
                     Me.MainTabControl.SelectedTabIndex = 0
                     Me.GetTabControl.SelectedTabIndex = 0
                     Me.GetComboBox.Focus()
-                    ToastNotification.Show(Me.GetComboBox, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(Me.GetComboBox, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Return
                 End If
             End If
@@ -90,14 +90,14 @@ Partial Public Class OptionsForm2
                     Me.MainTabControl.SelectedTabIndex = 0
                     Me.GetTabControl.SelectedTabIndex = 1
                     Me.Server2UserTextBox.Focus()
-                    ToastNotification.Show(Me.Server2UserTextBox, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(Me.Server2UserTextBox, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Return
                 End If
                 If String.IsNullOrWhiteSpace(Me.Server2PasswordTextBox.Text) Then
                     Me.MainTabControl.SelectedTabIndex = 0
                     Me.GetTabControl.SelectedTabIndex = 1
                     Me.Server2PasswordTextBox.Focus()
-                    ToastNotification.Show(Me.Server2PasswordTextBox, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(Me.Server2PasswordTextBox, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Return
                 End If
             End If
@@ -107,7 +107,7 @@ Partial Public Class OptionsForm2
                     Me.MainTabControl.SelectedTabIndex = 0
                     Me.GetTabControl.SelectedTabIndex = 1
                     Me.GetPathTextBox2.Focus()
-                    ToastNotification.Show(Me.GetPathTextBox2, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(Me.GetPathTextBox2, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Return
                 End If
             End If
@@ -117,14 +117,14 @@ Partial Public Class OptionsForm2
                     Me.MainTabControl.SelectedTabIndex = 0
                     Me.GetTabControl.SelectedTabIndex = 1
                     Me.Server2LocalIpTextBox.Focus()
-                    ToastNotification.Show(Me.Server2LocalIpTextBox, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(Me.Server2LocalIpTextBox, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Return
                 End If
-                If Not BannerTextModule.c(Me.Server2LocalIpTextBox.Text) Then
+                If Not BannerTextModule.IsValidHost(Me.Server2LocalIpTextBox.Text) Then
                     Me.MainTabControl.SelectedTabIndex = 0
                     Me.GetTabControl.SelectedTabIndex = 1
                     Me.Server2LocalIpTextBox.Focus()
-                    ToastNotification.Show(Me.Server2LocalIpTextBox, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.c(), eToastPosition.MiddleCenter)
+                    ToastNotification.Show(Me.Server2LocalIpTextBox, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Return
                 End If
             End If
@@ -172,7 +172,7 @@ Partial Public Class OptionsForm2
                 server1.AccountDomain = Me.GetSecondTextBox.Text
             End If
 
-            If BannerTextModule.c(Me.GetComboBox.Text) Then
+            If BannerTextModule.IsValidHost(Me.GetComboBox.Text) Then
                 server1.LocalEndPoint = New System.Net.IPEndPoint(System.Net.IPAddress.Parse(Me.GetComboBox.Text), Me.GetFirstIntegerInput.Value)
             End If
 
@@ -188,7 +188,7 @@ Partial Public Class OptionsForm2
             End If
 
             proxy = server1.Proxy
-            ProxyConfigurator.a(proxy)
+            ProxyConfigurator.Configure(proxy)
             server1.Priority = 0
             Me.GetSmtpClient.SmtpServers.Add(server1)
 
@@ -225,7 +225,7 @@ Partial Public Class OptionsForm2
                     server2.AccountDomain = Me.Server2DomainTextBox.Text
                 End If
 
-                If BannerTextModule.c(Me.Server2LocalIpTextBox.Text) Then
+                If BannerTextModule.IsValidHost(Me.Server2LocalIpTextBox.Text) Then
                     server2.LocalEndPoint = New System.Net.IPEndPoint(System.Net.IPAddress.Parse(Me.Server2LocalIpTextBox.Text), Me.Server2LocalPortInput.Value)
                 End If
 
@@ -241,7 +241,7 @@ Partial Public Class OptionsForm2
                 End If
 
                 proxy = server2.Proxy
-                ProxyConfigurator.a(proxy)
+                ProxyConfigurator.Configure(proxy)
                 server2.Priority = 1
                 Me.GetSmtpClient.SmtpServers.Add(server2)
             End If
@@ -271,7 +271,7 @@ Partial Public Class OptionsForm2
             End If
 
         Catch ex As Exception
-            If MessageBoxEx.Show(Me, HeaderTextModule.c(ex.Message) & TextLookup.GetText("", iErrMsg), Me.TestButton.Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.Yes Then
+            If MessageBoxEx.Show(Me, HeaderTextModule.CleanText(ex.Message) & TextLookup.GetText("", iErrMsg), Me.TestButton.Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.Yes Then
                 ' get log
                 Me.StoreSmtpLog(Me.GetSmtpClient.Log)
                 Using frmError As New TextExportForm

@@ -219,7 +219,7 @@ Partial Public Class OptionsForm2
                     If _Certificates.Count = 0 OrElse Not _Certificates(0).HasPrivateKey Then
                         GetMainTabControl.SelectedTabIndex = 2
                         GetCompressCheck.Focus()
-                        DesktopAlert.Show("Client certificate " & GetEmailAddressTextBox.Text, ChrW(&HF0F3).ToString(), eSymbolSet.Awesome, Color.Empty, AppState.GetAlertColor(), CType(2, eAlertPosition), 3, 1L, AddressOf AppState.OnAlertClick)
+                        DesktopAlert.Show("Client certificate " & GetEmailAddressTextBox.Text, ChrW(&HF0F3).ToString(), eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), CType(2, eAlertPosition), 3, 1L, AddressOf AppState.OnAlertClick)
                         Exit Sub
                     Else
                         CachedTextModule.UseCertificates(_Certificates)
@@ -270,7 +270,7 @@ Partial Public Class OptionsForm2
                     Using reader As OleDbDataReader = selectCommand.ExecuteReader()
                         While reader.Read()
                             If reader("").ToString() <> _profileName Then
-                                DesktopAlert.Show("" & GetEmailAddressTextBox.Text.Trim(), ChrW(&HF0F3).ToString(), eSymbolSet.Awesome, Color.Empty, AppState.GetAlertColor(), CType(2, eAlertPosition), 3, 1L, AddressOf AppState.OnAlertClick)
+                                DesktopAlert.Show("" & GetEmailAddressTextBox.Text.Trim(), ChrW(&HF0F3).ToString(), eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), CType(2, eAlertPosition), 3, 1L, AddressOf AppState.OnAlertClick)
                                 reader.Close()
                                 connection.Close()
                                 Exit Sub

@@ -14,7 +14,7 @@ Partial Public Class RecordsForm
 
         Try
             If AttachmentListSelector.SelectedIndex = -1 Then
-                DevComponents.DotNetBar.ToastNotification.Show(AttachmentListSelector, "Select an attachments from this email to remove.", My.Resources.XTWarn, 1500, AppState.ToastGlowColor, eToastPosition.MiddleCenter)
+                DevComponents.DotNetBar.ToastNotification.Show(AttachmentListSelector, "Select an attachments from this email to remove.", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                 AttachmentListSelector.Focus()
                 Exit Sub
             End If

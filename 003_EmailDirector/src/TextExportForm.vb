@@ -30,21 +30,21 @@ Partial Public Class TextExportForm
                 TextBoxX1.BackColor = Color.FromArgb(64, 64, 64)
             End If
             LogMode = Not LogMode
-            ToastNotification.Show(TextBoxX1, " ", My.Resources.XTInfo, 1500, Position, eToastPosition.MiddleCenter)
+            ToastNotification.Show(TextBoxX1, " ", My.Resources.XTInfo, 1500, GetToastGlowColor(), eToastPosition.MiddleCenter)
         Catch ex As Exception
-            ToastNotification.Show(TextBoxX1, " ", My.Resources.XTFail, 1500, Position, eToastPosition.MiddleCenter)
+            ToastNotification.Show(TextBoxX1, " ", My.Resources.XTFail, 1500, GetToastGlowColor(), eToastPosition.MiddleCenter)
         End Try
     End Sub
     Private Sub Copy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Copy.Click
         Try
             If Not String.IsNullOrWhiteSpace(TextBoxX1.Text) Then
                 Clipboard.SetText(" " & Me.Text & " " & TextBoxX1.Text)
-                ToastNotification.Show(TextBoxX1, " ", My.Resources.XTInfo, 1500, Position, eToastPosition.MiddleCenter)
+                ToastNotification.Show(TextBoxX1, " ", My.Resources.XTInfo, 1500, GetToastGlowColor(), eToastPosition.MiddleCenter)
             Else
-                ToastNotification.Show(TextBoxX1, " ", My.Resources.XTWarn, 1500, Position, eToastPosition.MiddleCenter)
+                ToastNotification.Show(TextBoxX1, " ", My.Resources.XTWarn, 1500, GetToastGlowColor(), eToastPosition.MiddleCenter)
             End If
         Catch ex As Exception
-            ToastNotification.Show(TextBoxX1, " ", My.Resources.XTFail, 1500, Position, eToastPosition.MiddleCenter)
+            ToastNotification.Show(TextBoxX1, " ", My.Resources.XTFail, 1500, GetToastGlowColor(), eToastPosition.MiddleCenter)
         End Try
     End Sub
     Private Sub Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Save.Click
@@ -57,9 +57,9 @@ Partial Public Class TextExportForm
                         .Filter = "Logs (*.txt)|*.txt|All files (*.*)|*.*"
                         .Title = " "
                         If .ShowDialog = Windows.Forms.DialogResult.OK Then
-                            If Not Browse(savelog.FileName, Nothing) Then
+                            If Not IsFileLocked(savelog.FileName, Nothing) Then
                                 IO.File.WriteAllText(savelog.FileName, " " & Me.Text & " " & TextBoxX1.Text, UTF8)
-                                ToastNotification.Show(TextBoxX1, " ", My.Resources.XTInfo, 1500, Position, eToastPosition.MiddleCenter)
+                                ToastNotification.Show(TextBoxX1, " ", My.Resources.XTInfo, 1500, GetToastGlowColor(), eToastPosition.MiddleCenter)
                             End If
                         End If
                     End With
@@ -67,10 +67,10 @@ Partial Public Class TextExportForm
                     If savelog IsNot Nothing Then savelog.Dispose()
                 End Try
             Else
-                ToastNotification.Show(TextBoxX1, " ", My.Resources.XTWarn, 1500, Position, eToastPosition.MiddleCenter)
+                ToastNotification.Show(TextBoxX1, " ", My.Resources.XTWarn, 1500, GetToastGlowColor(), eToastPosition.MiddleCenter)
             End If
         Catch ex As Exception
-            ToastNotification.Show(TextBoxX1, " ", My.Resources.XTFail, 1500, Position, eToastPosition.MiddleCenter)
+            ToastNotification.Show(TextBoxX1, " ", My.Resources.XTFail, 1500, GetToastGlowColor(), eToastPosition.MiddleCenter)
         End Try
     End Sub
 
@@ -90,7 +90,7 @@ Partial Public Class TextExportForm
                             If .ShowDialog = Windows.Forms.DialogResult.OK Then
                                 Printdocstr = " " & Me.Text & " " & TextBoxX1.Text
                                 Printdoc.Print()
-                                ToastNotification.Show(TextBoxX1, " ", My.Resources.XTInfo, 1500, Position, eToastPosition.MiddleCenter)
+                                ToastNotification.Show(TextBoxX1, " ", My.Resources.XTInfo, 1500, GetToastGlowColor(), eToastPosition.MiddleCenter)
                             End If
                         End With
                     Finally
@@ -98,10 +98,10 @@ Partial Public Class TextExportForm
                     End Try
                 End If
             Else
-                ToastNotification.Show(TextBoxX1, " ", My.Resources.XTWarn, 1500, Position, eToastPosition.MiddleCenter)
+                ToastNotification.Show(TextBoxX1, " ", My.Resources.XTWarn, 1500, GetToastGlowColor(), eToastPosition.MiddleCenter)
             End If
         Catch ex As Exception
-            ToastNotification.Show(TextBoxX1, " ", My.Resources.XTFail, 1500, Position, eToastPosition.MiddleCenter)
+            ToastNotification.Show(TextBoxX1, " ", My.Resources.XTFail, 1500, GetToastGlowColor(), eToastPosition.MiddleCenter)
         End Try
     End Sub
 

@@ -50,24 +50,24 @@ SaveToFolder:
 #End Region
         Catch ex As MailBeeTnefNotFoundException
             DesktopAlert.Show("Attachment (TND) is broken.", ChrW(&HF0F3).ToString, eSymbolSet.Awesome, Color.Empty,
-                              AppState.GetAlertColor(), eAlertPosition.TopRight, 3, 1L, AddressOf AppState.OnAlertClick)
+                              AppState.GetDesktopAlertColor(), eAlertPosition.TopRight, 3, 1L, AddressOf AppState.OnAlertClick)
         Catch ex As MailBeeTnefParsingException
             DesktopAlert.Show("No attachments found inside the TND Files", ChrW(&HF0F3).ToString, eSymbolSet.Awesome,
-                              Color.Empty, AppState.GetAlertColor(), eAlertPosition.TopRight, 3, 1L,
+                              Color.Empty, AppState.GetDesktopAlertColor(), eAlertPosition.TopRight, 3, 1L,
                               AddressOf AppState.OnAlertClick)
         Catch ex As MailBeeTnefException
             DesktopAlert.Show("No attachments found inside the TND Files. " & ex.Message, ChrW(&HF0F3).ToString,
                               eSymbolSet.Awesome,
                               Color.Empty,
-                              AppState.GetAlertColor(), eAlertPosition.TopRight, 3, 1L, AddressOf AppState.OnAlertClick)
+                              AppState.GetDesktopAlertColor(), eAlertPosition.TopRight, 3, 1L, AddressOf AppState.OnAlertClick)
         Catch ex As MailBeeIOException
             DesktopAlert.Show("No attachments found inside the TND Files. " & ex.Message, ChrW(&HF0F3).ToString,
                               eSymbolSet.Awesome,
                               Color.Empty,
-                              AppState.GetAlertColor(), eAlertPosition.TopRight, 3, 1L, AddressOf AppState.OnAlertClick)
+                              AppState.GetDesktopAlertColor(), eAlertPosition.TopRight, 3, 1L, AddressOf AppState.OnAlertClick)
         Catch ex As Exception
             DesktopAlert.Show("Attachment exception occured during save to disk." & ex.Message,
-                              ChrW(&HF0F3).ToString, eSymbolSet.Awesome, Color.Empty, AppState.GetAlertColor(),
+                              ChrW(&HF0F3).ToString, eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(),
                               eAlertPosition.TopRight, 3, 1L, AddressOf AppState.OnAlertClick)
         End Try
     End Sub

@@ -18,13 +18,13 @@ Module WindowsTweaks
             End If
 
             If OperationSystemName = "Windows 8" Then
-                DesktopAlert.Show("Operating System not supported", ChrW(&HF0F3), eSymbolSet.Awesome, Color.Empty, AppState.GenericAlertColor(), eAlertPosition.BottomRight, 3, 1L, AddressOf AppState.GenericAlertAction)
+                DesktopAlert.Show("Operating System not supported", ChrW(&HF0F3), eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), eAlertPosition.BottomRight, 3, 1L, AddressOf AppState.OnAlertClick)
                 Return
             ElseIf String.IsNullOrWhiteSpace(OperationSystemName) Then
-                DesktopAlert.Show("", ChrW(&HF0F3), eSymbolSet.Awesome, Color.Empty, AppState.GenericAlertColor(), eAlertPosition.BottomRight, 3, 1L, AddressOf AppState.GenericAlertAction)
+                DesktopAlert.Show("", ChrW(&HF0F3), eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), eAlertPosition.BottomRight, 3, 1L, AddressOf AppState.OnAlertClick)
             End If
         Catch ex As Exception
-            DesktopAlert.Show("" & ex.Message, ChrW(&HF0F3), eSymbolSet.Awesome, Color.Empty, AppState.GenericAlertColor(), eAlertPosition.BottomRight, 3, 1L, AddressOf AppState.GenericAlertAction)
+            DesktopAlert.Show("" & ex.Message, ChrW(&HF0F3), eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), eAlertPosition.BottomRight, 3, 1L, AddressOf AppState.OnAlertClick)
         End Try
 
         If Environment.OSVersion.Version.Major = 10 AndAlso Environment.OSVersion.Version.Build >= 22000 Then
@@ -46,14 +46,14 @@ Module WindowsTweaks
                         WriteWindowsRegistrySetting("", "UseVMCSP", False, Microsoft.Win32.RegistryValueKind.DWord)
                         WriteWindowsRegistrySetting("", "UseAuxCSP", True, Microsoft.Win32.RegistryValueKind.DWord)
                     Catch ex As Exception
-                        DesktopAlert.Show("Failed to write to Windows Registry", ChrW(&HF0F3), eSymbolSet.Awesome, Color.Empty, AppState.GenericAlertColor(), eAlertPosition.BottomRight, 3, 1L, AddressOf AppState.GenericAlertAction)
+                        DesktopAlert.Show("Failed to write to Windows Registry", ChrW(&HF0F3), eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), eAlertPosition.BottomRight, 3, 1L, AddressOf AppState.OnAlertClick)
                     End Try
                 Else
-                    DesktopAlert.Show("", ChrW(&HF0F3), eSymbolSet.Awesome, Color.Empty, AppState.GenericAlertColor(), eAlertPosition.BottomRight, 3, 1L, AddressOf AppState.GenericAlertAction)
+                    DesktopAlert.Show("", ChrW(&HF0F3), eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), eAlertPosition.BottomRight, 3, 1L, AddressOf AppState.OnAlertClick)
                 End If
             End If
         Catch ex As Exception
-            DesktopAlert.Show("" & ex.Message, ChrW(&HF0F3), eSymbolSet.Awesome, Color.Empty, AppState.GenericAlertColor(), eAlertPosition.BottomRight, 3, 1L, AddressOf AppState.GenericAlertAction)
+            DesktopAlert.Show("" & ex.Message, ChrW(&HF0F3), eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), eAlertPosition.BottomRight, 3, 1L, AddressOf AppState.OnAlertClick)
         End Try
 
     End Sub
@@ -73,14 +73,14 @@ Module WindowsTweaks
                         WriteWindowsRegistrySetting("", "", True, Microsoft.Win32.RegistryValueKind.DWord)
                         HasTweakBeenApplied = True
                     Catch ex As Exception
-                        DesktopAlert.Show("Failed to write to Windows Registry", ChrW(&HF0F3), eSymbolSet.Awesome, Color.Empty, AppState.GenericAlertColor(), eAlertPosition.BottomRight, 3, 1L, AddressOf AppState.GenericAlertAction)
+                        DesktopAlert.Show("Failed to write to Windows Registry", ChrW(&HF0F3), eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), eAlertPosition.BottomRight, 3, 1L, AddressOf AppState.OnAlertClick)
                     End Try
                 Else
-                    DesktopAlert.Show("", ChrW(&HF0F3), eSymbolSet.Awesome, Color.Empty, AppState.GenericAlertColor(), eAlertPosition.BottomRight, 3, 1L, AddressOf AppState.GenericAlertAction)
+                    DesktopAlert.Show("", ChrW(&HF0F3), eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), eAlertPosition.BottomRight, 3, 1L, AddressOf AppState.OnAlertClick)
                 End If
             End If
         Catch ex As Exception
-            DesktopAlert.Show("" & ex.Message, ChrW(&HF0F3), eSymbolSet.Awesome, Color.Empty, AppState.GenericAlertColor(), eAlertPosition.BottomRight, 3, 1L, AddressOf AppState.GenericAlertAction)
+            DesktopAlert.Show("" & ex.Message, ChrW(&HF0F3), eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), eAlertPosition.BottomRight, 3, 1L, AddressOf AppState.OnAlertClick)
         End Try
 
         Return HasTweakBeenApplied
