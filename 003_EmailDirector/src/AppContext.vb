@@ -1,0 +1,12 @@
+''' <summary>
+''' The program's own context: its application and its main window.
+''' </summary>
+Friend Module AppContext
+
+    Friend ReadOnly Property Application As My.MyApplication
+        Get
+            Return My.Application
+        End Get
+    End Property
+
+End Module
