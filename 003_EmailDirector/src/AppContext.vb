@@ -9,4 +9,14 @@ Friend Module AppContext
         End Get
     End Property
 
+    ''' <summary>
+    ''' The main window, My.Forms.MainForm. It is reached by name (its members late-bound) while MainForm is kept out
+    ''' of the build; once MainForm compiles this becomes "As MainForm" returning My.Forms.MainForm.
+    ''' </summary>
+    Friend ReadOnly Property MainWindow As Object
+        Get
+            Return CallByName(My.Forms, "MainForm", CallType.Get)
+        End Get
+    End Property
+
 End Module
