@@ -136,9 +136,9 @@ namespace Talvalix.Genesis.NetRix.Licensing
 
 				try
 				{
-					str2 = LicenseStorage.extractFromLicense(EXTRACT.DESIGNTIME_SN, licenseResource).Trim();
+					str2 = LicenseStorage.extractFromLicense(LicenseStorage.EXTRACT.DESIGNTIME_SN, licenseResource).Trim();
 
-					string str3 = LicenseStorage.extractFromLicense(EXTRACT.RUNTIME_SN, licenseResource).Trim();
+					string str3 = LicenseStorage.extractFromLicense(LicenseStorage.EXTRACT.RUNTIME_SN, licenseResource).Trim();
 					string str5 = LicenseStorage.xorString(str3).Trim();
 
 					if (str5.CompareTo(str2) != 0)
