@@ -139,7 +139,7 @@ namespace DevComponents.DotNetBar.Controls
     /// <summary>A progress bar that draws its bar and, when TextVisible, its Text; Paused draws the bar in amber.</summary>
     public class ProgressBarX : ProgressBar
     {
-        public ProgressBarX() { SetStyle(ControlStyles.UserPaint | ControlStyles.OptimizedDoubleBuffer, true); }
+        public ProgressBarX() { SetStyle(ControlStyles.UserPaint | ControlStyles.OptimizedDoubleBuffer | ControlStyles.SupportsTransparentBackColor, true); }
 
         public ElementStyle BackgroundStyle { get; } = new ElementStyle();
         public bool FocusCuesEnabled { get; set; } = true;

@@ -125,7 +125,8 @@ namespace DevComponents.DotNetBar
         public ItemControl()
         {
             Items = new SubItemsCollection(null, this);
-            SetStyle(ControlStyles.ResizeRedraw | ControlStyles.OptimizedDoubleBuffer | ControlStyles.UserPaint | ControlStyles.AllPaintingInWmPaint, true);
+            SetStyle(ControlStyles.ResizeRedraw | ControlStyles.OptimizedDoubleBuffer | ControlStyles.UserPaint | ControlStyles.AllPaintingInWmPaint
+                     | ControlStyles.SupportsTransparentBackColor, true);
         }
 
         public SubItemsCollection Items { get; }

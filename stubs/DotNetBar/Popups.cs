@@ -56,7 +56,7 @@ namespace DevComponents.DotNetBar
                 {
                     var button = new Button { Text = results[i].ToString(), DialogResult = results[i] };
                     panel.Controls.Add(button);
-                    if (i == (int)defaultButton >> 8) { box.AcceptButton = button; box.ActiveControl = button; }
+                    if (i == (int)defaultButton >> 8) { box.AcceptButton = button; box.Shown += (s, e) => button.Select(); }
                     if (results[i] == DialogResult.Cancel || results.Length == 1) box.CancelButton = button;
                 }
                 if (ButtonsDividerVisible) box.Controls.Add(new Label { Dock = DockStyle.Bottom, Height = 1, BackColor = SystemColors.ControlDark });
@@ -154,7 +154,7 @@ namespace DevComponents.DotNetBar
         public void ShowFor(Form owner, int milliseconds)
         {
             var timer = new Timer { Interval = Math.Max(1, milliseconds) };
-            timer.Tick += (s, e) => Close();
+            timer.Tick += (s, e) => { timer.Dispose(); Close(); Dispose(); };
             FormClosed += (s, e) => timer.Dispose();
             if (owner != null && owner != this) Show(owner); else Show();
             timer.Start();
