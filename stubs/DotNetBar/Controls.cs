@@ -94,7 +94,8 @@ namespace DevComponents.DotNetBar.Controls
         }
     }
 
-    /// <summary>A check box; in the RadioButton style, checking it unchecks the other radio-style CheckBoxX beside it.</summary>
+    /// <summary>A check box; in the RadioButton style a click does not uncheck it, and checking it unchecks the other
+    /// radio-style CheckBoxX beside it.</summary>
     public class CheckBoxX : CheckBox
     {
         public eCheckBoxStyle CheckBoxStyle { get; set; }
@@ -102,6 +103,14 @@ namespace DevComponents.DotNetBar.Controls
         public ElementStyle BackgroundStyle { get; } = new ElementStyle();
         public bool FocusCuesEnabled { get; set; } = true;
         protected override bool ShowFocusCues => FocusCuesEnabled && base.ShowFocusCues;
+
+        protected override void OnClick(EventArgs e)
+        {
+            bool keep = CheckBoxStyle == eCheckBoxStyle.RadioButton && Checked && AutoCheck;
+            if (keep) AutoCheck = false;
+            base.OnClick(e);
+            if (keep) AutoCheck = true;
+        }
 
         protected override void OnCheckedChanged(EventArgs e)
         {
