@@ -35,8 +35,8 @@ namespace MailBee
         Auto = 4095
     }
 
-    /// <summary>A failed mail operation. ErrorCode is the server's reply code when the server refused, the socket
-    /// error number when the connection failed, else 0.</summary>
+    /// <summary>A failed mail operation. ErrorCode is the server's reply code when the server refused (a login too),
+    /// the socket error number when the connection failed, else 0.</summary>
     public class MailBeeException : Exception
     {
         public MailBeeException(string message, int errorCode = 0, Exception inner = null) : base(message, inner)
@@ -51,7 +51,8 @@ namespace MailBee
             if (ex is MailBeeException known)
                 return known;
             var code = ex is SmtpCommandException command ? (int)command.StatusCode
-                : ex is SocketException socket ? socket.ErrorCode : 0;
+                : ex is SocketException socket ? socket.ErrorCode
+                : ex is MailKit.Security.AuthenticationException && ex.Message.Length > 3 && int.TryParse(ex.Message.Substring(0, 3), out var reply) ? reply : 0;
             return new MailBeeException(ex.Message, code, ex);
         }
     }

@@ -15,7 +15,7 @@ using MimeKit;
 
 namespace MailBee.SmtpMail
 {
-    /// <summary>The DSN NOTIFY condition, with the values of MailKit's DeliveryStatusNotification; Default asks none.</summary>
+    /// <summary>The DSN NOTIFY condition; Default asks for none.</summary>
     [Flags]
     public enum DsnNotifyCondition
     {
@@ -229,9 +229,10 @@ namespace MailBee.SmtpMail
 
         protected override DeliveryStatusNotification? GetDeliveryStatusNotifications(MimeMessage message, MailboxAddress mailbox)
         {
-            if (notification == null || notification.NotifyCondition == DsnNotifyCondition.Default)
+            var condition = notification?.NotifyCondition ?? DsnNotifyCondition.Default;
+            if (condition == DsnNotifyCondition.Default)
                 return null;
-            return (DeliveryStatusNotification)notification.NotifyCondition;
+            return (condition & DsnNotifyCondition.Never) != 0 ? DeliveryStatusNotification.Never : (DeliveryStatusNotification)((int)condition >> 1);
         }
     }
 }
