@@ -69,7 +69,7 @@ namespace MailBee.Security
         internal bool Accept(object sender, X509Certificate certificate, X509Chain chain, SslPolicyErrors errors)
         {
             Server = new Certificate(new X509Certificate2(certificate));
-            return (Server.Validate() & AutoValidation) == CertificateValidationFlags.None;
+            return AutoValidation == CertificateValidationFlags.None || (Server.Validate() & AutoValidation) == CertificateValidationFlags.None;
         }
     }
 

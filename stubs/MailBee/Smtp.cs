@@ -169,16 +169,15 @@ namespace MailBee.SmtpMail
                 Login();
                 client.DeliveryStatusNotificationType = (DeliveryStatusNotificationType)DeliveryNotification.ReturnPortion;
                 client.Send(Message.ToMimeMessage(), cancel.Token);
+                if (connectedHere)
+                    Disconnect();
                 return true;
             }
             catch (Exception ex)
             {
+                if (connectedHere)
+                    Drop();
                 throw MailBeeException.From(ex);
-            }
-            finally
-            {
-                if (connectedHere && client != null)
-                    Disconnect();
             }
         }
 
@@ -197,8 +196,7 @@ namespace MailBee.SmtpMail
             }
             finally
             {
-                client.Dispose();
-                client = null;
+                Drop();
             }
         }
 
@@ -206,9 +204,14 @@ namespace MailBee.SmtpMail
         public void Abort()
         {
             cancel.Cancel();
+            Drop();
+            cancel = new CancellationTokenSource();
+        }
+
+        private void Drop()
+        {
             client?.Dispose();
             client = null;
-            cancel = new CancellationTokenSource();
         }
     }
 
