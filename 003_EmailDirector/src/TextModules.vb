@@ -141,3 +141,24 @@ Friend Module FooterTextModule
     End Function
 
 End Module
+
+''' <summary>
+''' What the program's mails say of it, and how they read a body file.
+''' </summary>
+Friend Module ConfigTextModule
+
+    ''' <summary>
+    ''' The program's name, as its mails give it in the X-Mailer header.
+    ''' </summary>
+    Friend Function GetApplicationName() As String
+        Return My.Application.Info.ProductName
+    End Function
+
+    ''' <summary>
+    ''' How an HTML body file is read: with the files it names (pictures, styles) when the stored flag says so.
+    ''' </summary>
+    Friend Function GetImportOptions(ByVal importRelatedFiles As Boolean) As MailBee.Mime.ImportBodyOptions
+        Return If(importRelatedFiles, MailBee.Mime.ImportBodyOptions.ImportRelatedFiles, MailBee.Mime.ImportBodyOptions.None)
+    End Function
+
+End Module

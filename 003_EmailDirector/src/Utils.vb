@@ -171,5 +171,69 @@ Friend Module AppState
         End Try
     End Function
 
+    ''' <summary>
+    ''' The glow colour of the program's toasts.
+    ''' </summary>
+    Friend Function GetToastGlowColor() As eToastGlowColor
+        Return eToastGlowColor.Blue
+    End Function
+
+    ''' <summary>
+    ''' The colour of the program's desktop alerts.
+    ''' </summary>
+    Friend Function GetDesktopAlertColor() As eDesktopAlertColor
+        Return eDesktopAlertColor.Default
+    End Function
+
+    ''' <summary>
+    ''' Runs when a desktop alert is clicked: the alerts only tell, so a click does no more than close it.
+    ''' </summary>
+    Friend Sub OnAlertClick(ByVal alertId As Long)
+    End Sub
+
+    ''' <summary>
+    ''' Check whether the given file is in use, so that it cannot be written now.
+    ''' A file that is not there is not in use; lockError gives back the error that tells it is.
+    ''' </summary>
+    Friend Function IsFileLocked(ByVal filePath As String, ByRef lockError As Exception) As Boolean
+        If Not System.IO.File.Exists(filePath) Then Return False
+        Try
+            Using stream As New FileStream(filePath, FileMode.Open, FileAccess.ReadWrite, FileShare.None)
+                Return False
+            End Using
+        Catch ex As IOException
+            lockError = ex
+            Return True
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' A check box's state as the databases keep a Yes/No value (True = -1, False = 0).
+    ''' </summary>
+    Friend Function ToDbFlag(ByVal value As Boolean) As Integer
+        Return If(value, -1, 0)
+    End Function
+
+    ''' <summary>
+    ''' The time a run took, as hours:minutes:seconds.milliseconds.
+    ''' </summary>
+    Friend Function FormatElapsed(ByVal watch As Stopwatch) As String
+        Return watch.Elapsed.ToString("hh\:mm\:ss\.fff")
+    End Function
+
+    ''' <summary>
+    ''' Delete the given file when it is there.
+    ''' </summary>
+    Friend Sub DeleteFile(ByVal filePath As String)
+        If System.IO.File.Exists(filePath) Then System.IO.File.Delete(filePath)
+    End Sub
+
+    ''' <summary>
+    ''' The path a server certificate is saved to: the folder, the server's safe name and the extension.
+    ''' </summary>
+    Friend Function BuildCertificatePath(ByVal folder As String, ByVal safeName As String, ByVal extension As String) As String
+        Return Path.Combine(folder, safeName & extension)
+    End Function
+
 #End Region
 End Module

@@ -87,4 +87,23 @@ Module WindowsTweaks
 
     End Function
 
+    ''' <summary>
+    ''' Reads a value of a key under HKEY_LOCAL_MACHINE; the default when the key or the value is not there.
+    ''' </summary>
+    Friend Function ReadWindowsRegistrySetting(ByVal keyName As String, ByVal valueName As String, ByVal defaultValue As Object) As Object
+        Using key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(keyName, False)
+            If key Is Nothing Then Return defaultValue
+            Return key.GetValue(valueName, defaultValue)
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' Writes a value of a key under HKEY_LOCAL_MACHINE, creating the key when it is not there.
+    ''' </summary>
+    Friend Sub WriteWindowsRegistrySetting(ByVal keyName As String, ByVal valueName As String, ByVal value As Object, ByVal valueKind As Microsoft.Win32.RegistryValueKind)
+        Using key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.CreateSubKey(keyName)
+            key.SetValue(valueName, value, valueKind)
+        End Using
+    End Sub
+
 End Module
