@@ -6,7 +6,6 @@ Imports DevComponents.DotNetBar
 Partial Public Class BackupDialog
     Inherits Office2007Form
 
-    <NonSerialized>
     Friend _backupPath As String
 
     Public Sub New()

@@ -51,11 +51,6 @@ Partial Public Class ClockTabsForm
     ''' Starts as an empty string rather than Nothing.
     ''' </summary>
     Private _pendingPrintText As String = String.Empty
-    ''' <summary>
-    ''' NonSerialized keeps this field out of runtime serialization. It applies only to fields, not
-    ''' properties.
-    ''' </summary>
-    <NonSerialized()>
     Friend _cachedValue As String
 
     Public Sub New()

@@ -130,6 +130,5 @@ Partial Public Class MainForm
     Private _rotateItem As DevComponents.DotNetBar.ButtonItem
     Private _mirrorItem As DevComponents.DotNetBar.ButtonItem
 
-    <NonSerialized()> _
     Friend StatusMessage As String
 End Class

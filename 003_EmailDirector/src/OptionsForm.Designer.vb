@@ -238,5 +238,5 @@ Partial Class OptionsForm
     Private _buttonFive As DevComponents.DotNetBar.ButtonX
     Private _activeProfile As CrumbBar
     Private _smtpClient As MailBee.SmtpMail.Smtp
-    <NonSerialized()> Friend _pendingMessage As String
+    Friend _pendingMessage As String
 End Class

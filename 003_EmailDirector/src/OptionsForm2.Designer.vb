@@ -151,7 +151,6 @@ Partial Class OptionsForm2
     Private _statusText As String
     Private _isLoaded As Boolean = False
     Private _smtpClient As MailBee.SmtpMail.Smtp
-    <NonSerialized()> _
     Friend _currentHelpTopic As String
 
     Public Sub New()

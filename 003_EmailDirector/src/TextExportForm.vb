@@ -17,7 +17,6 @@ Partial Public Class TextExportForm
 #Region "ZoomLogs"
     Private LogMode As Boolean = False
 
-    <NonSerialized()> _
     Friend _cachedText As String
 
     Private Sub Light(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tag.Click

@@ -16,5 +16,5 @@ Public Class TreeSettingsForm
     Dim isLoad As Boolean = False
     Dim strSettingsFile As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), _
                                                     "file")
-    <NonSerialized()> Friend _lastResult As String
+    Friend _lastResult As String
 End Class
