@@ -189,7 +189,9 @@ namespace DevComponents.DotNetBar
     public class CrumbBar : ItemControl
     {
         CrumbBarItem _selectedItem;
-        public CrumbBarItem SelectedItem { get => _selectedItem; set { _selectedItem = value; Invalidate(); } }
+        public CrumbBarItem SelectedItem { get => _selectedItem; set { _selectedItem = value; Invalidate(); OnSelectedItemChanged(EventArgs.Empty); } }
+        public event EventHandler SelectedItemChanged;
+        protected virtual void OnSelectedItemChanged(EventArgs e) => SelectedItemChanged?.Invoke(this, e);
         public string PathSeparator { get; set; } = "";
         public eCrumbBarStyle Style { get; set; }
 
