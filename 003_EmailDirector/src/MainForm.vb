@@ -4,6 +4,13 @@ Imports DevComponents.DotNetBar
 Partial Public Class MainForm
     Inherits DevComponents.DotNetBar.Office2007Form
 
+    Private Sub OpenDatabases(sender As Object, e As System.EventArgs) Handles MyBase.Load
+        AppState.ReportTitle = AppState.OpenDatabase("Settings.mdb", My.Resources.MdbDatabase)
+        AppState.ReportFooter = AppState.OpenDatabase("Data.accdb", My.Resources.AccessDatabase)
+        AppState.DateFormat = Environment.UserName
+        AppState.LogFolder = Path.Combine(AppState.AppDataFolder, "Logs")
+    End Sub
+
     Private Sub ConfigureAndShowDialog(sender As Object, e As System.EventArgs) Handles Me.Shown
         Try
             WindowsTweaks.ApplyWindowsTweaks(Me)

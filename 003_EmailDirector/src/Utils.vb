@@ -235,5 +235,22 @@ Friend Module AppState
         Return Path.Combine(folder, safeName & extension)
     End Function
 
+    ''' <summary>
+    ''' The connection string of a database in the data folder; a database that is not there yet is made from its template.
+    ''' </summary>
+    Friend Function OpenDatabase(ByVal fileName As String, ByVal template As Byte()) As String
+        Dim databasePath As String = Path.Combine(AppDataFolder, fileName)
+        Dim connectionString As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & databasePath
+        If Not System.IO.File.Exists(databasePath) Then
+            Using cn As New Data.OleDb.OleDbConnection(connectionString)
+                cn.Open()
+                Using cmd As New Data.OleDb.OleDbCommand(Encoding.UTF8.GetString(template), cn)
+                    cmd.ExecuteNonQuery()
+                End Using
+            End Using
+        End If
+        Return connectionString
+    End Function
+
 #End Region
 End Module
