@@ -7,36 +7,36 @@ Partial Public Class ComboItemsForm
 
     Private WithEvents InputTextBox As TextBoxX
 
-    Private Sub SaveButtonClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub SaveButtonClick(ByVal sender As Object, ByVal e As EventArgs) Handles btnCancel.Click
         Try
 
             InputTextBox.Text = InputTextBox.Text.Trim
-            ContactFirstTextBox.Text = ContactFirstTextBox.Text.Trim
-            ContactMiddleTextBox.Text = ContactMiddleTextBox.Text.Trim
-            ContactLastTextBox.Text = ContactLastTextBox.Text.Trim
-            ContactSalutationTextBox.Text = ContactSalutationTextBox.Text.Trim
-            contactemail.Text = contactemail.Text.Trim
-            ContactSpouseNameTextBox.Text = ContactSpouseNameTextBox.Text.Trim
-            ContactDaughterTextBox.Text = ContactDaughterTextBox.Text.Trim
-            ContactSonTextBox.Text = ContactSonTextBox.Text.Trim
-            ContactCatchallTextBox.Text = ContactCatchallTextBox.Text.Trim
-            ContactBusinessTextBox.Text = ContactBusinessTextBox.Text.Trim
-            ContactResidenceTextBox.Text = ContactResidenceTextBox.Text.Trim
-            Contactprivate1.Text = Contactprivate1.Text.Trim
-            Contactprivate2.Text = Contactprivate2.Text.Trim
-            Contactprivate3.Text = Contactprivate3.Text.Trim
-            Contactprivate4.Text = Contactprivate4.Text.Trim
-            Contactprivate5.Text = Contactprivate5.Text.Trim
-            ContactNoteTextBox.Text = ContactNoteTextBox.Text.Trim
+            txtSMTPAddress.Text = txtSMTPAddress.Text.Trim
+            txtPOP3Address.Text = txtPOP3Address.Text.Trim
+            drpContacts_POP3Let0.Text = drpContacts_POP3Let0.Text.Trim
+            drpItem2_1.Text = drpItem2_1.Text.Trim
+            drpItem2_2.Text = drpItem2_2.Text.Trim
+            txtYomiLastName.Text = txtYomiLastName.Text.Trim
+            txtYomiCompany.Text = txtYomiCompany.Text.Trim
+            txtBusinessHomePage.Text = txtBusinessHomePage.Text.Trim
+            txtPersonalWebPage.Text = txtPersonalWebPage.Text.Trim
+            txtBusinessPhone.Text = txtBusinessPhone.Text.Trim
+            txtHomePhone.Text = txtHomePhone.Text.Trim
+            txtMobilePhone.Text = txtMobilePhone.Text.Trim
+            txtSMTPAccount.Text = txtSMTPAccount.Text.Trim
+            txtPOP3Account.Text = txtPOP3Account.Text.Trim
+            txtInitials.Text = txtInitials.Text.Trim
+            txtMiddleName.Text = txtMiddleName.Text.Trim
+            txtSearchString.Text = txtSearchString.Text.Trim
 
             ' Begin verifying entries
 
             If String.IsNullOrWhiteSpace(InputTextBox.Text) Then
-                ToastNotification.Show(tabGroups, "Cannot save company without its corresponding company name." & vbNewLine & "Please go back and input a company name.", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
+                ToastNotification.Show(GroupPanel1, "Cannot save company without its corresponding company name." & vbNewLine & "Please go back and input a company name.", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                 InputTextBox.Focus()
                 Exit Sub
             ElseIf Not BannerTextModule.IsValidInput(InputTextBox.Text) Then
-                ToastNotification.Show(tabGroups, "Entered company name contains invalid characters.", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
+                ToastNotification.Show(GroupPanel1, "Entered company name contains invalid characters.", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                 InputTextBox.Focus()
                 Exit Sub
             End If
@@ -74,7 +74,7 @@ Partial Public Class ComboItemsForm
                         reader.Read()
                         If reader.HasRows Then
                             DesktopAlert.Show("", ChrW(&HF0F3).ToString, eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), eAlertPosition.BottomLeft, 3, 1L, AddressOf AppState.OnAlertClick)
-                            ToastNotification.Show(tabGroups, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
+                            ToastNotification.Show(GroupPanel1, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                             reader.Close()
                             constring.Close()
                             Exit Sub
@@ -87,30 +87,30 @@ Partial Public Class ComboItemsForm
                 Using insertCommand As OleDbCommand = New OleDbCommand("", constring)
                     insertCommand.Parameters.AddWithValue("", usernam)
                     insertCommand.Parameters.AddWithValue("", InputTextBox.Text)
-                    insertCommand.Parameters.AddWithValue("", ContactFirstTextBox.Text)
-                    insertCommand.Parameters.AddWithValue("", ContactMiddleTextBox.Text)
-                    insertCommand.Parameters.AddWithValue("", ContactLastTextBox.Text)
-                    insertCommand.Parameters.AddWithValue("", ContactSalutationTextBox.Text)
-                    insertCommand.Parameters.AddWithValue("", contactemail.Text)
-                    insertCommand.Parameters.AddWithValue("", ContactSpouseNameTextBox.Text)
-                    insertCommand.Parameters.AddWithValue("", ContactDaughterTextBox.Text)
-                    insertCommand.Parameters.AddWithValue("", ContactSonTextBox.Text)
-                    insertCommand.Parameters.AddWithValue("", ContactCatchallTextBox.Text)
-                    insertCommand.Parameters.AddWithValue("", ContactBusinessTextBox.Text)
-                    insertCommand.Parameters.AddWithValue("", ContactResidenceTextBox.Text)
-                    insertCommand.Parameters.AddWithValue("", Contactprivate1.Text)
-                    insertCommand.Parameters.AddWithValue("", Contactprivate2.Text)
-                    insertCommand.Parameters.AddWithValue("", Contactprivate3.Text)
-                    insertCommand.Parameters.AddWithValue("", Contactprivate4.Text)
-                    insertCommand.Parameters.AddWithValue("", Contactprivate5.Text)
-                    insertCommand.Parameters.AddWithValue("", ContactNoteTextBox.Text)
+                    insertCommand.Parameters.AddWithValue("", txtSMTPAddress.Text)
+                    insertCommand.Parameters.AddWithValue("", txtPOP3Address.Text)
+                    insertCommand.Parameters.AddWithValue("", drpContacts_POP3Let0.Text)
+                    insertCommand.Parameters.AddWithValue("", drpItem2_1.Text)
+                    insertCommand.Parameters.AddWithValue("", drpItem2_2.Text)
+                    insertCommand.Parameters.AddWithValue("", txtYomiLastName.Text)
+                    insertCommand.Parameters.AddWithValue("", txtYomiCompany.Text)
+                    insertCommand.Parameters.AddWithValue("", txtBusinessHomePage.Text)
+                    insertCommand.Parameters.AddWithValue("", txtPersonalWebPage.Text)
+                    insertCommand.Parameters.AddWithValue("", txtBusinessPhone.Text)
+                    insertCommand.Parameters.AddWithValue("", txtHomePhone.Text)
+                    insertCommand.Parameters.AddWithValue("", txtMobilePhone.Text)
+                    insertCommand.Parameters.AddWithValue("", txtSMTPAccount.Text)
+                    insertCommand.Parameters.AddWithValue("", txtPOP3Account.Text)
+                    insertCommand.Parameters.AddWithValue("", txtInitials.Text)
+                    insertCommand.Parameters.AddWithValue("", txtMiddleName.Text)
+                    insertCommand.Parameters.AddWithValue("", txtSearchString.Text)
                     insertCommand.ExecuteNonQuery()
                     insertCommand.Parameters.Clear()
                 End Using
 
                 AppState.IsSelectionMode = True
-                AppState.DatabaseName = ContactMiddleTextBox.Text
-                AppState.UserName = ContactLastTextBox.Text
+                AppState.DatabaseName = txtPOP3Address.Text
+                AppState.UserName = drpContacts_POP3Let0.Text
                 AppState.PasswordHint = InputTextBox.Text
                 constring.Close()
             End Using

@@ -1,6 +1,10 @@
 Partial Class ComboItemsForm
     Inherits DevComponents.DotNetBar.Office2007Form
 
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
@@ -2492,7 +2496,7 @@ Partial Class ComboItemsForm
     Friend WithEvents Item179 As DevComponents.Editors.ComboItem
     Friend WithEvents Item180 As DevComponents.Editors.ComboItem
     Friend WithEvents Item181 As DevComponents.Editors.ComboItem
-    Friend WithEvents Item183 As DevComponents.Editors.ComboItem
+    Friend Item183 As DevComponents.Editors.ComboItem
     Friend WithEvents Item184 As DevComponents.Editors.ComboItem
     Friend WithEvents Item185 As DevComponents.Editors.ComboItem
     Friend WithEvents Item186 As DevComponents.Editors.ComboItem
@@ -2501,7 +2505,7 @@ Partial Class ComboItemsForm
     Friend WithEvents Item189 As DevComponents.Editors.ComboItem
     Friend WithEvents Item190 As DevComponents.Editors.ComboItem
     Friend WithEvents Item191 As DevComponents.Editors.ComboItem
-    Friend WithEvents Item193 As DevComponents.Editors.ComboItem
+    Friend Item193 As DevComponents.Editors.ComboItem
     Friend WithEvents Item194 As DevComponents.Editors.ComboItem
     Friend WithEvents Item195 As DevComponents.Editors.ComboItem
     Friend WithEvents Item196 As DevComponents.Editors.ComboItem
@@ -2510,7 +2514,7 @@ Partial Class ComboItemsForm
     Friend WithEvents Item199 As DevComponents.Editors.ComboItem
     Friend WithEvents Item200 As DevComponents.Editors.ComboItem
     Friend WithEvents Item201 As DevComponents.Editors.ComboItem
-    Friend WithEvents Item203 As DevComponents.Editors.ComboItem
+    Friend Item203 As DevComponents.Editors.ComboItem
     Friend WithEvents Item204 As DevComponents.Editors.ComboItem
     Friend WithEvents Item205 As DevComponents.Editors.ComboItem
     Friend WithEvents Item206 As DevComponents.Editors.ComboItem
@@ -2519,7 +2523,7 @@ Partial Class ComboItemsForm
     Friend WithEvents Item209 As DevComponents.Editors.ComboItem
     Friend WithEvents Item210 As DevComponents.Editors.ComboItem
     Friend WithEvents Item211 As DevComponents.Editors.ComboItem
-    Friend WithEvents Item213 As DevComponents.Editors.ComboItem
+    Friend Item213 As DevComponents.Editors.ComboItem
     Friend WithEvents Item214 As DevComponents.Editors.ComboItem
     Friend WithEvents Item215 As DevComponents.Editors.ComboItem
     Friend WithEvents Item216 As DevComponents.Editors.ComboItem

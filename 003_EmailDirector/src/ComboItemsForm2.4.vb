@@ -31,7 +31,7 @@ Partial Public Class ComboItemsForm2
     Private WithEvents comboItem112 As DevComponents.Editors.ComboItem
     Private WithEvents comboItem122 As DevComponents.Editors.ComboItem
     Private WithEvents comboItem132 As DevComponents.Editors.ComboItem
-    Private WithEvents comboItem14 As DevComponents.Editors.ComboItem
+    Private comboItem14 As DevComponents.Editors.ComboItem
     Private WithEvents comboItem152 As DevComponents.Editors.ComboItem
     Private WithEvents comboItem162 As DevComponents.Editors.ComboItem
     Private WithEvents comboItem172 As DevComponents.Editors.ComboItem

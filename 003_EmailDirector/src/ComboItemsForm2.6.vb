@@ -6,7 +6,7 @@ Partial Public Class ComboItemsForm2
 
     Private LoadedCode As String
 
-    Private Sub LoadRecordDetails(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub LoadRecordDetails(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Try
             GetFromCompanyBox().ContextMenu = New ContextMenu
             GetFromCompanyBox().ContextMenuStrip = New ContextMenuStrip

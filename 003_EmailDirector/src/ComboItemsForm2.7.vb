@@ -5,7 +5,7 @@ Imports System.Data.OleDb
 Partial Public Class ComboItemsForm2
     Inherits Office2007Form
 
-    Private Sub SaveRecord(sender As Object, e As EventArgs)
+    Private Sub SaveRecord(sender As Object, e As EventArgs) Handles btnOK.Click
         Try
             ClientNameBox.Text = ClientNameBox.Text.Trim
             UsernameBox.Text = UsernameBox.Text.Trim

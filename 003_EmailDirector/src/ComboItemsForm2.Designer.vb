@@ -1,6 +1,144 @@
 Partial Class ComboItemsForm2
     Inherits DevComponents.DotNetBar.Office2007Form
 
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    Private MainPanel As DevComponents.DotNetBar.Controls.GroupPanel
+    Private ClientNameBox, UsernameBox, PasswordBox, FirstnameBox, MiddlenameBox, SurnameBox, AddressBox, SearchBox, CodeBox,
+        KeyBox, ModeBox, TagBox, NoteBox, DateBox, OwnerBox, SizeBox, PathBox, TitleBox As DevComponents.DotNetBar.Controls.TextBoxX
+    Private WithEvents btnOK As DevComponents.DotNetBar.ButtonX
+    Private btnCancel As DevComponents.DotNetBar.ButtonX
+
+    ' The boxes LoadRecordDetails fills are the ones SaveRecord saves, in the same order.
+    Private Function GetFromCompanyBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return ClientNameBox : End Function
+    Private Function GetFromStreetBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return UsernameBox : End Function
+    Private Function GetFromCityBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return PasswordBox : End Function
+    Private Function GetFromStateBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return FirstnameBox : End Function
+    Private Function GetFromZipBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return MiddlenameBox : End Function
+    Private Function GetFromPhoneBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return SurnameBox : End Function
+    Private Function GetFromFaxBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return AddressBox : End Function
+    Private Function GetSearchBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return SearchBox : End Function
+    Private Function GetCodeBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return CodeBox : End Function
+    Private Function GetKeyBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return KeyBox : End Function
+    Private Function GetModeBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return ModeBox : End Function
+    Private Function GetTagBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return TagBox : End Function
+    Private Function GetNoteBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return NoteBox : End Function
+    Private Function GetDateBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return DateBox : End Function
+    Private Function GetOwnerBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return OwnerBox : End Function
+    Private Function GetSizeBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return SizeBox : End Function
+    Private Function GetPathBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return PathBox : End Function
+    Private Function GetTitleBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return TitleBox : End Function
+
+    ' The client account's 18 fields in one panel, labelled by the tblUsers columns SaveRecord writes, as in ComboItemsForm.
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponent()
+        Me.MainPanel = New DevComponents.DotNetBar.Controls.GroupPanel()
+        Me.btnOK = New DevComponents.DotNetBar.ButtonX()
+        Me.btnCancel = New DevComponents.DotNetBar.ButtonX()
+        Dim captions() As String = {"Client Name:", "Username:", "Password:", "First name:", "Middle name:", "Surname:", "Address:", "Suburb:",
+            "Postcode:", "State:", "Country:", "Mobile #:", "TEL:", "Email:", "Comment:", "Credit card:", "User:", "Type:"}
+        ClientNameBox = New DevComponents.DotNetBar.Controls.TextBoxX() : UsernameBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        PasswordBox = New DevComponents.DotNetBar.Controls.TextBoxX() : FirstnameBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        MiddlenameBox = New DevComponents.DotNetBar.Controls.TextBoxX() : SurnameBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        AddressBox = New DevComponents.DotNetBar.Controls.TextBoxX() : SearchBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        CodeBox = New DevComponents.DotNetBar.Controls.TextBoxX() : KeyBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        ModeBox = New DevComponents.DotNetBar.Controls.TextBoxX() : TagBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        NoteBox = New DevComponents.DotNetBar.Controls.TextBoxX() : DateBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        OwnerBox = New DevComponents.DotNetBar.Controls.TextBoxX() : SizeBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        PathBox = New DevComponents.DotNetBar.Controls.TextBoxX() : TitleBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Dim boxes() As DevComponents.DotNetBar.Controls.TextBoxX = {ClientNameBox, UsernameBox, PasswordBox, FirstnameBox, MiddlenameBox, SurnameBox, AddressBox, SearchBox, CodeBox,
+            KeyBox, ModeBox, TagBox, NoteBox, DateBox, OwnerBox, SizeBox, PathBox, TitleBox}
+        Me.MainPanel.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'MainPanel
+        '
+        For i As Integer = 0 To boxes.Length - 1
+            Dim label As New DevComponents.DotNetBar.LabelX()
+            label.AutoSize = True
+            label.BackColor = System.Drawing.Color.Transparent
+            label.Location = New System.Drawing.Point(8, 18 + 40 * i)
+            label.TabIndex = 2 * i
+            label.Text = captions(i)
+            boxes(i).Location = New System.Drawing.Point(107, 14 + 40 * i)
+            boxes(i).MaxLength = If(i = 0, 255, 64)
+            boxes(i).Size = New System.Drawing.Size(351, 26)
+            boxes(i).TabIndex = 2 * i + 1
+            Me.MainPanel.Controls.Add(label)
+            Me.MainPanel.Controls.Add(boxes(i))
+        Next
+        Me.MainPanel.CanvasColor = System.Drawing.SystemColors.Control
+        Me.MainPanel.ColorSchemeStyle = DevComponents.DotNetBar.eDotNetBarStyle.Office2007
+        Me.MainPanel.Location = New System.Drawing.Point(16, 12)
+        Me.MainPanel.Name = "MainPanel"
+        Me.MainPanel.Size = New System.Drawing.Size(468, 746)
+        Me.MainPanel.TabIndex = 0
+        '
+        'btnOK
+        '
+        Me.btnOK.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
+        Me.btnOK.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
+        Me.btnOK.Location = New System.Drawing.Point(111, 768)
+        Me.btnOK.Name = "btnOK"
+        Me.btnOK.Size = New System.Drawing.Size(135, 38)
+        Me.btnOK.TabIndex = 39
+        Me.btnOK.Text = "OK"
+        '
+        'btnCancel
+        '
+        Me.btnCancel.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
+        Me.btnCancel.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
+        Me.btnCancel.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.btnCancel.Location = New System.Drawing.Point(255, 768)
+        Me.btnCancel.Name = "btnCancel"
+        Me.btnCancel.Size = New System.Drawing.Size(135, 38)
+        Me.btnCancel.TabIndex = 40
+        Me.btnCancel.Text = "Cancel"
+        '
+        'ComboItemsForm2
+        '
+        Me.AcceptButton = Me.btnOK
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(9.0!, 20.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.CancelButton = Me.btnCancel
+        Me.ClientSize = New System.Drawing.Size(501, 815)
+        Me.Controls.Add(Me.MainPanel)
+        Me.Controls.Add(Me.btnOK)
+        Me.Controls.Add(Me.btnCancel)
+        Me.DoubleBuffered = True
+        Me.EnableGlass = False
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "ComboItemsForm2"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.Text = ""
+        Me.MainPanel.ResumeLayout(False)
+        Me.MainPanel.PerformLayout()
+        Me.ResumeLayout(False)
+    End Sub
+
     Private WithEvents _comboItem1 As DevComponents.Editors.ComboItem
     Private WithEvents _comboItem2 As DevComponents.Editors.ComboItem
     Private WithEvents _comboItem3 As DevComponents.Editors.ComboItem
