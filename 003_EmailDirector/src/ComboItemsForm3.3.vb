@@ -29,6 +29,6 @@ Partial Public Class ComboItemsForm3
     ''' <summary>
     ''' Renaming any WithEvents field breaks every Handles clause that names it.
     ''' </summary>
-    Private WithEvents FirstItem As ComboItem
+    Private FirstItem As ComboItem
 
 End Class

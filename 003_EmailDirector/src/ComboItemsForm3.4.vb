@@ -7,32 +7,32 @@ Imports DevComponents.AdvTree
 Partial Public Class ComboItemsForm3
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Private WithEvents SecondItem As DevComponents.Editors.ComboItem
-    Private WithEvents ThirdItem As DevComponents.Editors.ComboItem
-    Private WithEvents FourthItem As DevComponents.Editors.ComboItem
-    Private WithEvents FifthItem As DevComponents.Editors.ComboItem
-    Private WithEvents SixthItem As DevComponents.Editors.ComboItem
-    Private WithEvents SeventhItem As DevComponents.Editors.ComboItem
-    Private WithEvents EighthItem As DevComponents.Editors.ComboItem
-    Private WithEvents NinthItem As DevComponents.Editors.ComboItem
-    Private WithEvents TenthItem As DevComponents.Editors.ComboItem
-    Private WithEvents EleventhItem As DevComponents.Editors.ComboItem
-    Private WithEvents TwelfthItem As DevComponents.Editors.ComboItem
-    Private WithEvents ThirteenthItem As DevComponents.Editors.ComboItem
-    Private WithEvents FourteenthItem As DevComponents.Editors.ComboItem
+    Private SecondItem As DevComponents.Editors.ComboItem
+    Private ThirdItem As DevComponents.Editors.ComboItem
+    Private FourthItem As DevComponents.Editors.ComboItem
+    Private FifthItem As DevComponents.Editors.ComboItem
+    Private SixthItem As DevComponents.Editors.ComboItem
+    Private SeventhItem As DevComponents.Editors.ComboItem
+    Private EighthItem As DevComponents.Editors.ComboItem
+    Private NinthItem As DevComponents.Editors.ComboItem
+    Private TenthItem As DevComponents.Editors.ComboItem
+    Private EleventhItem As DevComponents.Editors.ComboItem
+    Private TwelfthItem As DevComponents.Editors.ComboItem
+    Private ThirteenthItem As DevComponents.Editors.ComboItem
+    Private FourteenthItem As DevComponents.Editors.ComboItem
 
     ''' <summary>
     ''' These stay Nothing until another part of this partial class assigns them, so reading a
     ''' member earlier throws NullReferenceException.
     ''' </summary>
-    Private WithEvents FifteenthItem As DevComponents.Editors.ComboItem
-    Private WithEvents SixteenthItem As DevComponents.Editors.ComboItem
-    Private WithEvents SeventeenthItem As DevComponents.Editors.ComboItem
-    Private WithEvents EighteenthItem As DevComponents.Editors.ComboItem
-    Private WithEvents NineteenthItem As DevComponents.Editors.ComboItem
-    Private WithEvents TwentiethItem As DevComponents.Editors.ComboItem
+    Private FifteenthItem As DevComponents.Editors.ComboItem
+    Private SixteenthItem As DevComponents.Editors.ComboItem
+    Private SeventeenthItem As DevComponents.Editors.ComboItem
+    Private EighteenthItem As DevComponents.Editors.ComboItem
+    Private NineteenthItem As DevComponents.Editors.ComboItem
+    Private TwentiethItem As DevComponents.Editors.ComboItem
 
-    Private WithEvents TwentyFirstItem As DevComponents.Editors.ComboItem
+    Private TwentyFirstItem As DevComponents.Editors.ComboItem
 
 
 End Class

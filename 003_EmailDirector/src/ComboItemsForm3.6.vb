@@ -7,7 +7,7 @@ Partial Public Class ComboItemsForm3
 
     Private _userName As String
 
-    Private Sub cmdSave_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub cmdSave_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdSave.Click
         Try
             'Removing in space if any in the text fields
             txtSrcAcct.Text = txtSrcAcct.Text.Trim

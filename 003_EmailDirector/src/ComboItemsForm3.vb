@@ -3,6 +3,6 @@ Imports DevComponents.Editors
 Partial Public Class ComboItemsForm3
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Private WithEvents ComboItem22 As ComboItem
+    Private ComboItem22 As ComboItem
 
 End Class
