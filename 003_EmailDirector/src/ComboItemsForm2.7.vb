@@ -60,7 +60,6 @@ Partial Public Class ComboItemsForm2
                 End If
 
                 Using Cmd As OleDbCommand = New OleDbCommand("Select * from tblUsers where ClientName = @ClientName", Con)
-                    Cmd.Parameters.AddWithValue("", sq)
                     Cmd.Parameters.AddWithValue("ClientName", ClientNameBox.Text)
                     Using rdr As OleDbDataReader = Cmd.ExecuteReader
                         rdr.Read()
