@@ -74,7 +74,7 @@ Partial Public Class ComboItemsForm3
                     Using ordrCheck As OleDbDataReader = cmdQueryCheck.ExecuteReader
                         ordrCheck.Read()
                         If ordrCheck.HasRows Then
-                            If ordrCheck.Item("").ToString <> _userName Then
+                            If ordrCheck.Item("").ToString <> strJobID Then
                                 Dim strAlert As String = ""
                                 DesktopAlert.Show(strAlert, ChrW(&HF0F3).ToString, eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), CType(2, eAlertPosition), 3, 1L, AddressOf AppState.OnAlertClick)
                                 ToastNotification.Show(txtSrcAcct, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
@@ -96,12 +96,14 @@ Partial Public Class ComboItemsForm3
                      & "@SrcEmailID,@SrcDispName,@DestEmailID1,@DestDispName1,@DestEmailID2,@DestDispName2," _
                      & "@DestEmailID3,@DestDispName3,@DestEmailID4,@DestDispName4,@SrcEmailAlias,@DestEmailAlias1,@DestEmailAlias2,@DestEmailAlias3,@DestEmailAlias4,@JobID)", cn)
                     With cmdQuery
+                        .Parameters.AddWithValue("@PatientDBID", AppState.DateFormat)
+                        .Parameters.AddWithValue("@PatientFName", txtFirstName.Text)
+                        .Parameters.AddWithValue("@PatientMName", txtMiddleName.Text)
+                        .Parameters.AddWithValue("@PatientLName", txtLastName.Text)
+                        .Parameters.AddWithValue("@TypeOfJob", "CTR_RULE")
                         .Parameters.AddWithValue("@SrcEmailID", txtSrcAcct.Text)
-                        .Parameters.AddWithValue("@SrcEmailAlias", cboSrcAlias.Text)
                         .Parameters.AddWithValue("@SrcDispName", txtSrcDispName.Text)
                         .Parameters.AddWithValue("@DestEmailID1", txtDestAcct1.Text)
-                        .Parameters.AddWithValue("@DestEmailAlias1", cboDestAlias1.Text)
-                        .Parameters.AddWithValue("@DestEmailAlias2", cboDestAlias2.Text)
                         .Parameters.AddWithValue("@DestDispName1", txtDest1DispName.Text)
                         .Parameters.AddWithValue("@DestEmailID2", txtDestAcct2.Text)
                         .Parameters.AddWithValue("@DestDispName2", txtDest2DispName.Text)
@@ -109,12 +111,12 @@ Partial Public Class ComboItemsForm3
                         .Parameters.AddWithValue("@DestDispName3", txtDest3DispName.Text)
                         .Parameters.AddWithValue("@DestEmailID4", txtDestAcct4.Text)
                         .Parameters.AddWithValue("@DestDispName4", txtDest4DispName.Text)
-                        .Parameters.AddWithValue("@PatientFName", txtFirstName.Text)
-                        .Parameters.AddWithValue("@PatientMName", txtMiddleName.Text)
-                        .Parameters.AddWithValue("@PatientLName", txtLastName.Text)
+                        .Parameters.AddWithValue("@SrcEmailAlias", cboSrcAlias.Text)
+                        .Parameters.AddWithValue("@DestEmailAlias1", cboDestAlias1.Text)
+                        .Parameters.AddWithValue("@DestEmailAlias2", cboDestAlias2.Text)
                         .Parameters.AddWithValue("@DestEmailAlias3", txtDestAlias3.Text)
                         .Parameters.AddWithValue("@DestEmailAlias4", txtDestAlias4.Text)
-                        .Parameters.AddWithValue("@JobID", _userName)
+                        .Parameters.AddWithValue("@JobID", strJobID)
                         .ExecuteNonQuery()
                         .Parameters.Clear()
                     End With
