@@ -14,6 +14,37 @@ Partial Public Class BackupDialog
         AddHandler btnBrowse.Click, AddressOf btnBrowse_Click
     End Sub
 
+    ''' <summary>
+    ''' The mode btnOK_Click reads from btnOK: a backup, or a restore from the folder the main window hands over in _backupPath.
+    ''' </summary>
+    Private Sub BackupDialog_Load(sender As Object, e As EventArgs)
+        btnOK.Text = If(_backupPath Is Nothing, "Scheduler.bk", "")
+        crumbDestination.SelectedPath = _backupPath
+    End Sub
+
+    Private Sub btnBrowse_Click(sender As Object, e As EventArgs)
+        Using fbd As New FolderBrowserDialog
+            fbd.SelectedPath = crumbDestination.SelectedPath
+            If fbd.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then crumbDestination.SelectedPath = fbd.SelectedPath
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' A backup is a gzip file that begins with a named entry, as WriteToStream writes it.
+    ''' </summary>
+    Private Function IsValidBackup(backupFile As String) As Boolean
+        Try
+            Using sourceinfostream = New FileStream(backupFile, FileMode.Open, FileAccess.Read, FileShare.Read)
+                Using source = New GZipStream(sourceinfostream, CompressionMode.Decompress)
+                    Dim bytes = New Byte(Len(0) - 1) {}
+                    Return source.Read(bytes, 0, Len(0)) = Len(0) AndAlso BitConverter.ToInt32(bytes, 0) > 0
+                End Using
+            End Using
+        Catch
+            Return False
+        End Try
+    End Function
+
     Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click
         Try
             If Not String.IsNullOrWhiteSpace(crumbDestination.SelectedPath) Then
