@@ -59,7 +59,7 @@ Partial Class TreeSettingsForm
         Me.cmdSave2.Shape = New DevComponents.DotNetBar.RoundRectangleShapeDescriptor()
         Me.cmdSave2.Size = New System.Drawing.Size(155, 30)
         Me.cmdSave2.TabIndex = 5
-        Me.cmdSave2.Text = "Export"
+        Me.cmdSave2.Text = "Save"
         '
         'cmdExport
         '
@@ -72,7 +72,7 @@ Partial Class TreeSettingsForm
         Me.cmdExport.Shape = New DevComponents.DotNetBar.RoundRectangleShapeDescriptor()
         Me.cmdExport.Size = New System.Drawing.Size(155, 30)
         Me.cmdExport.TabIndex = 4
-        Me.cmdExport.Text = "Import"
+        Me.cmdExport.Text = "Export"
         '
         'cmdImport
         '
