@@ -1,5 +1,21 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class ImportForm
     Inherits DevComponents.DotNetBar.Office2007Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
 
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
@@ -1045,4 +1061,64 @@ Partial Class ImportForm
         Me.ResumeLayout(False)
 
     End Sub
+    Private WithEvents mnuBtnImportReport As DevComponents.DotNetBar.ButtonX
+    Private WithEvents ProgressPanel As DevComponents.DotNetBar.Controls.GroupPanel
+    Private WithEvents ProgressBarX1 As DevComponents.DotNetBar.Controls.ProgressBarX
+    Private WithEvents FieldMappingPanel As DevComponents.DotNetBar.Controls.GroupPanel
+    Private WithEvents PanelEx6 As DevComponents.DotNetBar.PanelEx
+    Private WithEvents ComboBoxEx23 As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Private WithEvents LabelX23 As DevComponents.DotNetBar.LabelX
+    Private WithEvents ComboBoxEx24 As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Private WithEvents LabelX24 As DevComponents.DotNetBar.LabelX
+    Private WithEvents ComboBoxEx25 As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Private WithEvents LabelX25 As DevComponents.DotNetBar.LabelX
+    Private WithEvents ComboBoxEx26 As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Private WithEvents LabelX26 As DevComponents.DotNetBar.LabelX
+    Private WithEvents ComboBoxEx27 As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Private WithEvents LabelX27 As DevComponents.DotNetBar.LabelX
+    Private WithEvents ComboBoxEx28 As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Private WithEvents LabelX28 As DevComponents.DotNetBar.LabelX
+    Private WithEvents ComboBoxEx29 As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Private WithEvents LabelX29 As DevComponents.DotNetBar.LabelX
+    Private WithEvents ComboBoxEx30 As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Private WithEvents LabelX30 As DevComponents.DotNetBar.LabelX
+    Private WithEvents ComboBoxEx31 As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Private WithEvents LabelX31 As DevComponents.DotNetBar.LabelX
+    Private WithEvents ComboBoxEx32 As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Private WithEvents LabelX32 As DevComponents.DotNetBar.LabelX
+    Private WithEvents ComboBoxEx33 As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Private WithEvents LabelX33 As DevComponents.DotNetBar.LabelX
+    Private WithEvents ComboBoxEx34 As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Private WithEvents LabelX34 As DevComponents.DotNetBar.LabelX
+    Private WithEvents ComboBoxEx35 As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Private WithEvents LabelX35 As DevComponents.DotNetBar.LabelX
+    Private WithEvents ComboBoxEx41 As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Private WithEvents LabelX41 As DevComponents.DotNetBar.LabelX
+    Private WithEvents ComboBoxEx42 As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Private WithEvents LabelX42 As DevComponents.DotNetBar.LabelX
+    Private WithEvents ComboBoxEx43 As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Private WithEvents LabelX43 As DevComponents.DotNetBar.LabelX
+    Private WithEvents ComboBoxEx44 As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Private WithEvents LabelX44 As DevComponents.DotNetBar.LabelX
+    Private WithEvents ComboBoxEx45 As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Private WithEvents LabelX45 As DevComponents.DotNetBar.LabelX
+    Private WithEvents CheckBoxX4 As DevComponents.DotNetBar.Controls.CheckBoxX
+    Private WithEvents CheckBoxX5 As DevComponents.DotNetBar.Controls.CheckBoxX
+    Private WithEvents CheckBoxX6 As DevComponents.DotNetBar.Controls.CheckBoxX
+    Private WithEvents cmionoFieldComparisonQualifier As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Private WithEvents ComboItem24 As DevComponents.Editors.ComboItem
+    Private WithEvents ComboItem25 As DevComponents.Editors.ComboItem
+    Private WithEvents ComboItem26 As DevComponents.Editors.ComboItem
+    Private WithEvents ComboItem27 As DevComponents.Editors.ComboItem
+    Private WithEvents ComboItem28 As DevComponents.Editors.ComboItem
+    Private WithEvents LabelX36 As DevComponents.DotNetBar.LabelX
+    Private WithEvents btnCancel As DevComponents.DotNetBar.ButtonX
+    Private WithEvents outputPanel As DevComponents.DotNetBar.Controls.GroupPanel
+    Private WithEvents cmioInterfaceSelect As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Private WithEvents DescriptionPanel As DevComponents.DotNetBar.Controls.GroupPanel
+    Private WithEvents PanelEx5 As DevComponents.DotNetBar.PanelEx
+    Private WithEvents lblStatus As DevComponents.DotNetBar.ButtonX
+    Private WithEvents btnStatus As DevComponents.DotNetBar.Controls.TextBoxX
+    Private WithEvents btnCancelForm As DevComponents.DotNetBar.ButtonX
+    Private WithEvents btnRunScan As DevComponents.DotNetBar.ButtonX
 End Class
