@@ -16,6 +16,36 @@ Partial Public Class ImportProgressForm
         AddHandler Me.FormClosing, AddressOf Wizard_Cancel
     End Sub
 
+    ''' <summary>
+    ''' Saves the rows handed over in AppState.SelectedRows once the window is up; the bar counts the rows added.
+    ''' </summary>
+    Private Sub AeroWizard_Load(sender As Object, e As EventArgs)
+        If AppState.SelectedRows IsNot Nothing Then pb_WaitForUpdate.Maximum = AppState.SelectedRows.Count
+        SetBarText()
+        BeginInvoke(New MethodInvoker(AddressOf SaveNewEMail))
+    End Sub
+
+    Private Sub AeroWizard_HelpRequested(sender As Object, e As EventArgs)
+        Wizard_Cancel(sender, e)
+    End Sub
+
+    ''' <summary>
+    ''' Closing the window stops the saving after the row in hand.
+    ''' </summary>
+    Private Sub Wizard_Cancel(sender As Object, e As EventArgs)
+        DoneProcessing = True
+    End Sub
+
+    Private Sub UpdateAddressBook()
+        Increment1Bar()
+        SetBarText()
+        Application.DoEvents()
+    End Sub
+
+    Private Sub CloseAddressBook()
+        btn_Cancel_Click()
+    End Sub
+
     Private Sub SaveNewEMail()
         Try
             For Each ro As DataGridViewRow In AppState.SelectedRows
