@@ -64,6 +64,17 @@ Partial Class ClockTabsForm
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Prints the text PrintText hands over, page after page.
+    ''' </summary>
+    Private Sub PrintReportPage(sender As Object, e As Printing.PrintPageEventArgs) Handles _printDocument.PrintPage
+        Dim charactersOnPage, linesPerPage As Integer
+        e.Graphics.MeasureString(_pendingPrintText, Font, e.MarginBounds.Size, StringFormat.GenericTypographic, charactersOnPage, linesPerPage)
+        e.Graphics.DrawString(_pendingPrintText, Font, Brushes.Black, e.MarginBounds, StringFormat.GenericTypographic)
+        _pendingPrintText = _pendingPrintText.Substring(charactersOnPage)
+        e.HasMorePages = charactersOnPage > 0 AndAlso _pendingPrintText.Length > 0
+    End Sub
+
     Private Sub DisableZControl()
         GetTabControl().Enabled = False
     End Sub

@@ -61,6 +61,86 @@ Partial Public Class ClockTabsForm
 
     End Sub
 
+    ''' <summary>
+    ''' Builds the window and joins the Copy and Save items to their jobs.
+    ''' </summary>
+    Private Sub IntelliThreading()
+        InitializeComponent()
+        AddHandler _radialMenuItemOne.Click, AddressOf CopyText
+        AddHandler _radialMenuItemTwo.Click, AddressOf SaveText
+    End Sub
+
+    Private Sub SetReportDocument(ByVal document As System.Drawing.Printing.PrintDocument)
+        _printDocument = document
+    End Sub
+
+    Friend Function GetReportDocument() As System.Drawing.Printing.PrintDocument
+        Return _printDocument
+    End Function
+
+    ''' <summary>
+    ''' The report: the text of the report box.
+    ''' </summary>
+    Private Function GetReportText() As String
+        Return GetInputBox().Text
+    End Function
+
+    Private Function GetInputBox() As TextBox
+        Return _inputBox
+    End Function
+
+    Private Function GetTabControl() As DevComponents.DotNetBar.TabControl
+        Return _mainTabControl
+    End Function
+
+    Private Function GetStepsProgress() As ProgressSteps
+        Return _progressSteps
+    End Function
+
+    Private Function GetStepPanel() As PanelEx
+        Return _panelSeven
+    End Function
+
+    Private Function GetLabelOne() As LabelX
+        Return _labelOne
+    End Function
+
+    Private Function GetLabelTwo() As LabelX
+        Return _labelTwo
+    End Function
+
+    Private Function GetLabelThree() As LabelX
+        Return _labelThree
+    End Function
+
+    Private Function GetLabelFour() As LabelX
+        Return _labelFour
+    End Function
+
+    Private Function GetMarkerOne() As PanelEx
+        Return _panelTwo
+    End Function
+
+    Private Function GetMarkerTwo() As PanelEx
+        Return _panelThree
+    End Function
+
+    Private Function GetMarkerThree() As PanelEx
+        Return _panelFour
+    End Function
+
+    Private Function GetInfoLabelOne() As LabelX
+        Return _labelFive
+    End Function
+
+    Private Function GetInfoLabelTwo() As LabelX
+        Return _labelSix
+    End Function
+
+    Private Function GetInfoLabelThree() As TextBox
+        Return _textBoxTwo
+    End Function
+
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
