@@ -10,12 +10,11 @@ Friend Module AppContext
     End Property
 
     ''' <summary>
-    ''' The main window, My.Forms.MainForm. It is reached by name (its members late-bound) while MainForm is kept out
-    ''' of the build; once MainForm compiles this becomes "As MainForm" returning My.Forms.MainForm.
+    ''' The main window, My.Forms.MainForm.
     ''' </summary>
-    Friend ReadOnly Property MainWindow As Object
+    Friend ReadOnly Property MainWindow As MainForm
         Get
-            Return CallByName(My.Forms, "MainForm", CallType.Get)
+            Return My.Forms.MainForm
         End Get
     End Property
 

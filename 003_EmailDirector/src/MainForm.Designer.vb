@@ -6,6 +6,271 @@ Partial Public Class MainForm
         InitializeComponent()
     End Sub
 
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me._homeRibbonBar = New DevComponents.DotNetBar.RibbonBar()
+        Me.mnuBulkMailForm = New DevComponents.DotNetBar.ButtonItem()
+        Me.mnuConfiguredMailForm = New DevComponents.DotNetBar.ButtonItem()
+        Me.mnuEmailCheckForm = New DevComponents.DotNetBar.ButtonItem()
+        Me.mnuMailServerTestForm = New DevComponents.DotNetBar.ButtonItem()
+        Me.mnuRecordsForm = New DevComponents.DotNetBar.ButtonItem()
+        Me.mnuImportForm = New DevComponents.DotNetBar.ButtonItem()
+        Me.mnuImportProgressForm = New DevComponents.DotNetBar.ButtonItem()
+        Me.mnuTreeSettingsForm = New DevComponents.DotNetBar.ButtonItem()
+        Me._toolBar = New DevComponents.DotNetBar.Bar()
+        Me.mnuOptionsForm = New DevComponents.DotNetBar.ButtonItem()
+        Me.mnuOptionsForm2 = New DevComponents.DotNetBar.ButtonItem()
+        Me.mnuComboItemsForm = New DevComponents.DotNetBar.ButtonItem()
+        Me.mnuComboItemsForm2 = New DevComponents.DotNetBar.ButtonItem()
+        Me.mnuComboItemsForm3 = New DevComponents.DotNetBar.ButtonItem()
+        Me.mnuBackupDialog = New DevComponents.DotNetBar.ButtonItem()
+        Me.mnuClockTabsForm = New DevComponents.DotNetBar.ButtonItem()
+        Me.mnuConfirmationDialog = New DevComponents.DotNetBar.ButtonItem()
+        Me._viewRibbonBar = New DevComponents.DotNetBar.RibbonBar()
+        Me.Office2007BlackStyle = New DevComponents.DotNetBar.ButtonItem()
+        Me.Office2007BlueStyle = New DevComponents.DotNetBar.ButtonItem()
+        Me.Office2007SilverStyle = New DevComponents.DotNetBar.ButtonItem()
+        Me.Office2010BlackStyle = New DevComponents.DotNetBar.ButtonItem()
+        Me.Office2010BlueStyle = New DevComponents.DotNetBar.ButtonItem()
+        Me.TabGroupPanel1 = New DevComponents.DotNetBar.Controls.GroupPanel()
+        Me.PanelEx1 = New DevComponents.DotNetBar.PanelEx()
+        Me.txtFilePath = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.AttachmentSelector = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me._homeButton = New DevComponents.DotNetBar.ButtonX()
+        Me._homeSecondButton = New DevComponents.DotNetBar.ButtonX()
+        Me.PanelEx2 = New DevComponents.DotNetBar.PanelEx()
+        Me.TabGroupPanel1.SuspendLayout()
+        Me.PanelEx1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        '_homeRibbonBar
+        '
+        Me._homeRibbonBar.Dock = System.Windows.Forms.DockStyle.Top
+        Me._homeRibbonBar.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.mnuBulkMailForm, Me.mnuConfiguredMailForm, Me.mnuEmailCheckForm, Me.mnuMailServerTestForm, Me.mnuRecordsForm, Me.mnuImportForm, Me.mnuImportProgressForm, Me.mnuTreeSettingsForm})
+        Me._homeRibbonBar.Location = New System.Drawing.Point(0, 0)
+        Me._homeRibbonBar.Name = "_homeRibbonBar"
+        Me._homeRibbonBar.Size = New System.Drawing.Size(904, 30)
+        Me._homeRibbonBar.TabIndex = 0
+        '
+        'mnuBulkMailForm
+        '
+        Me.mnuBulkMailForm.Name = "mnuBulkMailForm"
+        Me.mnuBulkMailForm.Text = "Bulk Mail"
+        '
+        'mnuConfiguredMailForm
+        '
+        Me.mnuConfiguredMailForm.Name = "mnuConfiguredMailForm"
+        Me.mnuConfiguredMailForm.Text = "Configured Mail"
+        '
+        'mnuEmailCheckForm
+        '
+        Me.mnuEmailCheckForm.Name = "mnuEmailCheckForm"
+        Me.mnuEmailCheckForm.Text = "Email Check"
+        '
+        'mnuMailServerTestForm
+        '
+        Me.mnuMailServerTestForm.Name = "mnuMailServerTestForm"
+        Me.mnuMailServerTestForm.Text = "Server Test"
+        '
+        'mnuRecordsForm
+        '
+        Me.mnuRecordsForm.Name = "mnuRecordsForm"
+        Me.mnuRecordsForm.Text = "Attachments"
+        '
+        'mnuImportForm
+        '
+        Me.mnuImportForm.Name = "mnuImportForm"
+        Me.mnuImportForm.Text = "Personalization"
+        '
+        'mnuImportProgressForm
+        '
+        Me.mnuImportProgressForm.Name = "mnuImportProgressForm"
+        Me.mnuImportProgressForm.Text = "Import Progress"
+        '
+        'mnuTreeSettingsForm
+        '
+        Me.mnuTreeSettingsForm.Name = "mnuTreeSettingsForm"
+        Me.mnuTreeSettingsForm.Text = "Address Book"
+        '
+        '_toolBar
+        '
+        Me._toolBar.Dock = System.Windows.Forms.DockStyle.Top
+        Me._toolBar.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.mnuOptionsForm, Me.mnuOptionsForm2, Me.mnuComboItemsForm, Me.mnuComboItemsForm2, Me.mnuComboItemsForm3, Me.mnuBackupDialog, Me.mnuClockTabsForm, Me.mnuConfirmationDialog})
+        Me._toolBar.Location = New System.Drawing.Point(0, 30)
+        Me._toolBar.Name = "_toolBar"
+        Me._toolBar.Size = New System.Drawing.Size(904, 30)
+        Me._toolBar.TabIndex = 1
+        '
+        'mnuOptionsForm
+        '
+        Me.mnuOptionsForm.Name = "mnuOptionsForm"
+        Me.mnuOptionsForm.Text = "Account"
+        '
+        'mnuOptionsForm2
+        '
+        Me.mnuOptionsForm2.Name = "mnuOptionsForm2"
+        Me.mnuOptionsForm2.Text = "Account Settings"
+        '
+        'mnuComboItemsForm
+        '
+        Me.mnuComboItemsForm.Name = "mnuComboItemsForm"
+        Me.mnuComboItemsForm.Text = "Combo Items"
+        '
+        'mnuComboItemsForm2
+        '
+        Me.mnuComboItemsForm2.Name = "mnuComboItemsForm2"
+        Me.mnuComboItemsForm2.Text = "Combo Items 2"
+        '
+        'mnuComboItemsForm3
+        '
+        Me.mnuComboItemsForm3.Name = "mnuComboItemsForm3"
+        Me.mnuComboItemsForm3.Text = "Combo Items 3"
+        '
+        'mnuBackupDialog
+        '
+        Me.mnuBackupDialog.Name = "mnuBackupDialog"
+        Me.mnuBackupDialog.Text = "Backup"
+        '
+        'mnuClockTabsForm
+        '
+        Me.mnuClockTabsForm.Name = "mnuClockTabsForm"
+        Me.mnuClockTabsForm.Text = "Clock"
+        '
+        'mnuConfirmationDialog
+        '
+        Me.mnuConfirmationDialog.Name = "mnuConfirmationDialog"
+        Me.mnuConfirmationDialog.Text = "About"
+        '
+        '_viewRibbonBar
+        '
+        Me._viewRibbonBar.Dock = System.Windows.Forms.DockStyle.Top
+        Me._viewRibbonBar.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.Office2007BlackStyle, Me.Office2007BlueStyle, Me.Office2007SilverStyle, Me.Office2010BlackStyle, Me.Office2010BlueStyle})
+        Me._viewRibbonBar.Location = New System.Drawing.Point(0, 60)
+        Me._viewRibbonBar.Name = "_viewRibbonBar"
+        Me._viewRibbonBar.Size = New System.Drawing.Size(904, 30)
+        Me._viewRibbonBar.TabIndex = 2
+        '
+        'Office2007BlackStyle
+        '
+        Me.Office2007BlackStyle.Name = "Office2007BlackStyle"
+        Me.Office2007BlackStyle.Text = "Light Blue"
+        '
+        'Office2007BlueStyle
+        '
+        Me.Office2007BlueStyle.Name = "Office2007BlueStyle"
+        Me.Office2007BlueStyle.Text = "Deep Blue"
+        '
+        'Office2007SilverStyle
+        '
+        Me.Office2007SilverStyle.Name = "Office2007SilverStyle"
+        Me.Office2007SilverStyle.Text = "Black"
+        '
+        'Office2010BlackStyle
+        '
+        Me.Office2010BlackStyle.Name = "Office2010BlackStyle"
+        Me.Office2010BlackStyle.Text = "Silver"
+        '
+        'Office2010BlueStyle
+        '
+        Me.Office2010BlueStyle.Checked = True
+        Me.Office2010BlueStyle.Name = "Office2010BlueStyle"
+        Me.Office2010BlueStyle.Text = "Default"
+        '
+        'TabGroupPanel1
+        '
+        Me.TabGroupPanel1.CanvasColor = System.Drawing.SystemColors.Control
+        Me.TabGroupPanel1.ColorSchemeStyle = DevComponents.DotNetBar.eDotNetBarStyle.Office2007
+        Me.TabGroupPanel1.Controls.Add(Me.PanelEx1)
+        Me.TabGroupPanel1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.TabGroupPanel1.Location = New System.Drawing.Point(0, 90)
+        Me.TabGroupPanel1.Name = "TabGroupPanel1"
+        Me.TabGroupPanel1.Padding = New System.Windows.Forms.Padding(6, 22, 6, 6)
+        Me.TabGroupPanel1.Size = New System.Drawing.Size(904, 126)
+        Me.TabGroupPanel1.TabIndex = 3
+        Me.TabGroupPanel1.Text = "Message file and attachment"
+        '
+        'PanelEx1
+        '
+        Me.PanelEx1.CanvasColor = System.Drawing.SystemColors.Control
+        Me.PanelEx1.ColorSchemeStyle = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
+        Me.PanelEx1.Controls.Add(Me.txtFilePath)
+        Me.PanelEx1.Controls.Add(Me.AttachmentSelector)
+        Me.PanelEx1.Controls.Add(Me._homeButton)
+        Me.PanelEx1.Controls.Add(Me._homeSecondButton)
+        Me.PanelEx1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.PanelEx1.Location = New System.Drawing.Point(6, 22)
+        Me.PanelEx1.Name = "PanelEx1"
+        Me.PanelEx1.Size = New System.Drawing.Size(892, 98)
+        Me.PanelEx1.TabIndex = 0
+        '
+        'txtFilePath
+        '
+        Me.txtFilePath.Border.Class = "TextBoxBorder"
+        Me.txtFilePath.Location = New System.Drawing.Point(12, 14)
+        Me.txtFilePath.Name = "txtFilePath"
+        Me.txtFilePath.Size = New System.Drawing.Size(430, 22)
+        Me.txtFilePath.TabIndex = 0
+        '
+        'AttachmentSelector
+        '
+        Me.AttachmentSelector.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.AttachmentSelector.Location = New System.Drawing.Point(452, 14)
+        Me.AttachmentSelector.Name = "AttachmentSelector"
+        Me.AttachmentSelector.Size = New System.Drawing.Size(220, 22)
+        Me.AttachmentSelector.TabIndex = 1
+        '
+        '_homeButton
+        '
+        Me._homeButton.ColorTable = DevComponents.DotNetBar.eButtonColor.BlueWithBackground
+        Me._homeButton.Location = New System.Drawing.Point(682, 12)
+        Me._homeButton.Name = "_homeButton"
+        Me._homeButton.Size = New System.Drawing.Size(90, 26)
+        Me._homeButton.TabIndex = 2
+        Me._homeButton.Text = "Open"
+        '
+        '_homeSecondButton
+        '
+        Me._homeSecondButton.ColorTable = DevComponents.DotNetBar.eButtonColor.BlueWithBackground
+        Me._homeSecondButton.Location = New System.Drawing.Point(782, 12)
+        Me._homeSecondButton.Name = "_homeSecondButton"
+        Me._homeSecondButton.Size = New System.Drawing.Size(104, 26)
+        Me._homeSecondButton.TabIndex = 3
+        Me._homeSecondButton.Text = "Program Folder"
+        '
+        'PanelEx2
+        '
+        Me.PanelEx2.CanvasColor = System.Drawing.SystemColors.Control
+        Me.PanelEx2.ColorSchemeStyle = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
+        Me.PanelEx2.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.PanelEx2.Location = New System.Drawing.Point(0, 216)
+        Me.PanelEx2.Name = "PanelEx2"
+        Me.PanelEx2.Size = New System.Drawing.Size(904, 24)
+        Me.PanelEx2.TabIndex = 4
+        '
+        'MainForm
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(904, 240)
+        Me.Controls.Add(Me.TabGroupPanel1)
+        Me.Controls.Add(Me.PanelEx2)
+        Me.Controls.Add(Me._viewRibbonBar)
+        Me.Controls.Add(Me._toolBar)
+        Me.Controls.Add(Me._homeRibbonBar)
+        Me.EnableGlass = False
+        Me.MinimumSize = New System.Drawing.Size(920, 279)
+        Me.Name = "MainForm"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Email Director"
+        Me.TabGroupPanel1.ResumeLayout(False)
+        Me.PanelEx1.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
@@ -22,14 +287,14 @@ Partial Public Class MainForm
     Private _components As System.ComponentModel.IContainer
 
     Private _homeExpandPanel As DevComponents.DotNetBar.ExpandablePanel
-    Private _homePanel As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents PanelEx1 As DevComponents.DotNetBar.PanelEx
     Private _homeRibbonBar As DevComponents.DotNetBar.RibbonBar
     Private _homeButton As DevComponents.DotNetBar.ButtonX
     Private _homeSecondButton As DevComponents.DotNetBar.ButtonX
     Private _insertRibbonBar As DevComponents.DotNetBar.RibbonBar
     Private _layoutRibbonBar As DevComponents.DotNetBar.RibbonBar
     Private _viewRibbonBar As DevComponents.DotNetBar.RibbonBar
-    Private _footerPanel As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents PanelEx2 As DevComponents.DotNetBar.PanelEx
     Private _footerOkButton As DevComponents.DotNetBar.ButtonX
     Private _footerCancelButton As DevComponents.DotNetBar.ButtonX
     Private _footerApplyButton As DevComponents.DotNetBar.ButtonX
@@ -53,7 +318,7 @@ Partial Public Class MainForm
     Private _snapItem As DevComponents.DotNetBar.ButtonItem
     Private _previewItem As DevComponents.DotNetBar.ButtonItem
     Private _helpItem As DevComponents.DotNetBar.ButtonItem
-    Private _aboutItem As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents mnuConfirmationDialog As DevComponents.DotNetBar.ButtonItem
     Private _searchTextBox As DevComponents.DotNetBar.Controls.TextBoxX
     Private _searchLabel As DevComponents.DotNetBar.LabelX
     Private _fontLabel As DevComponents.DotNetBar.LabelX
@@ -129,6 +394,30 @@ Partial Public Class MainForm
     Private _flipVerticalItem As DevComponents.DotNetBar.ButtonItem
     Private _rotateItem As DevComponents.DotNetBar.ButtonItem
     Private _mirrorItem As DevComponents.DotNetBar.ButtonItem
+
+    Friend WithEvents TabGroupPanel1 As DevComponents.DotNetBar.Controls.GroupPanel
+    Friend WithEvents txtFilePath As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents AttachmentSelector As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend WithEvents Office2007BlackStyle As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents Office2007BlueStyle As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents Office2007SilverStyle As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents Office2010BlackStyle As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents Office2010BlueStyle As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents mnuComboItemsForm As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents mnuComboItemsForm2 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents mnuComboItemsForm3 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents mnuOptionsForm As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents mnuOptionsForm2 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents mnuBulkMailForm As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents mnuConfiguredMailForm As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents mnuEmailCheckForm As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents mnuMailServerTestForm As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents mnuBackupDialog As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents mnuClockTabsForm As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents mnuTreeSettingsForm As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents mnuRecordsForm As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents mnuImportForm As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents mnuImportProgressForm As DevComponents.DotNetBar.ButtonItem
 
     Friend StatusMessage As String
 End Class

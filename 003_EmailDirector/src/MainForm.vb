@@ -28,7 +28,7 @@ Partial Public Class MainForm
 
         Try
             If ProxyConfigurator.IsConfigurationRequired() Then
-                Using fmEdit As New ConfirmationDialog2
+                Using fmEdit As New ConfirmationDialog
                     fmEdit.StartPosition = FormStartPosition.CenterScreen
                     fmEdit.ShowDialog(Me)
                 End Using
@@ -43,11 +43,11 @@ Partial Public Class MainForm
             If String.IsNullOrWhiteSpace(txtFilePath.Text) Then
                 DevComponents.DotNetBar.ToastNotification.Show(Me.txtFilePath, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), DevComponents.DotNetBar.eToastPosition.MiddleCenter)
                 Exit Sub
-            ElseIf cboFiles.Items.Count = 0 Then
-                DevComponents.DotNetBar.ToastNotification.Show(Me.cboFiles, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), DevComponents.DotNetBar.eToastPosition.MiddleCenter)
+            ElseIf AttachmentSelector.Items.Count = 0 Then
+                DevComponents.DotNetBar.ToastNotification.Show(Me.AttachmentSelector, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), DevComponents.DotNetBar.eToastPosition.MiddleCenter)
                 Exit Sub
-            ElseIf cboFiles.SelectedIndex = -1 Then
-                DevComponents.DotNetBar.ToastNotification.Show(Me.cboFiles, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), DevComponents.DotNetBar.eToastPosition.MiddleCenter)
+            ElseIf AttachmentSelector.SelectedIndex = -1 Then
+                DevComponents.DotNetBar.ToastNotification.Show(Me.AttachmentSelector, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), DevComponents.DotNetBar.eToastPosition.MiddleCenter)
                 Exit Sub
             End If
 

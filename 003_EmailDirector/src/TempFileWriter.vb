@@ -2,18 +2,18 @@ Imports System.IO
 Imports MailBee.Mime
 
 ''' <summary>
-''' Writes the attachment chosen in the main window (cboFiles) of the message file it names (txtFilePath)
+''' Writes the attachment chosen in the main window (AttachmentSelector) of the message file it names (txtFilePath)
 ''' to a file of its own, for the program to open.
 ''' </summary>
 Friend Module TempFileWriter
 
     Friend Sub WriteFile(ByVal filePath As String, ByVal replaceIfExists As Boolean)
         If File.Exists(filePath) AndAlso Not replaceIfExists Then Return
-        Dim window As Object = AppContext.MainWindow
+        Dim window As MainForm = AppContext.MainWindow
         Using message As New MailMessage
             message.LoadMessage(window.txtFilePath.Text)
             For Each attachment As Attachment In message.Attachments
-                If attachment.Filename = window.cboFiles.Text Then
+                If attachment.Filename = window.AttachmentSelector.Text Then
                     File.WriteAllBytes(filePath, attachment.GetData())
                     Return
                 End If
