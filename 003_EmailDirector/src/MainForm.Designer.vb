@@ -4,6 +4,13 @@ Partial Public Class MainForm
 
     Public Sub New()
         InitializeComponent()
+        AddHandler Office2007BlackStyle.Click, AddressOf ApplyLightBlueTheme
+        AddHandler Office2007BlueStyle.Click, AddressOf ApplyDeepBlueTheme
+        AddHandler Office2007SilverStyle.Click, AddressOf ApplyBlackTheme
+        AddHandler Office2010BlackStyle.Click, AddressOf ApplySilverTheme
+        AddHandler Office2010BlueStyle.Click, AddressOf ApplyDefaultTheme
+        AddHandler _homeButton.Click, AddressOf OpenAttachment
+        AddHandler _homeSecondButton.Click, AddressOf OpenAppFolder
     End Sub
 
     'NOTE: The following procedure is required by the Windows Form Designer

@@ -78,4 +78,27 @@ Partial Public Class MainForm
             DevComponents.DotNetBar.Controls.DesktopAlert.Show("" & ex.Message, symbol.ToString(), eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), DevComponents.DotNetBar.Controls.eAlertPosition.BottomLeft, 3, 1L, AddressOf AppState.OnAlertClick)
         End Try
     End Sub
+
+    Private Sub LoadAttachments(sender As Object, e As System.EventArgs) Handles MyBase.Load
+        Try
+            Using connection As New Data.OleDb.OleDbConnection(AppState.ReportFooter)
+                connection.Open()
+                Using command As New Data.OleDb.OleDbCommand("SELECT AttachmentName FROM tblAttachments", connection)
+                    Using reader = command.ExecuteReader()
+                        While reader.Read()
+                            AttachmentSelector.Items.Add(reader("AttachmentName").ToString())
+                        End While
+                    End Using
+                End Using
+            End Using
+        Catch ex As Exception
+            MessageBoxEx.Show(Me, ex.Message, "Attachments", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
+    End Sub
+
+    Private Sub mnuConfirmationDialog_Click(sender As Object, e As System.EventArgs) Handles mnuConfirmationDialog.Click
+        Using fmAbout As New ConfirmationDialog
+            fmAbout.ShowDialog(Me)
+        End Using
+    End Sub
 End Class
