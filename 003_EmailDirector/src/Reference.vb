@@ -368,7 +368,7 @@ End Class
 <System.ComponentModel.DesignerCategory("code"), _
  System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0"), _
  System.Diagnostics.DebuggerStepThrough()> _
-Public Class ResponseInfoCompletedEventArgs
+Public Class FaxStatusXmlCompletedEventArgs
     Inherits System.ComponentModel.AsyncCompletedEventArgs
 
     Private results() As Object
@@ -419,7 +419,7 @@ End Class
 <System.ComponentModel.DesignerCategory("code"), _
  System.Diagnostics.DebuggerStepThrough(), _
  System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")> _
-Public Class LongValueCompletedEventArgs
+Public Class SendCharFaxCompletedEventArgs
     Inherits System.ComponentModel.AsyncCompletedEventArgs
 
     Private results() As Object
@@ -439,12 +439,12 @@ Public Class LongValueCompletedEventArgs
 End Class
 
 ''' <summary>
-''' Same shape as LongValue, kept as a separate type for its own call.
+''' Same shape as SendCharFax, kept as a separate type for its own call.
 ''' </summary>
 <System.Diagnostics.DebuggerStepThrough(), _
  System.ComponentModel.DesignerCategory("code"), _
  System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")> _
-Public Class LongValue2CompletedEventArgs
+Public Class SendfaxCompletedEventArgs
     Inherits System.ComponentModel.AsyncCompletedEventArgs
 
     Private results() As Object
@@ -468,7 +468,7 @@ End Class
 <System.ComponentModel.DesignerCategory("code"), _
  System.Diagnostics.DebuggerStepThrough(), _
  System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0")> _
-Public Class IntValueCompletedEventArgs
+Public Class CancelFaxCompletedEventArgs
     Inherits System.ComponentModel.AsyncCompletedEventArgs
 
     Private results() As Object
@@ -487,12 +487,12 @@ Public Class IntValueCompletedEventArgs
 End Class
 
 ''' <summary>
-''' Same shape as IntValue, kept as a separate type for its own call.
+''' Same shape as CancelFax, kept as a separate type for its own call.
 ''' </summary>
 <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0"), _
  System.Diagnostics.DebuggerStepThrough(), _
  System.ComponentModel.DesignerCategory("code")> _
-Public Class IntValue2CompletedEventArgs
+Public Class CancelBatchCompletedEventArgs
     Inherits System.ComponentModel.AsyncCompletedEventArgs
 
     Private results() As Object
@@ -511,7 +511,7 @@ Public Class IntValue2CompletedEventArgs
 End Class
 
 ''' <summary>
-''' Same shape as LongValue, kept as a separate type for its own call.
+''' Same shape as SendCharFax, kept as a separate type for its own call.
 ''' </summary>
 <System.Diagnostics.DebuggerStepThrough(), _
  System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0"), _
@@ -530,6 +530,133 @@ Public Class LongValue3CompletedEventArgs
         Get
             Me.RaiseExceptionIfNecessary()
             Return CType(Me.results(0), Long)
+        End Get
+    End Property
+End Class
+
+''' <summary>
+''' Result of the asynchronous SendfaxEx_2 call: the new transaction ID in slot 0.
+''' </summary>
+<System.Diagnostics.DebuggerStepThrough(), _
+ System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0"), _
+ System.ComponentModel.DesignerCategory("code")> _
+Public Class LongResultCompletedEventArgs
+    Inherits System.ComponentModel.AsyncCompletedEventArgs
+
+    Private results() As Object
+
+    Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+        MyBase.New(exception, cancelled, userState)
+        Me.results = results
+    End Sub
+
+    Public ReadOnly Property Value() As Long
+        Get
+            Me.RaiseExceptionIfNecessary()
+            Return CType(Me.results(0), Long)
+        End Get
+    End Property
+End Class
+
+''' <summary>
+''' Same shape as LongResult, for the ResendBroadcastFax call.
+''' </summary>
+<System.Diagnostics.DebuggerStepThrough(), _
+ System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0"), _
+ System.ComponentModel.DesignerCategory("code")> _
+Public Class SecondLongResultCompletedEventArgs
+    Inherits System.ComponentModel.AsyncCompletedEventArgs
+
+    Private results() As Object
+
+    Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+        MyBase.New(exception, cancelled, userState)
+        Me.results = results
+    End Sub
+
+    Public ReadOnly Property Value() As Long
+        Get
+            Me.RaiseExceptionIfNecessary()
+            Return CType(Me.results(0), Long)
+        End Get
+    End Property
+End Class
+
+''' <summary>
+''' Same shape as LongResult, for the ReSendFax call.
+''' </summary>
+<System.Diagnostics.DebuggerStepThrough(), _
+ System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0"), _
+ System.ComponentModel.DesignerCategory("code")> _
+Public Class ThirdLongResultCompletedEventArgs
+    Inherits System.ComponentModel.AsyncCompletedEventArgs
+
+    Private results() As Object
+
+    Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+        MyBase.New(exception, cancelled, userState)
+        Me.results = results
+    End Sub
+
+    Public ReadOnly Property Value() As Long
+        Get
+            Me.RaiseExceptionIfNecessary()
+            Return CType(Me.results(0), Long)
+        End Get
+    End Property
+End Class
+
+''' <summary>
+''' Result of the asynchronous GetFaxImage call: the result code in slot 0 and the image in slot 1.
+''' </summary>
+<System.Diagnostics.DebuggerStepThrough(), _
+ System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0"), _
+ System.ComponentModel.DesignerCategory("code")> _
+Public Class LongAndBytesCompletedEventArgs
+    Inherits System.ComponentModel.AsyncCompletedEventArgs
+
+    Private results() As Object
+
+    Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+        MyBase.New(exception, cancelled, userState)
+        Me.results = results
+    End Sub
+
+    Public ReadOnly Property Value() As Long
+        Get
+            Me.RaiseExceptionIfNecessary()
+            Return CType(Me.results(0), Long)
+        End Get
+    End Property
+
+    Public ReadOnly Property Image() As Byte()
+        Get
+            Me.RaiseExceptionIfNecessary()
+            Return CType(Me.results(1), Byte())
+        End Get
+    End Property
+End Class
+
+''' <summary>
+''' Result of the asynchronous HideFax call: the result code in slot 0.
+''' </summary>
+<System.Diagnostics.DebuggerStepThrough(), _
+ System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0"), _
+ System.ComponentModel.DesignerCategory("code")> _
+Public Class HideFaxCompletedEventArgs
+    Inherits System.ComponentModel.AsyncCompletedEventArgs
+
+    Private results() As Object
+
+    Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+        MyBase.New(exception, cancelled, userState)
+        Me.results = results
+    End Sub
+
+    Public ReadOnly Property Value() As Integer
+        Get
+            Me.RaiseExceptionIfNecessary()
+            Return CType(Me.results(0), Integer)
         End Get
     End Property
 End Class

@@ -18,16 +18,6 @@ Namespace interfax
 
         Private _faxStatusAsyncCallback As System.Threading.SendOrPostCallback
 
-        Private _faxQuery2Completed As FaxQuery2CompletedEventHandler
-
-        Private _faxQuery3Completed As FaxQuery3CompletedEventHandler
-
-        Private _faxQuery4Completed As FaxQuery4CompletedEventHandler
-
-        Private _faxQueryAsyncCompleted As FaxQueryCompletedEventHandler
-
-        Private _faxStatusAsyncCompleted As FaxStatusCompletedEventHandler
-
         Public Overloads Sub FaxQuery2Async(ByVal Username As String, ByVal Password As String, ByVal QueryForm As QueryForm, ByVal QueryControl As QueryControl)
             Me.FaxQuery2Async(Username, Password, QueryForm, QueryControl, Nothing)
         End Sub
@@ -40,9 +30,9 @@ Namespace interfax
         End Sub
 
         Private Sub OnFaxQuery2Completed(ByVal arg As Object)
-            If (Not (Me._faxQuery2Completed) Is Nothing) Then
+            If (Not (Me.FaxQuery2CompletedEvent) Is Nothing) Then
                 Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg, System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                Dim handler As FaxQuery2CompletedEventHandler = Me._faxQuery2Completed
+                Dim handler As FaxQuery2CompletedEventHandler = Me.FaxQuery2CompletedEvent
                 If handler IsNot Nothing Then
                     handler.Invoke(Me, New FaxQueryCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
                 End If
@@ -67,9 +57,9 @@ Namespace interfax
         End Sub
 
         Private Sub OnFaxQuery3Completed(ByVal arg As Object)
-            If (Not (Me._faxQuery3Completed) Is Nothing) Then
+            If (Not (Me.FaxQuery3CompletedEvent) Is Nothing) Then
                 Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg, System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                Dim handler As FaxQuery3CompletedEventHandler = Me._faxQuery3Completed
+                Dim handler As FaxQuery3CompletedEventHandler = Me.FaxQuery3CompletedEvent
                 If handler IsNot Nothing Then
                     handler.Invoke(Me, New FaxQueryResult3CompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
                 End If
@@ -94,9 +84,9 @@ Namespace interfax
         End Sub
 
         Private Sub OnFaxQuery4Completed(ByVal arg As Object)
-            If (Not (Me._faxQuery4Completed) Is Nothing) Then
+            If (Not (Me.FaxQuery4CompletedEvent) Is Nothing) Then
                 Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg, System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                Dim handler As FaxQuery4CompletedEventHandler = Me._faxQuery4Completed
+                Dim handler As FaxQuery4CompletedEventHandler = Me.FaxQuery4CompletedEvent
                 If handler IsNot Nothing Then
                     handler.Invoke(Me, New FaxQuery3CompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
                 End If
@@ -122,9 +112,9 @@ Namespace interfax
         End Sub
 
         Private Sub OnFaxQueryAsyncCompleted(ByVal arg As Object)
-            If (Not (Me._faxQueryAsyncCompleted) Is Nothing) Then
+            If (Not (Me.FaxQueryCompletedEvent) Is Nothing) Then
                 Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg, System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                Dim handler As FaxQueryCompletedEventHandler = Me._faxQueryAsyncCompleted
+                Dim handler As FaxQueryCompletedEventHandler = Me.FaxQueryCompletedEvent
                 If handler IsNot Nothing Then
                     handler.Invoke(Me, New FaxItemExPageInfoCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
                 End If
@@ -152,9 +142,9 @@ Namespace interfax
         End Sub
 
         Private Sub OnFaxStatusAsyncCompleted(ByVal arg As Object)
-            If (Not (Me._faxStatusAsyncCompleted) Is Nothing) Then
+            If (Not (Me.FaxStatusCompletedEvent) Is Nothing) Then
                 Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg, System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                Dim handler As FaxStatusCompletedEventHandler = Me._faxStatusAsyncCompleted
+                Dim handler As FaxStatusCompletedEventHandler = Me.FaxStatusCompletedEvent
                 If handler IsNot Nothing Then
                     handler.Invoke(Me, New FaxItemPageCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
                 End If

@@ -20,16 +20,6 @@ Namespace interfax
 
         Private _onOperationCompleted18 As System.Threading.SendOrPostCallback
 
-        Private _faxStatusXMLCompletedHandler As FaxStatusXMLCompletedEventHandler
-
-        Private _sendCharFaxCompleted As SendCharFaxCompletedEventHandler
-
-        Private _sendFaxCompletedHandler As SendFaxCompletedEventHandler
-
-        Private _cancelFaxCompleted As CancelFaxCompletedEventHandler
-
-        Private _cancelBatchCompleted As CancelBatchCompletedEventHandler
-
         Public Overloads Sub FaxStatusXMLAsync(ByVal Username As String, ByVal Password As String, ByVal TransactionID As Integer, ByVal CustomerTransactionID As Integer, ByVal ErrorCode As Integer, ByVal Status As Integer, ByVal PageCount As Integer, ByVal userState As Object)
             If (Me._faxStatusXmlCompletedCallback Is Nothing) Then
                 Me._faxStatusXmlCompletedCallback = AddressOf Me.OnFaxStatusXmlCompleted
@@ -38,9 +28,9 @@ Namespace interfax
         End Sub
 
         Private Sub OnFaxStatusXmlCompleted(ByVal arg As Object)
-            If (Not (Me._faxStatusXMLCompletedHandler) Is Nothing) Then
+            If (Not (Me.FaxStatusXMLCompletedEvent) Is Nothing) Then
                 Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg, System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                Dim handler As FaxStatusXMLCompletedEventHandler = Me._faxStatusXMLCompletedHandler
+                Dim handler As FaxStatusXMLCompletedEventHandler = Me.FaxStatusXMLCompletedEvent
                 If (Not (handler) Is Nothing) Then
                     handler.Invoke(Me, New FaxStatusXmlCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
                 End If
@@ -69,9 +59,9 @@ Namespace interfax
         End Sub
 
         Private Sub OnSendCharFaxCompleted(ByVal arg As Object)
-            If (Not (Me._sendCharFaxCompleted) Is Nothing) Then
+            If (Not (Me.SendCharFaxCompletedEvent) Is Nothing) Then
                 Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg, System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                Dim handler As SendCharFaxCompletedEventHandler = Me._sendCharFaxCompleted
+                Dim handler As SendCharFaxCompletedEventHandler = Me.SendCharFaxCompletedEvent
                 If (Not (handler) Is Nothing) Then
                     handler.Invoke(Me, New SendCharFaxCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
                 End If
@@ -100,9 +90,9 @@ Namespace interfax
         End Sub
 
         Private Sub OnSendfaxCompleted(ByVal arg As Object)
-            If (Not (Me._sendFaxCompletedHandler) Is Nothing) Then
+            If (Not (Me.SendfaxCompletedEvent) Is Nothing) Then
                 Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg, System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                Dim handler As SendFaxCompletedEventHandler = Me._sendFaxCompletedHandler
+                Dim handler As SendFaxCompletedEventHandler = Me.SendfaxCompletedEvent
                 If (Not (handler) Is Nothing) Then
                     handler.Invoke(Me, New SendfaxCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
                 End If
@@ -131,9 +121,9 @@ Namespace interfax
         End Sub
 
         Private Sub OnCancelFaxCompleted(ByVal arg As Object)
-            If (Not (Me._cancelFaxCompleted) Is Nothing) Then
+            If (Not (Me.CancelFaxCompletedEvent) Is Nothing) Then
                 Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg, System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                Dim handler As CancelFaxCompletedEventHandler = Me._cancelFaxCompleted
+                Dim handler As CancelFaxCompletedEventHandler = Me.CancelFaxCompletedEvent
                 If (Not (handler) Is Nothing) Then
                     handler.Invoke(Me, New CancelFaxCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
                 End If
@@ -162,9 +152,9 @@ Namespace interfax
         End Sub
 
         Private Sub OnCancelBatchCompleted(ByVal arg As Object)
-            If (Not (Me._cancelBatchCompleted) Is Nothing) Then
+            If (Not (Me.CancelBatchCompletedEvent) Is Nothing) Then
                 Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg, System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                Dim handler As CancelBatchCompletedEventHandler = Me._cancelBatchCompleted
+                Dim handler As CancelBatchCompletedEventHandler = Me.CancelBatchCompletedEvent
                 If (Not (handler) Is Nothing) Then
                     handler.Invoke(Me, New CancelBatchCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
                 End If

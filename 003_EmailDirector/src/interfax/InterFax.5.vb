@@ -18,20 +18,10 @@ Namespace interfax
 
         Private _hideFaxCallback As System.Threading.SendOrPostCallback
 
-        Private _hideFaxCompleted2 As OperationCompletedEventHandler1
-
-        Private _sendfaxEx2Completed As OperationCompletedEventHandler2
-
-        Private _resendBroadcastFaxCompleted As OperationCompletedEventHandler3
-
-        Private _reSendFaxCompleted As OperationCompletedEventHandler4
-
-        Private _getFaxImageCompleted As OperationCompletedEventHandler5
-
         Private Sub OnHideFaxCompleted(ByVal state As Object)
-            If (Not (Me._hideFaxCompleted2) Is Nothing) Then
+            If (Not (Me.SendfaxExCompletedEvent) Is Nothing) Then
                 Dim eventArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(state, System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                Dim handler As OperationCompletedEventHandler1 = Me._hideFaxCompleted2
+                Dim handler As OperationCompletedEventHandler1 = Me.SendfaxExCompletedEvent
                 If (Not (handler) Is Nothing) Then
                     handler.Invoke(Me, New LongValue3CompletedEventArgs(eventArgs.Results, eventArgs.Error, eventArgs.Cancelled, eventArgs.UserState))
                 End If
@@ -59,9 +49,9 @@ Namespace interfax
         End Sub
 
         Private Sub OnSendfaxEx2Completed(ByVal state As Object)
-            If (Not (Me._sendfaxEx2Completed) Is Nothing) Then
+            If (Not (Me.SendfaxEx_2CompletedEvent) Is Nothing) Then
                 Dim eventArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(state, System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                Dim handler As OperationCompletedEventHandler2 = Me._sendfaxEx2Completed
+                Dim handler As OperationCompletedEventHandler2 = Me.SendfaxEx_2CompletedEvent
                 If (Not (handler) Is Nothing) Then
                     handler.Invoke(Me, New LongResultCompletedEventArgs(eventArgs.Results, eventArgs.Error, eventArgs.Cancelled, eventArgs.UserState))
                 End If
@@ -89,9 +79,9 @@ Namespace interfax
         End Sub
 
         Private Sub OnResendBroadcastFaxCompleted(ByVal state As Object)
-            If (Not (Me._resendBroadcastFaxCompleted) Is Nothing) Then
+            If (Not (Me.ResendBroadcastFaxCompletedEvent) Is Nothing) Then
                 Dim eventArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(state, System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                Dim handler As OperationCompletedEventHandler3 = Me._resendBroadcastFaxCompleted
+                Dim handler As OperationCompletedEventHandler3 = Me.ResendBroadcastFaxCompletedEvent
                 If (Not (handler) Is Nothing) Then
                     handler.Invoke(Me, New SecondLongResultCompletedEventArgs(eventArgs.Results, eventArgs.Error, eventArgs.Cancelled, eventArgs.UserState))
                 End If
@@ -119,9 +109,9 @@ Namespace interfax
         End Sub
 
         Private Sub OnReSendFaxCompleted(ByVal state As Object)
-            If (Not (Me._reSendFaxCompleted) Is Nothing) Then
+            If (Not (Me.ReSendFaxCompletedEvent) Is Nothing) Then
                 Dim eventArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(state, System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                Dim handler As OperationCompletedEventHandler4 = Me._reSendFaxCompleted
+                Dim handler As OperationCompletedEventHandler4 = Me.ReSendFaxCompletedEvent
                 If (Not (handler) Is Nothing) Then
                     handler.Invoke(Me, New ThirdLongResultCompletedEventArgs(eventArgs.Results, eventArgs.Error, eventArgs.Cancelled, eventArgs.UserState))
                 End If
@@ -150,9 +140,9 @@ Namespace interfax
         End Sub
 
         Private Sub OnGetFaxImageCompleted(ByVal state As Object)
-            If (Not (Me._getFaxImageCompleted) Is Nothing) Then
+            If (Not (Me.GetFaxImageCompletedEvent) Is Nothing) Then
                 Dim eventArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(state, System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                Dim handler As OperationCompletedEventHandler5 = Me._getFaxImageCompleted
+                Dim handler As OperationCompletedEventHandler5 = Me.GetFaxImageCompletedEvent
                 If (Not (handler) Is Nothing) Then
                     handler.Invoke(Me, New LongAndBytesCompletedEventArgs(eventArgs.Results, eventArgs.Error, eventArgs.Cancelled, eventArgs.UserState))
                 End If
@@ -177,6 +167,13 @@ Namespace interfax
                 Me._hideFaxCallback = AddressOf Me.i
             End If
             Me.InvokeAsync("HideFax", New Object() {Username, Password, TransactionID}, Me._hideFaxCallback, userState)
+        End Sub
+
+        Private Sub i(ByVal arg As Object)
+            If (Not (Me.HideFaxCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg, System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent HideFaxCompleted(Me, New HideFaxCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
         End Sub
 
     End Class

@@ -81,12 +81,11 @@ Namespace interfax
 
         Private useDefaultCredentialsSetExplicitly As Boolean
 
-        <System.NonSerialized()>  _
         Friend _cachedUrl As String
 
         Public Sub New()
             MyBase.New
-            Me.Url = UrlResolver.o("", 5)
+            Me.Url = TextLookup.GetText("", 5)
             If (Me.IsLocalFileSystemWebService(Me.Url) = true) Then
                 Me.UseDefaultCredentials = true
                 Me.useDefaultCredentialsSetExplicitly = false
@@ -118,6 +117,11 @@ Namespace interfax
                 Me.useDefaultCredentialsSetExplicitly = true
             End Set
         End Property
+
+        Private Function IsLocalFileSystemWebService(ByVal url As String) As Boolean
+            Dim wsUri As System.Uri = Nothing
+            Return System.Uri.TryCreate(url, System.UriKind.Absolute, wsUri) AndAlso wsUri.IsLoopback AndAlso (wsUri.Port >= 1024)
+        End Function
 
         Public Event ValidateAllowedSenderCompleted As ValidateAllowedSenderCompletedEventHandler
 

@@ -18,16 +18,6 @@ Namespace interfax
 
         Private _faxStatusExOperationCompleted As System.Threading.SendOrPostCallback
 
-        Private _getPPCardDetailsCompletedHandler As GetPPCardDetailsCompletedEventHandler
-
-        Private _getPPCardTransactionsCompletedHandler As GetPPCardTransactionsCompletedEventHandler
-
-        Private _getPPCardTransactions2CompletedHandler As GetPPCardTransactions2CompletedEventHandler
-
-        Private _getPPCardTransactionsAsByteArrayCompletedHandler As GetPPCardTransactionsAsByteArrayCompletedEventHandler
-
-        Private _faxStatusExCompletedHandler As FaxStatusExCompletedEventHandler
-
         <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://www.interfax.cc/GetPPCardDetails", RequestNamespace:="http://www.interfax.cc", ResponseNamespace:="http://www.interfax.cc", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)> _
         Public Function GetPPCardDetails(ByVal Username As String, ByVal Password As String, ByVal PPCardID As Integer) As PPCardResult
             Dim results() As Object = Me.Invoke("GetPPCardDetails", New Object() {Username, Password, PPCardID})
@@ -46,9 +36,9 @@ Namespace interfax
         End Sub
 
         Private Sub OnGetPPCardDetailsCompleted(ByVal arg As Object)
-            If (Not (Me._getPPCardDetailsCompletedHandler) Is Nothing) Then
+            If (Not (Me.GetPPCardDetailsCompletedEvent) Is Nothing) Then
                 Dim actualArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg, System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                Me._getPPCardDetailsCompletedHandler(Me, New PPCardCompletedEventArgs(actualArgs.Results, actualArgs.Error, actualArgs.Cancelled, actualArgs.UserState))
+                Me.GetPPCardDetailsCompletedEvent(Me, New PPCardCompletedEventArgs(actualArgs.Results, actualArgs.Error, actualArgs.Cancelled, actualArgs.UserState))
             End If
         End Sub
 
@@ -70,9 +60,9 @@ Namespace interfax
         End Sub
 
         Private Sub OnGetPPCardTransactionsCompleted(ByVal arg As Object)
-            If (Not (Me._getPPCardTransactionsCompletedHandler) Is Nothing) Then
+            If (Not (Me.GetPPCardTransactionsCompletedEvent) Is Nothing) Then
                 Dim actualArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg, System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                Me._getPPCardTransactionsCompletedHandler(Me, New PPCardTransactionsCompletedEventArgs(actualArgs.Results, actualArgs.Error, actualArgs.Cancelled, actualArgs.UserState))
+                Me.GetPPCardTransactionsCompletedEvent(Me, New PPCardTransactionsCompletedEventArgs(actualArgs.Results, actualArgs.Error, actualArgs.Cancelled, actualArgs.UserState))
             End If
         End Sub
 
@@ -94,9 +84,9 @@ Namespace interfax
         End Sub
 
         Private Sub OnGetPPCardTransactions2Completed(ByVal arg As Object)
-            If (Not (Me._getPPCardTransactions2CompletedHandler) Is Nothing) Then
+            If (Not (Me.GetPPCardTransactions_2CompletedEvent) Is Nothing) Then
                 Dim actualArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg, System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                Me._getPPCardTransactions2CompletedHandler(Me, New PPCardTransactionsItemCompletedEventArgs(actualArgs.Results, actualArgs.Error, actualArgs.Cancelled, actualArgs.UserState))
+                Me.GetPPCardTransactions_2CompletedEvent(Me, New PPCardTransactionsItemCompletedEventArgs(actualArgs.Results, actualArgs.Error, actualArgs.Cancelled, actualArgs.UserState))
             End If
         End Sub
 
@@ -118,9 +108,9 @@ Namespace interfax
         End Sub
 
         Private Sub OnGetPPCardTransactionsAsByteArrayCompleted(ByVal arg As Object)
-            If (Not (Me._getPPCardTransactionsAsByteArrayCompletedHandler) Is Nothing) Then
+            If (Not (Me.GetPPCardTransactionsAsByteArrayCompletedEvent) Is Nothing) Then
                 Dim actualArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg, System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                Me._getPPCardTransactionsAsByteArrayCompletedHandler(Me, New PPCardTransactionsByteArrayCompletedEventArgs(actualArgs.Results, actualArgs.Error, actualArgs.Cancelled, actualArgs.UserState))
+                Me.GetPPCardTransactionsAsByteArrayCompletedEvent(Me, New PPCardTransactionsByteArrayCompletedEventArgs(actualArgs.Results, actualArgs.Error, actualArgs.Cancelled, actualArgs.UserState))
             End If
         End Sub
 
@@ -145,9 +135,9 @@ Namespace interfax
         End Sub
 
         Private Sub OnFaxStatusExCompleted(ByVal arg As Object)
-            If (Not (Me._faxStatusExCompletedHandler) Is Nothing) Then
+            If (Not (Me.FaxStatusExCompletedEvent) Is Nothing) Then
                 Dim actualArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg, System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                Me._faxStatusExCompletedHandler(Me, New FaxItemExPageCompletedEventArgs(actualArgs.Results, actualArgs.Error, actualArgs.Cancelled, actualArgs.UserState))
+                Me.FaxStatusExCompletedEvent(Me, New FaxItemExPageCompletedEventArgs(actualArgs.Results, actualArgs.Error, actualArgs.Cancelled, actualArgs.UserState))
             End If
         End Sub
 
