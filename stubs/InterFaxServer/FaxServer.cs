@@ -39,7 +39,7 @@ namespace InterFaxServer
         public void Start()
         {
             listener.Start();
-            new Thread(() => { while (listener.IsListening) try { Answer(listener.GetContext()); } catch (Exception) { } }) { IsBackground = true }.Start();
+            listener.BeginGetContext(Next, null);
         }
 
         public void Dispose() => listener.Close();
@@ -55,6 +55,11 @@ namespace InterFaxServer
             }
         }
 
+        void Next(IAsyncResult call)
+        {
+            try { var ctx = listener.EndGetContext(call); listener.BeginGetContext(Next, null); Answer(ctx); } catch (Exception) { }
+        }
+
         void Answer(HttpListenerContext ctx)
         {
             XElement reply;
@@ -68,6 +73,7 @@ namespace InterFaxServer
                 ctx.Response.StatusCode = 500;
                 reply = new XElement(XName.Get("Fault", SoapNs), new XElement("faultcode", "soap:Client"), new XElement("faultstring", e.Message));
             }
+            ctx.Response.KeepAlive = false;
             ctx.Response.ContentType = "text/xml; charset=utf-8";
             using (var w = XmlWriter.Create(ctx.Response.OutputStream, new XmlWriterSettings { CheckCharacters = false }))
                 new XElement(XName.Get("Envelope", SoapNs), new XAttribute(XNamespace.Xmlns + "soap", SoapNs), new XElement(XName.Get("Body", SoapNs), reply)).WriteTo(w);
