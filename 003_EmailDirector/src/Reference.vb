@@ -535,27 +535,17 @@ Public Class LongValue3CompletedEventArgs
 End Class
 
 ''' <summary>
-''' Result of the asynchronous SendfaxEx_2 call: the new transaction ID in slot 0.
+''' Result of the asynchronous SendfaxEx_2 call: the new transaction ID, read as in SendfaxEx.
 ''' </summary>
 <System.Diagnostics.DebuggerStepThrough(), _
  System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0"), _
  System.ComponentModel.DesignerCategory("code")> _
 Public Class LongResultCompletedEventArgs
-    Inherits System.ComponentModel.AsyncCompletedEventArgs
-
-    Private results() As Object
+    Inherits LongValue3CompletedEventArgs
 
     Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
-        MyBase.New(exception, cancelled, userState)
-        Me.results = results
+        MyBase.New(results, exception, cancelled, userState)
     End Sub
-
-    Public ReadOnly Property Value() As Long
-        Get
-            Me.RaiseExceptionIfNecessary()
-            Return CType(Me.results(0), Long)
-        End Get
-    End Property
 End Class
 
 ''' <summary>
@@ -565,21 +555,11 @@ End Class
  System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0"), _
  System.ComponentModel.DesignerCategory("code")> _
 Public Class SecondLongResultCompletedEventArgs
-    Inherits System.ComponentModel.AsyncCompletedEventArgs
-
-    Private results() As Object
+    Inherits LongValue3CompletedEventArgs
 
     Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
-        MyBase.New(exception, cancelled, userState)
-        Me.results = results
+        MyBase.New(results, exception, cancelled, userState)
     End Sub
-
-    Public ReadOnly Property Value() As Long
-        Get
-            Me.RaiseExceptionIfNecessary()
-            Return CType(Me.results(0), Long)
-        End Get
-    End Property
 End Class
 
 ''' <summary>
@@ -589,21 +569,11 @@ End Class
  System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0"), _
  System.ComponentModel.DesignerCategory("code")> _
 Public Class ThirdLongResultCompletedEventArgs
-    Inherits System.ComponentModel.AsyncCompletedEventArgs
-
-    Private results() As Object
+    Inherits LongValue3CompletedEventArgs
 
     Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
-        MyBase.New(exception, cancelled, userState)
-        Me.results = results
+        MyBase.New(results, exception, cancelled, userState)
     End Sub
-
-    Public ReadOnly Property Value() As Long
-        Get
-            Me.RaiseExceptionIfNecessary()
-            Return CType(Me.results(0), Long)
-        End Get
-    End Property
 End Class
 
 ''' <summary>
@@ -638,25 +608,15 @@ Public Class LongAndBytesCompletedEventArgs
 End Class
 
 ''' <summary>
-''' Result of the asynchronous HideFax call: the result code in slot 0.
+''' Result of the asynchronous HideFax call: the result code, read as in CancelFax.
 ''' </summary>
 <System.Diagnostics.DebuggerStepThrough(), _
  System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9037.0"), _
  System.ComponentModel.DesignerCategory("code")> _
 Public Class HideFaxCompletedEventArgs
-    Inherits System.ComponentModel.AsyncCompletedEventArgs
-
-    Private results() As Object
+    Inherits CancelFaxCompletedEventArgs
 
     Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
-        MyBase.New(exception, cancelled, userState)
-        Me.results = results
+        MyBase.New(results, exception, cancelled, userState)
     End Sub
-
-    Public ReadOnly Property Value() As Integer
-        Get
-            Me.RaiseExceptionIfNecessary()
-            Return CType(Me.results(0), Integer)
-        End Get
-    End Property
 End Class
