@@ -50,24 +50,24 @@ SaveToFolder:
 #End Region
         Catch ex As MailBeeTnefNotFoundException
             DesktopAlert.Show("Attachment (TND) is broken.", ChrW(&HF0F3).ToString, eSymbolSet.Awesome, Color.Empty,
-                              AppState.GetAlertColor(), eAlertPosition.TopRight, 3, 1L, AddressOf AppState.OnAlertClick)
+                              AppState.GetDesktopAlertColor(), eAlertPosition.TopRight, 3, 1L, AddressOf AppState.OnAlertClick)
         Catch ex As MailBeeTnefParsingException
             DesktopAlert.Show("No attachments found inside the TND Files", ChrW(&HF0F3).ToString, eSymbolSet.Awesome,
-                              Color.Empty, AppState.GetAlertColor(), eAlertPosition.TopRight, 3, 1L,
+                              Color.Empty, AppState.GetDesktopAlertColor(), eAlertPosition.TopRight, 3, 1L,
                               AddressOf AppState.OnAlertClick)
         Catch ex As MailBeeTnefException
             DesktopAlert.Show("No attachments found inside the TND Files. " & ex.Message, ChrW(&HF0F3).ToString,
                               eSymbolSet.Awesome,
                               Color.Empty,
-                              AppState.GetAlertColor(), eAlertPosition.TopRight, 3, 1L, AddressOf AppState.OnAlertClick)
+                              AppState.GetDesktopAlertColor(), eAlertPosition.TopRight, 3, 1L, AddressOf AppState.OnAlertClick)
         Catch ex As MailBeeIOException
             DesktopAlert.Show("No attachments found inside the TND Files. " & ex.Message, ChrW(&HF0F3).ToString,
                               eSymbolSet.Awesome,
                               Color.Empty,
-                              AppState.GetAlertColor(), eAlertPosition.TopRight, 3, 1L, AddressOf AppState.OnAlertClick)
+                              AppState.GetDesktopAlertColor(), eAlertPosition.TopRight, 3, 1L, AddressOf AppState.OnAlertClick)
         Catch ex As Exception
             DesktopAlert.Show("Attachment exception occured during save to disk." & ex.Message,
-                              ChrW(&HF0F3).ToString, eSymbolSet.Awesome, Color.Empty, AppState.GetAlertColor(),
+                              ChrW(&HF0F3).ToString, eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(),
                               eAlertPosition.TopRight, 3, 1L, AddressOf AppState.OnAlertClick)
         End Try
     End Sub
@@ -169,6 +169,87 @@ Friend Module AppState
         Catch
             Return False
         End Try
+    End Function
+
+    ''' <summary>
+    ''' The glow colour of the program's toasts.
+    ''' </summary>
+    Friend Function GetToastGlowColor() As eToastGlowColor
+        Return eToastGlowColor.Blue
+    End Function
+
+    ''' <summary>
+    ''' The colour of the program's desktop alerts.
+    ''' </summary>
+    Friend Function GetDesktopAlertColor() As eDesktopAlertColor
+        Return eDesktopAlertColor.Default
+    End Function
+
+    ''' <summary>
+    ''' Runs when a desktop alert is clicked: the alerts only tell, so a click does no more than close it.
+    ''' </summary>
+    Friend Sub OnAlertClick(ByVal alertId As Long)
+    End Sub
+
+    ''' <summary>
+    ''' Check whether the given file is in use, so that it cannot be written now.
+    ''' A file that is not there is not in use; lockError gives back the error that tells it is.
+    ''' </summary>
+    Friend Function IsFileLocked(ByVal filePath As String, ByRef lockError As Exception) As Boolean
+        If Not System.IO.File.Exists(filePath) Then Return False
+        Try
+            Using stream As New FileStream(filePath, FileMode.Open, FileAccess.ReadWrite, FileShare.None)
+                Return False
+            End Using
+        Catch ex As IOException
+            lockError = ex
+            Return True
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' A check box's state as the databases keep a Yes/No value (True = -1, False = 0).
+    ''' </summary>
+    Friend Function ToDbFlag(ByVal value As Boolean) As Integer
+        Return If(value, -1, 0)
+    End Function
+
+    ''' <summary>
+    ''' The time a run took, as hours:minutes:seconds.milliseconds.
+    ''' </summary>
+    Friend Function FormatElapsed(ByVal watch As Stopwatch) As String
+        Return watch.Elapsed.ToString("hh\:mm\:ss\.fff")
+    End Function
+
+    ''' <summary>
+    ''' Delete the given file when it is there.
+    ''' </summary>
+    Friend Sub DeleteFile(ByVal filePath As String)
+        If System.IO.File.Exists(filePath) Then System.IO.File.Delete(filePath)
+    End Sub
+
+    ''' <summary>
+    ''' The path a server certificate is saved to: the folder, the server's safe name and the extension.
+    ''' </summary>
+    Friend Function BuildCertificatePath(ByVal folder As String, ByVal safeName As String, ByVal extension As String) As String
+        Return Path.Combine(folder, safeName & extension)
+    End Function
+
+    ''' <summary>
+    ''' The connection string of a database in the data folder; a database that is not there yet is made from its template.
+    ''' </summary>
+    Friend Function OpenDatabase(ByVal fileName As String, ByVal template As Byte()) As String
+        Dim databasePath As String = Path.Combine(AppDataFolder, fileName)
+        Dim connectionString As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & databasePath
+        If Not System.IO.File.Exists(databasePath) Then
+            Using cn As New Data.OleDb.OleDbConnection(connectionString)
+                cn.Open()
+                Using cmd As New Data.OleDb.OleDbCommand(Encoding.UTF8.GetString(template), cn)
+                    cmd.ExecuteNonQuery()
+                End Using
+            End Using
+        End If
+        Return connectionString
     End Function
 
 #End Region

@@ -18,13 +18,13 @@ Module WindowsTweaks
             End If
 
             If OperationSystemName = "Windows 8" Then
-                DesktopAlert.Show("Operating System not supported", ChrW(&HF0F3), eSymbolSet.Awesome, Color.Empty, AppState.GenericAlertColor(), eAlertPosition.BottomRight, 3, 1L, AddressOf AppState.GenericAlertAction)
+                DesktopAlert.Show("Operating System not supported", ChrW(&HF0F3), eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), eAlertPosition.BottomRight, 3, 1L, AddressOf AppState.OnAlertClick)
                 Return
             ElseIf String.IsNullOrWhiteSpace(OperationSystemName) Then
-                DesktopAlert.Show("", ChrW(&HF0F3), eSymbolSet.Awesome, Color.Empty, AppState.GenericAlertColor(), eAlertPosition.BottomRight, 3, 1L, AddressOf AppState.GenericAlertAction)
+                DesktopAlert.Show("", ChrW(&HF0F3), eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), eAlertPosition.BottomRight, 3, 1L, AddressOf AppState.OnAlertClick)
             End If
         Catch ex As Exception
-            DesktopAlert.Show("" & ex.Message, ChrW(&HF0F3), eSymbolSet.Awesome, Color.Empty, AppState.GenericAlertColor(), eAlertPosition.BottomRight, 3, 1L, AddressOf AppState.GenericAlertAction)
+            DesktopAlert.Show("" & ex.Message, ChrW(&HF0F3), eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), eAlertPosition.BottomRight, 3, 1L, AddressOf AppState.OnAlertClick)
         End Try
 
         If Environment.OSVersion.Version.Major = 10 AndAlso Environment.OSVersion.Version.Build >= 22000 Then
@@ -46,14 +46,14 @@ Module WindowsTweaks
                         WriteWindowsRegistrySetting("", "UseVMCSP", False, Microsoft.Win32.RegistryValueKind.DWord)
                         WriteWindowsRegistrySetting("", "UseAuxCSP", True, Microsoft.Win32.RegistryValueKind.DWord)
                     Catch ex As Exception
-                        DesktopAlert.Show("Failed to write to Windows Registry", ChrW(&HF0F3), eSymbolSet.Awesome, Color.Empty, AppState.GenericAlertColor(), eAlertPosition.BottomRight, 3, 1L, AddressOf AppState.GenericAlertAction)
+                        DesktopAlert.Show("Failed to write to Windows Registry", ChrW(&HF0F3), eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), eAlertPosition.BottomRight, 3, 1L, AddressOf AppState.OnAlertClick)
                     End Try
                 Else
-                    DesktopAlert.Show("", ChrW(&HF0F3), eSymbolSet.Awesome, Color.Empty, AppState.GenericAlertColor(), eAlertPosition.BottomRight, 3, 1L, AddressOf AppState.GenericAlertAction)
+                    DesktopAlert.Show("", ChrW(&HF0F3), eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), eAlertPosition.BottomRight, 3, 1L, AddressOf AppState.OnAlertClick)
                 End If
             End If
         Catch ex As Exception
-            DesktopAlert.Show("" & ex.Message, ChrW(&HF0F3), eSymbolSet.Awesome, Color.Empty, AppState.GenericAlertColor(), eAlertPosition.BottomRight, 3, 1L, AddressOf AppState.GenericAlertAction)
+            DesktopAlert.Show("" & ex.Message, ChrW(&HF0F3), eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), eAlertPosition.BottomRight, 3, 1L, AddressOf AppState.OnAlertClick)
         End Try
 
     End Sub
@@ -73,18 +73,37 @@ Module WindowsTweaks
                         WriteWindowsRegistrySetting("", "", True, Microsoft.Win32.RegistryValueKind.DWord)
                         HasTweakBeenApplied = True
                     Catch ex As Exception
-                        DesktopAlert.Show("Failed to write to Windows Registry", ChrW(&HF0F3), eSymbolSet.Awesome, Color.Empty, AppState.GenericAlertColor(), eAlertPosition.BottomRight, 3, 1L, AddressOf AppState.GenericAlertAction)
+                        DesktopAlert.Show("Failed to write to Windows Registry", ChrW(&HF0F3), eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), eAlertPosition.BottomRight, 3, 1L, AddressOf AppState.OnAlertClick)
                     End Try
                 Else
-                    DesktopAlert.Show("", ChrW(&HF0F3), eSymbolSet.Awesome, Color.Empty, AppState.GenericAlertColor(), eAlertPosition.BottomRight, 3, 1L, AddressOf AppState.GenericAlertAction)
+                    DesktopAlert.Show("", ChrW(&HF0F3), eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), eAlertPosition.BottomRight, 3, 1L, AddressOf AppState.OnAlertClick)
                 End If
             End If
         Catch ex As Exception
-            DesktopAlert.Show("" & ex.Message, ChrW(&HF0F3), eSymbolSet.Awesome, Color.Empty, AppState.GenericAlertColor(), eAlertPosition.BottomRight, 3, 1L, AddressOf AppState.GenericAlertAction)
+            DesktopAlert.Show("" & ex.Message, ChrW(&HF0F3), eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), eAlertPosition.BottomRight, 3, 1L, AddressOf AppState.OnAlertClick)
         End Try
 
         Return HasTweakBeenApplied
 
     End Function
+
+    ''' <summary>
+    ''' Reads a value of a key under HKEY_LOCAL_MACHINE; the default when the key or the value is not there.
+    ''' </summary>
+    Friend Function ReadWindowsRegistrySetting(ByVal keyName As String, ByVal valueName As String, ByVal defaultValue As Object) As Object
+        Using key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(keyName, False)
+            If key Is Nothing Then Return defaultValue
+            Return key.GetValue(valueName, defaultValue)
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' Writes a value of a key under HKEY_LOCAL_MACHINE, creating the key when it is not there.
+    ''' </summary>
+    Friend Sub WriteWindowsRegistrySetting(ByVal keyName As String, ByVal valueName As String, ByVal value As Object, ByVal valueKind As Microsoft.Win32.RegistryValueKind)
+        Using key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.CreateSubKey(keyName)
+            key.SetValue(valueName, value, valueKind)
+        End Using
+    End Sub
 
 End Module
