@@ -16,9 +16,11 @@ namespace DevComponents.DotNetBar
         public int BottomRightCornerSize { get; set; }
     }
 
-    /// <summary>Keeps the colour style the program chooses.</summary>
+    /// <summary>Keeps the colour style the program chooses and paints the open forms in its background colour.</summary>
     public static class StyleManager
     {
+        static readonly Color[] BackColors = { Color.FromArgb(207, 221, 238), Color.FromArgb(233, 237, 241), Color.FromArgb(113, 113, 113),
+                                               Color.FromArgb(214, 227, 242), Color.White };
         public static eStyle Style { get; private set; }
         public static Color ColorTint { get; private set; }
 
@@ -26,6 +28,8 @@ namespace DevComponents.DotNetBar
         {
             Style = style;
             ColorTint = colorTint;
+            foreach (Form form in Application.OpenForms)
+                if (form is Office2007Form) form.BackColor = BackColors[(int)style];
         }
     }
 

@@ -4,13 +4,6 @@ Imports Email_Director
 ''' <summary>The main window's jobs, through My.Forms.MainForm as the program starts it.</summary>
 Public Class MainFormTests
 
-    Private Shared Function Started() As MainForm
-        Dim form = Email_Director.My.MyProject.Forms.MainForm
-        If Not form.Visible Then form.Show()
-        Application.DoEvents()
-        Return form
-    End Function
-
     ''' <summary>Runs the action while each window of type T that opens is handed to onOpen and closed; gives back how many opened.</summary>
     Private Shared Function Closing(Of T As Form)(action As Action, onOpen As Action(Of T)) As Integer
         Dim count = 0
@@ -38,7 +31,7 @@ Public Class MainFormTests
         Email_Director.My.MyProject.Forms.MainForm = Nothing
         Environment.SetEnvironmentVariable("http_proxy", "http://localhost:3128")
         Try
-            Dim shown = Closing(Of ConfirmationDialog)(Sub() Started(), Sub(d) d.Close())
+            Dim shown = Closing(Of ConfirmationDialog)(Sub() Ui.StartProgram(), Sub(d) d.Close())
             Assert.Equal(1, shown)
         Finally
             Environment.SetEnvironmentVariable("http_proxy", Nothing)
@@ -51,7 +44,7 @@ Public Class MainFormTests
     <Fact>
     Public Sub AboutBoxFillsItsLabelsFromTheProgramsInfo()
         Dim texts As String = ""
-        Closing(Of ConfirmationDialog)(Sub() Started().mnuConfirmationDialog.RaiseClick(),
+        Closing(Of ConfirmationDialog)(Sub() Ui.StartProgram().mnuConfirmationDialog.RaiseClick(),
                                        Sub(d)
                                            d.AcceptButton.PerformClick()
                                            texts = Ui.TextOf(d)
@@ -62,7 +55,7 @@ Public Class MainFormTests
 
     <Fact>
     Public Sub EachThemeItemChangesTheStyleAndEndsInTheFailToastOfTheHiddenSettingsQuery()
-        Dim form = Started()
+        Dim form = Ui.StartProgram()
         Ui.ClosePopups()
         Dim items = {form.Office2007BlackStyle, form.Office2007BlueStyle, form.Office2007SilverStyle, form.Office2010BlackStyle, form.Office2010BlueStyle}
         Dim styles = {eStyle.Windows7Blue, eStyle.Office2010Blue, eStyle.Office2010Black, eStyle.Office2010Silver, eStyle.Metro}
@@ -77,7 +70,7 @@ Public Class MainFormTests
 
     <Fact>
     Public Sub OpenAttachmentChecksThePathTheListAndTheSelection()
-        Dim form = Started()
+        Dim form = Ui.StartProgram()
         Ui.ClosePopups()
         Dim open = CType(form.PanelEx1.Controls("_homeButton"), Button)
         form.txtFilePath.Text = " "
@@ -101,28 +94,15 @@ Public Class MainFormTests
         Assert.NotEmpty(Ui.Open("DesktopAlert"))
     End Sub
 
-    ''' <summary>Runs SQL with positional values on the data database through the program's own OleDb (the test project sees two of it).</summary>
-    Private Shared Sub Execute(sql As String, ParamArray values As Object())
-        Dim program = GetType(MainForm).Assembly
-        Dim connection As Object = Activator.CreateInstance(program.GetType("System.Data.OleDb.OleDbConnection"), AppState.ReportFooter)
-        connection.Open()
-        Dim command As Object = Activator.CreateInstance(program.GetType("System.Data.OleDb.OleDbCommand"), sql, connection)
-        For Each value In values
-            command.Parameters.AddWithValue("?", value)
-        Next
-        command.ExecuteNonQuery()
-        connection.Dispose()
-    End Sub
-
     <Fact>
     Public Sub TheProgramStartedTwiceFindsItsDatabaseAndListsItsAttachments()
-        Started()
-        Execute("INSERT INTO tblAttachments (AttachmentName, AttachmentPath) VALUES (?, ?)", "kept.pdf", "/tmp/kept.pdf")
+        Ui.StartProgram()
+        Ui.RunSql(AppState.ReportFooter, "INSERT INTO tblAttachments (AttachmentName, AttachmentPath) VALUES (?, ?)", Nothing, "kept.pdf", "/tmp/kept.pdf")
         Email_Director.My.MyProject.Forms.MainForm = Nothing
         Try
-            Assert.NotEqual(-1, Started().AttachmentSelector.FindStringExact("kept.pdf"))
+            Assert.NotEqual(-1, Ui.StartProgram().AttachmentSelector.FindStringExact("kept.pdf"))
         Finally
-            Execute("DELETE FROM tblAttachments WHERE AttachmentName = ?", "kept.pdf")
+            Ui.RunSql(AppState.ReportFooter, "DELETE FROM tblAttachments WHERE AttachmentName = ?", Nothing, "kept.pdf")
         End Try
     End Sub
 

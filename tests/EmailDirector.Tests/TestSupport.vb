@@ -25,6 +25,41 @@ Friend Module Ui
         Return texts
     End Function
 
+    ''' <summary>The program's start: the main window as the program creates it, shown (its Load opens the databases).</summary>
+    Friend Function StartProgram() As Email_Director.MainForm
+        Dim form = Email_Director.My.MyProject.Forms.MainForm
+        If Not form.Visible Then form.Show()
+        Application.DoEvents()
+        Return form
+    End Function
+
+    ''' <summary>Runs SQL with positional values on a database of the program, through the program's own OleDb
+    ''' (late-bound: the test project also sees System.Data's). With a column, gives back its value in each row read.</summary>
+    Friend Function RunSql(connectionString As String, sql As String, column As String, ParamArray values As Object()) As List(Of Object)
+        Dim program = GetType(Email_Director.MainForm).Assembly
+        Dim found As New List(Of Object)
+        Dim connection As Object = Activator.CreateInstance(program.GetType("System.Data.OleDb.OleDbConnection"), connectionString)
+        Try
+            connection.Open()
+            Dim command As Object = Activator.CreateInstance(program.GetType("System.Data.OleDb.OleDbCommand"), sql, connection)
+            For Each value In values
+                command.Parameters.AddWithValue("?", value)
+            Next
+            If column Is Nothing Then
+                command.ExecuteNonQuery()
+            Else
+                Dim reader As Object = command.ExecuteReader()
+                While reader.Read()
+                    found.Add(reader.Item(column))
+                End While
+                reader.Close()
+            End If
+        Finally
+            connection.Dispose()
+        End Try
+        Return found
+    End Function
+
     ''' <summary>The open windows of a name ("ToastNotification", "DesktopAlert", "MessageBoxEx" or a form's name).</summary>
     Friend Function Open(name As String) As List(Of Form)
         Application.DoEvents()
