@@ -93,4 +93,32 @@ Partial Public Class RecordsForm
 
 #End Region
 
+    ''' <summary>
+    ''' The list holds the attachments the main window lists; the grid shows their records.
+    ''' </summary>
+    Private Sub RecordsForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        AttachmentListSelector.Items.AddRange(My.Forms.MainForm.AttachmentSelector.Items.Cast(Of Object).ToArray())
+        attachmentView()
+    End Sub
+
+    ''' <summary>
+    ''' Fills the grid with the records of tblAttachments.
+    ''' </summary>
+    Private Sub attachmentView()
+        Try
+            Using connection As New OleDbConnection(AppState.ReportFooter)
+                connection.Open()
+                Using command As New OleDbCommand("SELECT AttachmentName, AttachmentPath FROM tblAttachments", connection)
+                    Using reader As OleDbDataReader = command.ExecuteReader()
+                        While reader.Read()
+                            DataGridView1.Rows.Add(reader.Item("AttachmentName").ToString, reader.Item("AttachmentPath").ToString)
+                        End While
+                    End Using
+                End Using
+            End Using
+        Catch ex As Exception
+            MessageBoxEx.Show(Me, ex.Message, "Attachments", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
+    End Sub
+
 End Class
