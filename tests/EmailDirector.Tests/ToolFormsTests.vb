@@ -1,0 +1,163 @@
+Imports System.IO.Compression
+Imports DevComponents.DotNetBar
+Imports Email_Director
+
+''' <summary>The backup, report, address-book, import and attachment windows, each opened as the main window opens it.</summary>
+Public Class ToolFormsTests
+    Implements IDisposable
+
+    ' The program keeps the backup's data and the address book under ApplicationData: a folder of the test's own here.
+    Private ReadOnly _folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+    Private ReadOnly _configHome As String = Environment.GetEnvironmentVariable("XDG_CONFIG_HOME")
+
+    Public Sub New()
+        Directory.CreateDirectory(_folder)
+        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Path.Combine(_folder, "config"))
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", _configHome)
+        Directory.Delete(_folder, True)
+    End Sub
+
+    Private Shared Function All(Of T As Control)(parent As Control) As List(Of T)
+        Return parent.Controls.OfType(Of T)().Concat(parent.Controls.Cast(Of Control)().SelectMany(Function(c) All(Of T)(c))).ToList()
+    End Function
+
+    ''' <summary>Runs the action while each file, print or input dialog that opens is filled with the text and accepted,
+    ''' as a user would (the print dialog prints to a file).</summary>
+    Private Shared Sub Filling(text As String, action As Action)
+        Using timer As New Windows.Forms.Timer With {.Interval = 50}
+            AddHandler timer.Tick, Sub()
+                                       For Each dialog In Application.OpenForms.OfType(Of Form)().Where(Function(f) f.Modal AndAlso f.Visible AndAlso f.Name <> "MessageBoxEx" AndAlso Not TypeOf f Is Office2007Form).ToList()
+                                           For Each box In All(Of ComboBox)(dialog).Where(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
+                                               box.Text = text
+                                           Next
+                                           For Each box In dialog.Controls.OfType(Of TextBox)()
+                                               box.Text = text
+                                           Next
+                                           For Each check In All(Of CheckBox)(dialog).Where(Function(c) c.Text = "Print to fil&e")
+                                               check.Checked = True
+                                           Next
+                                           All(Of Button)(dialog).First(Function(b) {"OK", "Save", "Open"}.Contains(b.Text)).PerformClick()
+                                       Next
+                                   End Sub
+            timer.Start()
+            action()
+        End Using
+    End Sub
+
+    ''' <summary>Shows the backup dialog modally, chooses the folder in its crumb bar and presses its OK button; gives back the boxes shown.</summary>
+    Private Shared Function RunBackupDialog(dialog As BackupDialog, folder As String) As List(Of String)
+        AddHandler dialog.Shown, Sub()
+                                     All(Of Email_Director.CrumbBar)(dialog).Single().SelectedPath = folder
+                                     CType(dialog.AcceptButton, Button).PerformClick()
+                                     dialog.Close()
+                                 End Sub
+        Return Ui.Answering(DialogResult.OK, Sub() dialog.ShowDialog(Ui.StartProgram()))
+    End Function
+
+    <Fact>
+    Public Sub BackupWritesSchedulerBkAndTheRestoreEndsAtItsHiddenFileName()
+        Ui.StartProgram()
+        Dim data = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & ".data"
+        Directory.CreateDirectory(data)
+        File.WriteAllText(Path.Combine(data, "Scheduler-Report.Log"), "scheduler ran 3 jobs")
+
+        Dim boxes = RunBackupDialog(New BackupDialog(), _folder)
+        Assert.Contains("BackUp Successful!", boxes.Last())
+        Dim archive As New MemoryStream
+        Using source As New GZipStream(File.OpenRead(Path.Combine(_folder, "Scheduler.bk")), CompressionMode.Decompress)
+            source.CopyTo(archive)
+        End Using
+        Dim bytes = archive.ToArray()
+        Assert.Equal("Scheduler-Report.Log", Text.Encoding.Unicode.GetString(bytes, 4, 40))
+        Assert.Contains("scheduler ran 3 jobs", Text.Encoding.ASCII.GetString(bytes))
+
+        boxes = RunBackupDialog(New BackupDialog With {._backupPath = _folder}, _folder)
+        Assert.Contains("No Schedule Found!", Assert.Single(boxes))
+    End Sub
+
+    <Fact>
+    Public Sub ReportTextIsCopiedSavedAndPrintedOnClose()
+        Dim report As New ClockTabsForm()
+        report.Show(Ui.StartProgram())
+        All(Of TextBox)(report).Single(Function(t) t.Name = "_inputBox").Text = "Mailing report: 3 sent"
+        Dim menu = All(Of RadialMenu)(report).Single()
+
+        menu.Items(0).RaiseClick()
+        Assert.Contains("Mailing report: 3 sent", Clipboard.GetText())
+        Dim saved = Path.Combine(_folder, "report.txt")
+        Filling(saved, Sub() menu.Items(1).RaiseClick())
+        Assert.Contains("Mailing report: 3 sent", File.ReadAllText(saved))
+
+        Dim printed = Path.Combine(_folder, "report.ps")
+        Ui.Answering(DialogResult.Yes, Sub() Filling(printed, Sub() report.Close()))
+        Dim postScript = File.ReadAllText(printed)
+        Assert.Contains("%%Pages: 1", postScript)
+        ' The page's font holds the glyphs of the text drawn: the colon and the 3 of the report.
+        Assert.Contains("/colon put", postScript)
+        Assert.Contains("/three put", postScript)
+    End Sub
+
+    <Fact>
+    Public Sub AddressBookEntryIsAddedSavedExportedAndImported()
+        Dim book As New TreeSettingsForm()
+        book.Show(Ui.StartProgram())
+        Dim tree = All(Of DevComponents.AdvTree.AdvTree)(book).Single()
+        Dim press = Sub(name As String) All(Of Button)(book).Single(Function(b) b.Name = name).PerformClick()
+        Dim settings = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "file")
+        Dim exported = Path.Combine(_folder, "book.txt")
+
+        Filling("ann@example.com", Sub() press("cmdAdd"))
+        press("cmdSave2")
+        Assert.Equal({"ann@example.com"}, File.ReadAllLines(settings))
+        Filling(exported, Sub() press("cmdExport"))
+        press("cmdDelete")
+        Assert.Equal(0, tree.Nodes.Count)
+        Filling(exported, Sub() press("cmdImport"))
+        Assert.Equal("ann@example.com", tree.Nodes(0).Text)
+        File.Delete(settings)
+        book.Close()
+        Assert.Equal({"ann@example.com"}, File.ReadAllLines(settings))
+    End Sub
+
+    <Fact>
+    Public Sub ImportProgressSavesTheSelectedRowsAndEndsInTheMessageOfItsHiddenQuery()
+        Dim main = Ui.StartProgram()
+        Using grid As New DataGridView With {.ColumnCount = 3}
+            main.Controls.Add(grid)
+            grid.Rows.Add("1", "Ann", "ann@example.com")
+            grid.Rows(0).Selected = True
+            AppState.SelectedRows = grid.SelectedRows
+            Dim progress As New ImportProgressForm()
+            Dim boxes = Ui.Answering(DialogResult.OK, Sub() progress.ShowDialog(main))
+            Assert.Contains("ExecuteReader: CommandText property has not been initialized", Assert.Single(boxes))
+            Assert.False(progress.Visible)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AttachmentRecordIsDeletedFromBothTablesAndBothLists()
+        Ui.StartProgram()
+        Dim name = Path.GetRandomFileName() & ".pdf"
+        Ui.RunSql(AppState.ReportFooter, "INSERT INTO tblAttachments (AttachmentName, AttachmentPath) VALUES (?, ?)", Nothing, name, "/attachments/" & name)
+        Ui.RunSql(AppState.ReportFooter, "INSERT INTO tblCommunicationAttachments (AttachmentPath) VALUES (?)", Nothing, "/attachments/" & name)
+        Email_Director.My.MyProject.Forms.MainForm = Nothing
+        Dim main = Ui.StartProgram()
+
+        Dim records As New RecordsForm()
+        records.Show(main)
+        Dim list = All(Of ComboBox)(records).Single()
+        list.SelectedItem = name
+        Ui.Answering(DialogResult.Yes, Sub() All(Of Button)(records).Single(Function(b) b.Text = "Delete").PerformClick())
+
+        Assert.Empty(Ui.RunSql(AppState.ReportFooter, "SELECT * FROM tblAttachments WHERE AttachmentName = ?", "AttachmentName", name))
+        Assert.Empty(Ui.RunSql(AppState.ReportFooter, "SELECT * FROM tblCommunicationAttachments WHERE AttachmentPath = ?", "AttachmentPath", "/attachments/" & name))
+        Assert.DoesNotContain(name, main.AttachmentSelector.Items.Cast(Of Object).Select(Function(item) item.ToString()))
+        Assert.DoesNotContain(name, list.Items.Cast(Of Object).Select(Function(item) item.ToString()))
+        Assert.DoesNotContain(All(Of DataGridView)(records).Single().Rows.Cast(Of DataGridViewRow), Function(row) CStr(row.Cells(0).Value) = name)
+        records.Close()
+    End Sub
+
+End Class
