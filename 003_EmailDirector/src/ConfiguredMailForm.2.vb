@@ -15,7 +15,7 @@ Partial Public Class ConfiguredMailForm
 
         Me.PrepareForSending()
 
-        Me.objSMTP = New Smtp
+        Me.MailClient = New Smtp
 
         Dim objMsg As New MailMessage
         Dim objHelloServer As New SmtpServer
@@ -399,7 +399,7 @@ Partial Public Class ConfiguredMailForm
 
                         objHelloServer.Priority = 0
 
-                        Me.objSMTP.SmtpServers.Add(objHelloServer)
+                        Me.MailClient.SmtpServers.Add(objHelloServer)
 
                         'backup server
                         If Not String.IsNullOrWhiteSpace(dr("").ToString) Then
@@ -433,11 +433,11 @@ Partial Public Class ConfiguredMailForm
 
                             objAccountServer.Priority = 1
 
-                            Me.objSMTP.SmtpServers.Add(objAccountServer)
+                            Me.MailClient.SmtpServers.Add(objAccountServer)
                         End If
 
-                        Me.objSMTP.Message = objMsg
-                        blStatus = Me.objSMTP.Send()
+                        Me.MailClient.Message = objMsg
+                        blStatus = Me.MailClient.Send()
 
                         dr.Close()
                     End Using

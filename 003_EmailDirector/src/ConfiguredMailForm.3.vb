@@ -12,11 +12,11 @@ Partial Public Class ConfiguredMailForm
     End Sub
 
     Private Sub SetProgressColorTable()
-        Me.ah.ColorTable = DevComponents.DotNetBar.eProgressBarItemColor.Paused
+        Me.pbAttach.ColorTable = DevComponents.DotNetBar.eProgressBarItemColor.Paused
     End Sub
 
     Private Sub CompleteProgress()
-        Me.ah.Value = Me.ah.Maximum
+        Me.pbAttach.Value = Me.pbAttach.Maximum
     End Sub
 
     Private Sub DisableControlAt()
@@ -24,7 +24,7 @@ Partial Public Class ConfiguredMailForm
     End Sub
 
     Private Sub DisableControlAs()
-        Me.[as].Enabled = False
+        Me.ControlAs.Enabled = False
     End Sub
 
     Private Sub DisableControlAr()
@@ -32,7 +32,7 @@ Partial Public Class ConfiguredMailForm
     End Sub
 
     Private Sub DisableControlAq()
-        Me.aq.Enabled = False
+        Me.ControlAq.Enabled = False
     End Sub
 
     Private Sub DisableControlAp()
@@ -40,7 +40,7 @@ Partial Public Class ConfiguredMailForm
     End Sub
 
     Private Sub DisableControlAo()
-        Me.ao.Enabled = False
+        Me.ControlAo.Enabled = False
     End Sub
 
     Private Sub DisableControlAn()
@@ -48,7 +48,7 @@ Partial Public Class ConfiguredMailForm
     End Sub
 
     Private Sub DisableControlAm()
-        Me.am.Enabled = False
+        Me.ControlAm.Enabled = False
     End Sub
 
     Private Sub DisableControlAy()
@@ -64,7 +64,7 @@ Partial Public Class ConfiguredMailForm
     End Sub
 
     Private Sub DisableControlAu()
-        Me.au.Enabled = False
+        Me.ControlAu.Enabled = False
     End Sub
 
     Private Sub DisableControlAk()

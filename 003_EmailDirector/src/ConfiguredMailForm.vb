@@ -10,6 +10,11 @@ Partial Public Class ConfiguredMailForm
     Private WithEvents ContentPanel As PanelEx
     Private WithEvents MailClient As Smtp
 
+    ' The subject of the mail and the name of the alert that configures it, handed in by the opener.
+    Friend _firstText As String = String.Empty
+    Friend _secondText As String = String.Empty
+    Private _dialogResult As DialogResult
+
     Private Sub DisableControlAj(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim lookupIndex As Integer = 1
 
@@ -47,6 +52,69 @@ Partial Public Class ConfiguredMailForm
             MessageBoxEx.Show(Me, ex.Message, TextLookup.GetText("", lookupIndex), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
 
+    End Sub
+
+    ' The send runs on its own thread; the form stays open until it ends.
+    Private Sub StartSending(ByVal sender As Object, ByVal e As EventArgs) Handles ButtonThree.Click
+        ButtonThree.Enabled = False
+        ButtonFour.Enabled = False
+        Dim worker As New Threading.Thread(AddressOf SendConfiguredMail)
+        worker.IsBackground = True
+        worker.Start()
+    End Sub
+
+    Private Sub KeepOpenWhileSending(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+        e.Cancel = Not ButtonFour.Enabled
+    End Sub
+
+    ' Before the send: the form's controls are disabled and the caption cleared, on the window's thread.
+    Private Sub PrepareForSending()
+        For Each prepare As GeneratedMethodHolder In New GeneratedMethodHolder() {
+                AddressOf DisableControlAi, AddressOf DisableControlAj, AddressOf DisableControlAk, AddressOf DisableControlAl,
+                AddressOf DisableControlAm, AddressOf DisableControlAn, AddressOf DisableControlAo, AddressOf DisableControlAp,
+                AddressOf DisableControlAq, AddressOf DisableControlAr, AddressOf DisableControlAs, AddressOf DisableControlAt,
+                AddressOf DisableControlAu, AddressOf DisableControlAw, AddressOf DisableControlAx, AddressOf DisableControlAy,
+                AddressOf ClearCaptionText}
+            Me.Invoke(prepare)
+        Next
+    End Sub
+
+    Private Sub ShowMessageBox(ByVal owner As IWin32Window, ByVal text As String, ByVal icon As MessageBoxIcon, ByVal caption As String)
+        Dim message As New MessageBoxState(Nothing) With {.Owner = owner, .MessageText = text, .Icon = icon, .Caption = caption}
+        Me.Invoke(New GeneratedMethodHolder(AddressOf message.ShowMessage))
+    End Sub
+
+    ' Asks for the confirmation on the window's thread; the answer is kept in _dialogResult.
+    Private Sub ShowOwnerDialog(ByVal owner As IWin32Window)
+        Dim confirmation As New ConfirmationState(Nothing) With {.Owner = owner, .Host = Me}
+        Me.Invoke(New GeneratedMethodHolder(AddressOf confirmation.ShowConfirmation))
+    End Sub
+
+    ' A failed send: the progress bar stands full in the paused colour.
+    Private Sub OnSendError()
+        Me.Invoke(New GeneratedMethodHolder(AddressOf SetProgressColorTable))
+        Me.Invoke(New GeneratedMethodHolder(AddressOf CompleteProgress))
+    End Sub
+
+    Private Sub ResetSendProgress()
+        If Me.InvokeRequired Then
+            Me.Invoke(New GeneratedMethodHolder(AddressOf ResetSendProgress))
+            Return
+        End If
+        pbAttach.ColorTable = eProgressBarItemColor.Normal
+        pbAttach.Value = 0
+    End Sub
+
+    ' After the send: what PrepareForSending disabled is enabled again (aj stays as the form's load left it).
+    Private Sub RestoreControls()
+        If Me.InvokeRequired Then
+            Me.Invoke(New GeneratedMethodHolder(AddressOf RestoreControls))
+            Return
+        End If
+        For Each control As Control In New Control() {ai, ak, al, ControlAm, an, ControlAo, ap, ControlAq, ar, ControlAs, at, ControlAu, aw, ax, ay, ButtonThree, ButtonFour}
+            control.Enabled = True
+        Next
+        FocusDefaultControl()
     End Sub
 
 End Class

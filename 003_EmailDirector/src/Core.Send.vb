@@ -13,6 +13,23 @@ Imports Email_Director.ModuleEnums
 Partial Public Class BulkMailForm
     Inherits Office2007Form
 
+    Private WithEvents MailClient As Smtp
+
+    Private intSent, intFailed, intCurrentCount As Integer
+
+    Private VoyagerAborted, SizeLogged As Boolean
+
+    ' The mailing, handed in by the opener: the [Voyager] account it is sent from, its recipients' IDs and its message.
+    Friend currentVoyager As Integer
+    Friend RecipientList As String() = New String() {}
+    Friend SubjectText, BodyFormat, BodyFilePath As String
+    Friend AttachmentsDir As String()
+    Friend PriorityType As MailPriority
+    Friend RequestReadConfirmation As Boolean
+
+    ' After the send: True when recipients failed; RecipientList then holds theirs.
+    Friend HasFailedRecipients As Boolean
+
     Private Sub SendMailings()
 
         MailClient = New Smtp
@@ -526,6 +543,109 @@ Partial Public Class BulkMailForm
             CloseApplication()
         End If
 
+    End Sub
+
+    ' The send runs on its own thread; the form stays open until it ends.
+    Private Sub StartSending(ByVal sender As Object, ByVal e As EventArgs) Handles btnSend.Click
+        SetControlsEnabled(False)
+        Dim worker As New Threading.Thread(AddressOf SendMailings) With {.IsBackground = True}
+        worker.Start()
+    End Sub
+
+    Private Sub KeepOpenWhileSending(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+        e.Cancel = Not btnClose.Enabled
+    End Sub
+
+    Private Sub ShowMailing(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        RefreshRecipients()
+        RefreshStatistics()
+    End Sub
+
+    Private Sub LogMessage(ByVal text As String)
+        If InvokeRequired Then
+            Invoke(New Action(Of String)(AddressOf LogMessage), text)
+            Return
+        End If
+        txtLog.AppendText(text & Environment.NewLine)
+    End Sub
+
+    Private Sub SetProgressMaximum(ByVal maximum As Integer)
+        If InvokeRequired Then
+            Invoke(New Action(Of Integer)(AddressOf SetProgressMaximum), maximum)
+            Return
+        End If
+        RecipientProgressBar.Maximum = maximum
+    End Sub
+
+    ' A new message: which recipient of how many, and its own bar empty.
+    Private Sub UpdateSendStatus()
+        If InvokeRequired Then
+            Invoke(New GeneratedMethodHolder(AddressOf UpdateSendStatus))
+            Return
+        End If
+        lblRecipients.Text = "Sending " & (intCurrentCount + 1).ToString() & " of " & RecipientProgressBar.Maximum.ToString()
+        MessageProgressBar.Value = 0
+    End Sub
+
+    ' A message is done: its bar full, the recipients' bar a step on.
+    Private Sub StepProgress(ByVal count As Integer)
+        If InvokeRequired Then
+            Invoke(New Action(Of Integer)(AddressOf StepProgress), count)
+            Return
+        End If
+        MessageProgressBar.Value = MessageProgressBar.Maximum
+        RecipientProgressBar.Increment(count)
+    End Sub
+
+    Private Sub ShowErrorLog()
+        If InvokeRequired Then
+            Invoke(New GeneratedMethodHolder(AddressOf ShowErrorLog))
+            Return
+        End If
+        MessageBoxEx.Show(Me, txtLog.Text, Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+    End Sub
+
+    Private Sub SetControlsEnabled(ByVal enabled As Boolean)
+        If InvokeRequired Then
+            Invoke(New Action(Of Boolean)(AddressOf SetControlsEnabled), enabled)
+            Return
+        End If
+        For Each control As Control In Controls
+            If control IsNot txtLog Then control.Enabled = enabled
+        Next
+    End Sub
+
+    Private Sub RefreshRecipients()
+        If InvokeRequired Then
+            Invoke(New GeneratedMethodHolder(AddressOf RefreshRecipients))
+            Return
+        End If
+        lblRecipients.Text = "Recipients: " & RecipientList.Length.ToString()
+    End Sub
+
+    Private Sub RefreshStatistics()
+        If InvokeRequired Then
+            Invoke(New GeneratedMethodHolder(AddressOf RefreshStatistics))
+            Return
+        End If
+        lblStatistics.Text = "Sent: " & intSent.ToString() & "   Failed: " & intFailed.ToString()
+    End Sub
+
+    Private Sub ResetProgress()
+        If InvokeRequired Then
+            Invoke(New GeneratedMethodHolder(AddressOf ResetProgress))
+            Return
+        End If
+        MessageProgressBar.Value = 0
+        RecipientProgressBar.Value = 0
+    End Sub
+
+    Private Sub ShutDownComputer()
+        Process.Start("shutdown", "/s /t 0")
+    End Sub
+
+    Private Sub CloseApplication()
+        Invoke(New GeneratedMethodHolder(AddressOf System.Windows.Forms.Application.Exit))
     End Sub
 
 End Class

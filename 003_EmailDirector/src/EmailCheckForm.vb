@@ -265,4 +265,69 @@ Partial Public Class EmailCheckForm
         Dim tm As Integer = 12
         Me.ButtonX1.Text = TextLookup.GetText("", tm)
     End Sub
+
+    '\\The address to check, handed in by the opener before the form shows
+    Friend WriteOnly Property Address As String
+        Set(ByVal value As String)
+            Me._address = value
+        End Set
+    End Property
+
+    '\\Run the check on its own thread once the form shows
+    Private Sub StartCheck(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
+        Dim worker As New Thread(AddressOf Me.RunCheck)
+        worker.IsBackground = True
+        worker.Start()
+    End Sub
+
+    '\\The form stays open while the check runs
+    Private Sub KeepOpenWhileChecking(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+        e.Cancel = Not Me.ButtonX1.Enabled
+    End Sub
+
+    Private Sub SetControlsEnabled(ByVal enabled As Boolean)
+        If Me.InvokeRequired Then
+            Me.Invoke(New Action(Of Boolean)(AddressOf Me.SetControlsEnabled), enabled)
+            Return
+        End If
+        Me.ButtonX1.Enabled = enabled
+        Me.RadialTool.Enabled = enabled
+    End Sub
+
+    Private Sub AppendOutput(ByVal text As String)
+        If Me.InvokeRequired Then
+            Me.Invoke(New Action(Of String)(AddressOf Me.AppendOutput), text)
+            Return
+        End If
+        Me.OutputBox.AppendText(text & Environment.NewLine)
+    End Sub
+
+    Private Sub ShowError(ByVal message As String)
+        If Me.InvokeRequired Then
+            Me.Invoke(New Action(Of String)(AddressOf Me.ShowError), message)
+            Return
+        End If
+        MessageBoxEx.Show(Me, message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+    End Sub
+
+    '\\After the check: the tools menu shows and the close button takes the focus
+    Private Sub ShowTools()
+        If Me.InvokeRequired Then
+            Me.Invoke(New MethodInvoker(AddressOf Me.ShowTools))
+            Return
+        End If
+        Me.RadialTool.Visible = True
+        Me.UpdateButtonText()
+        Me.FocusCloseButton()
+    End Sub
+
+    '\\Print the output text, page by page
+    Private Sub PrintOutputPage(ByVal sender As Object, ByVal e As PrintPageEventArgs) _
+                Handles OutputPrintDocument.PrintPage
+        Dim charsOnPage, linesOnPage As Integer
+        e.Graphics.MeasureString(Me._printText, Me.OutputBox.Font, e.MarginBounds.Size, StringFormat.GenericTypographic, charsOnPage, linesOnPage)
+        e.Graphics.DrawString(Me._printText, Me.OutputBox.Font, Brushes.Black, e.MarginBounds, StringFormat.GenericTypographic)
+        Me._printText = Me._printText.Substring(charsOnPage)
+        e.HasMorePages = Me._printText.Length > 0
+    End Sub
 End Class

@@ -3,7 +3,86 @@ Imports System.IO
 Partial Public Class MailServerTestForm
 	Inherits DevComponents.DotNetBar.Office2007Form
 
+#Region "Variables"
+
+	Private smtpClient As MailBee.SmtpMail.Smtp
+	Private pop3Client As MailBee.Pop3Mail.Pop3
+	Private imapClient As MailBee.ImapMail.Imap
+	Private protocolName As String = String.Empty
+	Private serverName As String = String.Empty
+	Private serverPort As Integer
+	Private useStartTls As Boolean
+	Private certificateFormat As String = String.Empty
+
+#End Region
+
 #Region "Methods - Private"
+
+	'The test takes the server, port and options from the form and runs on its own thread.
+	Private Sub StartTest(ByVal sender As Object, ByVal e As EventArgs) Handles btnTest.Click
+		Me.protocolName = Me.cboProtocol.Text
+		Me.serverName = Me.txtServer.Text.Trim()
+		Me.serverPort = Me.intPort.Value
+		Me.useStartTls = Me.chkStartTls.Checked
+		Me.certificateFormat = Me.cboCertificateFormat.Text
+		Me.SetControlsEnabled(False)
+		Dim worker As New Threading.Thread(AddressOf Me.RunConnectionTest)
+		worker.IsBackground = True
+		worker.Start()
+	End Sub
+
+	'The form stays open while a test runs.
+	Private Sub KeepOpenWhileTesting(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+		e.Cancel = Not Me.btnClose.Enabled
+	End Sub
+
+	Private Sub SetControlsEnabled(ByVal enabled As Boolean)
+		If Me.InvokeRequired Then
+			Me.Invoke(New Action(Of Boolean)(AddressOf Me.SetControlsEnabled), enabled)
+			Return
+		End If
+		For Each control As Control In Me.Controls
+			If control IsNot Me.txtOutput Then control.Enabled = enabled
+		Next
+	End Sub
+
+	Private Sub AppendOutput(ByVal text As String)
+		If Me.InvokeRequired Then
+			Me.Invoke(New Action(Of String)(AddressOf Me.AppendOutput), text)
+			Return
+		End If
+		Me.txtOutput.AppendText(text & Environment.NewLine)
+	End Sub
+
+	Private Sub FinishTest()
+		If Me.InvokeRequired Then
+			Me.Invoke(New GeneratedMethodHolder(AddressOf Me.FinishTest))
+			Return
+		End If
+		Me.btnTest.Focus()
+	End Sub
+
+	'The settings of the test are the form's own.
+	Private Function GetSettings() As MailServerTestForm
+		Return Me
+	End Function
+
+	Private Function GetCertificateFolder() As String
+		Return Me.CertificateFolder.SelectedPath
+	End Function
+
+	Private Function GetPasswordControl() As Control
+		Return Me.txtPassword
+	End Function
+
+	'The server's name as a file name: characters a file name cannot hold become "_".
+	Private Function ToSafeFileName(ByVal name As String) As String
+		For Each invalid As Char In Path.GetInvalidFileNameChars()
+			name = name.Replace(invalid, "_"c)
+		Next
+		Return name
+	End Function
+
 
 	Private Sub RunConnectionTest()
 

@@ -11,6 +11,9 @@ Partial Public Class MainForm
         AppState.LogFolder = Path.Combine(AppState.AppDataFolder, "Logs")
     End Sub
 
+    ''' <summary>The configured-mail window the main window has open; ConfiguredMailForm reads its alert from it.</summary>
+    Friend CurrentView As ConfiguredMailForm
+
     Private Sub ConfigureAndShowDialog(sender As Object, e As System.EventArgs) Handles Me.Shown
         Try
             WindowsTweaks.ApplyWindowsTweaks(Me)
