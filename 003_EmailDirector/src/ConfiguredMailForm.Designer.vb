@@ -173,30 +173,30 @@ Partial Class ConfiguredMailForm
         '
         Me.aw.Location = New System.Drawing.Point(10, 26)
         Me.aw.Name = "aw"
-        Me.aw.Size = New System.Drawing.Size(60, 22)
+        Me.aw.Size = New System.Drawing.Size(72, 22)
         Me.aw.Text = "Text"
         '
         'txtMessage
         '
-        Me.txtMessage.Location = New System.Drawing.Point(75, 26)
+        Me.txtMessage.Location = New System.Drawing.Point(85, 26)
         Me.txtMessage.Multiline = True
         Me.txtMessage.Name = "txtMessage"
         Me.txtMessage.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
-        Me.txtMessage.Size = New System.Drawing.Size(500, 140)
+        Me.txtMessage.Size = New System.Drawing.Size(490, 140)
         Me.txtMessage.TabIndex = 4
         '
         'ap
         '
         Me.ap.Location = New System.Drawing.Point(10, 176)
         Me.ap.Name = "ap"
-        Me.ap.Size = New System.Drawing.Size(60, 22)
+        Me.ap.Size = New System.Drawing.Size(72, 22)
         Me.ap.Text = "Cc"
         '
         'txtCC
         '
-        Me.txtCC.Location = New System.Drawing.Point(75, 176)
+        Me.txtCC.Location = New System.Drawing.Point(85, 176)
         Me.txtCC.Name = "txtCC"
-        Me.txtCC.Size = New System.Drawing.Size(370, 22)
+        Me.txtCC.Size = New System.Drawing.Size(360, 22)
         Me.txtCC.TabIndex = 5
         '
         'chkSendCopy
@@ -211,14 +211,14 @@ Partial Class ConfiguredMailForm
         '
         Me.an.Location = New System.Drawing.Point(10, 206)
         Me.an.Name = "an"
-        Me.an.Size = New System.Drawing.Size(60, 22)
+        Me.an.Size = New System.Drawing.Size(72, 22)
         Me.an.Text = "Attachment"
         '
         'txtAttach
         '
-        Me.txtAttach.Location = New System.Drawing.Point(75, 206)
+        Me.txtAttach.Location = New System.Drawing.Point(85, 206)
         Me.txtAttach.Name = "txtAttach"
-        Me.txtAttach.Size = New System.Drawing.Size(500, 22)
+        Me.txtAttach.Size = New System.Drawing.Size(490, 22)
         Me.txtAttach.TabIndex = 7
         '
         'ay

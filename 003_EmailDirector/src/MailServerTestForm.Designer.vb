@@ -22,7 +22,6 @@ Partial Class MailServerTestForm
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.components = New System.ComponentModel.Container()
         Me.lblProtocol = New DevComponents.DotNetBar.LabelX()
         Me.cboProtocol = New DevComponents.DotNetBar.Controls.ComboBoxEx()
         Me.lblServer = New DevComponents.DotNetBar.LabelX()
@@ -33,7 +32,7 @@ Partial Class MailServerTestForm
         Me.lblCertificateFormat = New DevComponents.DotNetBar.LabelX()
         Me.cboCertificateFormat = New DevComponents.DotNetBar.Controls.ComboBoxEx()
         Me.lblCertificateFolder = New DevComponents.DotNetBar.LabelX()
-        Me.CertificateFolder = New Email_Director.CrumbBar(Me.components)
+        Me.txtCertificateFolder = New DevComponents.DotNetBar.Controls.TextBoxX()
         Me.lblPassword = New DevComponents.DotNetBar.LabelX()
         Me.txtPassword = New DevComponents.DotNetBar.Controls.TextBoxX()
         Me.txtOutput = New DevComponents.DotNetBar.Controls.TextBoxX()
@@ -119,12 +118,12 @@ Partial Class MailServerTestForm
         Me.lblCertificateFolder.Size = New System.Drawing.Size(130, 23)
         Me.lblCertificateFolder.Text = "Certificate folder"
         '
-        'CertificateFolder
+        'txtCertificateFolder
         '
-        Me.CertificateFolder.Location = New System.Drawing.Point(150, 135)
-        Me.CertificateFolder.Name = "CertificateFolder"
-        Me.CertificateFolder.Size = New System.Drawing.Size(390, 23)
-        Me.CertificateFolder.TabIndex = 5
+        Me.txtCertificateFolder.Location = New System.Drawing.Point(150, 135)
+        Me.txtCertificateFolder.Name = "txtCertificateFolder"
+        Me.txtCertificateFolder.Size = New System.Drawing.Size(390, 23)
+        Me.txtCertificateFolder.TabIndex = 5
         '
         'lblPassword
         '
@@ -187,7 +186,7 @@ Partial Class MailServerTestForm
         Me.Controls.Add(Me.lblCertificateFormat)
         Me.Controls.Add(Me.cboCertificateFormat)
         Me.Controls.Add(Me.lblCertificateFolder)
-        Me.Controls.Add(Me.CertificateFolder)
+        Me.Controls.Add(Me.txtCertificateFolder)
         Me.Controls.Add(Me.lblPassword)
         Me.Controls.Add(Me.txtPassword)
         Me.Controls.Add(Me.txtOutput)
@@ -214,7 +213,7 @@ Partial Class MailServerTestForm
     Private WithEvents lblCertificateFormat As DevComponents.DotNetBar.LabelX
     Private WithEvents cboCertificateFormat As DevComponents.DotNetBar.Controls.ComboBoxEx
     Private WithEvents lblCertificateFolder As DevComponents.DotNetBar.LabelX
-    Private WithEvents CertificateFolder As Email_Director.CrumbBar
+    Private WithEvents txtCertificateFolder As DevComponents.DotNetBar.Controls.TextBoxX
     Private WithEvents lblPassword As DevComponents.DotNetBar.LabelX
     Private WithEvents txtPassword As DevComponents.DotNetBar.Controls.TextBoxX
     Private WithEvents txtOutput As DevComponents.DotNetBar.Controls.TextBoxX

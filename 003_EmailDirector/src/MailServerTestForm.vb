@@ -68,7 +68,7 @@ Partial Public Class MailServerTestForm
 	End Function
 
 	Private Function GetCertificateFolder() As String
-		Return Me.CertificateFolder.SelectedPath
+		Return Me.txtCertificateFolder.Text.Trim()
 	End Function
 
 	Private Function GetPasswordControl() As Control
