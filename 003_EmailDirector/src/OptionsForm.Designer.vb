@@ -19,6 +19,188 @@ Partial Class OptionsForm
         End Try
     End Sub
 
+    'NOTE: The following procedure is required by the Windows Form Designer
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me._components = New System.ComponentModel.Container()
+        Me.MainTabControl = New DevComponents.DotNetBar.TabControl()
+        Me.TabPanel = New DevComponents.DotNetBar.TabControlPanel()
+        Me.SecondTabItem = New DevComponents.DotNetBar.TabItem()
+        Me._tabPanelTwo = New DevComponents.DotNetBar.TabControlPanel()
+        Me._tabItemTwo = New DevComponents.DotNetBar.TabItem()
+        Me._tabPanelThree = New DevComponents.DotNetBar.TabControlPanel()
+        Me._tabItemThree = New DevComponents.DotNetBar.TabItem()
+        Me._tabControlTwo = New DevComponents.DotNetBar.TabControl()
+        Me._tabPanelFour = New DevComponents.DotNetBar.TabControlPanel()
+        Me.FirstTabItem = New DevComponents.DotNetBar.TabItem()
+        Me._tabPanelFive = New DevComponents.DotNetBar.TabControlPanel()
+        Me._tabItemFour = New DevComponents.DotNetBar.TabItem()
+        Me._groupPanelOne = New DevComponents.DotNetBar.Controls.GroupPanel()
+        Me._groupPanelTwo = New DevComponents.DotNetBar.Controls.GroupPanel()
+        Me._groupPanelThree = New DevComponents.DotNetBar.Controls.GroupPanel()
+        Me._panelEx = New DevComponents.DotNetBar.PanelEx()
+        Me._activeProfile = New CrumbBar(Me._components)
+        Me._textBoxOne = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._textBoxTwo = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._textBoxThree = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._textBoxFour = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._textBoxFive = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._textBoxSix = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._textBoxSeven = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._textBoxEight = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._textBoxNine = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._textBoxTen = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._textBoxEleven = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._textBoxSixteen = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._textBoxSeventeen = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._pathTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._browseTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._pathTextBox2 = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._subtitleTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._forwardServerTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._filterTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._filterPatternTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._reportUserTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._reportPasswordTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._reportSenderTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._reportRecipientTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._checkBoxOne = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._checkBoxTwo = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._checkBoxThree = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._checkBoxFour = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._checkBoxFive = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._checkBoxSix = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._checkBoxSeven = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._checkBoxEight = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._checkBoxNine = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._checkBoxTen = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._checkBoxEleven = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._checkBoxTwelve = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._checkBoxThirteen = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._checkBoxFourteen = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._checkBoxFifteen = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._checkBoxSixteen = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._checkBoxSeventeen = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._checkBoxEighteen = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._checkBoxNineteen = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._checkBoxTwentyOne = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._checkBoxTwentyTwo = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._checkBoxTwentyFour = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._checkBoxTwentyFive = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._checkBoxTwentySix = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._checkBoxTwentyEight = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._checkBoxTwentyNine = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._checkBoxThirty = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._checkBoxThirtyOne = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._archiveCheckBox = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._autoSaveCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._backupCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._comboBoxOne = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me._comboBoxTwo = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me._comboBoxThree = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me._comboBoxFour = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me._comboBoxFive = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me._comboBoxSix = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me._comboBoxSeven = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me._comboBoxEight = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me._comboBoxNine = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me._categoryComboBox = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me.cbx_SmarterMessaging_ToOCR_Server_IP = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me._integerInputOne = New DevComponents.Editors.IntegerInput()
+        Me._integerInputTwo = New DevComponents.Editors.IntegerInput()
+        Me._integerInputThree = New DevComponents.Editors.IntegerInput()
+        Me._integerInputFour = New DevComponents.Editors.IntegerInput()
+        Me._integerInputFive = New DevComponents.Editors.IntegerInput()
+        Me._integerInputSix = New DevComponents.Editors.IntegerInput()
+        Me.SuspendLayout()
+        '
+        'MainTabControl: the account's servers, its delivery, its security
+        '
+        Me.MainTabControl.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.SecondTabItem.AttachedControl = Me.TabPanel
+        Me.SecondTabItem.Text = "Account"
+        Me._tabItemTwo.AttachedControl = Me._tabPanelTwo
+        Me._tabItemTwo.Text = "Delivery"
+        Me._tabItemThree.AttachedControl = Me._tabPanelThree
+        Me._tabItemThree.Text = "Security"
+        Me.MainTabControl.Tabs.Add(Me.SecondTabItem)
+        Me.MainTabControl.Tabs.Add(Me._tabItemTwo)
+        Me.MainTabControl.Tabs.Add(Me._tabItemThree)
+        Me._tabControlTwo.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.FirstTabItem.AttachedControl = Me._tabPanelFour
+        Me.FirstTabItem.Text = "Incoming server"
+        Me._tabItemFour.AttachedControl = Me._tabPanelFive
+        Me._tabItemFour.Text = "Outgoing server"
+        Me._tabControlTwo.Tabs.Add(Me.FirstTabItem)
+        Me._tabControlTwo.Tabs.Add(Me._tabItemFour)
+        Me.TabPanel.Controls.Add(Me._tabControlTwo)
+        '
+        'The fields
+        '
+        Me._textBoxFive.PasswordChar = "*"c
+        Me._browseTextBox.PasswordChar = "*"c
+        Me._reportPasswordTextBox.PasswordChar = "*"c
+        Me._integerInputOne.Value = 25
+        Me._integerInputThree.Value = 25
+        For Each radio As DevComponents.DotNetBar.Controls.CheckBoxX In {Me._checkBoxTwelve, Me._checkBoxThirteen, Me._checkBoxFourteen, Me._checkBoxFifteen, Me._archiveCheckBox, Me._checkBoxSixteen, Me._checkBoxSeventeen, Me._checkBoxEighteen, Me._checkBoxNineteen}
+            radio.CheckBoxStyle = DevComponents.DotNetBar.eCheckBoxStyle.RadioButton
+        Next
+        Me._checkBoxTwelve.Checked = True
+        Me._archiveCheckBox.Checked = True
+        Me._checkBoxEighteen.Checked = True
+        Me._groupPanelOne.Size = New System.Drawing.Size(190, 100)
+        Me._groupPanelTwo.Size = New System.Drawing.Size(190, 76)
+        Me._groupPanelThree.Size = New System.Drawing.Size(190, 52)
+        Me._panelEx.Size = New System.Drawing.Size(190, 24)
+        Me._panelEx.Style.Border = DevComponents.DotNetBar.eBorderType.SingleLine
+        Me._panelEx.Padding = New System.Windows.Forms.Padding(1)
+        Me._activeProfile.Dock = System.Windows.Forms.DockStyle.Fill
+        Me._activeProfile.SelectedPath = System.IO.Path.GetPathRoot(System.Windows.Forms.Application.StartupPath)
+        Me._panelEx.Controls.Add(Me._activeProfile)
+        AddItems(Me._comboBoxOne, 4095, 8, 32, 64, 512, 128)
+        AddItems(Me._categoryComboBox, 4095, 8, 32, 64, 512, 128)
+        AddItems(Me._comboBoxTwo, MailBee.Security.SecurityProtocol.Auto, MailBee.Security.SecurityProtocol.Tls1, MailBee.Security.SecurityProtocol.Tls11, MailBee.Security.SecurityProtocol.Tls12)
+        AddItems(Me._comboBoxThree, MailBee.Security.SecurityProtocol.Auto, MailBee.Security.SecurityProtocol.Tls1, MailBee.Security.SecurityProtocol.Tls11, MailBee.Security.SecurityProtocol.Tls12)
+        For Each combo As DevComponents.DotNetBar.Controls.ComboBoxEx In {Me._comboBoxFour, Me._comboBoxFive, Me._comboBoxSix, Me._comboBoxEight, Me._comboBoxNine}
+            AddItems(combo, 0, 1, 2)
+        Next
+        AddRows(Me._groupPanelOne, 4, "Mode 1", Me._checkBoxTwelve, "Mode 2", Me._checkBoxThirteen, "Mode 3", Me._checkBoxFourteen, "Mode 4", Me._checkBoxFifteen)
+        AddRows(Me._groupPanelTwo, 4, "Archive", Me._archiveCheckBox, "Hidden", Me._checkBoxSixteen, "Read-only", Me._checkBoxSeventeen)
+        AddRows(Me._groupPanelThree, 4, "Delivery 1", Me._checkBoxEighteen, "Delivery 2", Me._checkBoxNineteen)
+        AddRows(Me._tabPanelFour, 8, "Account name", Me._textBoxOne, "Email address", Me._textBoxTwo, "Server", Me._textBoxThree, "Port", Me._integerInputOne,
+                "Authentication", Me._checkBoxOne, "User", Me._textBoxFour, "Password", Me._textBoxFive, "Method", Me._comboBoxOne)
+        AddRows(Me._tabPanelFour, 330, "HELO domain", Me._checkBoxTwo, Me._textBoxSix, "Account domain", Me._checkBoxThree, Me._textBoxSeven,
+                "Local address", Me._checkBoxFour, Me._textBoxEight, "Local port", Me._integerInputTwo, "SSL", Me._checkBoxFive, "STARTTLS", Me._backupCheck, "SSL protocol", Me._comboBoxTwo)
+        AddRows(Me._tabPanelFive, 8, "Server", Me._textBoxNine, "Port", Me._integerInputThree, "Authentication", Me._checkBoxSix, "User", Me._pathTextBox,
+                "Password", Me._browseTextBox, "Method", Me._categoryComboBox)
+        AddRows(Me._tabPanelFive, 330, "HELO domain", Me._checkBoxSeven, Me._pathTextBox2, "Account domain", Me._checkBoxEight, Me._subtitleTextBox,
+                "Local address", Me._checkBoxNine, Me._textBoxTen, "Local port", Me._integerInputFour, "SSL", Me._checkBoxTen, "STARTTLS", Me._checkBoxEleven, "SSL protocol", Me._comboBoxThree)
+        AddRows(Me._tabPanelTwo, 8, "Mode", Me._groupPanelOne, "Mode format", Me._comboBoxFour, "Option", Me._groupPanelTwo, "Mode 2 text", Me._textBoxEleven,
+                "Mode 2 detail", Me._textBoxSixteen, "Mode 3 folder", Me._panelEx)
+        AddRows(Me._tabPanelTwo, 330, "Delivery", Me._groupPanelThree, "Relay server", Me._textBoxSeventeen, "Relay login", Me._checkBoxTwentyOne, "Relay SSL", Me._checkBoxTwentyTwo,
+                "Forward", Me._checkBoxTwentyFour, Me._forwardServerTextBox, "Forward port", Me._integerInputFive, "Filter", Me._checkBoxTwentyFive, Me._filterTextBox,
+                "Filter limit", Me._integerInputSix, "Filter pattern", Me._filterPatternTextBox, "Filter action", Me._comboBoxFive, "Filter target", Me._comboBoxSix,
+                "DNS server", Me.cbx_SmarterMessaging_ToOCR_Server_IP)
+        AddRows(Me._tabPanelThree, 8, "Protocol", Me._comboBoxSeven, "Sign messages", Me._checkBoxTwentySix, "System", Me._checkBoxTwentyEight,
+                "Certificate", Me._checkBoxTwentyNine, "Preview", Me._checkBoxThirty, "Auto save", Me._autoSaveCheck, "Tooltips", Me._checkBoxThirtyOne,
+                "Security mode", Me._comboBoxEight, "Security level", Me._comboBoxNine)
+        AddRows(Me._tabPanelThree, 330, "Report user", Me._reportUserTextBox, "Report password", Me._reportPasswordTextBox,
+                "Report sender", Me._reportSenderTextBox, "Report recipient", Me._reportRecipientTextBox)
+        '
+        'OptionsForm
+        '
+        Me.ClientSize = New System.Drawing.Size(680, 400)
+        Me.Controls.Add(Me.MainTabControl)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "OptionsForm"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.Text = ""
+        Me.ResumeLayout(False)
+    End Sub
+
     'Required by the Windows Form Designer
     Private _components As System.ComponentModel.IContainer
 
@@ -239,4 +421,239 @@ Partial Class OptionsForm
     Private _activeProfile As CrumbBar
     Private _smtpClient As MailBee.SmtpMail.Smtp
     Friend _pendingMessage As String
+    Private _forwardServerTextBox As DevComponents.DotNetBar.Controls.TextBoxX
+    Private _filterTextBox As DevComponents.DotNetBar.Controls.TextBoxX
+    Private _filterPatternTextBox As DevComponents.DotNetBar.Controls.TextBoxX
+    Private _reportUserTextBox As DevComponents.DotNetBar.Controls.TextBoxX
+    Private _reportPasswordTextBox As DevComponents.DotNetBar.Controls.TextBoxX
+    Private _reportSenderTextBox As DevComponents.DotNetBar.Controls.TextBoxX
+    Private _reportRecipientTextBox As DevComponents.DotNetBar.Controls.TextBoxX
+    Private cbx_SmarterMessaging_ToOCR_Server_IP As DevComponents.DotNetBar.Controls.ComboBoxEx
+
+    ' The controls under the names the code reads them by.
+    Private Function GetAccountNameTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _textBoxOne
+    End Function
+    Private Function GetEmailAddressTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _textBoxTwo
+    End Function
+    Private Function GetIncomingServerTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _textBoxThree
+    End Function
+    Private Function GetIncomingPortInput() As DevComponents.Editors.IntegerInput
+        Return _integerInputOne
+    End Function
+    Private Function GetIncomingAuthCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _checkBoxOne
+    End Function
+    Private Function GetIncomingUserTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _textBoxFour
+    End Function
+    Private Function GetIncomingPasswordTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _textBoxFive
+    End Function
+    Private Function GetIncomingAuthMethodCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return _comboBoxOne
+    End Function
+    Private Function GetIncomingDomainCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _checkBoxTwo
+    End Function
+    Private Function GetIncomingDomainTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _textBoxSix
+    End Function
+    Private Function GetIncomingPrefixCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _checkBoxThree
+    End Function
+    Private Function GetIncomingPrefixTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _textBoxSeven
+    End Function
+    Private Function GetIncomingProxyCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _checkBoxFour
+    End Function
+    Private Function GetIncomingProxyTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _textBoxEight
+    End Function
+    Private Function GetIncomingTimeoutInput() As DevComponents.Editors.IntegerInput
+        Return _integerInputTwo
+    End Function
+    Private Function GetIncomingSslCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _checkBoxFive
+    End Function
+    Private Function GetBackupCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _backupCheck
+    End Function
+    Private Function GetEncodingComboBox() As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return _comboBoxTwo
+    End Function
+    Private Function GetTitleTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _textBoxNine
+    End Function
+    Private Function GetOutgoingPortInput() As DevComponents.Editors.IntegerInput
+        Return _integerInputThree
+    End Function
+    Private Function GetLockCheckBox() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _checkBoxSix
+    End Function
+    Private Function GetPathTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _pathTextBox
+    End Function
+    Private Function GetBrowseTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _browseTextBox
+    End Function
+    Private Function GetCategoryComboBox() As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return _categoryComboBox
+    End Function
+    Private Function GetRecursiveCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _checkBoxSeven
+    End Function
+    Private Function GetPathTextBox2() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _pathTextBox2
+    End Function
+    Private Function GetEnabledCheckBox() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _checkBoxEight
+    End Function
+    Private Function GetSubtitleTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _subtitleTextBox
+    End Function
+    Private Function GetOutgoingProxyCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _checkBoxNine
+    End Function
+    Private Function GetOutgoingProxyTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _textBoxTen
+    End Function
+    Private Function GetOutgoingTimeoutInput() As DevComponents.Editors.IntegerInput
+        Return _integerInputFour
+    End Function
+    Private Function GetOutgoingSslCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _checkBoxTen
+    End Function
+    Private Function GetOutgoingStartTlsCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _checkBoxEleven
+    End Function
+    Private Function GetOutgoingSslProtocolCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return _comboBoxThree
+    End Function
+    Private Function GetFirstModeOption() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _checkBoxTwelve
+    End Function
+    Private Function GetSecondModeOption() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _checkBoxThirteen
+    End Function
+    Private Function GetThirdModeOption() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _checkBoxFourteen
+    End Function
+    Private Function GetFourthModeOption() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _checkBoxFifteen
+    End Function
+    Private Function GetModeFormatCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return _comboBoxFour
+    End Function
+    Private Function GetArchiveCheckBox() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _archiveCheckBox
+    End Function
+    Private Function GetHiddenCheckBox() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _checkBoxSixteen
+    End Function
+    Private Function GetReadOnlyCheckBox() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _checkBoxSeventeen
+    End Function
+    Private Function GetSecondModeTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _textBoxEleven
+    End Function
+    Private Function GetSecondModeDetailTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _textBoxSixteen
+    End Function
+    Private Function GetThirdModeSelector() As CrumbBar
+        Return _activeProfile
+    End Function
+    Private Function GetThirdModeControl() As DevComponents.DotNetBar.PanelEx
+        Return _panelEx
+    End Function
+    Private Function GetFirstDeliveryOption() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _checkBoxEighteen
+    End Function
+    Private Function GetSecondDeliveryOption() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _checkBoxNineteen
+    End Function
+    Private Function GetRelayServerTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _textBoxSeventeen
+    End Function
+    Private Function GetRelayAuthCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _checkBoxTwentyOne
+    End Function
+    Private Function GetRelaySslCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _checkBoxTwentyTwo
+    End Function
+    Private Function GetForwardCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _checkBoxTwentyFour
+    End Function
+    Private Function GetForwardServerTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _forwardServerTextBox
+    End Function
+    Private Function GetForwardPortInput() As DevComponents.Editors.IntegerInput
+        Return _integerInputFive
+    End Function
+    Private Function GetFilterCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _checkBoxTwentyFive
+    End Function
+    Private Function GetFilterTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _filterTextBox
+    End Function
+    Private Function GetFilterLimitInput() As DevComponents.Editors.IntegerInput
+        Return _integerInputSix
+    End Function
+    Private Function GetFilterPatternTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _filterPatternTextBox
+    End Function
+    Private Function GetFilterActionCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return _comboBoxFive
+    End Function
+    Private Function GetFilterTargetCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return _comboBoxSix
+    End Function
+    Private Function GetSecurityProtocolCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return _comboBoxSeven
+    End Function
+    Private Function GetSignMessagesCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _checkBoxTwentySix
+    End Function
+    Private Function GetSystemCheckBox() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _checkBoxTwentyEight
+    End Function
+    Private Function GetConfirmCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _checkBoxTwentyNine
+    End Function
+    Private Function GetPreviewCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _checkBoxThirty
+    End Function
+    Private Function GetAutoSaveCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _autoSaveCheck
+    End Function
+    Private Function GetShowTooltipsCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _checkBoxThirtyOne
+    End Function
+    Private Function GetSecurityModeCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return _comboBoxEight
+    End Function
+    Private Function GetSecurityLevelCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return _comboBoxNine
+    End Function
+    Private Function GetReportUserTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _reportUserTextBox
+    End Function
+    Private Function GetReportPasswordTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _reportPasswordTextBox
+    End Function
+    Private Function GetReportSenderTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _reportSenderTextBox
+    End Function
+    Private Function GetReportRecipientTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _reportRecipientTextBox
+    End Function
+    Private Function GetMainTabControl() As DevComponents.DotNetBar.TabControl
+        Return MainTabControl
+    End Function
+    Private Function GetServerTabControl() As DevComponents.DotNetBar.TabControl
+        Return _tabControlTwo
+    End Function
 End Class

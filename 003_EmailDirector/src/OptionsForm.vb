@@ -163,13 +163,13 @@ Partial Public Class OptionsForm
             End If
 
             If GetThirdModeOption().Checked Then
-                If String.IsNullOrWhiteSpace(GetThirdModeSelector().pg()) Then
+                If String.IsNullOrWhiteSpace(GetThirdModeSelector().SelectedPath) Then
                     GetMainTabControl().SelectedTabIndex = 1
                     GetThirdModeControl().Focus()
                     ToastNotification.Show(GetThirdModeControl(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
-                If GetThirdModeSelector().f() Then
+                If GetThirdModeSelector().IsEmpty Then
                     GetMainTabControl().SelectedTabIndex = 1
                     GetThirdModeControl().Focus()
                     ToastNotification.Show(GetThirdModeControl(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
@@ -353,7 +353,7 @@ Partial Public Class OptionsForm
 
                                     .Parameters.AddWithValue(TextLookup.GetText("", textId), GetSecondModeTextBox().Text)
                                     .Parameters.AddWithValue(TextLookup.GetText("", textId), GetSecondModeDetailTextBox().Text)
-                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), GetThirdModeSelector().pg())
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), GetThirdModeSelector().SelectedPath)
 
                                     If GetFirstDeliveryOption().Checked Then
                                         .Parameters.AddWithValue(TextLookup.GetText("", textId), TextLookup.GetText("", textId))

@@ -22,38 +22,38 @@ Partial Public Class OptionsForm2
 
         Try
             ' Na formularzu wyłącza się pozycje menu kontekstowego na kontrolkach.
-            GetNameTextBox().ContextMenu = New ContextMenu
-            GetNameTextBox().ContextMenuStrip = New ContextMenuStrip
-            GetDescriptionTextBox().ContextMenu = New ContextMenu
-            GetDescriptionTextBox().ContextMenuStrip = New ContextMenuStrip
+            GetAccountNameTextBox().ContextMenu = New ContextMenu
+            GetAccountNameTextBox().ContextMenuStrip = New ContextMenuStrip
+            GetEmailAddressTextBox().ContextMenu = New ContextMenu
+            GetEmailAddressTextBox().ContextMenuStrip = New ContextMenuStrip
             GetFirstTextBox().ContextMenu = New ContextMenu
             GetFirstTextBox().ContextMenuStrip = New ContextMenuStrip
-            GetAddressTextBox().ContextMenu = New ContextMenu
-            GetAddressTextBox().ContextMenuStrip = New ContextMenuStrip
-            GetPasswordTextBox().ContextMenu = New ContextMenu
-            GetPasswordTextBox().ContextMenuStrip = New ContextMenuStrip
+            GetIncomingUserTextBox().ContextMenu = New ContextMenu
+            GetIncomingUserTextBox().ContextMenuStrip = New ContextMenuStrip
+            GetIncomingPasswordTextBox().ContextMenu = New ContextMenu
+            GetIncomingPasswordTextBox().ContextMenuStrip = New ContextMenuStrip
             GetThirdTextBox().ContextMenu = New ContextMenu
             GetThirdTextBox().ContextMenuStrip = New ContextMenuStrip
             GetSecondTextBox().ContextMenu = New ContextMenu
             GetSecondTextBox().ContextMenuStrip = New ContextMenuStrip
             GetComboBox().ContextMenu = New ContextMenu
             GetComboBox().ContextMenuStrip = New ContextMenuStrip
-            GetSenderTextBox().ContextMenu = New ContextMenu
-            GetSenderTextBox().ContextMenuStrip = New ContextMenuStrip
-            GetReplyToTextBox().ContextMenu = New ContextMenu
-            GetReplyToTextBox().ContextMenuStrip = New ContextMenuStrip
-            GetSecondPasswordTextBox().ContextMenu = New ContextMenu
-            GetSecondPasswordTextBox().ContextMenuStrip = New ContextMenuStrip
+            GetOutgoingServerTextBox().ContextMenu = New ContextMenu
+            GetOutgoingServerTextBox().ContextMenuStrip = New ContextMenuStrip
+            GetOutgoingUserTextBox().ContextMenu = New ContextMenu
+            GetOutgoingUserTextBox().ContextMenuStrip = New ContextMenuStrip
+            GetOutgoingPasswordTextBox().ContextMenu = New ContextMenu
+            GetOutgoingPasswordTextBox().ContextMenuStrip = New ContextMenuStrip
             GetPathTextBox2().ContextMenu = New ContextMenu
             GetPathTextBox2().ContextMenuStrip = New ContextMenuStrip
-            GetHostTextBox().ContextMenu = New ContextMenu
-            GetHostTextBox().ContextMenuStrip = New ContextMenuStrip
-            GetBindAddressCombo().ContextMenu = New ContextMenu
-            GetBindAddressCombo().ContextMenuStrip = New ContextMenuStrip
-            GetAccountTextBox().ContextMenu = New ContextMenu
-            GetAccountTextBox().ContextMenuStrip = New ContextMenuStrip
-            GetFolderCombo().ContextMenu = New ContextMenu
-            GetFolderCombo().ContextMenuStrip = New ContextMenuStrip
+            GetOutgoingOptionTextBox().ContextMenu = New ContextMenu
+            GetOutgoingOptionTextBox().ContextMenuStrip = New ContextMenuStrip
+            GetOutgoingHostCombo().ContextMenu = New ContextMenu
+            GetOutgoingHostCombo().ContextMenuStrip = New ContextMenuStrip
+            GetTargetTextBox().ContextMenu = New ContextMenu
+            GetTargetTextBox().ContextMenuStrip = New ContextMenuStrip
+            GetRelayHostTextBox().ContextMenu = New ContextMenu
+            GetRelayHostTextBox().ContextMenuStrip = New ContextMenuStrip
             GetServerTextBox().ContextMenu = New ContextMenu
             GetServerTextBox().ContextMenuStrip = New ContextMenuStrip
             GetUserTextBox().ContextMenu = New ContextMenu
@@ -67,7 +67,7 @@ Partial Public Class OptionsForm2
             _isLoaded = False
 
 
-            GetNoteTextBox().Text = TextLookup.GetText("", 9)
+            GetThirdOptionCombo().Text = TextLookup.GetText("", 9)
         Catch
         End Try
 
@@ -107,32 +107,32 @@ Partial Public Class OptionsForm2
                         _statusText = reader.Item(TextLookup.GetText("", 9)).ToString
 
 
-                        GetNameTextBox().Text = reader.Item(TextLookup.GetText("", 9)).ToString
+                        GetAccountNameTextBox().Text = reader.Item(TextLookup.GetText("", 9)).ToString
 
-                        GetDescriptionTextBox().Text = reader.Item(TextLookup.GetText("", 9)).ToString
+                        GetEmailAddressTextBox().Text = reader.Item(TextLookup.GetText("", 9)).ToString
 
                         GetFirstTextBox().Text = reader.Item(TextLookup.GetText("", 9)).ToString
 
-                        GetRememberCheck().Checked = _
+                        GetIncomingAuthCheck().Checked = _
                         Convert.ToBoolean(reader.Item(TextLookup.GetText("", 9)))
 
-                        GetAddressTextBox().Text = reader.Item(TextLookup.GetText("", 9)).ToString
+                        GetIncomingUserTextBox().Text = reader.Item(TextLookup.GetText("", 9)).ToString
 
 
                         If Not String.IsNullOrEmpty(reader.Item(TextLookup.GetText("", 9)).ToString) Then
 
-                            GetPasswordTextBox().Text = _
+                            GetIncomingPasswordTextBox().Text = _
                             HexCodec.Decode(reader.Item(TextLookup.GetText("", 9)).ToString)
 
                         End If
 
 
-                        For Each item As Object In GetSecurityCombo().Items
+                        For Each item As Object In GetIncomingAuthCombo().Items
 
                             If Convert.ToInt32(reader.Item(TextLookup.GetText("", 9))) = _
                                Convert.ToInt32(TryCast(item, ComboItem).Value) Then
 
-                                GetSecurityCombo().SelectedItem = item
+                                GetIncomingAuthCombo().SelectedItem = item
 
                             End If
 
@@ -148,8 +148,8 @@ Partial Public Class OptionsForm2
                         Convert.ToBoolean(reader.Item(TextLookup.GetText("", 9)))
 
 
-                        If GetSecurityCombo().Text = TextLookup.GetText("", 9) OrElse _
-                           GetSecurityCombo().Text = TextLookup.GetText("", 9) Then
+                        If GetIncomingAuthCombo().Text = TextLookup.GetText("", 9) OrElse _
+                           GetIncomingAuthCombo().Text = TextLookup.GetText("", 9) Then
 
                             GetThirdCheckBox().Enabled = True
 
@@ -193,17 +193,17 @@ Partial Public Class OptionsForm2
 
                             Case 0
 
-                                GetSecondEncryptionCheck().Checked = False
+                                GetIncomingStartTlsCheck().Checked = False
                                 GetPreviewCheck().Checked = False
 
                             Case 1
 
-                                GetSecondEncryptionCheck().Checked = True
+                                GetIncomingStartTlsCheck().Checked = True
                                 GetPreviewCheck().Checked = False
 
                             Case 2
 
-                                GetSecondEncryptionCheck().Checked = True
+                                GetIncomingStartTlsCheck().Checked = True
                                 GetPreviewCheck().Checked = True
 
                         End Select
@@ -221,7 +221,7 @@ Partial Public Class OptionsForm2
                         Next
 
 
-                        Select Case GetSecondEncryptionCheck().Checked
+                        Select Case GetIncomingStartTlsCheck().Checked
 
                             Case False
 
@@ -243,28 +243,28 @@ Partial Public Class OptionsForm2
                         GetSecondIntegerInput().Value = _
                         Convert.ToInt32(reader.Item(TextLookup.GetText("", 9)))
 
-                        GetSenderTextBox().Text = reader.Item(TextLookup.GetText("", 9)).ToString
+                        GetOutgoingServerTextBox().Text = reader.Item(TextLookup.GetText("", 9)).ToString
 
-                        GetSenderCheck().Checked = _
+                        GetOutgoingAuthCheck().Checked = _
                         Convert.ToBoolean(reader.Item(TextLookup.GetText("", 9)))
 
-                        GetReplyToTextBox().Text = reader.Item(TextLookup.GetText("", 9)).ToString
+                        GetOutgoingUserTextBox().Text = reader.Item(TextLookup.GetText("", 9)).ToString
 
 
                         If Not String.IsNullOrEmpty(reader.Item(TextLookup.GetText("", 9)).ToString) Then
 
-                            GetSecondPasswordTextBox().Text = _
+                            GetOutgoingPasswordTextBox().Text = _
                             HexCodec.Decode(reader.Item(TextLookup.GetText("", 9)).ToString)
 
                         End If
 
 
-                        For Each item As Object In GetAuthCombo().Items
+                        For Each item As Object In GetOutgoingAuthCombo().Items
 
                             If Convert.ToInt32(reader.Item(TextLookup.GetText("", 9))) = _
                                Convert.ToInt32(TryCast(item, ComboItem).Value) Then
 
-                                GetAuthCombo().SelectedItem = item
+                                GetOutgoingAuthCombo().SelectedItem = item
 
                             End If
 
@@ -276,48 +276,48 @@ Partial Public Class OptionsForm2
 
                         GetPathTextBox2().Text = reader.Item(TextLookup.GetText("", 9)).ToString
 
-                        GetAuthCheck().Checked = _
+                        GetOutgoingOptionCheck().Checked = _
                         Convert.ToBoolean(reader.Item(TextLookup.GetText("", 9)))
 
 
-                        If GetAuthCombo().Text = TextLookup.GetText("", 9) OrElse _
-                           GetAuthCombo().Text = TextLookup.GetText("", 9) Then
+                        If GetOutgoingAuthCombo().Text = TextLookup.GetText("", 9) OrElse _
+                           GetOutgoingAuthCombo().Text = TextLookup.GetText("", 9) Then
 
-                            GetAuthCheck().Enabled = True
+                            GetOutgoingOptionCheck().Enabled = True
 
                         End If
 
 
-                        GetHostTextBox().Text = reader.Item(TextLookup.GetText("", 9)).ToString
+                        GetOutgoingOptionTextBox().Text = reader.Item(TextLookup.GetText("", 9)).ToString
 
 
                         ' Wypełnia się ComboBox adresami IPv4 komputera.
                         For Each address As IPAddress In Dns.GetHostEntry(Dns.GetHostName()).AddressList
 
                             If address.AddressFamily = AddressFamily.InterNetwork AndAlso _
-                               GetBindAddressCombo().FindStringExact(address.ToString) = -1 Then
+                               GetOutgoingHostCombo().FindStringExact(address.ToString) = -1 Then
 
-                                GetBindAddressCombo().Items.Add(address.ToString)
+                                GetOutgoingHostCombo().Items.Add(address.ToString)
 
                             End If
 
                         Next
 
 
-                        GetBindAddressCheck().Checked = _
+                        GetOutgoingHostCheck().Checked = _
                         Not String.IsNullOrWhiteSpace(reader.Item(TextLookup.GetText("", 9)).ToString)
 
-                        GetBindAddressCombo().Text = reader.Item(TextLookup.GetText("", 9)).ToString
+                        GetOutgoingHostCombo().Text = reader.Item(TextLookup.GetText("", 9)).ToString
 
 
                         If Convert.ToInt32(reader.Item(TextLookup.GetText("", 9))) > 0 Then
 
-                            GetTimeoutInput().LockUpdateChecked = True
+                            GetOutgoingTimeoutInput().LockUpdateChecked = True
 
                         End If
 
 
-                        GetTimeoutInput().Value = _
+                        GetOutgoingTimeoutInput().Value = _
                         Convert.ToInt32(reader.Item(TextLookup.GetText("", 9)))
 
 
@@ -325,72 +325,72 @@ Partial Public Class OptionsForm2
 
                             Case 0
 
-                                GetEncryptionCheck().Checked = False
-                                GetStrictEncryptionCheck().Checked = False
+                                GetOutgoingStartTlsCheck().Checked = False
+                                GetOutgoingStartTlsIfSupportedCheck().Checked = False
 
                             Case 1
 
-                                GetEncryptionCheck().Checked = True
-                                GetStrictEncryptionCheck().Checked = False
+                                GetOutgoingStartTlsCheck().Checked = True
+                                GetOutgoingStartTlsIfSupportedCheck().Checked = False
 
                             Case 2
 
-                                GetEncryptionCheck().Checked = True
-                                GetStrictEncryptionCheck().Checked = True
+                                GetOutgoingStartTlsCheck().Checked = True
+                                GetOutgoingStartTlsIfSupportedCheck().Checked = True
 
                         End Select
 
 
-                        For Each item As Object In GetEncryptionCombo().Items
+                        For Each item As Object In GetOutgoingSecurityCombo().Items
 
                             If Convert.ToInt32(reader.Item(TextLookup.GetText("", 9))) = _
                                Convert.ToInt32(TryCast(item, ComboItem).Value) Then
 
-                                GetEncryptionCombo().SelectedItem = item
+                                GetOutgoingSecurityCombo().SelectedItem = item
 
                             End If
 
                         Next
 
 
-                        Select Case GetEncryptionCheck().Checked
+                        Select Case GetOutgoingStartTlsCheck().Checked
 
                             Case False
 
                                 GetEncryptionLabel().Enabled = False
-                                GetEncryptionCombo().SelectedIndex = 1
-                                GetEncryptionCombo().Enabled = False
-                                GetStrictEncryptionCheck().Checked = False
-                                GetStrictEncryptionCheck().Enabled = False
+                                GetOutgoingSecurityCombo().SelectedIndex = 1
+                                GetOutgoingSecurityCombo().Enabled = False
+                                GetOutgoingStartTlsIfSupportedCheck().Checked = False
+                                GetOutgoingStartTlsIfSupportedCheck().Enabled = False
 
                             Case True
 
                                 GetEncryptionLabel().Enabled = True
-                                GetEncryptionCombo().Enabled = True
-                                GetStrictEncryptionCheck().Enabled = True
+                                GetOutgoingSecurityCombo().Enabled = True
+                                GetOutgoingStartTlsIfSupportedCheck().Enabled = True
 
                         End Select
 
 
-                        GetRetryInput().Value = _
+                        GetOutgoingPortInput().Value = _
                         Convert.ToInt32(reader.Item(TextLookup.GetText("", 9)))
 
 
-                        For Each item As Object In GetPriorityCombo().Items
+                        For Each item As Object In GetModeCombo().Items
 
                             If Convert.ToInt32(reader.Item(TextLookup.GetText("", 9))) = _
                                Convert.ToInt32(TryCast(item, ComboItem).Value) Then
 
-                                GetPriorityCombo().SelectedItem = item
+                                GetModeCombo().SelectedItem = item
 
                             End If
 
                         Next
 
 
-                        GetAccountTextBox().Text = reader.Item(TextLookup.GetText("", 9)).ToString
+                        GetTargetTextBox().Text = reader.Item(TextLookup.GetText("", 9)).ToString
 
-                        GetAccountDisplay().Text = reader.Item(TextLookup.GetText("", 9)).ToString
+                        GetTargetOptionBox().Text = reader.Item(TextLookup.GetText("", 9)).ToString
 
 
                         Select Case reader.Item(TextLookup.GetText("", 9)).ToString
@@ -436,19 +436,19 @@ Partial Public Class OptionsForm2
 
                             Case TextLookup.GetText("", 9)
 
-                                GetModeOption3().Checked = True
+                                GetThirdModeCheck().Checked = True
 
                             Case TextLookup.GetText("", 9)
 
-                                GetModeOption2().Checked = True
+                                GetSecondModeCheck().Checked = True
 
                             Case TextLookup.GetText("", 9)
 
-                                GetModeOption1().Checked = True
+                                GetFirstModeCheck().Checked = True
 
                             Case Else
 
-                                GetModeOption3().Checked = True
+                                GetThirdModeCheck().Checked = True
 
                         End Select
 
@@ -481,19 +481,19 @@ Partial Public Class OptionsForm2
                         Next
 
 
-                        If GetFolderCombo().FindStringExact(reader.Item(TextLookup.GetText("", 9)).ToString) = -1 Then
+                        If GetRelayHostTextBox().FindStringExact(reader.Item(TextLookup.GetText("", 9)).ToString) = -1 Then
 
-                            GetFolderCombo().Items.Add(reader.Item(TextLookup.GetText("", 9)).ToString)
+                            GetRelayHostTextBox().Items.Add(reader.Item(TextLookup.GetText("", 9)).ToString)
 
                         End If
 
 
-                        GetFolderCombo().Text = reader.Item(TextLookup.GetText("", 9)).ToString
+                        GetRelayHostTextBox().Text = reader.Item(TextLookup.GetText("", 9)).ToString
 
-                        GetFolderOptionCheck1().Checked = _
+                        GetRelayFirstCheck().Checked = _
                         Convert.ToBoolean(reader.Item(TextLookup.GetText("", 9)))
 
-                        GetFolderOptionCheck2().Checked = _
+                        GetRelaySecondCheck().Checked = _
                         Convert.ToBoolean(reader.Item(TextLookup.GetText("", 9)))
 
                         GetEnabledCheckBox().Checked = _
@@ -512,58 +512,58 @@ Partial Public Class OptionsForm2
                         GetLimitInput().Value = _
                         Convert.ToInt32(reader.Item(TextLookup.GetText("", 9)))
 
-                        GetStartTextBox().Text = reader.Item(TextLookup.GetText("", 9)).ToString
+                        GetSecondaryTextBox().Text = reader.Item(TextLookup.GetText("", 9)).ToString
 
-                        GetIntervalInput().Value = _
+                        GetSecondaryInput().Value = _
                         Convert.ToInt32(reader.Item(TextLookup.GetText("", 9)))
 
-                        GetEndTextBox().Text = reader.Item(TextLookup.GetText("", 9)).ToString
+                        GetSecondaryNameTextBox().Text = reader.Item(TextLookup.GetText("", 9)).ToString
 
 
                         If Convert.ToBoolean(reader.Item(TextLookup.GetText("", 9))) Then
 
-                            GetScheduleCheck().Checked = True
+                            GetSecondaryCheck().Checked = True
                             GetStartLabel().Enabled = True
-                            GetStartTextBox().Enabled = True
+                            GetSecondaryTextBox().Enabled = True
                             GetUnitLabel().Enabled = True
                             GetIntervalLabel().Enabled = True
-                            GetIntervalInput().Enabled = True
-                            GetEndTextBox().Enabled = True
+                            GetSecondaryInput().Enabled = True
+                            GetSecondaryNameTextBox().Enabled = True
 
                         End If
 
 
-                        For Each item As Object In GetScheduleCombo().Items
+                        For Each item As Object In GetFirstOptionCombo().Items
 
                             If Convert.ToInt32(reader.Item(TextLookup.GetText("", 9))) = _
                                Convert.ToInt32(TryCast(item, ComboItem).Value) Then
 
-                                GetScheduleCombo().SelectedItem = item
+                                GetFirstOptionCombo().SelectedItem = item
 
                             End If
 
                         Next
 
 
-                        For Each item As Object In GetIntervalUnitCombo().Items
+                        For Each item As Object In GetSecondOptionCombo().Items
 
                             If Convert.ToInt32(reader.Item(TextLookup.GetText("", 9))) = _
                                Convert.ToInt32(TryCast(item, ComboItem).Value) Then
 
-                                GetIntervalUnitCombo().SelectedItem = item
+                                GetSecondOptionCombo().SelectedItem = item
 
                             End If
 
                         Next
 
 
-                        GetNoteTextBox().Text = _
+                        GetThirdOptionCombo().Text = _
                         NoteTextModule.Decode(reader.Item(TextLookup.GetText("", 9)).ToString)
 
-                        GetNoteCheck().Checked = _
+                        GetFifthCheckBox().Checked = _
                         Convert.ToBoolean(reader.Item(TextLookup.GetText("", 9)))
 
-                        GetAttachCheck().Checked = _
+                        GetSixthCheckBox().Checked = _
                         Convert.ToBoolean(reader.Item(TextLookup.GetText("", 9)))
 
                         GetCompressCheck().Checked = _
@@ -611,12 +611,12 @@ Partial Public Class OptionsForm2
                         GetCloseButton().Enabled = False
 
 
-                        For Each item As Object In GetLanguageCombo().Items
+                        For Each item As Object In GetFourthOptionCombo().Items
 
                             If Convert.ToInt32(reader.Item(TextLookup.GetText("", 9))) = _
                                Convert.ToInt32(TryCast(item, ComboItem).Value) Then
 
-                                GetLanguageCombo().SelectedItem = item
+                                GetFourthOptionCombo().SelectedItem = item
 
                             End If
 

@@ -3,7 +3,7 @@ Imports DevComponents.DotNetBar
 Partial Public Class OptionsForm2
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Private Sub TestSmtpSettings(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TestSmtpSettings(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _testButton.Click
 
         Dim iErrMsg As Integer = 6
         Dim server1Auth As String
@@ -11,19 +11,19 @@ Partial Public Class OptionsForm2
         Dim proxy As MailBee.Proxy.ProxyServer
 
         Try
-            Me.ExtraTextBox1.Text = Me.ExtraTextBox1.Text.Trim
-            Me.ExtraTextBox2.Text = Me.ExtraTextBox2.Text.Trim
+            Me.GetAccountNameTextBox.Text = Me.GetAccountNameTextBox.Text.Trim
+            Me.GetEmailAddressTextBox.Text = Me.GetEmailAddressTextBox.Text.Trim
             Me.GetFirstTextBox.Text = Me.GetFirstTextBox.Text.Trim
-            Me.Server1UserTextBox.Text = Me.Server1UserTextBox.Text.Trim
+            Me.GetIncomingUserTextBox.Text = Me.GetIncomingUserTextBox.Text.Trim
             Me.GetThirdTextBox.Text = Me.GetThirdTextBox.Text.Trim
             Me.GetSecondTextBox.Text = Me.GetSecondTextBox.Text.Trim
             Me.GetComboBox.Text = Me.GetComboBox.Text.Trim
-            Me.Server2HostTextBox.Text = Me.Server2HostTextBox.Text.Trim
-            Me.Server2UserTextBox.Text = Me.Server2UserTextBox.Text.Trim
+            Me.GetOutgoingServerTextBox.Text = Me.GetOutgoingServerTextBox.Text.Trim
+            Me.GetOutgoingUserTextBox.Text = Me.GetOutgoingUserTextBox.Text.Trim
             Me.GetPathTextBox2.Text = Me.GetPathTextBox2.Text.Trim
-            Me.Server2DomainTextBox.Text = Me.Server2DomainTextBox.Text.Trim
-            Me.Server2LocalIpTextBox.Text = Me.Server2LocalIpTextBox.Text.Trim
-            Me.ExtraTextBox3.Text = Me.ExtraTextBox3.Text.Trim
+            Me.GetOutgoingOptionTextBox.Text = Me.GetOutgoingOptionTextBox.Text.Trim
+            Me.GetOutgoingHostCombo.Text = Me.GetOutgoingHostCombo.Text.Trim
+            Me.GetTargetTextBox.Text = Me.GetTargetTextBox.Text.Trim
             Me.GetServerTextBox.Text = Me.GetServerTextBox.Text.Trim
             Me.GetUserTextBox.Text = Me.GetUserTextBox.Text.Trim
             Me.GetPathTextBox.Text = Me.GetPathTextBox.Text.Trim
@@ -34,33 +34,33 @@ Partial Public Class OptionsForm2
 
         Try
             If String.IsNullOrWhiteSpace(Me.GetFirstTextBox.Text) Then
-                Me.MainTabControl.SelectedTabIndex = 0
+                Me.GetMainTabControl.SelectedTabIndex = 0
                 Me.GetTabControl.SelectedTabIndex = 0
                 Me.GetFirstTextBox.Focus()
                 ToastNotification.Show(Me.GetFirstTextBox, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                 Return
             End If
 
-            If Me.Server1AuthCheck.Checked Then
-                If String.IsNullOrWhiteSpace(Me.Server1UserTextBox.Text) Then
-                    Me.MainTabControl.SelectedTabIndex = 0
+            If Me.GetIncomingAuthCheck.Checked Then
+                If String.IsNullOrWhiteSpace(Me.GetIncomingUserTextBox.Text) Then
+                    Me.GetMainTabControl.SelectedTabIndex = 0
                     Me.GetTabControl.SelectedTabIndex = 0
-                    Me.Server1UserTextBox.Focus()
-                    ToastNotification.Show(Me.Server1UserTextBox, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
+                    Me.GetIncomingUserTextBox.Focus()
+                    ToastNotification.Show(Me.GetIncomingUserTextBox, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Return
                 End If
-                If String.IsNullOrWhiteSpace(Me.Server1PasswordTextBox.Text) Then
-                    Me.MainTabControl.SelectedTabIndex = 0
+                If String.IsNullOrWhiteSpace(Me.GetIncomingPasswordTextBox.Text) Then
+                    Me.GetMainTabControl.SelectedTabIndex = 0
                     Me.GetTabControl.SelectedTabIndex = 0
-                    Me.Server1PasswordTextBox.Focus()
-                    ToastNotification.Show(Me.Server1PasswordTextBox, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
+                    Me.GetIncomingPasswordTextBox.Focus()
+                    ToastNotification.Show(Me.GetIncomingPasswordTextBox, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Return
                 End If
             End If
 
             If Me.GetFourthCheckBox.Checked Then
                 If String.IsNullOrWhiteSpace(Me.GetThirdTextBox.Text) Then
-                    Me.MainTabControl.SelectedTabIndex = 0
+                    Me.GetMainTabControl.SelectedTabIndex = 0
                     Me.GetTabControl.SelectedTabIndex = 0
                     Me.GetThirdTextBox.Focus()
                     ToastNotification.Show(Me.GetThirdTextBox, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
@@ -70,14 +70,14 @@ Partial Public Class OptionsForm2
 
             If Me.GetSecondCheckBox.Checked Then
                 If String.IsNullOrWhiteSpace(Me.GetComboBox.Text) Then
-                    Me.MainTabControl.SelectedTabIndex = 0
+                    Me.GetMainTabControl.SelectedTabIndex = 0
                     Me.GetTabControl.SelectedTabIndex = 0
                     Me.GetComboBox.Focus()
                     ToastNotification.Show(Me.GetComboBox, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Return
                 End If
                 If Not BannerTextModule.IsValidHost(Me.GetComboBox.Text) Then
-                    Me.MainTabControl.SelectedTabIndex = 0
+                    Me.GetMainTabControl.SelectedTabIndex = 0
                     Me.GetTabControl.SelectedTabIndex = 0
                     Me.GetComboBox.Focus()
                     ToastNotification.Show(Me.GetComboBox, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
@@ -85,26 +85,26 @@ Partial Public Class OptionsForm2
                 End If
             End If
 
-            If Me.Server2AuthCheck.Checked Then
-                If String.IsNullOrWhiteSpace(Me.Server2UserTextBox.Text) Then
-                    Me.MainTabControl.SelectedTabIndex = 0
+            If Me.GetOutgoingAuthCheck.Checked Then
+                If String.IsNullOrWhiteSpace(Me.GetOutgoingUserTextBox.Text) Then
+                    Me.GetMainTabControl.SelectedTabIndex = 0
                     Me.GetTabControl.SelectedTabIndex = 1
-                    Me.Server2UserTextBox.Focus()
-                    ToastNotification.Show(Me.Server2UserTextBox, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
+                    Me.GetOutgoingUserTextBox.Focus()
+                    ToastNotification.Show(Me.GetOutgoingUserTextBox, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Return
                 End If
-                If String.IsNullOrWhiteSpace(Me.Server2PasswordTextBox.Text) Then
-                    Me.MainTabControl.SelectedTabIndex = 0
+                If String.IsNullOrWhiteSpace(Me.GetOutgoingPasswordTextBox.Text) Then
+                    Me.GetMainTabControl.SelectedTabIndex = 0
                     Me.GetTabControl.SelectedTabIndex = 1
-                    Me.Server2PasswordTextBox.Focus()
-                    ToastNotification.Show(Me.Server2PasswordTextBox, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
+                    Me.GetOutgoingPasswordTextBox.Focus()
+                    ToastNotification.Show(Me.GetOutgoingPasswordTextBox, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Return
                 End If
             End If
 
             If Me.GetConfirmCheck.Checked Then
                 If String.IsNullOrWhiteSpace(Me.GetPathTextBox2.Text) Then
-                    Me.MainTabControl.SelectedTabIndex = 0
+                    Me.GetMainTabControl.SelectedTabIndex = 0
                     Me.GetTabControl.SelectedTabIndex = 1
                     Me.GetPathTextBox2.Focus()
                     ToastNotification.Show(Me.GetPathTextBox2, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
@@ -112,19 +112,19 @@ Partial Public Class OptionsForm2
                 End If
             End If
 
-            If Me.Server2LocalIpCheck.Checked Then
-                If String.IsNullOrWhiteSpace(Me.Server2LocalIpTextBox.Text) Then
-                    Me.MainTabControl.SelectedTabIndex = 0
+            If Me.GetOutgoingHostCheck.Checked Then
+                If String.IsNullOrWhiteSpace(Me.GetOutgoingHostCombo.Text) Then
+                    Me.GetMainTabControl.SelectedTabIndex = 0
                     Me.GetTabControl.SelectedTabIndex = 1
-                    Me.Server2LocalIpTextBox.Focus()
-                    ToastNotification.Show(Me.Server2LocalIpTextBox, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
+                    Me.GetOutgoingHostCombo.Focus()
+                    ToastNotification.Show(Me.GetOutgoingHostCombo, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Return
                 End If
-                If Not BannerTextModule.IsValidHost(Me.Server2LocalIpTextBox.Text) Then
-                    Me.MainTabControl.SelectedTabIndex = 0
+                If Not BannerTextModule.IsValidHost(Me.GetOutgoingHostCombo.Text) Then
+                    Me.GetMainTabControl.SelectedTabIndex = 0
                     Me.GetTabControl.SelectedTabIndex = 1
-                    Me.Server2LocalIpTextBox.Focus()
-                    ToastNotification.Show(Me.Server2LocalIpTextBox, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
+                    Me.GetOutgoingHostCombo.Focus()
+                    ToastNotification.Show(Me.GetOutgoingHostCombo, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Return
                 End If
             End If
@@ -137,16 +137,16 @@ Partial Public Class OptionsForm2
         Dim server2 As New MailBee.SmtpMail.SmtpServer
 
         Try
-            Me.TestButton.Enabled = False
-            Me.MainTabControl.Focus()
+            Me._testButton.Enabled = False
+            Me.GetMainTabControl.Focus()
 
             server1.Name = Me.GetFirstTextBox.Text
             server1.Port = Me.GetSecondIntegerInput.Value
 
-            If Me.Server1AuthCheck.Checked Then
-                server1.AccountName = Me.Server1UserTextBox.Text
-                server1.Password = Me.Server1PasswordTextBox.Text
-                server1Auth = Me.Server1AuthMethodCombo.Text
+            If Me.GetIncomingAuthCheck.Checked Then
+                server1.AccountName = Me.GetIncomingUserTextBox.Text
+                server1.Password = Me.GetIncomingPasswordTextBox.Text
+                server1Auth = Me.GetIncomingAuthCombo.Text
                 If server1Auth = TextLookup.GetText("", iErrMsg) Then
                     server1.AuthMethods = CType(4095, MailBee.AuthenticationMethods)
                 ElseIf server1Auth = TextLookup.GetText("", iErrMsg) Then
@@ -176,7 +176,7 @@ Partial Public Class OptionsForm2
                 server1.LocalEndPoint = New System.Net.IPEndPoint(System.Net.IPAddress.Parse(Me.GetComboBox.Text), Me.GetFirstIntegerInput.Value)
             End If
 
-            If Me.Server1SslCheck.Checked Then
+            If Me.GetIncomingStartTlsCheck.Checked Then
                 If Me.GetPreviewCheck.Checked Then
                     server1.SslMode = MailBee.Security.SslStartupMode.UseStartTls
                 Else
@@ -192,14 +192,14 @@ Partial Public Class OptionsForm2
             server1.Priority = 0
             Me.GetSmtpClient.SmtpServers.Add(server1)
 
-            If Not String.IsNullOrWhiteSpace(Me.Server2HostTextBox.Text) Then
-                server2.Name = Me.Server2HostTextBox.Text
-                server2.Port = Me.Server2PortInput.Value
+            If Not String.IsNullOrWhiteSpace(Me.GetOutgoingServerTextBox.Text) Then
+                server2.Name = Me.GetOutgoingServerTextBox.Text
+                server2.Port = Me.GetOutgoingPortInput.Value
 
-                If Me.Server2AuthCheck.Checked Then
-                    server2.AccountName = Me.Server2UserTextBox.Text
-                    server2.Password = Me.Server2PasswordTextBox.Text
-                    server2Auth = Me.Server2AuthMethodCombo.Text
+                If Me.GetOutgoingAuthCheck.Checked Then
+                    server2.AccountName = Me.GetOutgoingUserTextBox.Text
+                    server2.Password = Me.GetOutgoingPasswordTextBox.Text
+                    server2Auth = Me.GetOutgoingAuthCombo.Text
                     If server2Auth = TextLookup.GetText("", iErrMsg) Then
                         server2.AuthMethods = CType(4095, MailBee.AuthenticationMethods)
                     ElseIf server2Auth = TextLookup.GetText("", iErrMsg) Then
@@ -221,21 +221,21 @@ Partial Public Class OptionsForm2
                     server2.HelloDomain = Me.GetPathTextBox2.Text
                 End If
 
-                If Me.Server2DomainCheck.Checked Then
-                    server2.AccountDomain = Me.Server2DomainTextBox.Text
+                If Me.GetOutgoingOptionCheck.Checked Then
+                    server2.AccountDomain = Me.GetOutgoingOptionTextBox.Text
                 End If
 
-                If BannerTextModule.IsValidHost(Me.Server2LocalIpTextBox.Text) Then
-                    server2.LocalEndPoint = New System.Net.IPEndPoint(System.Net.IPAddress.Parse(Me.Server2LocalIpTextBox.Text), Me.Server2LocalPortInput.Value)
+                If BannerTextModule.IsValidHost(Me.GetOutgoingHostCombo.Text) Then
+                    server2.LocalEndPoint = New System.Net.IPEndPoint(System.Net.IPAddress.Parse(Me.GetOutgoingHostCombo.Text), Me.GetOutgoingTimeoutInput.Value)
                 End If
 
-                If Me.Server2SslCheck.Checked Then
-                    If Me.Server2StartTlsCheck.Checked Then
+                If Me.GetOutgoingStartTlsCheck.Checked Then
+                    If Me.GetOutgoingStartTlsIfSupportedCheck.Checked Then
                         server2.SslMode = MailBee.Security.SslStartupMode.UseStartTls
                     Else
                         server2.SslMode = MailBee.Security.SslStartupMode.OnConnect
                     End If
-                    server2.SslProtocol = CType(Convert.ToInt32(TryCast(Me.Server2SslProtocolCombo.SelectedItem, DevComponents.Editors.ComboItem).Value), MailBee.Security.SecurityProtocol)
+                    server2.SslProtocol = CType(Convert.ToInt32(TryCast(Me.GetOutgoingSecurityCombo.SelectedItem, DevComponents.Editors.ComboItem).Value), MailBee.Security.SecurityProtocol)
                 Else
                     server2.SslMode = MailBee.Security.SslStartupMode.Manual
                 End If
@@ -253,7 +253,7 @@ Partial Public Class OptionsForm2
             Me.GetSmtpClient.Login()
             Me.GetSmtpClient.Disconnect()
 
-            If MessageBoxEx.Show(Me, TextLookup.GetText("", iErrMsg), Me.TestButton.Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.Yes Then
+            If MessageBoxEx.Show(Me, TextLookup.GetText("", iErrMsg), Me._testButton.Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.Yes Then
                 ' get log
                 Me.StoreSmtpLog(Me.GetSmtpClient.Log)
                 Using frmLog As New TextExportForm
@@ -262,7 +262,7 @@ Partial Public Class OptionsForm2
             End If
 
         Catch ex As MailBee.MailBeeException
-            If MessageBoxEx.Show(Me, TextLookup.GetText("", iErrMsg) & ex.ErrorCode.ToString() & TextLookup.GetText("", iErrMsg) & LogTextModule.a(ex.ErrorCode) & TextLookup.GetText("", iErrMsg), Me.TestButton.Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.Yes Then
+            If MessageBoxEx.Show(Me, TextLookup.GetText("", iErrMsg) & ex.ErrorCode.ToString() & TextLookup.GetText("", iErrMsg) & LogTextModule.a(ex.ErrorCode) & TextLookup.GetText("", iErrMsg), Me._testButton.Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.Yes Then
                 ' get log
                 Me.StoreSmtpLog(Me.GetSmtpClient.Log)
                 Using frmError As New TextExportForm
@@ -271,7 +271,7 @@ Partial Public Class OptionsForm2
             End If
 
         Catch ex As Exception
-            If MessageBoxEx.Show(Me, HeaderTextModule.CleanText(ex.Message) & TextLookup.GetText("", iErrMsg), Me.TestButton.Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.Yes Then
+            If MessageBoxEx.Show(Me, HeaderTextModule.CleanText(ex.Message) & TextLookup.GetText("", iErrMsg), Me._testButton.Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.Yes Then
                 ' get log
                 Me.StoreSmtpLog(Me.GetSmtpClient.Log)
                 Using frmError As New TextExportForm
@@ -280,11 +280,22 @@ Partial Public Class OptionsForm2
             End If
 
         Finally
-            Me.TestButton.Enabled = True
-            Me.TestButton.Focus()
+            Me._testButton.Enabled = True
+            Me._testButton.Focus()
 
         End Try
 
+    End Sub
+
+    Private Sub AttachSmtpClient(ByVal smtp As MailBee.SmtpMail.Smtp)
+        _smtpClient = smtp
+    End Sub
+
+    ''' <summary>
+    ''' Hands the session log of the test to the log viewer that opens next.
+    ''' </summary>
+    Private Sub StoreSmtpLog(ByVal log As MailBee.Logger)
+        TextExportForm._cachedText = log.GetMemoryLog()
     End Sub
 
 End Class

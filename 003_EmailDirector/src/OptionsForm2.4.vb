@@ -164,14 +164,14 @@ Partial Public Class OptionsForm2
             End If
 
             If GetEnableLogCheck.Checked Then
-                If String.IsNullOrWhiteSpace(GetMailOperation.GetValue()) Then
+                If String.IsNullOrWhiteSpace(GetMailOperation.SelectedPath) Then
                     GetMainTabControl.SelectedTabIndex = 1
                     GetHeaderPanel.Focus()
                     ToastNotification.Show(GetHeaderPanel, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
                     Exit Sub
                 End If
 
-                If Not GetMailOperation.IsValid() Then
+                If Not GetMailOperation.IsFolderSelected Then
                     GetMainTabControl.SelectedTabIndex = 1
                     GetHeaderPanel.Focus()
                     ToastNotification.Show(GetHeaderPanel, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
@@ -359,7 +359,7 @@ Partial Public Class OptionsForm2
 
                             updateCommand.Parameters.AddWithValue("", GetTargetTextBox.Text)
                             updateCommand.Parameters.AddWithValue("", GetTargetOptionBox.Text)
-                            updateCommand.Parameters.AddWithValue("", GetMailOperation.GetValue())
+                            updateCommand.Parameters.AddWithValue("", GetMailOperation.SelectedPath)
 
                             If GetShowHelpCheck.Checked Then
                                 updateCommand.Parameters.AddWithValue("", "")

@@ -14,6 +14,216 @@ Partial Class OptionsForm2
         End Try
     End Sub
 
+    'NOTE: The following procedure is required by the Windows Form Designer
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me._components = New System.ComponentModel.Container()
+        Me._settingsTabs = New DevComponents.DotNetBar.TabControl()
+        Me._generalTabPanel = New DevComponents.DotNetBar.TabControlPanel()
+        Me._generalTabItem = New DevComponents.DotNetBar.TabItem()
+        Me._securityTabPanel = New DevComponents.DotNetBar.TabControlPanel()
+        Me._securityTabItem = New DevComponents.DotNetBar.TabItem()
+        Me._advancedTabPanel = New DevComponents.DotNetBar.TabControlPanel()
+        Me._advancedTabItem = New DevComponents.DotNetBar.TabItem()
+        Me._detailTabs = New DevComponents.DotNetBar.TabControl()
+        Me._detailPanelOne = New DevComponents.DotNetBar.TabControlPanel()
+        Me._detailTabItem = New DevComponents.DotNetBar.TabItem()
+        Me._detailPanelTwo = New DevComponents.DotNetBar.TabControlPanel()
+        Me._generalTab = New DevComponents.DotNetBar.TabItem()
+        Me._proxyGroup = New DevComponents.DotNetBar.Controls.GroupPanel()
+        Me._logGroup = New DevComponents.DotNetBar.Controls.GroupPanel()
+        Me._sendGroup = New DevComponents.DotNetBar.Controls.GroupPanel()
+        Me._footerPanel = New DevComponents.DotNetBar.PanelEx()
+        Me._mailOperation = New CrumbBar(Me._components)
+        Me._containerPanel = New System.Windows.Forms.Panel()
+        Me._testButton = New DevComponents.DotNetBar.ButtonX()
+        Me.TitleTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._domainTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._firstTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._bypassPortInput = New DevComponents.Editors.IntegerInput()
+        Me._requireAuthCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._proxyUserTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._proxyPasswordTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._authMethodComboBox = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me._fourthCheckBox = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._proxyDomainTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._proxyBypassCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._proxyPortTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._bypassLocalCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._comboBox = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me._firstIntegerInput = New DevComponents.Editors.IntegerInput()
+        Me._useSslCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._rememberPasswordCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._cipherLabel = New DevComponents.DotNetBar.LabelX()
+        Me._cipherComboBox = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me._logPathTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._keepAliveInput = New DevComponents.Editors.IntegerInput()
+        Me._ntlmCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._logFileTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._keyTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._certComboBox = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me._confirmCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._logMaxSizeTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._htmlBodyCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._logRotateTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._keepAliveCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._hostComboBox = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me._timeoutInput = New DevComponents.Editors.IntegerInput()
+        Me._proxyEnabledCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._autoReconnectCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._certLabel = New DevComponents.DotNetBar.LabelX()
+        Me._userComboBox = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me.EnableSslCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me.EnableProxyCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me.EnableLogCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me.EnableCacheCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._delayComboBox = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me._logAppendCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._logTimestampCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._logVerboseCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._targetTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._targetOptionBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.ShowHelpCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me.EnableTraceCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._fromComboBox = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me._logDebugCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._logFlushCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me.EnabledCheckBox = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me.CategoryComboBox = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me.LimitInput = New DevComponents.Editors.IntegerInput()
+        Me._logCompressCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._logPathLabel = New DevComponents.DotNetBar.LabelX()
+        Me._secondaryTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._timeoutLabel = New DevComponents.DotNetBar.LabelX()
+        Me.CategoryInput = New DevComponents.Editors.IntegerInput()
+        Me._secondaryNameTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._replyComboBox = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me._delayLabel = New DevComponents.DotNetBar.LabelX()
+        Me._recipientComboBox = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me._charsetComboBox = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me._certRequiredCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._certValidateCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._compressCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._cipherEnabledCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._autoSaveCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._dsnCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._proxyTypeComboBox = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me.ProfileCombo = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me.ServerTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.UserTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.PathTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.PortTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._okButton = New DevComponents.DotNetBar.ButtonX()
+        Me.cboIPAddress = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me.SuspendLayout()
+        '
+        '_settingsTabs: the account's servers, its delivery, its security
+        '
+        Me._settingsTabs.Dock = System.Windows.Forms.DockStyle.Fill
+        Me._generalTabItem.AttachedControl = Me._generalTabPanel
+        Me._generalTabItem.Text = "Account"
+        Me._securityTabItem.AttachedControl = Me._securityTabPanel
+        Me._securityTabItem.Text = "Delivery"
+        Me._advancedTabItem.AttachedControl = Me._advancedTabPanel
+        Me._advancedTabItem.Text = "Security"
+        Me._settingsTabs.Tabs.Add(Me._generalTabItem)
+        Me._settingsTabs.Tabs.Add(Me._securityTabItem)
+        Me._settingsTabs.Tabs.Add(Me._advancedTabItem)
+        Me._detailTabs.Dock = System.Windows.Forms.DockStyle.Fill
+        Me._detailTabItem.AttachedControl = Me._detailPanelOne
+        Me._detailTabItem.Text = "Server 1"
+        Me._generalTab.AttachedControl = Me._detailPanelTwo
+        Me._generalTab.Text = "Server 2"
+        Me._detailTabs.Tabs.Add(Me._detailTabItem)
+        Me._detailTabs.Tabs.Add(Me._generalTab)
+        Me._generalTabPanel.Controls.Add(Me._detailTabs)
+        '
+        'The fields
+        '
+        Me._proxyPasswordTextBox.PasswordChar = "*"c
+        Me._keyTextBox.PasswordChar = "*"c
+        Me.UserTextBox.PasswordChar = "*"c
+        Me._bypassPortInput.Value = 25
+        Me._keepAliveInput.Value = 25
+        For Each radio As DevComponents.DotNetBar.Controls.CheckBoxX In {Me.EnableSslCheck, Me.EnableProxyCheck, Me.EnableLogCheck, Me.EnableCacheCheck, Me._logAppendCheck, Me._logTimestampCheck, Me._logVerboseCheck, Me.ShowHelpCheck, Me.EnableTraceCheck}
+            radio.CheckBoxStyle = DevComponents.DotNetBar.eCheckBoxStyle.RadioButton
+        Next
+        Me._proxyGroup.Size = New System.Drawing.Size(190, 100)
+        Me._logGroup.Size = New System.Drawing.Size(190, 76)
+        Me._sendGroup.Size = New System.Drawing.Size(190, 52)
+        Me._footerPanel.Size = New System.Drawing.Size(190, 24)
+        Me._footerPanel.Style.Border = DevComponents.DotNetBar.eBorderType.SingleLine
+        Me._footerPanel.Padding = New System.Windows.Forms.Padding(1)
+        Me._mailOperation.Dock = System.Windows.Forms.DockStyle.Fill
+        Me._mailOperation.SelectedPath = System.IO.Path.GetPathRoot(System.Windows.Forms.Application.StartupPath)
+        Me._footerPanel.Controls.Add(Me._mailOperation)
+        AddItems(Me._authMethodComboBox, 4095, 8, 32, 64, 512, 128)
+        AddItems(Me._certComboBox, 4095, 8, 32, 64, 512, 128)
+        AddItems(Me._cipherComboBox, MailBee.Security.SecurityProtocol.Auto, MailBee.Security.SecurityProtocol.Tls1, MailBee.Security.SecurityProtocol.Tls11, MailBee.Security.SecurityProtocol.Tls12)
+        AddItems(Me._userComboBox, MailBee.Security.SecurityProtocol.Auto, MailBee.Security.SecurityProtocol.Tls1, MailBee.Security.SecurityProtocol.Tls11, MailBee.Security.SecurityProtocol.Tls12)
+        For Each combo As DevComponents.DotNetBar.Controls.ComboBoxEx In {Me._delayComboBox, Me._replyComboBox, Me._recipientComboBox, Me._proxyTypeComboBox, Me.ProfileCombo}
+            AddItems(combo, 0, 1, 2)
+        Next
+        Me._logAppendCheck.Checked = True
+        Me.ShowHelpCheck.Checked = True
+        Me.EnableSslCheck.Checked = True
+        For Each field As System.Windows.Forms.Control In {Me._targetTextBox, Me._targetOptionBox, Me._footerPanel, Me.ShowHelpCheck, Me.EnableTraceCheck, Me._fromComboBox, Me._logDebugCheck, Me._logFlushCheck}
+            field.Enabled = False
+        Next
+        AddRows(Me._proxyGroup, 4, "Mode 1", Me.EnableSslCheck, "Mode 2", Me.EnableProxyCheck, "Mode 3", Me.EnableLogCheck, "Mode 4", Me.EnableCacheCheck)
+        AddRows(Me._logGroup, 4, "Archive", Me._logAppendCheck, "Hidden", Me._logTimestampCheck, "Read-only", Me._logVerboseCheck)
+        AddRows(Me._sendGroup, 4, "Delivery 1", Me.ShowHelpCheck, "Delivery 2", Me.EnableTraceCheck)
+        Me._cipherLabel.Text = "SSL protocol"
+        Me._certLabel.Text = "SSL protocol"
+        Me._logPathLabel.Text = "Filter text"
+        Me._timeoutLabel.Text = "Filter limit"
+        Me._delayLabel.Text = "Filter target"
+        AddRows(Me._detailPanelOne, 8, "Account name", Me.TitleTextBox, "Email address", Me._domainTextBox, "Server", Me._firstTextBox, "Port", Me._bypassPortInput,
+                "Authentication", Me._requireAuthCheck, "User", Me._proxyUserTextBox, "Password", Me._proxyPasswordTextBox, "Method", Me._authMethodComboBox)
+        AddRows(Me._detailPanelOne, 330, "HELO domain", Me._fourthCheckBox, Me._proxyDomainTextBox, "Account domain", Me._proxyBypassCheck, Me._proxyPortTextBox,
+                "Local address", Me._bypassLocalCheck, Me._comboBox, "Local port", Me._firstIntegerInput, "SSL", Me._useSslCheck, "STARTTLS", Me._rememberPasswordCheck, Me._cipherLabel, Me._cipherComboBox)
+        AddRows(Me._detailPanelTwo, 8, "Server", Me._logPathTextBox, "Port", Me._keepAliveInput, "Authentication", Me._ntlmCheck, "User", Me._logFileTextBox,
+                "Password", Me._keyTextBox, "Method", Me._certComboBox)
+        AddRows(Me._detailPanelTwo, 330, "HELO domain", Me._confirmCheck, Me._logMaxSizeTextBox, "Account domain", Me._htmlBodyCheck, Me._logRotateTextBox,
+                "Local address", Me._keepAliveCheck, Me._hostComboBox, "Local port", Me._timeoutInput, "SSL", Me._proxyEnabledCheck, "STARTTLS", Me._autoReconnectCheck, Me._certLabel, Me._userComboBox)
+        AddRows(Me._securityTabPanel, 8, "Mode", Me._proxyGroup, "Mode format", Me._delayComboBox, "Option", Me._logGroup, "Mode 2 text", Me._targetTextBox,
+                "Mode 2 detail", Me._targetOptionBox, "Mode 3 folder", Me._footerPanel)
+        AddRows(Me._securityTabPanel, 330, "Delivery", Me._sendGroup, "Relay server", Me._fromComboBox, "Relay login", Me._logDebugCheck, "Relay SSL", Me._logFlushCheck,
+                "Forward", Me.EnabledCheckBox, Me.CategoryComboBox, "Forward port", Me.LimitInput, "Filter", Me._logCompressCheck, Me._logPathLabel, Me._secondaryTextBox,
+                Me._timeoutLabel, Me.CategoryInput, "Filter pattern", Me._secondaryNameTextBox, "Filter action", Me._replyComboBox, Me._delayLabel, Me._recipientComboBox,
+                "DNS server", Me.cboIPAddress)
+        AddRows(Me._advancedTabPanel, 8, "Protocol", Me._charsetComboBox, "Sign messages", Me._certRequiredCheck, "System", Me._certValidateCheck,
+                "Certificate", Me._compressCheck, "Preview", Me._cipherEnabledCheck, "Auto save", Me._autoSaveCheck, "Tooltips", Me._dsnCheck,
+                "Security mode", Me._proxyTypeComboBox, "Security level", Me.ProfileCombo)
+        AddRows(Me._advancedTabPanel, 330, "Report user", Me.ServerTextBox, "Report password", Me.UserTextBox, "Report sender", Me.PathTextBox, "Report recipient", Me.PortTextBox)
+        '
+        '_containerPanel: the test of the servers and the close button
+        '
+        Me._containerPanel.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me._containerPanel.Height = 36
+        Me._testButton.SetBounds(8, 6, 90, 24)
+        Me._testButton.Text = "Test"
+        Me._okButton.SetBounds(582, 6, 90, 24)
+        Me._okButton.Text = "Close"
+        Me._okButton.DialogResult = System.Windows.Forms.DialogResult.OK
+        Me._containerPanel.Controls.Add(Me._testButton)
+        Me._containerPanel.Controls.Add(Me._okButton)
+        '
+        'OptionsForm2
+        '
+        Me.ClientSize = New System.Drawing.Size(680, 450)
+        Me.Controls.Add(Me._settingsTabs)
+        Me.Controls.Add(Me._containerPanel)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "OptionsForm2"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.Text = ""
+        Me.ResumeLayout(False)
+    End Sub
+
     'Required by the Windows Form Designer
     Private _components As System.ComponentModel.IContainer
 
@@ -70,7 +280,7 @@ Partial Class OptionsForm2
     Private _proxyGroup As DevComponents.DotNetBar.Controls.GroupPanel
     Private _logGroup As DevComponents.DotNetBar.Controls.GroupPanel
     Private _timeoutGroup As DevComponents.DotNetBar.Controls.GroupPanel
-    Private _testButton As DevComponents.DotNetBar.ButtonX
+    Private WithEvents _testButton As DevComponents.DotNetBar.ButtonX
     Private _helpButton As DevComponents.DotNetBar.ButtonX
     Private _hostLabel As DevComponents.DotNetBar.LabelX
     Private _hostComboBox As DevComponents.DotNetBar.Controls.ComboBoxEx
@@ -152,6 +362,259 @@ Partial Class OptionsForm2
     Private _isLoaded As Boolean = False
     Private _smtpClient As MailBee.SmtpMail.Smtp
     Friend _currentHelpTopic As String
+    Private _targetTextBox As DevComponents.DotNetBar.Controls.TextBoxX
+    Private _targetOptionBox As DevComponents.DotNetBar.Controls.TextBoxX
+    Private _secondaryTextBox As DevComponents.DotNetBar.Controls.TextBoxX
+    Private _secondaryNameTextBox As DevComponents.DotNetBar.Controls.TextBoxX
+    Private cboIPAddress As DevComponents.DotNetBar.Controls.ComboBoxEx
+
+    ' The controls under the names the code reads them by.
+    Private Function GetAccountNameTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return TitleTextBox
+    End Function
+    Private Function GetEmailAddressTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _domainTextBox
+    End Function
+    Private Function GetFirstTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _firstTextBox
+    End Function
+    Private Function GetSecondIntegerInput() As DevComponents.Editors.IntegerInput
+        Return _bypassPortInput
+    End Function
+    Private Function GetIncomingAuthCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _requireAuthCheck
+    End Function
+    Private Function GetIncomingUserTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _proxyUserTextBox
+    End Function
+    Private Function GetIncomingPasswordTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _proxyPasswordTextBox
+    End Function
+    Private Function GetIncomingAuthCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return _authMethodComboBox
+    End Function
+    Private Function GetFourthCheckBox() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _fourthCheckBox
+    End Function
+    Private Function GetThirdTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _proxyDomainTextBox
+    End Function
+    Private Function GetThirdCheckBox() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _proxyBypassCheck
+    End Function
+    Private Function GetSecondTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _proxyPortTextBox
+    End Function
+    Private Function GetSecondCheckBox() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _bypassLocalCheck
+    End Function
+    Private Function GetComboBox() As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return _comboBox
+    End Function
+    Private Function GetFirstIntegerInput() As DevComponents.Editors.IntegerInput
+        Return _firstIntegerInput
+    End Function
+    Private Function GetIncomingStartTlsCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _useSslCheck
+    End Function
+    Private Function GetPreviewCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _rememberPasswordCheck
+    End Function
+    Private Function GetSecondEncryptionLabel() As DevComponents.DotNetBar.LabelX
+        Return _cipherLabel
+    End Function
+    Private Function GetFormatComboBox() As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return _cipherComboBox
+    End Function
+    Private Function GetOutgoingServerTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _logPathTextBox
+    End Function
+    Private Function GetOutgoingPortInput() As DevComponents.Editors.IntegerInput
+        Return _keepAliveInput
+    End Function
+    Private Function GetOutgoingAuthCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _ntlmCheck
+    End Function
+    Private Function GetOutgoingUserTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _logFileTextBox
+    End Function
+    Private Function GetOutgoingPasswordTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _keyTextBox
+    End Function
+    Private Function GetOutgoingAuthCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return _certComboBox
+    End Function
+    Private Function GetConfirmCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _confirmCheck
+    End Function
+    Private Function GetPathTextBox2() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _logMaxSizeTextBox
+    End Function
+    Private Function GetOutgoingOptionCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _htmlBodyCheck
+    End Function
+    Private Function GetOutgoingOptionTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _logRotateTextBox
+    End Function
+    Private Function GetOutgoingHostCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _keepAliveCheck
+    End Function
+    Private Function GetOutgoingHostCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return _hostComboBox
+    End Function
+    Private Function GetOutgoingTimeoutInput() As DevComponents.Editors.IntegerInput
+        Return _timeoutInput
+    End Function
+    Private Function GetOutgoingStartTlsCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _proxyEnabledCheck
+    End Function
+    Private Function GetOutgoingStartTlsIfSupportedCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _autoReconnectCheck
+    End Function
+    Private Function GetEncryptionLabel() As DevComponents.DotNetBar.LabelX
+        Return _certLabel
+    End Function
+    Private Function GetOutgoingSecurityCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return _userComboBox
+    End Function
+    Private Function GetEnableSslCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return EnableSslCheck
+    End Function
+    Private Function GetEnableProxyCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return EnableProxyCheck
+    End Function
+    Private Function GetEnableLogCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return EnableLogCheck
+    End Function
+    Private Function GetEnableCacheCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return EnableCacheCheck
+    End Function
+    Private Function GetModeCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return _delayComboBox
+    End Function
+    Private Function GetThirdModeCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _logAppendCheck
+    End Function
+    Private Function GetSecondModeCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _logTimestampCheck
+    End Function
+    Private Function GetFirstModeCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _logVerboseCheck
+    End Function
+    Private Function GetTargetTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _targetTextBox
+    End Function
+    Private Function GetTargetOptionBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _targetOptionBox
+    End Function
+    Private Function GetMailOperation() As CrumbBar
+        Return _mailOperation
+    End Function
+    Private Function GetHeaderPanel() As DevComponents.DotNetBar.PanelEx
+        Return _footerPanel
+    End Function
+    Private Function GetShowHelpCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return ShowHelpCheck
+    End Function
+    Private Function GetEnableTraceCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return EnableTraceCheck
+    End Function
+    Private Function GetRelayHostTextBox() As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return _fromComboBox
+    End Function
+    Private Function GetRelayFirstCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _logDebugCheck
+    End Function
+    Private Function GetRelaySecondCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _logFlushCheck
+    End Function
+    Private Function GetEnabledCheckBox() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return EnabledCheckBox
+    End Function
+    Private Function GetCategoryComboBox() As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return CategoryComboBox
+    End Function
+    Private Function GetLimitInput() As DevComponents.Editors.IntegerInput
+        Return LimitInput
+    End Function
+    Private Function GetSecondaryCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _logCompressCheck
+    End Function
+    Private Function GetStartLabel() As DevComponents.DotNetBar.LabelX
+        Return _logPathLabel
+    End Function
+    Private Function GetSecondaryTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _secondaryTextBox
+    End Function
+    Private Function GetIntervalLabel() As DevComponents.DotNetBar.LabelX
+        Return _timeoutLabel
+    End Function
+    Private Function GetSecondaryInput() As DevComponents.Editors.IntegerInput
+        Return CategoryInput
+    End Function
+    Private Function GetSecondaryNameTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _secondaryNameTextBox
+    End Function
+    Private Function GetFirstOptionCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return _replyComboBox
+    End Function
+    Private Function GetUnitLabel() As DevComponents.DotNetBar.LabelX
+        Return _delayLabel
+    End Function
+    Private Function GetSecondOptionCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return _recipientComboBox
+    End Function
+    Private Function GetThirdOptionCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return _charsetComboBox
+    End Function
+    Private Function GetFifthCheckBox() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _certRequiredCheck
+    End Function
+    Private Function GetSixthCheckBox() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _certValidateCheck
+    End Function
+    Private Function GetCompressCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _compressCheck
+    End Function
+    Private Function GetShowHintsCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _cipherEnabledCheck
+    End Function
+    Private Function GetAutoSaveCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _autoSaveCheck
+    End Function
+    Private Function GetReadOnlyCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _dsnCheck
+    End Function
+    Private Function GetFourthOptionCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return _proxyTypeComboBox
+    End Function
+    Private Function GetProfileCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return ProfileCombo
+    End Function
+    Private Function GetServerTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return ServerTextBox
+    End Function
+    Private Function GetUserTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return UserTextBox
+    End Function
+    Private Function GetPathTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return PathTextBox
+    End Function
+    Private Function GetPortTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return PortTextBox
+    End Function
+    Private Function GetCloseButton() As DevComponents.DotNetBar.ButtonX
+        Return _okButton
+    End Function
+    Private Function GetMainTabControl() As DevComponents.DotNetBar.TabControl
+        Return _settingsTabs
+    End Function
+    Private Function GetTabControl() As DevComponents.DotNetBar.TabControl
+        Return _detailTabs
+    End Function
+    Private Function GetSmtpClient() As MailBee.SmtpMail.Smtp
+        Return _smtpClient
+    End Function
 
     Public Sub New()
         InitializeComponent()

@@ -34,4 +34,36 @@ Partial Public Class OptionsForm2
     Private WithEvents ChoiceItem40 As ComboItem
     Private WithEvents ChoiceItem41 As ComboItem
 
+    ' Each delivery mode opens its own fields while it is chosen; the load calls these after choosing the stored mode.
+    Private Sub EnableSslCheckChanged(ByVal sender As Object, ByVal e As EventArgs) Handles EnableSslCheck.CheckedChanged
+        GetModeCombo.Enabled = GetEnableSslCheck.Checked
+        GetThirdModeCheck.Enabled = GetEnableSslCheck.Checked
+        GetSecondModeCheck.Enabled = GetEnableSslCheck.Checked
+        GetFirstModeCheck.Enabled = GetEnableSslCheck.Checked
+    End Sub
+
+    Private Sub EnableProxyCheckChanged(ByVal sender As Object, ByVal e As EventArgs) Handles EnableProxyCheck.CheckedChanged
+        GetTargetTextBox.Enabled = GetEnableProxyCheck.Checked
+        GetTargetOptionBox.Enabled = GetEnableProxyCheck.Checked
+    End Sub
+
+    Private Sub EnableLogCheckChanged(ByVal sender As Object, ByVal e As EventArgs) Handles EnableLogCheck.CheckedChanged
+        GetHeaderPanel.Enabled = GetEnableLogCheck.Checked
+    End Sub
+
+    Private Sub EnableCacheCheckChanged(ByVal sender As Object, ByVal e As EventArgs) Handles EnableCacheCheck.CheckedChanged
+        GetShowHelpCheck.Enabled = GetEnableCacheCheck.Checked
+        GetEnableTraceCheck.Enabled = GetEnableCacheCheck.Checked
+        GetRelayHostTextBox.Enabled = GetEnableCacheCheck.Checked
+        GetRelayFirstCheck.Enabled = GetEnableCacheCheck.Checked
+        GetRelaySecondCheck.Enabled = GetEnableCacheCheck.Checked
+    End Sub
+
+    ' The report fields that follow the profile are open once a profile past the first is chosen.
+    Private Sub ProfileComboChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ProfileCombo.SelectedIndexChanged
+        For Each field As Control In {GetServerTextBox, GetUserTextBox, GetPathTextBox, GetPortTextBox}
+            field.Enabled = GetProfileCombo.SelectedIndex > 0
+        Next
+    End Sub
+
 End Class

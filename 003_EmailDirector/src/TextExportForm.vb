@@ -17,7 +17,7 @@ Partial Public Class TextExportForm
 #Region "ZoomLogs"
     Private LogMode As Boolean = False
 
-    Friend _cachedText As String
+    Friend Shared _cachedText As String
 
     Private Sub Light(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tag.Click
         Try
@@ -102,6 +102,38 @@ Partial Public Class TextExportForm
         Catch ex As Exception
             ToastNotification.Show(TextBoxX1, " ", My.Resources.XTFail, 1500, GetToastGlowColor(), eToastPosition.MiddleCenter)
         End Try
+    End Sub
+
+    Private Sub TextExportForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        TextBoxX1.Text = _cachedText
+    End Sub
+
+    Private Sub TextExportForm_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        TextBoxX1.SelectionLength = 0
+    End Sub
+
+    Private Sub TextExportForm_FormClosing(ByVal sender As System.Object, ByVal e As FormClosingEventArgs)
+        ' A text handed over is shown once.
+        _cachedText = String.Empty
+    End Sub
+
+    Private Sub TextExportForm_HelpRequested(ByVal sender As System.Object, ByVal hlpevent As HelpEventArgs)
+        hlpevent.Handled = True
+    End Sub
+
+    Private Sub TextBoxX1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' The end of a log is its latest part.
+        TextBoxX1.SelectionStart = TextBoxX1.TextLength
+        TextBoxX1.ScrollToCaret()
+    End Sub
+
+    ' Prints as much of the text as a page holds; what is left goes on the next page.
+    Private Sub Printdoc_PrintPage(ByVal sender As System.Object, ByVal e As Printing.PrintPageEventArgs)
+        Dim charactersOnPage, linesOnPage As Integer
+        e.Graphics.MeasureString(Printdocstr, TextBoxX1.Font, e.MarginBounds.Size, StringFormat.GenericTypographic, charactersOnPage, linesOnPage)
+        e.Graphics.DrawString(Printdocstr, TextBoxX1.Font, Brushes.Black, e.MarginBounds, StringFormat.GenericTypographic)
+        Printdocstr = Printdocstr.Substring(charactersOnPage)
+        e.HasMorePages = Printdocstr.Length > 0
     End Sub
 
 #End Region
