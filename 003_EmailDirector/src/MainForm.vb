@@ -28,7 +28,7 @@ Partial Public Class MainForm
 
         Try
             If ProxyConfigurator.IsConfigurationRequired() Then
-                Using fmEdit As New ConfirmationDialog2
+                Using fmEdit As New ConfirmationDialog
                     fmEdit.StartPosition = FormStartPosition.CenterScreen
                     fmEdit.ShowDialog(Me)
                 End Using
@@ -43,11 +43,11 @@ Partial Public Class MainForm
             If String.IsNullOrWhiteSpace(txtFilePath.Text) Then
                 DevComponents.DotNetBar.ToastNotification.Show(Me.txtFilePath, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), DevComponents.DotNetBar.eToastPosition.MiddleCenter)
                 Exit Sub
-            ElseIf cboFiles.Items.Count = 0 Then
-                DevComponents.DotNetBar.ToastNotification.Show(Me.cboFiles, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), DevComponents.DotNetBar.eToastPosition.MiddleCenter)
+            ElseIf AttachmentSelector.Items.Count = 0 Then
+                DevComponents.DotNetBar.ToastNotification.Show(Me.AttachmentSelector, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), DevComponents.DotNetBar.eToastPosition.MiddleCenter)
                 Exit Sub
-            ElseIf cboFiles.SelectedIndex = -1 Then
-                DevComponents.DotNetBar.ToastNotification.Show(Me.cboFiles, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), DevComponents.DotNetBar.eToastPosition.MiddleCenter)
+            ElseIf AttachmentSelector.SelectedIndex = -1 Then
+                DevComponents.DotNetBar.ToastNotification.Show(Me.AttachmentSelector, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), DevComponents.DotNetBar.eToastPosition.MiddleCenter)
                 Exit Sub
             End If
 
@@ -77,5 +77,28 @@ Partial Public Class MainForm
             Dim symbol As Char = ChrW(&HF0F3)
             DevComponents.DotNetBar.Controls.DesktopAlert.Show("" & ex.Message, symbol.ToString(), eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), DevComponents.DotNetBar.Controls.eAlertPosition.BottomLeft, 3, 1L, AddressOf AppState.OnAlertClick)
         End Try
+    End Sub
+
+    Private Sub LoadAttachments(sender As Object, e As System.EventArgs) Handles MyBase.Load
+        Try
+            Using connection As New Data.OleDb.OleDbConnection(AppState.ReportFooter)
+                connection.Open()
+                Using command As New Data.OleDb.OleDbCommand("SELECT AttachmentName FROM tblAttachments", connection)
+                    Using reader = command.ExecuteReader()
+                        While reader.Read()
+                            AttachmentSelector.Items.Add(reader("AttachmentName").ToString())
+                        End While
+                    End Using
+                End Using
+            End Using
+        Catch ex As Exception
+            MessageBoxEx.Show(Me, ex.Message, "Attachments", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End Try
+    End Sub
+
+    Private Sub mnuConfirmationDialog_Click(sender As Object, e As System.EventArgs) Handles mnuConfirmationDialog.Click
+        Using fmAbout As New ConfirmationDialog
+            fmAbout.ShowDialog(Me)
+        End Using
     End Sub
 End Class
