@@ -428,232 +428,232 @@ Partial Class OptionsForm
     Private _reportPasswordTextBox As DevComponents.DotNetBar.Controls.TextBoxX
     Private _reportSenderTextBox As DevComponents.DotNetBar.Controls.TextBoxX
     Private _reportRecipientTextBox As DevComponents.DotNetBar.Controls.TextBoxX
-    Private cbx_SmarterMessaging_ToOCR_Server_IP As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend cbx_SmarterMessaging_ToOCR_Server_IP As DevComponents.DotNetBar.Controls.ComboBoxEx
 
     ' The controls under the names the code reads them by.
-    Private Function GetAccountNameTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetAccountNameTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _textBoxOne
     End Function
-    Private Function GetEmailAddressTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetEmailAddressTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _textBoxTwo
     End Function
-    Private Function GetIncomingServerTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetIncomingServerTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _textBoxThree
     End Function
-    Private Function GetIncomingPortInput() As DevComponents.Editors.IntegerInput
+    Friend Function GetIncomingPortInput() As DevComponents.Editors.IntegerInput
         Return _integerInputOne
     End Function
-    Private Function GetIncomingAuthCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetIncomingAuthCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _checkBoxOne
     End Function
-    Private Function GetIncomingUserTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetIncomingUserTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _textBoxFour
     End Function
-    Private Function GetIncomingPasswordTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetIncomingPasswordTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _textBoxFive
     End Function
-    Private Function GetIncomingAuthMethodCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend Function GetIncomingAuthMethodCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
         Return _comboBoxOne
     End Function
-    Private Function GetIncomingDomainCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetIncomingDomainCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _checkBoxTwo
     End Function
-    Private Function GetIncomingDomainTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetIncomingDomainTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _textBoxSix
     End Function
-    Private Function GetIncomingPrefixCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetIncomingPrefixCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _checkBoxThree
     End Function
-    Private Function GetIncomingPrefixTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetIncomingPrefixTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _textBoxSeven
     End Function
-    Private Function GetIncomingProxyCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetIncomingProxyCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _checkBoxFour
     End Function
-    Private Function GetIncomingProxyTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetIncomingProxyTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _textBoxEight
     End Function
-    Private Function GetIncomingTimeoutInput() As DevComponents.Editors.IntegerInput
+    Friend Function GetIncomingTimeoutInput() As DevComponents.Editors.IntegerInput
         Return _integerInputTwo
     End Function
-    Private Function GetIncomingSslCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetIncomingSslCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _checkBoxFive
     End Function
-    Private Function GetBackupCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetBackupCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _backupCheck
     End Function
-    Private Function GetEncodingComboBox() As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend Function GetEncodingComboBox() As DevComponents.DotNetBar.Controls.ComboBoxEx
         Return _comboBoxTwo
     End Function
-    Private Function GetTitleTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetTitleTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _textBoxNine
     End Function
-    Private Function GetOutgoingPortInput() As DevComponents.Editors.IntegerInput
+    Friend Function GetOutgoingPortInput() As DevComponents.Editors.IntegerInput
         Return _integerInputThree
     End Function
-    Private Function GetLockCheckBox() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetLockCheckBox() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _checkBoxSix
     End Function
-    Private Function GetPathTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetPathTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _pathTextBox
     End Function
-    Private Function GetBrowseTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetBrowseTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _browseTextBox
     End Function
-    Private Function GetCategoryComboBox() As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend Function GetCategoryComboBox() As DevComponents.DotNetBar.Controls.ComboBoxEx
         Return _categoryComboBox
     End Function
-    Private Function GetRecursiveCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetRecursiveCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _checkBoxSeven
     End Function
-    Private Function GetPathTextBox2() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetPathTextBox2() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _pathTextBox2
     End Function
-    Private Function GetEnabledCheckBox() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetEnabledCheckBox() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _checkBoxEight
     End Function
-    Private Function GetSubtitleTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetSubtitleTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _subtitleTextBox
     End Function
-    Private Function GetOutgoingProxyCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetOutgoingProxyCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _checkBoxNine
     End Function
-    Private Function GetOutgoingProxyTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetOutgoingProxyTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _textBoxTen
     End Function
-    Private Function GetOutgoingTimeoutInput() As DevComponents.Editors.IntegerInput
+    Friend Function GetOutgoingTimeoutInput() As DevComponents.Editors.IntegerInput
         Return _integerInputFour
     End Function
-    Private Function GetOutgoingSslCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetOutgoingSslCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _checkBoxTen
     End Function
-    Private Function GetOutgoingStartTlsCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetOutgoingStartTlsCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _checkBoxEleven
     End Function
-    Private Function GetOutgoingSslProtocolCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend Function GetOutgoingSslProtocolCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
         Return _comboBoxThree
     End Function
-    Private Function GetFirstModeOption() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetFirstModeOption() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _checkBoxTwelve
     End Function
-    Private Function GetSecondModeOption() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetSecondModeOption() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _checkBoxThirteen
     End Function
-    Private Function GetThirdModeOption() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetThirdModeOption() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _checkBoxFourteen
     End Function
-    Private Function GetFourthModeOption() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetFourthModeOption() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _checkBoxFifteen
     End Function
-    Private Function GetModeFormatCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend Function GetModeFormatCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
         Return _comboBoxFour
     End Function
-    Private Function GetArchiveCheckBox() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetArchiveCheckBox() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _archiveCheckBox
     End Function
-    Private Function GetHiddenCheckBox() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetHiddenCheckBox() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _checkBoxSixteen
     End Function
-    Private Function GetReadOnlyCheckBox() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetReadOnlyCheckBox() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _checkBoxSeventeen
     End Function
-    Private Function GetSecondModeTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetSecondModeTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _textBoxEleven
     End Function
-    Private Function GetSecondModeDetailTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetSecondModeDetailTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _textBoxSixteen
     End Function
-    Private Function GetThirdModeSelector() As CrumbBar
+    Friend Function GetThirdModeSelector() As CrumbBar
         Return _activeProfile
     End Function
-    Private Function GetThirdModeControl() As DevComponents.DotNetBar.PanelEx
+    Friend Function GetThirdModeControl() As DevComponents.DotNetBar.PanelEx
         Return _panelEx
     End Function
-    Private Function GetFirstDeliveryOption() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetFirstDeliveryOption() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _checkBoxEighteen
     End Function
-    Private Function GetSecondDeliveryOption() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetSecondDeliveryOption() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _checkBoxNineteen
     End Function
-    Private Function GetRelayServerTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetRelayServerTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _textBoxSeventeen
     End Function
-    Private Function GetRelayAuthCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetRelayAuthCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _checkBoxTwentyOne
     End Function
-    Private Function GetRelaySslCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetRelaySslCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _checkBoxTwentyTwo
     End Function
-    Private Function GetForwardCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetForwardCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _checkBoxTwentyFour
     End Function
-    Private Function GetForwardServerTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetForwardServerTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _forwardServerTextBox
     End Function
-    Private Function GetForwardPortInput() As DevComponents.Editors.IntegerInput
+    Friend Function GetForwardPortInput() As DevComponents.Editors.IntegerInput
         Return _integerInputFive
     End Function
-    Private Function GetFilterCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetFilterCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _checkBoxTwentyFive
     End Function
-    Private Function GetFilterTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetFilterTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _filterTextBox
     End Function
-    Private Function GetFilterLimitInput() As DevComponents.Editors.IntegerInput
+    Friend Function GetFilterLimitInput() As DevComponents.Editors.IntegerInput
         Return _integerInputSix
     End Function
-    Private Function GetFilterPatternTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetFilterPatternTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _filterPatternTextBox
     End Function
-    Private Function GetFilterActionCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend Function GetFilterActionCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
         Return _comboBoxFive
     End Function
-    Private Function GetFilterTargetCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend Function GetFilterTargetCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
         Return _comboBoxSix
     End Function
-    Private Function GetSecurityProtocolCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend Function GetSecurityProtocolCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
         Return _comboBoxSeven
     End Function
-    Private Function GetSignMessagesCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetSignMessagesCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _checkBoxTwentySix
     End Function
-    Private Function GetSystemCheckBox() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetSystemCheckBox() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _checkBoxTwentyEight
     End Function
-    Private Function GetConfirmCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetConfirmCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _checkBoxTwentyNine
     End Function
-    Private Function GetPreviewCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetPreviewCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _checkBoxThirty
     End Function
-    Private Function GetAutoSaveCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetAutoSaveCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _autoSaveCheck
     End Function
-    Private Function GetShowTooltipsCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetShowTooltipsCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _checkBoxThirtyOne
     End Function
-    Private Function GetSecurityModeCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend Function GetSecurityModeCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
         Return _comboBoxEight
     End Function
-    Private Function GetSecurityLevelCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend Function GetSecurityLevelCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
         Return _comboBoxNine
     End Function
-    Private Function GetReportUserTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetReportUserTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _reportUserTextBox
     End Function
-    Private Function GetReportPasswordTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetReportPasswordTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _reportPasswordTextBox
     End Function
-    Private Function GetReportSenderTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetReportSenderTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _reportSenderTextBox
     End Function
-    Private Function GetReportRecipientTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetReportRecipientTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _reportRecipientTextBox
     End Function
-    Private Function GetMainTabControl() As DevComponents.DotNetBar.TabControl
+    Friend Function GetMainTabControl() As DevComponents.DotNetBar.TabControl
         Return MainTabControl
     End Function
-    Private Function GetServerTabControl() As DevComponents.DotNetBar.TabControl
+    Friend Function GetServerTabControl() As DevComponents.DotNetBar.TabControl
         Return _tabControlTwo
     End Function
 End Class

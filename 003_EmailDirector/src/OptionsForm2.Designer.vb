@@ -202,6 +202,7 @@ Partial Class OptionsForm2
         Me._containerPanel.Dock = System.Windows.Forms.DockStyle.Bottom
         Me._containerPanel.Height = 36
         Me._testButton.SetBounds(8, 6, 90, 24)
+        Me._testButton.Name = "_testButton"
         Me._testButton.Text = "Test"
         Me._okButton.SetBounds(582, 6, 90, 24)
         Me._okButton.Text = "Close"
@@ -366,253 +367,253 @@ Partial Class OptionsForm2
     Private _targetOptionBox As DevComponents.DotNetBar.Controls.TextBoxX
     Private _secondaryTextBox As DevComponents.DotNetBar.Controls.TextBoxX
     Private _secondaryNameTextBox As DevComponents.DotNetBar.Controls.TextBoxX
-    Private cboIPAddress As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend cboIPAddress As DevComponents.DotNetBar.Controls.ComboBoxEx
 
     ' The controls under the names the code reads them by.
-    Private Function GetAccountNameTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetAccountNameTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return TitleTextBox
     End Function
-    Private Function GetEmailAddressTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetEmailAddressTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _domainTextBox
     End Function
-    Private Function GetFirstTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetFirstTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _firstTextBox
     End Function
-    Private Function GetSecondIntegerInput() As DevComponents.Editors.IntegerInput
+    Friend Function GetSecondIntegerInput() As DevComponents.Editors.IntegerInput
         Return _bypassPortInput
     End Function
-    Private Function GetIncomingAuthCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetIncomingAuthCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _requireAuthCheck
     End Function
-    Private Function GetIncomingUserTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetIncomingUserTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _proxyUserTextBox
     End Function
-    Private Function GetIncomingPasswordTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetIncomingPasswordTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _proxyPasswordTextBox
     End Function
-    Private Function GetIncomingAuthCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend Function GetIncomingAuthCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
         Return _authMethodComboBox
     End Function
-    Private Function GetFourthCheckBox() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetFourthCheckBox() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _fourthCheckBox
     End Function
-    Private Function GetThirdTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetThirdTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _proxyDomainTextBox
     End Function
-    Private Function GetThirdCheckBox() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetThirdCheckBox() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _proxyBypassCheck
     End Function
-    Private Function GetSecondTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetSecondTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _proxyPortTextBox
     End Function
-    Private Function GetSecondCheckBox() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetSecondCheckBox() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _bypassLocalCheck
     End Function
-    Private Function GetComboBox() As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend Function GetComboBox() As DevComponents.DotNetBar.Controls.ComboBoxEx
         Return _comboBox
     End Function
-    Private Function GetFirstIntegerInput() As DevComponents.Editors.IntegerInput
+    Friend Function GetFirstIntegerInput() As DevComponents.Editors.IntegerInput
         Return _firstIntegerInput
     End Function
-    Private Function GetIncomingStartTlsCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetIncomingStartTlsCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _useSslCheck
     End Function
-    Private Function GetPreviewCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetPreviewCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _rememberPasswordCheck
     End Function
-    Private Function GetSecondEncryptionLabel() As DevComponents.DotNetBar.LabelX
+    Friend Function GetSecondEncryptionLabel() As DevComponents.DotNetBar.LabelX
         Return _cipherLabel
     End Function
-    Private Function GetFormatComboBox() As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend Function GetFormatComboBox() As DevComponents.DotNetBar.Controls.ComboBoxEx
         Return _cipherComboBox
     End Function
-    Private Function GetOutgoingServerTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetOutgoingServerTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _logPathTextBox
     End Function
-    Private Function GetOutgoingPortInput() As DevComponents.Editors.IntegerInput
+    Friend Function GetOutgoingPortInput() As DevComponents.Editors.IntegerInput
         Return _keepAliveInput
     End Function
-    Private Function GetOutgoingAuthCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetOutgoingAuthCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _ntlmCheck
     End Function
-    Private Function GetOutgoingUserTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetOutgoingUserTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _logFileTextBox
     End Function
-    Private Function GetOutgoingPasswordTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetOutgoingPasswordTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _keyTextBox
     End Function
-    Private Function GetOutgoingAuthCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend Function GetOutgoingAuthCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
         Return _certComboBox
     End Function
-    Private Function GetConfirmCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetConfirmCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _confirmCheck
     End Function
-    Private Function GetPathTextBox2() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetPathTextBox2() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _logMaxSizeTextBox
     End Function
-    Private Function GetOutgoingOptionCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetOutgoingOptionCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _htmlBodyCheck
     End Function
-    Private Function GetOutgoingOptionTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetOutgoingOptionTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _logRotateTextBox
     End Function
-    Private Function GetOutgoingHostCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetOutgoingHostCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _keepAliveCheck
     End Function
-    Private Function GetOutgoingHostCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend Function GetOutgoingHostCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
         Return _hostComboBox
     End Function
-    Private Function GetOutgoingTimeoutInput() As DevComponents.Editors.IntegerInput
+    Friend Function GetOutgoingTimeoutInput() As DevComponents.Editors.IntegerInput
         Return _timeoutInput
     End Function
-    Private Function GetOutgoingStartTlsCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetOutgoingStartTlsCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _proxyEnabledCheck
     End Function
-    Private Function GetOutgoingStartTlsIfSupportedCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetOutgoingStartTlsIfSupportedCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _autoReconnectCheck
     End Function
-    Private Function GetEncryptionLabel() As DevComponents.DotNetBar.LabelX
+    Friend Function GetEncryptionLabel() As DevComponents.DotNetBar.LabelX
         Return _certLabel
     End Function
-    Private Function GetOutgoingSecurityCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend Function GetOutgoingSecurityCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
         Return _userComboBox
     End Function
-    Private Function GetEnableSslCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetEnableSslCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return EnableSslCheck
     End Function
-    Private Function GetEnableProxyCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetEnableProxyCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return EnableProxyCheck
     End Function
-    Private Function GetEnableLogCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetEnableLogCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return EnableLogCheck
     End Function
-    Private Function GetEnableCacheCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetEnableCacheCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return EnableCacheCheck
     End Function
-    Private Function GetModeCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend Function GetModeCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
         Return _delayComboBox
     End Function
-    Private Function GetThirdModeCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetThirdModeCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _logAppendCheck
     End Function
-    Private Function GetSecondModeCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetSecondModeCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _logTimestampCheck
     End Function
-    Private Function GetFirstModeCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetFirstModeCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _logVerboseCheck
     End Function
-    Private Function GetTargetTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetTargetTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _targetTextBox
     End Function
-    Private Function GetTargetOptionBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetTargetOptionBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _targetOptionBox
     End Function
-    Private Function GetMailOperation() As CrumbBar
+    Friend Function GetMailOperation() As CrumbBar
         Return _mailOperation
     End Function
-    Private Function GetHeaderPanel() As DevComponents.DotNetBar.PanelEx
+    Friend Function GetHeaderPanel() As DevComponents.DotNetBar.PanelEx
         Return _footerPanel
     End Function
-    Private Function GetShowHelpCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetShowHelpCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return ShowHelpCheck
     End Function
-    Private Function GetEnableTraceCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetEnableTraceCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return EnableTraceCheck
     End Function
-    Private Function GetRelayHostTextBox() As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend Function GetRelayHostTextBox() As DevComponents.DotNetBar.Controls.ComboBoxEx
         Return _fromComboBox
     End Function
-    Private Function GetRelayFirstCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetRelayFirstCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _logDebugCheck
     End Function
-    Private Function GetRelaySecondCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetRelaySecondCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _logFlushCheck
     End Function
-    Private Function GetEnabledCheckBox() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetEnabledCheckBox() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return EnabledCheckBox
     End Function
-    Private Function GetCategoryComboBox() As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend Function GetCategoryComboBox() As DevComponents.DotNetBar.Controls.ComboBoxEx
         Return CategoryComboBox
     End Function
-    Private Function GetLimitInput() As DevComponents.Editors.IntegerInput
+    Friend Function GetLimitInput() As DevComponents.Editors.IntegerInput
         Return LimitInput
     End Function
-    Private Function GetSecondaryCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetSecondaryCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _logCompressCheck
     End Function
-    Private Function GetStartLabel() As DevComponents.DotNetBar.LabelX
+    Friend Function GetStartLabel() As DevComponents.DotNetBar.LabelX
         Return _logPathLabel
     End Function
-    Private Function GetSecondaryTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetSecondaryTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _secondaryTextBox
     End Function
-    Private Function GetIntervalLabel() As DevComponents.DotNetBar.LabelX
+    Friend Function GetIntervalLabel() As DevComponents.DotNetBar.LabelX
         Return _timeoutLabel
     End Function
-    Private Function GetSecondaryInput() As DevComponents.Editors.IntegerInput
+    Friend Function GetSecondaryInput() As DevComponents.Editors.IntegerInput
         Return CategoryInput
     End Function
-    Private Function GetSecondaryNameTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetSecondaryNameTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _secondaryNameTextBox
     End Function
-    Private Function GetFirstOptionCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend Function GetFirstOptionCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
         Return _replyComboBox
     End Function
-    Private Function GetUnitLabel() As DevComponents.DotNetBar.LabelX
+    Friend Function GetUnitLabel() As DevComponents.DotNetBar.LabelX
         Return _delayLabel
     End Function
-    Private Function GetSecondOptionCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend Function GetSecondOptionCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
         Return _recipientComboBox
     End Function
-    Private Function GetThirdOptionCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend Function GetThirdOptionCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
         Return _charsetComboBox
     End Function
-    Private Function GetFifthCheckBox() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetFifthCheckBox() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _certRequiredCheck
     End Function
-    Private Function GetSixthCheckBox() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetSixthCheckBox() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _certValidateCheck
     End Function
-    Private Function GetCompressCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetCompressCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _compressCheck
     End Function
-    Private Function GetShowHintsCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetShowHintsCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _cipherEnabledCheck
     End Function
-    Private Function GetAutoSaveCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetAutoSaveCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _autoSaveCheck
     End Function
-    Private Function GetReadOnlyCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetReadOnlyCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _dsnCheck
     End Function
-    Private Function GetFourthOptionCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend Function GetFourthOptionCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
         Return _proxyTypeComboBox
     End Function
-    Private Function GetProfileCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend Function GetProfileCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
         Return ProfileCombo
     End Function
-    Private Function GetServerTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetServerTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return ServerTextBox
     End Function
-    Private Function GetUserTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetUserTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return UserTextBox
     End Function
-    Private Function GetPathTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetPathTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return PathTextBox
     End Function
-    Private Function GetPortTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetPortTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return PortTextBox
     End Function
-    Private Function GetCloseButton() As DevComponents.DotNetBar.ButtonX
+    Friend Function GetCloseButton() As DevComponents.DotNetBar.ButtonX
         Return _okButton
     End Function
-    Private Function GetMainTabControl() As DevComponents.DotNetBar.TabControl
+    Friend Function GetMainTabControl() As DevComponents.DotNetBar.TabControl
         Return _settingsTabs
     End Function
-    Private Function GetTabControl() As DevComponents.DotNetBar.TabControl
+    Friend Function GetTabControl() As DevComponents.DotNetBar.TabControl
         Return _detailTabs
     End Function
-    Private Function GetSmtpClient() As MailBee.SmtpMail.Smtp
+    Friend Function GetSmtpClient() As MailBee.SmtpMail.Smtp
         Return _smtpClient
     End Function
 

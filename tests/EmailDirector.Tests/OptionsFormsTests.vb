@@ -1,0 +1,258 @@
+Imports System.Net.NetworkInformation
+Imports System.Reflection
+Imports Email_Director
+
+''' <summary>The account options (OptionsForm, OptionsForm2) and the log viewer of their SMTP test, opened modally by the
+''' main window as the program starts it.</summary>
+Public Class OptionsFormsTests
+
+    ''' <summary>Opens the form over the main window; runs the steps once it shows, then closes it (closing runs its save).
+    ''' Each box is answered with the result; gives back the texts of the boxes.</summary>
+    Private Shared Function Showing(form As Form, steps As Action, Optional answer As DialogResult = DialogResult.OK) As List(Of String)
+        Dim failure As Exception = Nothing
+        AddHandler form.Shown, Sub()
+                                   Try
+                                       steps()
+                                   Catch ex As Exception
+                                       failure = ex
+                                   End Try
+                                   form.Close()
+                               End Sub
+        Dim texts = Ui.Answering(answer, Sub() form.ShowDialog(Ui.StartProgram()))
+        If failure IsNot Nothing Then Throw New Exception(failure.ToString())
+        Return texts
+    End Function
+
+    ''' <summary>F1: HelpRequested, as Windows raises it (Mono's Windows Forms raises it for no key).</summary>
+    Private Shared Sub PressF1(form As Form)
+        GetType(Control).GetMethod("OnHelpRequested", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {New HelpEventArgs(Point.Empty)})
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Function ToastOver(control As Control) As Boolean
+        Dim area = control.RectangleToScreen(control.ClientRectangle)
+        Return Ui.Open("ToastNotification").Any(Function(t) area.Contains(New Point(t.Left + t.Width \ 2, t.Top + t.Height \ 2)))
+    End Function
+
+    ''' <summary>For each case: the fill, then the case's entries (pairs of a field and its value), then the trigger;
+    ''' a toast must stand over the case's last element, the field it names.</summary>
+    Private Shared Sub ExpectToasts(fill As Action, trigger As Action, ParamArray cases As Object()())
+        For Each entries In cases
+            Ui.ClosePopups()
+            fill()
+            For i = 0 To entries.Length - 2 Step 2
+                Dim field As Object = entries(i)
+                If TypeOf field Is CheckBox Then
+                    field.Checked = entries(i + 1)
+                ElseIf TypeOf field Is CrumbBar Then
+                    field.SelectedPath = entries(i + 1)
+                Else
+                    field.Text = entries(i + 1)
+                End If
+            Next
+            trigger()
+            Assert.True(ToastOver(CType(entries.Last(), Control)), "No toast over the field of case " & Array.IndexOf(cases, entries))
+        Next
+        Ui.ClosePopups()
+    End Sub
+
+    Private Shared Function Cases(ParamArray entries As Object()()) As Object()()
+        Return entries
+    End Function
+
+    Private Shared Sub FillAccount(form As OptionsForm)
+        form.GetAccountNameTextBox.Text = " Office "
+        form.GetEmailAddressTextBox.Text = "office@example.com"
+        form.GetIncomingServerTextBox.Text = "mail.example.com"
+    End Sub
+
+    Private Shared Sub FillAccount(form As OptionsForm2)
+        form.GetAccountNameTextBox.Text = " Office "
+        form.GetEmailAddressTextBox.Text = "office@example.com"
+        form.GetFirstTextBox.Text = "mail.example.com"
+    End Sub
+
+    <Fact>
+    Public Sub AccountSaveTrimsChecksTheCertificateStoreAndEndsInTheMessageOfItsHiddenKey()
+        Dim form As New OptionsForm
+        Dim texts = Showing(form, Sub()
+                                      FillAccount(form)
+                                      form.GetConfirmCheck.Checked = True
+                                      PressF1(form)
+                                      Assert.Equal("Office", form.GetAccountNameTextBox.Text)
+                                      form.GetConfirmCheck.Checked = False
+                                  End Sub)
+        ' The store's name is hidden; without the check the save reaches String.Replace with the hidden key.
+        Assert.Equal({"OK  Invalid store name (null or empty).", "OK  String cannot be of zero length."}, texts.Select(Function(t) t.Split({vbLf, vbCr}, StringSplitOptions.None)(0)))
+    End Sub
+
+    <Fact>
+    Public Sub AccountSettingsLoadEndsInTheMessageOfItsHiddenQuery()
+        Dim texts = Showing(New OptionsForm2, Sub() Return)
+        Assert.Equal({"OK  ExecuteReader: CommandText property has not been initialized"}, texts)
+    End Sub
+
+    <Fact>
+    Public Sub AccountSettingsSaveLooksForTheClientCertificateAndEndsInTheMessageOfItsHiddenKey()
+        Dim form As New OptionsForm2
+        Dim alerts As New List(Of String)
+        Dim texts = Showing(form, Sub()
+                                      FillAccount(form)
+                                      form.GetCompressCheck.Checked = True
+                                      PressF1(form)
+                                      alerts.AddRange(Ui.Open("DesktopAlert").Select(Function(a) a.Text))
+                                      form.GetCompressCheck.Checked = False
+                                  End Sub)
+        Assert.Contains("Client certificate office@example.com", alerts)
+        Assert.Equal("OK  String cannot be of zero length.", texts.Last().Split({vbLf, vbCr}, StringSplitOptions.None)(0))
+    End Sub
+
+    <Fact>
+    Public Sub SmtpTestConnectsToTheServersLogsInAndShowsTheSessionLogInTheViewer()
+        Dim form As New OptionsForm2
+        Dim logs As New List(Of String)
+        Dim closedPort As Integer
+        Using closed As New LocalSmtpServer
+            closedPort = closed.Port
+        End Using
+        Using server As New LocalSmtpServer, viewers As New Windows.Forms.Timer With {.Interval = 50}
+            AddHandler viewers.Tick, Sub()
+                                         For Each viewer In Application.OpenForms.OfType(Of TextExportForm).Where(Function(v) v.Visible).ToList()
+                                             logs.Add(Ui.TextOf(viewer))
+                                             viewer.Close()
+                                         Next
+                                     End Sub
+            viewers.Start()
+            Showing(form, Sub()
+                              form.GetFirstTextBox.Text = "127.0.0.1"
+                              form.GetSecondIntegerInput.Value = closedPort
+                              form.GetOutgoingServerTextBox.Text = "127.0.0.1"
+                              form.GetOutgoingPortInput.Value = server.Port
+                              form.GetOutgoingAuthCheck.Checked = True
+                              form.GetOutgoingUserTextBox.Text = "office"
+                              form.GetOutgoingPasswordTextBox.Text = "secret"
+                              CType(form.Controls.Find("_testButton", True)(0), Button).PerformClick()
+                          End Sub, DialogResult.Yes)
+        End Using
+        Assert.Single(logs)
+        Assert.Contains("Server 127.0.0.1:" & closedPort & " failed", logs(0))
+        Assert.Contains("235 Authentication succeeded", logs(0))
+    End Sub
+
+    <Fact>
+    Public Sub ClosingEitherFormListsTheMachinesDnsServersOnce()
+        Dim servers = NetworkInterface.GetAllNetworkInterfaces().SelectMany(Function(n) n.GetIPProperties().DnsAddresses) _
+                      .Where(Function(a) a.AddressFamily = Net.Sockets.AddressFamily.InterNetwork).Select(Function(a) a.ToString()).Distinct().ToList()
+        Assert.NotEmpty(servers)
+        Dim account As New OptionsForm, settings As New OptionsForm2
+        Showing(account, Sub() account.cbx_SmarterMessaging_ToOCR_Server_IP.Items.Add(servers(0)))
+        Showing(settings, Sub() settings.cboIPAddress.Items.Add(servers(0)))
+        Assert.Equal(servers, account.cbx_SmarterMessaging_ToOCR_Server_IP.Items.Cast(Of String))
+        Assert.Equal(servers, settings.cboIPAddress.Items.Cast(Of String))
+    End Sub
+
+    <Fact>
+    Public Sub EachDeliveryModeAndTheProfileOpenTheirOwnFields()
+        Dim form As New OptionsForm2
+        Showing(form, Sub()
+                          Dim modes = {form.GetEnableSslCheck, form.GetEnableProxyCheck, form.GetEnableLogCheck, form.GetEnableCacheCheck}
+                          Dim fields = {form.GetFirstModeCheck, form.GetTargetTextBox, form.GetHeaderPanel, form.GetRelayHostTextBox}
+                          For i = 0 To modes.Length - 1
+                              modes(i).Checked = True
+                              Assert.Equal(Enumerable.Range(0, 4).Select(Function(j) j = i), fields.Select(Function(f) CType(f, Control).Enabled))
+                          Next
+                          Assert.False(form.GetServerTextBox.Enabled)
+                          form.GetProfileCombo.SelectedIndex = 1
+                          Assert.True(form.GetServerTextBox.Enabled)
+                      End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AccountSaveShowsAToastOverEachMissingOrWrongEntry()
+        Dim form As New OptionsForm
+        Dim missing = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString())
+        Showing(form, Sub() ExpectToasts(
+            Sub()
+                FillAccount(form)
+                form.GetFirstModeOption.Checked = True
+                For Each check In {form.GetIncomingAuthCheck, form.GetIncomingDomainCheck, form.GetIncomingProxyCheck, form.GetLockCheckBox, form.GetRecursiveCheck, form.GetOutgoingProxyCheck, form.GetForwardCheck}
+                    check.Checked = False
+                Next
+                For Each box In {form.GetReportUserTextBox, form.GetReportPasswordTextBox, form.GetReportSenderTextBox, form.GetReportRecipientTextBox}
+                    box.Text = ""
+                Next
+            End Sub, Sub() PressF1(form),
+            {form.GetAccountNameTextBox, "", form.GetAccountNameTextBox},
+            {form.GetEmailAddressTextBox, " ", form.GetEmailAddressTextBox},
+            {form.GetEmailAddressTextBox, "office", form.GetEmailAddressTextBox},
+            {form.GetIncomingServerTextBox, "", form.GetIncomingServerTextBox},
+            {form.GetIncomingAuthCheck, True, form.GetIncomingUserTextBox, "", form.GetIncomingUserTextBox},
+            {form.GetIncomingAuthCheck, True, form.GetIncomingUserTextBox, "u", form.GetIncomingPasswordTextBox, "", form.GetIncomingPasswordTextBox},
+            {form.GetIncomingDomainCheck, True, form.GetIncomingDomainTextBox, "", form.GetIncomingDomainTextBox},
+            {form.GetIncomingProxyCheck, True, form.GetIncomingProxyTextBox, "", form.GetIncomingProxyTextBox},
+            {form.GetIncomingProxyCheck, True, form.GetIncomingProxyTextBox, "10.0.0", form.GetIncomingProxyTextBox},
+            {form.GetLockCheckBox, True, form.GetPathTextBox, "", form.GetPathTextBox},
+            {form.GetLockCheckBox, True, form.GetPathTextBox, "u", form.GetBrowseTextBox, "", form.GetBrowseTextBox},
+            {form.GetRecursiveCheck, True, form.GetPathTextBox2, "", form.GetPathTextBox2},
+            {form.GetOutgoingProxyCheck, True, form.GetOutgoingProxyTextBox, "", form.GetOutgoingProxyTextBox},
+            {form.GetOutgoingProxyCheck, True, form.GetOutgoingProxyTextBox, "10.0.0", form.GetOutgoingProxyTextBox},
+            {form.GetSecondModeOption, True, form.GetSecondModeTextBox, "", form.GetSecondModeTextBox},
+            {form.GetThirdModeOption, True, form.GetThirdModeSelector, "", form.GetThirdModeControl},
+            {form.GetThirdModeOption, True, form.GetThirdModeSelector, missing, form.GetThirdModeControl},
+            {form.GetFourthModeOption, True, form.GetSecondDeliveryOption, True, form.GetRelayServerTextBox, "", form.GetRelayServerTextBox},
+            {form.GetFourthModeOption, True, form.GetSecondDeliveryOption, True, form.GetRelayServerTextBox, "10.0.0", form.GetRelayServerTextBox},
+            {form.GetForwardCheck, True, form.GetForwardServerTextBox, "", form.GetForwardServerTextBox},
+            {form.GetForwardCheck, True, form.GetForwardServerTextBox, "10.0.0", form.GetForwardServerTextBox},
+            {form.GetReportPasswordTextBox, "p", form.GetReportUserTextBox},
+            {form.GetReportUserTextBox, "u", form.GetReportPasswordTextBox},
+            {form.GetReportSenderTextBox, "x", form.GetReportSenderTextBox},
+            {form.GetReportRecipientTextBox, "x", form.GetReportRecipientTextBox}))
+    End Sub
+
+    <Fact>
+    Public Sub AccountSettingsSaveAndSmtpTestShowAToastOverEachMissingOrWrongEntry()
+        Dim form As New OptionsForm2
+        Dim missing = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString())
+        Dim fill = Sub()
+                       FillAccount(form)
+                       form.GetEnableSslCheck.Checked = True
+                       For Each check In {form.GetIncomingAuthCheck, form.GetFourthCheckBox, form.GetSecondCheckBox, form.GetOutgoingAuthCheck, form.GetConfirmCheck, form.GetOutgoingHostCheck, form.GetEnabledCheckBox}
+                           check.Checked = False
+                       Next
+                       For Each box In {form.GetServerTextBox, form.GetUserTextBox, form.GetPathTextBox, form.GetPortTextBox}
+                           box.Text = ""
+                       Next
+                   End Sub
+        Dim serverCases = Cases(
+            {form.GetFirstTextBox, "", form.GetFirstTextBox},
+            {form.GetIncomingAuthCheck, True, form.GetIncomingUserTextBox, "", form.GetIncomingUserTextBox},
+            {form.GetIncomingAuthCheck, True, form.GetIncomingUserTextBox, "u", form.GetIncomingPasswordTextBox, "", form.GetIncomingPasswordTextBox},
+            {form.GetFourthCheckBox, True, form.GetThirdTextBox, "", form.GetThirdTextBox},
+            {form.GetSecondCheckBox, True, form.GetComboBox, "", form.GetComboBox},
+            {form.GetSecondCheckBox, True, form.GetComboBox, "10.0.0", form.GetComboBox},
+            {form.GetOutgoingAuthCheck, True, form.GetOutgoingUserTextBox, "", form.GetOutgoingUserTextBox},
+            {form.GetOutgoingAuthCheck, True, form.GetOutgoingUserTextBox, "u", form.GetOutgoingPasswordTextBox, "", form.GetOutgoingPasswordTextBox},
+            {form.GetConfirmCheck, True, form.GetPathTextBox2, "", form.GetPathTextBox2},
+            {form.GetOutgoingHostCheck, True, form.GetOutgoingHostCombo, "", form.GetOutgoingHostCombo},
+            {form.GetOutgoingHostCheck, True, form.GetOutgoingHostCombo, "10.0.0", form.GetOutgoingHostCombo})
+        Showing(form, Sub()
+                          ExpectToasts(fill, Sub() CType(form.Controls.Find("_testButton", True)(0), Button).PerformClick(), serverCases)
+                          ExpectToasts(fill, Sub() PressF1(form), serverCases.Concat(Cases(
+                              {form.GetAccountNameTextBox, "", form.GetAccountNameTextBox},
+                              {form.GetEmailAddressTextBox, " ", form.GetEmailAddressTextBox},
+                              {form.GetEmailAddressTextBox, "office", form.GetEmailAddressTextBox},
+                              {form.GetEnableProxyCheck, True, form.GetTargetTextBox, "", form.GetTargetTextBox},
+                              {form.GetEnableLogCheck, True, form.GetMailOperation, "", form.GetHeaderPanel},
+                              {form.GetEnableLogCheck, True, form.GetMailOperation, missing, form.GetHeaderPanel},
+                              {form.GetEnableCacheCheck, True, form.GetEnableTraceCheck, True, form.GetRelayHostTextBox, "", form.GetRelayHostTextBox},
+                              {form.GetEnableCacheCheck, True, form.GetEnableTraceCheck, True, form.GetRelayHostTextBox, "10.0.0", form.GetRelayHostTextBox},
+                              {form.GetEnabledCheckBox, True, form.GetCategoryComboBox, "", form.GetCategoryComboBox},
+                              {form.GetEnabledCheckBox, True, form.GetCategoryComboBox, "10.0.0", form.GetCategoryComboBox},
+                              {form.GetUserTextBox, "u", form.GetServerTextBox},
+                              {form.GetServerTextBox, "s", form.GetUserTextBox},
+                              {form.GetPathTextBox, "x", form.GetPathTextBox},
+                              {form.GetPortTextBox, "x", form.GetPortTextBox})).ToArray())
+                      End Sub)
+    End Sub
+
+End Class
