@@ -116,23 +116,8 @@ Partial Class OptionsForm
         '
         'MainTabControl: the account's servers, its delivery, its security
         '
-        Me.MainTabControl.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.SecondTabItem.AttachedControl = Me.TabPanel
-        Me.SecondTabItem.Text = "Account"
-        Me._tabItemTwo.AttachedControl = Me._tabPanelTwo
-        Me._tabItemTwo.Text = "Delivery"
-        Me._tabItemThree.AttachedControl = Me._tabPanelThree
-        Me._tabItemThree.Text = "Security"
-        Me.MainTabControl.Tabs.Add(Me.SecondTabItem)
-        Me.MainTabControl.Tabs.Add(Me._tabItemTwo)
-        Me.MainTabControl.Tabs.Add(Me._tabItemThree)
-        Me._tabControlTwo.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.FirstTabItem.AttachedControl = Me._tabPanelFour
-        Me.FirstTabItem.Text = "Incoming server"
-        Me._tabItemFour.AttachedControl = Me._tabPanelFive
-        Me._tabItemFour.Text = "Outgoing server"
-        Me._tabControlTwo.Tabs.Add(Me.FirstTabItem)
-        Me._tabControlTwo.Tabs.Add(Me._tabItemFour)
+        AddTabs(Me.MainTabControl, Me.SecondTabItem, Me.TabPanel, "Account", Me._tabItemTwo, Me._tabPanelTwo, "Delivery", Me._tabItemThree, Me._tabPanelThree, "Security")
+        AddTabs(Me._tabControlTwo, Me.FirstTabItem, Me._tabPanelFour, "Incoming server", Me._tabItemFour, Me._tabPanelFive, "Outgoing server")
         Me.TabPanel.Controls.Add(Me._tabControlTwo)
         '
         'The fields
@@ -142,31 +127,17 @@ Partial Class OptionsForm
         Me._reportPasswordTextBox.PasswordChar = "*"c
         Me._integerInputOne.Value = 25
         Me._integerInputThree.Value = 25
-        For Each radio As DevComponents.DotNetBar.Controls.CheckBoxX In {Me._checkBoxTwelve, Me._checkBoxThirteen, Me._checkBoxFourteen, Me._checkBoxFifteen, Me._archiveCheckBox, Me._checkBoxSixteen, Me._checkBoxSeventeen, Me._checkBoxEighteen, Me._checkBoxNineteen}
-            radio.CheckBoxStyle = DevComponents.DotNetBar.eCheckBoxStyle.RadioButton
-        Next
-        Me._checkBoxTwelve.Checked = True
-        Me._archiveCheckBox.Checked = True
-        Me._checkBoxEighteen.Checked = True
-        Me._groupPanelOne.Size = New System.Drawing.Size(190, 100)
-        Me._groupPanelTwo.Size = New System.Drawing.Size(190, 76)
-        Me._groupPanelThree.Size = New System.Drawing.Size(190, 52)
-        Me._panelEx.Size = New System.Drawing.Size(190, 24)
-        Me._panelEx.Style.Border = DevComponents.DotNetBar.eBorderType.SingleLine
-        Me._panelEx.Padding = New System.Windows.Forms.Padding(1)
-        Me._activeProfile.Dock = System.Windows.Forms.DockStyle.Fill
-        Me._activeProfile.SelectedPath = System.IO.Path.GetPathRoot(System.Windows.Forms.Application.StartupPath)
-        Me._panelEx.Controls.Add(Me._activeProfile)
-        AddItems(Me._comboBoxOne, 4095, 8, 32, 64, 512, 128)
-        AddItems(Me._categoryComboBox, 4095, 8, 32, 64, 512, 128)
-        AddItems(Me._comboBoxTwo, MailBee.Security.SecurityProtocol.Auto, MailBee.Security.SecurityProtocol.Tls1, MailBee.Security.SecurityProtocol.Tls11, MailBee.Security.SecurityProtocol.Tls12)
-        AddItems(Me._comboBoxThree, MailBee.Security.SecurityProtocol.Auto, MailBee.Security.SecurityProtocol.Tls1, MailBee.Security.SecurityProtocol.Tls11, MailBee.Security.SecurityProtocol.Tls12)
+        AddFolderPicker(Me._panelEx, Me._activeProfile)
+        AddItems(Me._comboBoxOne, AuthMethodValues)
+        AddItems(Me._categoryComboBox, AuthMethodValues)
+        AddItems(Me._comboBoxTwo, SslProtocolValues)
+        AddItems(Me._comboBoxThree, SslProtocolValues)
         For Each combo As DevComponents.DotNetBar.Controls.ComboBoxEx In {Me._comboBoxFour, Me._comboBoxFive, Me._comboBoxSix, Me._comboBoxEight, Me._comboBoxNine}
             AddItems(combo, 0, 1, 2)
         Next
-        AddRows(Me._groupPanelOne, 4, "Mode 1", Me._checkBoxTwelve, "Mode 2", Me._checkBoxThirteen, "Mode 3", Me._checkBoxFourteen, "Mode 4", Me._checkBoxFifteen)
-        AddRows(Me._groupPanelTwo, 4, "Archive", Me._archiveCheckBox, "Hidden", Me._checkBoxSixteen, "Read-only", Me._checkBoxSeventeen)
-        AddRows(Me._groupPanelThree, 4, "Delivery 1", Me._checkBoxEighteen, "Delivery 2", Me._checkBoxNineteen)
+        AddChoices(Me._groupPanelOne, "Mode 1", Me._checkBoxTwelve, "Mode 2", Me._checkBoxThirteen, "Mode 3", Me._checkBoxFourteen, "Mode 4", Me._checkBoxFifteen)
+        AddChoices(Me._groupPanelTwo, "Archive", Me._archiveCheckBox, "Hidden", Me._checkBoxSixteen, "Read-only", Me._checkBoxSeventeen)
+        AddChoices(Me._groupPanelThree, "Delivery 1", Me._checkBoxEighteen, "Delivery 2", Me._checkBoxNineteen)
         AddRows(Me._tabPanelFour, 8, "Account name", Me._textBoxOne, "Email address", Me._textBoxTwo, "Server", Me._textBoxThree, "Port", Me._integerInputOne,
                 "Authentication", Me._checkBoxOne, "User", Me._textBoxFour, "Password", Me._textBoxFive, "Method", Me._comboBoxOne)
         AddRows(Me._tabPanelFour, 330, "HELO domain", Me._checkBoxTwo, Me._textBoxSix, "Account domain", Me._checkBoxThree, Me._textBoxSeven,

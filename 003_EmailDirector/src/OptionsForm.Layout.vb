@@ -49,6 +49,50 @@ Friend Module OptionsLayout
         Next
     End Sub
 
+    ''' <summary>The values of the authentication-method combos (the names of the choices are hidden).</summary>
+    Friend ReadOnly AuthMethodValues As Object() = {4095, 8, 32, 64, 512, 128}
+
+    ''' <summary>The values of the SSL-protocol combos.</summary>
+    Friend ReadOnly SslProtocolValues As Object() = {MailBee.Security.SecurityProtocol.Auto, MailBee.Security.SecurityProtocol.Tls1, MailBee.Security.SecurityProtocol.Tls11, MailBee.Security.SecurityProtocol.Tls12}
+
+    ''' <summary>
+    ''' Puts each page under its tab, in order: the items come in threes, the tab, its page and its title.
+    ''' </summary>
+    Friend Sub AddTabs(ByVal tabs As TabControl, ByVal ParamArray items As Object())
+        tabs.Dock = DockStyle.Fill
+        For i As Integer = 0 To items.Length - 1 Step 3
+            Dim tab As TabItem = DirectCast(items(i), TabItem)
+            tab.AttachedControl = DirectCast(items(i + 1), TabControlPanel)
+            tab.Text = CStr(items(i + 2))
+            tabs.Tabs.Add(tab)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Lays out one choice of several in a group: check boxes in the radio-button style, each with its caption; the first is chosen.
+    ''' </summary>
+    Friend Sub AddChoices(ByVal group As GroupPanel, ByVal ParamArray items As Object())
+        Dim choices As CheckBoxX() = items.OfType(Of CheckBoxX)().ToArray()
+        For Each choice As CheckBoxX In choices
+            choice.CheckBoxStyle = eCheckBoxStyle.RadioButton
+        Next
+        choices(0).Checked = True
+        group.Size = New Size(190, choices.Length * 24 + 4)
+        AddRows(group, 4, items)
+    End Sub
+
+    ''' <summary>
+    ''' Puts the folder picker in its framed panel, at the root of the program's drive to begin with.
+    ''' </summary>
+    Friend Sub AddFolderPicker(ByVal panel As PanelEx, ByVal picker As CrumbBar)
+        panel.Size = New Size(190, 24)
+        panel.Style.Border = eBorderType.SingleLine
+        panel.Padding = New Padding(1)
+        picker.Dock = DockStyle.Fill
+        picker.SelectedPath = IO.Path.GetPathRoot(System.Windows.Forms.Application.StartupPath)
+        panel.Controls.Add(picker)
+    End Sub
+
     ''' <summary>
     ''' Gives a combo box its items, the first chosen: each value is kept as a number. A value of the mail library's
     ''' enums shows its name; any other stands for a choice whose text is hidden, so it shows none.

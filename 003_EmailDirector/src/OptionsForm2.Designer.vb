@@ -119,23 +119,8 @@ Partial Class OptionsForm2
         '
         '_settingsTabs: the account's servers, its delivery, its security
         '
-        Me._settingsTabs.Dock = System.Windows.Forms.DockStyle.Fill
-        Me._generalTabItem.AttachedControl = Me._generalTabPanel
-        Me._generalTabItem.Text = "Account"
-        Me._securityTabItem.AttachedControl = Me._securityTabPanel
-        Me._securityTabItem.Text = "Delivery"
-        Me._advancedTabItem.AttachedControl = Me._advancedTabPanel
-        Me._advancedTabItem.Text = "Security"
-        Me._settingsTabs.Tabs.Add(Me._generalTabItem)
-        Me._settingsTabs.Tabs.Add(Me._securityTabItem)
-        Me._settingsTabs.Tabs.Add(Me._advancedTabItem)
-        Me._detailTabs.Dock = System.Windows.Forms.DockStyle.Fill
-        Me._detailTabItem.AttachedControl = Me._detailPanelOne
-        Me._detailTabItem.Text = "Server 1"
-        Me._generalTab.AttachedControl = Me._detailPanelTwo
-        Me._generalTab.Text = "Server 2"
-        Me._detailTabs.Tabs.Add(Me._detailTabItem)
-        Me._detailTabs.Tabs.Add(Me._generalTab)
+        AddTabs(Me._settingsTabs, Me._generalTabItem, Me._generalTabPanel, "Account", Me._securityTabItem, Me._securityTabPanel, "Delivery", Me._advancedTabItem, Me._advancedTabPanel, "Security")
+        AddTabs(Me._detailTabs, Me._detailTabItem, Me._detailPanelOne, "Server 1", Me._generalTab, Me._detailPanelTwo, "Server 2")
         Me._generalTabPanel.Controls.Add(Me._detailTabs)
         '
         'The fields
@@ -145,34 +130,20 @@ Partial Class OptionsForm2
         Me.UserTextBox.PasswordChar = "*"c
         Me._bypassPortInput.Value = 25
         Me._keepAliveInput.Value = 25
-        For Each radio As DevComponents.DotNetBar.Controls.CheckBoxX In {Me.EnableSslCheck, Me.EnableProxyCheck, Me.EnableLogCheck, Me.EnableCacheCheck, Me._logAppendCheck, Me._logTimestampCheck, Me._logVerboseCheck, Me.ShowHelpCheck, Me.EnableTraceCheck}
-            radio.CheckBoxStyle = DevComponents.DotNetBar.eCheckBoxStyle.RadioButton
-        Next
-        Me._proxyGroup.Size = New System.Drawing.Size(190, 100)
-        Me._logGroup.Size = New System.Drawing.Size(190, 76)
-        Me._sendGroup.Size = New System.Drawing.Size(190, 52)
-        Me._footerPanel.Size = New System.Drawing.Size(190, 24)
-        Me._footerPanel.Style.Border = DevComponents.DotNetBar.eBorderType.SingleLine
-        Me._footerPanel.Padding = New System.Windows.Forms.Padding(1)
-        Me._mailOperation.Dock = System.Windows.Forms.DockStyle.Fill
-        Me._mailOperation.SelectedPath = System.IO.Path.GetPathRoot(System.Windows.Forms.Application.StartupPath)
-        Me._footerPanel.Controls.Add(Me._mailOperation)
-        AddItems(Me._authMethodComboBox, 4095, 8, 32, 64, 512, 128)
-        AddItems(Me._certComboBox, 4095, 8, 32, 64, 512, 128)
-        AddItems(Me._cipherComboBox, MailBee.Security.SecurityProtocol.Auto, MailBee.Security.SecurityProtocol.Tls1, MailBee.Security.SecurityProtocol.Tls11, MailBee.Security.SecurityProtocol.Tls12)
-        AddItems(Me._userComboBox, MailBee.Security.SecurityProtocol.Auto, MailBee.Security.SecurityProtocol.Tls1, MailBee.Security.SecurityProtocol.Tls11, MailBee.Security.SecurityProtocol.Tls12)
+        AddFolderPicker(Me._footerPanel, Me._mailOperation)
+        AddItems(Me._authMethodComboBox, AuthMethodValues)
+        AddItems(Me._certComboBox, AuthMethodValues)
+        AddItems(Me._cipherComboBox, SslProtocolValues)
+        AddItems(Me._userComboBox, SslProtocolValues)
         For Each combo As DevComponents.DotNetBar.Controls.ComboBoxEx In {Me._delayComboBox, Me._replyComboBox, Me._recipientComboBox, Me._proxyTypeComboBox, Me.ProfileCombo}
             AddItems(combo, 0, 1, 2)
         Next
-        Me._logAppendCheck.Checked = True
-        Me.ShowHelpCheck.Checked = True
-        Me.EnableSslCheck.Checked = True
         For Each field As System.Windows.Forms.Control In {Me._targetTextBox, Me._targetOptionBox, Me._footerPanel, Me.ShowHelpCheck, Me.EnableTraceCheck, Me._fromComboBox, Me._logDebugCheck, Me._logFlushCheck}
             field.Enabled = False
         Next
-        AddRows(Me._proxyGroup, 4, "Mode 1", Me.EnableSslCheck, "Mode 2", Me.EnableProxyCheck, "Mode 3", Me.EnableLogCheck, "Mode 4", Me.EnableCacheCheck)
-        AddRows(Me._logGroup, 4, "Archive", Me._logAppendCheck, "Hidden", Me._logTimestampCheck, "Read-only", Me._logVerboseCheck)
-        AddRows(Me._sendGroup, 4, "Delivery 1", Me.ShowHelpCheck, "Delivery 2", Me.EnableTraceCheck)
+        AddChoices(Me._proxyGroup, "Mode 1", Me.EnableSslCheck, "Mode 2", Me.EnableProxyCheck, "Mode 3", Me.EnableLogCheck, "Mode 4", Me.EnableCacheCheck)
+        AddChoices(Me._logGroup, "Archive", Me._logAppendCheck, "Hidden", Me._logTimestampCheck, "Read-only", Me._logVerboseCheck)
+        AddChoices(Me._sendGroup, "Delivery 1", Me.ShowHelpCheck, "Delivery 2", Me.EnableTraceCheck)
         Me._cipherLabel.Text = "SSL protocol"
         Me._certLabel.Text = "SSL protocol"
         Me._logPathLabel.Text = "Filter text"

@@ -60,23 +60,21 @@ Public Class OptionsFormsTests
         Return entries
     End Function
 
-    Private Shared Sub FillAccount(form As OptionsForm)
-        form.GetAccountNameTextBox.Text = " Office "
-        form.GetEmailAddressTextBox.Text = "office@example.com"
-        form.GetIncomingServerTextBox.Text = "mail.example.com"
-    End Sub
-
-    Private Shared Sub FillAccount(form As OptionsForm2)
-        form.GetAccountNameTextBox.Text = " Office "
-        form.GetEmailAddressTextBox.Text = "office@example.com"
-        form.GetFirstTextBox.Text = "mail.example.com"
+    ''' <summary>The account's name (with spaces about it), address and server filled in; each other field unchecked or blank.</summary>
+    Private Shared Sub FillAccount(name As Control, address As Control, server As Control, ParamArray others As Control())
+        name.Text = " Office "
+        address.Text = "office@example.com"
+        server.Text = "mail.example.com"
+        For Each other In others
+            If TypeOf other Is CheckBox Then CType(other, CheckBox).Checked = False Else other.Text = ""
+        Next
     End Sub
 
     <Fact>
     Public Sub AccountSaveTrimsChecksTheCertificateStoreAndEndsInTheMessageOfItsHiddenKey()
         Dim form As New OptionsForm
         Dim texts = Showing(form, Sub()
-                                      FillAccount(form)
+                                      FillAccount(form.GetAccountNameTextBox, form.GetEmailAddressTextBox, form.GetIncomingServerTextBox)
                                       form.GetConfirmCheck.Checked = True
                                       PressF1(form)
                                       Assert.Equal("Office", form.GetAccountNameTextBox.Text)
@@ -97,7 +95,7 @@ Public Class OptionsFormsTests
         Dim form As New OptionsForm2
         Dim alerts As New List(Of String)
         Dim texts = Showing(form, Sub()
-                                      FillAccount(form)
+                                      FillAccount(form.GetAccountNameTextBox, form.GetEmailAddressTextBox, form.GetFirstTextBox)
                                       form.GetCompressCheck.Checked = True
                                       PressF1(form)
                                       alerts.AddRange(Ui.Open("DesktopAlert").Select(Function(a) a.Text))
@@ -173,14 +171,10 @@ Public Class OptionsFormsTests
         Dim missing = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString())
         Showing(form, Sub() ExpectToasts(
             Sub()
-                FillAccount(form)
+                FillAccount(form.GetAccountNameTextBox, form.GetEmailAddressTextBox, form.GetIncomingServerTextBox, form.GetIncomingAuthCheck, form.GetIncomingDomainCheck,
+                            form.GetIncomingProxyCheck, form.GetLockCheckBox, form.GetRecursiveCheck, form.GetOutgoingProxyCheck, form.GetForwardCheck,
+                            form.GetReportUserTextBox, form.GetReportPasswordTextBox, form.GetReportSenderTextBox, form.GetReportRecipientTextBox)
                 form.GetFirstModeOption.Checked = True
-                For Each check In {form.GetIncomingAuthCheck, form.GetIncomingDomainCheck, form.GetIncomingProxyCheck, form.GetLockCheckBox, form.GetRecursiveCheck, form.GetOutgoingProxyCheck, form.GetForwardCheck}
-                    check.Checked = False
-                Next
-                For Each box In {form.GetReportUserTextBox, form.GetReportPasswordTextBox, form.GetReportSenderTextBox, form.GetReportRecipientTextBox}
-                    box.Text = ""
-                Next
             End Sub, Sub() PressF1(form),
             {form.GetAccountNameTextBox, "", form.GetAccountNameTextBox},
             {form.GetEmailAddressTextBox, " ", form.GetEmailAddressTextBox},
@@ -214,14 +208,10 @@ Public Class OptionsFormsTests
         Dim form As New OptionsForm2
         Dim missing = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString())
         Dim fill = Sub()
-                       FillAccount(form)
+                       FillAccount(form.GetAccountNameTextBox, form.GetEmailAddressTextBox, form.GetFirstTextBox, form.GetIncomingAuthCheck, form.GetFourthCheckBox,
+                                   form.GetSecondCheckBox, form.GetOutgoingAuthCheck, form.GetConfirmCheck, form.GetOutgoingHostCheck, form.GetEnabledCheckBox,
+                                   form.GetServerTextBox, form.GetUserTextBox, form.GetPathTextBox, form.GetPortTextBox)
                        form.GetEnableSslCheck.Checked = True
-                       For Each check In {form.GetIncomingAuthCheck, form.GetFourthCheckBox, form.GetSecondCheckBox, form.GetOutgoingAuthCheck, form.GetConfirmCheck, form.GetOutgoingHostCheck, form.GetEnabledCheckBox}
-                           check.Checked = False
-                       Next
-                       For Each box In {form.GetServerTextBox, form.GetUserTextBox, form.GetPathTextBox, form.GetPortTextBox}
-                           box.Text = ""
-                       Next
                    End Sub
         Dim serverCases = Cases(
             {form.GetFirstTextBox, "", form.GetFirstTextBox},
