@@ -101,4 +101,16 @@ Partial Public Class MainForm
             fmAbout.ShowDialog(Me)
         End Using
     End Sub
+
+    Private Sub mnuOptionsForm_Click(sender As Object, e As System.EventArgs) Handles mnuOptionsForm.Click
+        Using fmOptionsForm As New OptionsForm
+            fmOptionsForm.ShowDialog(Me)
+        End Using
+    End Sub
+
+    Private Sub mnuOptionsForm2_Click(sender As Object, e As System.EventArgs) Handles mnuOptionsForm2.Click
+        Using fmOptionsForm2 As New OptionsForm2
+            fmOptionsForm2.ShowDialog(Me)
+        End Using
+    End Sub
 End Class
