@@ -116,4 +116,31 @@ Partial Public Class MainForm
             fmOptionsForm2.ShowDialog(Me)
         End Using
     End Sub
+
+    Private Sub mnuBulkMailForm_Click(sender As Object, e As System.EventArgs) Handles mnuBulkMailForm.Click
+        Using fmBulkMailForm As New BulkMailForm
+            fmBulkMailForm.ShowDialog(Me)
+        End Using
+    End Sub
+
+    Private Sub mnuMailServerTestForm_Click(sender As Object, e As System.EventArgs) Handles mnuMailServerTestForm.Click
+        Using fmMailServerTestForm As New MailServerTestForm
+            fmMailServerTestForm.ShowDialog(Me)
+        End Using
+    End Sub
+
+    Private Sub mnuConfiguredMailForm_Click(sender As Object, e As System.EventArgs) Handles mnuConfiguredMailForm.Click
+        CurrentView = New ConfiguredMailForm
+        Using CurrentView
+            CurrentView.ShowDialog(Me)
+        End Using
+    End Sub
+
+    Private Sub mnuEmailCheckForm_Click(sender As Object, e As System.EventArgs) Handles mnuEmailCheckForm.Click
+        Dim address As String = InputBox("E-mail address to check:", mnuEmailCheckForm.Text)
+        If String.IsNullOrWhiteSpace(address) Then Exit Sub
+        Using fmEmailCheckForm As New EmailCheckForm With {.Address = address.Trim()}
+            fmEmailCheckForm.ShowDialog(Me)
+        End Using
+    End Sub
 End Class

@@ -22,23 +22,6 @@ Public Class MailFormsTests
         Assert.True(condition())
     End Sub
 
-    ''' <summary>As Ui.Answering, but the timer pumps no messages itself: a box that a window's worker thread opens
-    ''' through Invoke while the timer ticks is answered too.</summary>
-    Private Shared Function Answering(result As DialogResult, action As Action) As List(Of String)
-        Dim texts As New List(Of String)
-        Using timer As New Windows.Forms.Timer With {.Interval = 50}
-            AddHandler timer.Tick, Sub()
-                                       For Each box In Application.OpenForms.OfType(Of Form).Where(Function(f) f.Name = "MessageBoxEx" AndAlso f.Visible AndAlso f.DialogResult = DialogResult.None).ToList()
-                                           texts.Add(Ui.TextOf(box))
-                                           box.DialogResult = result
-                                       Next
-                                   End Sub
-            timer.Start()
-            action()
-        End Using
-        Return texts
-    End Function
-
     Private Shared Function Find(Of T As Control)(form As Form, name As String) As T
         Return CType(form.Controls.Find(name, True).Single(), T)
     End Function
@@ -109,7 +92,7 @@ Public Class MailFormsTests
             Ui.RunSql(AppState.ReportTitle, "INSERT INTO [Voyager] ([ID], [SMTP_Host], [SMTP_Port]) VALUES (?, ?, ?)", Nothing, 7, "127.0.0.1", server.Port)
             Dim form As New BulkMailForm With {.currentVoyager = 7, .RecipientList = {"1", "2"}}
             form.Show(main)
-            Dim boxes = Answering(DialogResult.OK, Sub()
+            Dim boxes = Ui.Answering(DialogResult.OK, Sub()
                                                        Find(Of Button)(form, "btnSend").PerformClick()
                                                        WaitFor(Function() Find(Of Button)(form, "btnSend").Enabled)
                                                    End Sub)
@@ -129,7 +112,7 @@ Public Class MailFormsTests
         Ui.ClosePopups()
         main.CurrentView = New ConfiguredMailForm()
         Dim form = main.CurrentView
-        Dim boxes = Answering(DialogResult.Yes, Sub()
+        Dim boxes = Ui.Answering(DialogResult.Yes, Sub()
                                                     form.Show(main)
                                                     Find(Of CheckBox)(form, "chkIncludeFooter").Checked = True
                                                     Find(Of CheckBox)(form, "chkIncludeSystemInfo").Checked = True
@@ -141,7 +124,7 @@ Public Class MailFormsTests
         Assert.EndsWith("No Yes", boxes(3))
         Assert.NotEmpty(Ui.Open("DesktopAlert"))
         Assert.Equal(0, Find(Of ProgressBar)(form, "pbAttach").Value)
-        Assert.Single(Answering(DialogResult.No, Sub() form.Close()))
+        Assert.Single(Ui.Answering(DialogResult.No, Sub() form.Close()))
     End Sub
 
 End Class

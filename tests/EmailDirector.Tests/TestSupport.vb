@@ -13,8 +13,9 @@ Friend Module Ui
     Friend Function Answering(result As DialogResult, action As Action) As List(Of String)
         Dim texts As New List(Of String)
         Using timer As New Windows.Forms.Timer With {.Interval = 50}
+            ' The tick pumps no messages itself, so that a box a worker thread opens meanwhile is answered too.
             AddHandler timer.Tick, Sub()
-                                       For Each box In Open("MessageBoxEx")
+                                       For Each box In Application.OpenForms.OfType(Of Form).Where(Function(f) f.Name = "MessageBoxEx" AndAlso f.Visible AndAlso f.DialogResult = DialogResult.None).ToList()
                                            texts.Add(TextOf(box))
                                            box.DialogResult = result
                                        Next
