@@ -11,6 +11,9 @@ Partial Public Class MainForm
         AppState.LogFolder = Path.Combine(AppState.AppDataFolder, "Logs")
     End Sub
 
+    ''' <summary>The configured-mail window the main window has open; ConfiguredMailForm reads its alert from it.</summary>
+    Friend CurrentView As ConfiguredMailForm
+
     Private Sub ConfigureAndShowDialog(sender As Object, e As System.EventArgs) Handles Me.Shown
         Try
             WindowsTweaks.ApplyWindowsTweaks(Me)
@@ -99,6 +102,45 @@ Partial Public Class MainForm
     Private Sub mnuConfirmationDialog_Click(sender As Object, e As System.EventArgs) Handles mnuConfirmationDialog.Click
         Using fmAbout As New ConfirmationDialog
             fmAbout.ShowDialog(Me)
+        End Using
+    End Sub
+
+    Private Sub mnuOptionsForm_Click(sender As Object, e As System.EventArgs) Handles mnuOptionsForm.Click
+        Using fmOptionsForm As New OptionsForm
+            fmOptionsForm.ShowDialog(Me)
+        End Using
+    End Sub
+
+    Private Sub mnuOptionsForm2_Click(sender As Object, e As System.EventArgs) Handles mnuOptionsForm2.Click
+        Using fmOptionsForm2 As New OptionsForm2
+            fmOptionsForm2.ShowDialog(Me)
+        End Using
+    End Sub
+
+    Private Sub mnuBulkMailForm_Click(sender As Object, e As System.EventArgs) Handles mnuBulkMailForm.Click
+        Using fmBulkMailForm As New BulkMailForm
+            fmBulkMailForm.ShowDialog(Me)
+        End Using
+    End Sub
+
+    Private Sub mnuMailServerTestForm_Click(sender As Object, e As System.EventArgs) Handles mnuMailServerTestForm.Click
+        Using fmMailServerTestForm As New MailServerTestForm
+            fmMailServerTestForm.ShowDialog(Me)
+        End Using
+    End Sub
+
+    Private Sub mnuConfiguredMailForm_Click(sender As Object, e As System.EventArgs) Handles mnuConfiguredMailForm.Click
+        CurrentView = New ConfiguredMailForm
+        Using CurrentView
+            CurrentView.ShowDialog(Me)
+        End Using
+    End Sub
+
+    Private Sub mnuEmailCheckForm_Click(sender As Object, e As System.EventArgs) Handles mnuEmailCheckForm.Click
+        Dim address As String = InputBox("E-mail address to check:", mnuEmailCheckForm.Text)
+        If String.IsNullOrWhiteSpace(address) Then Exit Sub
+        Using fmEmailCheckForm As New EmailCheckForm With {.Address = address.Trim()}
+            fmEmailCheckForm.ShowDialog(Me)
         End Using
     End Sub
 End Class

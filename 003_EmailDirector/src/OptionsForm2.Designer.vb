@@ -14,6 +14,188 @@ Partial Class OptionsForm2
         End Try
     End Sub
 
+    'NOTE: The following procedure is required by the Windows Form Designer
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me._components = New System.ComponentModel.Container()
+        Me._settingsTabs = New DevComponents.DotNetBar.TabControl()
+        Me._generalTabPanel = New DevComponents.DotNetBar.TabControlPanel()
+        Me._generalTabItem = New DevComponents.DotNetBar.TabItem()
+        Me._securityTabPanel = New DevComponents.DotNetBar.TabControlPanel()
+        Me._securityTabItem = New DevComponents.DotNetBar.TabItem()
+        Me._advancedTabPanel = New DevComponents.DotNetBar.TabControlPanel()
+        Me._advancedTabItem = New DevComponents.DotNetBar.TabItem()
+        Me._detailTabs = New DevComponents.DotNetBar.TabControl()
+        Me._detailPanelOne = New DevComponents.DotNetBar.TabControlPanel()
+        Me._detailTabItem = New DevComponents.DotNetBar.TabItem()
+        Me._detailPanelTwo = New DevComponents.DotNetBar.TabControlPanel()
+        Me._generalTab = New DevComponents.DotNetBar.TabItem()
+        Me._proxyGroup = New DevComponents.DotNetBar.Controls.GroupPanel()
+        Me._logGroup = New DevComponents.DotNetBar.Controls.GroupPanel()
+        Me._sendGroup = New DevComponents.DotNetBar.Controls.GroupPanel()
+        Me._footerPanel = New DevComponents.DotNetBar.PanelEx()
+        Me._mailOperation = New CrumbBar(Me._components)
+        Me._containerPanel = New System.Windows.Forms.Panel()
+        Me._testButton = New DevComponents.DotNetBar.ButtonX()
+        Me.TitleTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._domainTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._firstTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._bypassPortInput = New DevComponents.Editors.IntegerInput()
+        Me._requireAuthCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._proxyUserTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._proxyPasswordTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._authMethodComboBox = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me._fourthCheckBox = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._proxyDomainTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._proxyBypassCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._proxyPortTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._bypassLocalCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._comboBox = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me._firstIntegerInput = New DevComponents.Editors.IntegerInput()
+        Me._useSslCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._rememberPasswordCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._cipherLabel = New DevComponents.DotNetBar.LabelX()
+        Me._cipherComboBox = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me._logPathTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._keepAliveInput = New DevComponents.Editors.IntegerInput()
+        Me._ntlmCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._logFileTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._keyTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._certComboBox = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me._confirmCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._logMaxSizeTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._htmlBodyCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._logRotateTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._keepAliveCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._hostComboBox = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me._timeoutInput = New DevComponents.Editors.IntegerInput()
+        Me._proxyEnabledCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._autoReconnectCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._certLabel = New DevComponents.DotNetBar.LabelX()
+        Me._userComboBox = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me.EnableSslCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me.EnableProxyCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me.EnableLogCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me.EnableCacheCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._delayComboBox = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me._logAppendCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._logTimestampCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._logVerboseCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._targetTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._targetOptionBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.ShowHelpCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me.EnableTraceCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._fromComboBox = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me._logDebugCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._logFlushCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me.EnabledCheckBox = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me.CategoryComboBox = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me.LimitInput = New DevComponents.Editors.IntegerInput()
+        Me._logCompressCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._logPathLabel = New DevComponents.DotNetBar.LabelX()
+        Me._secondaryTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._timeoutLabel = New DevComponents.DotNetBar.LabelX()
+        Me.CategoryInput = New DevComponents.Editors.IntegerInput()
+        Me._secondaryNameTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._replyComboBox = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me._delayLabel = New DevComponents.DotNetBar.LabelX()
+        Me._recipientComboBox = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me._charsetComboBox = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me._certRequiredCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._certValidateCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._compressCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._cipherEnabledCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._autoSaveCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._dsnCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._proxyTypeComboBox = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me.ProfileCombo = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me.ServerTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.UserTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.PathTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.PortTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me._okButton = New DevComponents.DotNetBar.ButtonX()
+        Me.cboIPAddress = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me.SuspendLayout()
+        '
+        '_settingsTabs: the account's servers, its delivery, its security
+        '
+        AddTabs(Me._settingsTabs, Me._generalTabItem, Me._generalTabPanel, "Account", Me._securityTabItem, Me._securityTabPanel, "Delivery", Me._advancedTabItem, Me._advancedTabPanel, "Security")
+        AddTabs(Me._detailTabs, Me._detailTabItem, Me._detailPanelOne, "Server 1", Me._generalTab, Me._detailPanelTwo, "Server 2")
+        Me._generalTabPanel.Controls.Add(Me._detailTabs)
+        '
+        'The fields
+        '
+        Me._proxyPasswordTextBox.PasswordChar = "*"c
+        Me._keyTextBox.PasswordChar = "*"c
+        Me.UserTextBox.PasswordChar = "*"c
+        Me._bypassPortInput.Value = 25
+        Me._keepAliveInput.Value = 25
+        AddFolderPicker(Me._footerPanel, Me._mailOperation)
+        AddItems(Me._authMethodComboBox, AuthMethodValues)
+        AddItems(Me._certComboBox, AuthMethodValues)
+        AddItems(Me._cipherComboBox, SslProtocolValues)
+        AddItems(Me._userComboBox, SslProtocolValues)
+        For Each combo As DevComponents.DotNetBar.Controls.ComboBoxEx In {Me._delayComboBox, Me._replyComboBox, Me._recipientComboBox, Me._proxyTypeComboBox, Me.ProfileCombo}
+            AddItems(combo, 0, 1, 2)
+        Next
+        For Each field As System.Windows.Forms.Control In {Me._targetTextBox, Me._targetOptionBox, Me._footerPanel, Me.ShowHelpCheck, Me.EnableTraceCheck, Me._fromComboBox, Me._logDebugCheck, Me._logFlushCheck}
+            field.Enabled = False
+        Next
+        AddChoices(Me._proxyGroup, "Mode 1", Me.EnableSslCheck, "Mode 2", Me.EnableProxyCheck, "Mode 3", Me.EnableLogCheck, "Mode 4", Me.EnableCacheCheck)
+        AddChoices(Me._logGroup, "Archive", Me._logAppendCheck, "Hidden", Me._logTimestampCheck, "Read-only", Me._logVerboseCheck)
+        AddChoices(Me._sendGroup, "Delivery 1", Me.ShowHelpCheck, "Delivery 2", Me.EnableTraceCheck)
+        Me._cipherLabel.Text = "SSL protocol"
+        Me._certLabel.Text = "SSL protocol"
+        Me._logPathLabel.Text = "Filter text"
+        Me._timeoutLabel.Text = "Filter limit"
+        Me._delayLabel.Text = "Filter target"
+        AddRows(Me._detailPanelOne, 8, "Account name", Me.TitleTextBox, "Email address", Me._domainTextBox, "Server", Me._firstTextBox, "Port", Me._bypassPortInput,
+                "Authentication", Me._requireAuthCheck, "User", Me._proxyUserTextBox, "Password", Me._proxyPasswordTextBox, "Method", Me._authMethodComboBox)
+        AddRows(Me._detailPanelOne, 330, "HELO domain", Me._fourthCheckBox, Me._proxyDomainTextBox, "Account domain", Me._proxyBypassCheck, Me._proxyPortTextBox,
+                "Local address", Me._bypassLocalCheck, Me._comboBox, "Local port", Me._firstIntegerInput, "SSL", Me._useSslCheck, "STARTTLS", Me._rememberPasswordCheck, Me._cipherLabel, Me._cipherComboBox)
+        AddRows(Me._detailPanelTwo, 8, "Server", Me._logPathTextBox, "Port", Me._keepAliveInput, "Authentication", Me._ntlmCheck, "User", Me._logFileTextBox,
+                "Password", Me._keyTextBox, "Method", Me._certComboBox)
+        AddRows(Me._detailPanelTwo, 330, "HELO domain", Me._confirmCheck, Me._logMaxSizeTextBox, "Account domain", Me._htmlBodyCheck, Me._logRotateTextBox,
+                "Local address", Me._keepAliveCheck, Me._hostComboBox, "Local port", Me._timeoutInput, "SSL", Me._proxyEnabledCheck, "STARTTLS", Me._autoReconnectCheck, Me._certLabel, Me._userComboBox)
+        AddRows(Me._securityTabPanel, 8, "Mode", Me._proxyGroup, "Mode format", Me._delayComboBox, "Option", Me._logGroup, "Mode 2 text", Me._targetTextBox,
+                "Mode 2 detail", Me._targetOptionBox, "Mode 3 folder", Me._footerPanel)
+        AddRows(Me._securityTabPanel, 330, "Delivery", Me._sendGroup, "Relay server", Me._fromComboBox, "Relay login", Me._logDebugCheck, "Relay SSL", Me._logFlushCheck,
+                "Forward", Me.EnabledCheckBox, Me.CategoryComboBox, "Forward port", Me.LimitInput, "Filter", Me._logCompressCheck, Me._logPathLabel, Me._secondaryTextBox,
+                Me._timeoutLabel, Me.CategoryInput, "Filter pattern", Me._secondaryNameTextBox, "Filter action", Me._replyComboBox, Me._delayLabel, Me._recipientComboBox,
+                "DNS server", Me.cboIPAddress)
+        AddRows(Me._advancedTabPanel, 8, "Protocol", Me._charsetComboBox, "Sign messages", Me._certRequiredCheck, "System", Me._certValidateCheck,
+                "Certificate", Me._compressCheck, "Preview", Me._cipherEnabledCheck, "Auto save", Me._autoSaveCheck, "Tooltips", Me._dsnCheck,
+                "Security mode", Me._proxyTypeComboBox, "Security level", Me.ProfileCombo)
+        AddRows(Me._advancedTabPanel, 330, "Report user", Me.ServerTextBox, "Report password", Me.UserTextBox, "Report sender", Me.PathTextBox, "Report recipient", Me.PortTextBox)
+        '
+        '_containerPanel: the test of the servers and the close button
+        '
+        Me._containerPanel.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me._containerPanel.Height = 36
+        Me._testButton.SetBounds(8, 6, 90, 24)
+        Me._testButton.Name = "_testButton"
+        Me._testButton.Text = "Test"
+        Me._okButton.SetBounds(582, 6, 90, 24)
+        Me._okButton.Text = "Close"
+        Me._okButton.DialogResult = System.Windows.Forms.DialogResult.OK
+        Me._containerPanel.Controls.Add(Me._testButton)
+        Me._containerPanel.Controls.Add(Me._okButton)
+        '
+        'OptionsForm2
+        '
+        Me.ClientSize = New System.Drawing.Size(680, 450)
+        Me.Controls.Add(Me._settingsTabs)
+        Me.Controls.Add(Me._containerPanel)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "OptionsForm2"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.Text = ""
+        Me.ResumeLayout(False)
+    End Sub
+
     'Required by the Windows Form Designer
     Private _components As System.ComponentModel.IContainer
 
@@ -70,7 +252,7 @@ Partial Class OptionsForm2
     Private _proxyGroup As DevComponents.DotNetBar.Controls.GroupPanel
     Private _logGroup As DevComponents.DotNetBar.Controls.GroupPanel
     Private _timeoutGroup As DevComponents.DotNetBar.Controls.GroupPanel
-    Private _testButton As DevComponents.DotNetBar.ButtonX
+    Private WithEvents _testButton As DevComponents.DotNetBar.ButtonX
     Private _helpButton As DevComponents.DotNetBar.ButtonX
     Private _hostLabel As DevComponents.DotNetBar.LabelX
     Private _hostComboBox As DevComponents.DotNetBar.Controls.ComboBoxEx
@@ -152,6 +334,259 @@ Partial Class OptionsForm2
     Private _isLoaded As Boolean = False
     Private _smtpClient As MailBee.SmtpMail.Smtp
     Friend _currentHelpTopic As String
+    Private _targetTextBox As DevComponents.DotNetBar.Controls.TextBoxX
+    Private _targetOptionBox As DevComponents.DotNetBar.Controls.TextBoxX
+    Private _secondaryTextBox As DevComponents.DotNetBar.Controls.TextBoxX
+    Private _secondaryNameTextBox As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend cboIPAddress As DevComponents.DotNetBar.Controls.ComboBoxEx
+
+    ' The controls under the names the code reads them by.
+    Friend Function GetAccountNameTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return TitleTextBox
+    End Function
+    Friend Function GetEmailAddressTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _domainTextBox
+    End Function
+    Friend Function GetFirstTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _firstTextBox
+    End Function
+    Friend Function GetSecondIntegerInput() As DevComponents.Editors.IntegerInput
+        Return _bypassPortInput
+    End Function
+    Friend Function GetIncomingAuthCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _requireAuthCheck
+    End Function
+    Friend Function GetIncomingUserTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _proxyUserTextBox
+    End Function
+    Friend Function GetIncomingPasswordTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _proxyPasswordTextBox
+    End Function
+    Friend Function GetIncomingAuthCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return _authMethodComboBox
+    End Function
+    Friend Function GetFourthCheckBox() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _fourthCheckBox
+    End Function
+    Friend Function GetThirdTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _proxyDomainTextBox
+    End Function
+    Friend Function GetThirdCheckBox() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _proxyBypassCheck
+    End Function
+    Friend Function GetSecondTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _proxyPortTextBox
+    End Function
+    Friend Function GetSecondCheckBox() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _bypassLocalCheck
+    End Function
+    Friend Function GetComboBox() As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return _comboBox
+    End Function
+    Friend Function GetFirstIntegerInput() As DevComponents.Editors.IntegerInput
+        Return _firstIntegerInput
+    End Function
+    Friend Function GetIncomingStartTlsCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _useSslCheck
+    End Function
+    Friend Function GetPreviewCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _rememberPasswordCheck
+    End Function
+    Friend Function GetSecondEncryptionLabel() As DevComponents.DotNetBar.LabelX
+        Return _cipherLabel
+    End Function
+    Friend Function GetFormatComboBox() As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return _cipherComboBox
+    End Function
+    Friend Function GetOutgoingServerTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _logPathTextBox
+    End Function
+    Friend Function GetOutgoingPortInput() As DevComponents.Editors.IntegerInput
+        Return _keepAliveInput
+    End Function
+    Friend Function GetOutgoingAuthCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _ntlmCheck
+    End Function
+    Friend Function GetOutgoingUserTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _logFileTextBox
+    End Function
+    Friend Function GetOutgoingPasswordTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _keyTextBox
+    End Function
+    Friend Function GetOutgoingAuthCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return _certComboBox
+    End Function
+    Friend Function GetConfirmCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _confirmCheck
+    End Function
+    Friend Function GetPathTextBox2() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _logMaxSizeTextBox
+    End Function
+    Friend Function GetOutgoingOptionCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _htmlBodyCheck
+    End Function
+    Friend Function GetOutgoingOptionTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _logRotateTextBox
+    End Function
+    Friend Function GetOutgoingHostCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _keepAliveCheck
+    End Function
+    Friend Function GetOutgoingHostCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return _hostComboBox
+    End Function
+    Friend Function GetOutgoingTimeoutInput() As DevComponents.Editors.IntegerInput
+        Return _timeoutInput
+    End Function
+    Friend Function GetOutgoingStartTlsCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _proxyEnabledCheck
+    End Function
+    Friend Function GetOutgoingStartTlsIfSupportedCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _autoReconnectCheck
+    End Function
+    Friend Function GetEncryptionLabel() As DevComponents.DotNetBar.LabelX
+        Return _certLabel
+    End Function
+    Friend Function GetOutgoingSecurityCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return _userComboBox
+    End Function
+    Friend Function GetEnableSslCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return EnableSslCheck
+    End Function
+    Friend Function GetEnableProxyCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return EnableProxyCheck
+    End Function
+    Friend Function GetEnableLogCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return EnableLogCheck
+    End Function
+    Friend Function GetEnableCacheCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return EnableCacheCheck
+    End Function
+    Friend Function GetModeCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return _delayComboBox
+    End Function
+    Friend Function GetThirdModeCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _logAppendCheck
+    End Function
+    Friend Function GetSecondModeCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _logTimestampCheck
+    End Function
+    Friend Function GetFirstModeCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _logVerboseCheck
+    End Function
+    Friend Function GetTargetTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _targetTextBox
+    End Function
+    Friend Function GetTargetOptionBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _targetOptionBox
+    End Function
+    Friend Function GetMailOperation() As CrumbBar
+        Return _mailOperation
+    End Function
+    Friend Function GetHeaderPanel() As DevComponents.DotNetBar.PanelEx
+        Return _footerPanel
+    End Function
+    Friend Function GetShowHelpCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return ShowHelpCheck
+    End Function
+    Friend Function GetEnableTraceCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return EnableTraceCheck
+    End Function
+    Friend Function GetRelayHostTextBox() As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return _fromComboBox
+    End Function
+    Friend Function GetRelayFirstCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _logDebugCheck
+    End Function
+    Friend Function GetRelaySecondCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _logFlushCheck
+    End Function
+    Friend Function GetEnabledCheckBox() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return EnabledCheckBox
+    End Function
+    Friend Function GetCategoryComboBox() As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return CategoryComboBox
+    End Function
+    Friend Function GetLimitInput() As DevComponents.Editors.IntegerInput
+        Return LimitInput
+    End Function
+    Friend Function GetSecondaryCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _logCompressCheck
+    End Function
+    Friend Function GetStartLabel() As DevComponents.DotNetBar.LabelX
+        Return _logPathLabel
+    End Function
+    Friend Function GetSecondaryTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _secondaryTextBox
+    End Function
+    Friend Function GetIntervalLabel() As DevComponents.DotNetBar.LabelX
+        Return _timeoutLabel
+    End Function
+    Friend Function GetSecondaryInput() As DevComponents.Editors.IntegerInput
+        Return CategoryInput
+    End Function
+    Friend Function GetSecondaryNameTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return _secondaryNameTextBox
+    End Function
+    Friend Function GetFirstOptionCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return _replyComboBox
+    End Function
+    Friend Function GetUnitLabel() As DevComponents.DotNetBar.LabelX
+        Return _delayLabel
+    End Function
+    Friend Function GetSecondOptionCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return _recipientComboBox
+    End Function
+    Friend Function GetThirdOptionCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return _charsetComboBox
+    End Function
+    Friend Function GetFifthCheckBox() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _certRequiredCheck
+    End Function
+    Friend Function GetSixthCheckBox() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _certValidateCheck
+    End Function
+    Friend Function GetCompressCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _compressCheck
+    End Function
+    Friend Function GetShowHintsCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _cipherEnabledCheck
+    End Function
+    Friend Function GetAutoSaveCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _autoSaveCheck
+    End Function
+    Friend Function GetReadOnlyCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _dsnCheck
+    End Function
+    Friend Function GetFourthOptionCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return _proxyTypeComboBox
+    End Function
+    Friend Function GetProfileCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return ProfileCombo
+    End Function
+    Friend Function GetServerTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return ServerTextBox
+    End Function
+    Friend Function GetUserTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return UserTextBox
+    End Function
+    Friend Function GetPathTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return PathTextBox
+    End Function
+    Friend Function GetPortTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return PortTextBox
+    End Function
+    Friend Function GetCloseButton() As DevComponents.DotNetBar.ButtonX
+        Return _okButton
+    End Function
+    Friend Function GetMainTabControl() As DevComponents.DotNetBar.TabControl
+        Return _settingsTabs
+    End Function
+    Friend Function GetTabControl() As DevComponents.DotNetBar.TabControl
+        Return _detailTabs
+    End Function
+    Friend Function GetSmtpClient() As MailBee.SmtpMail.Smtp
+        Return _smtpClient
+    End Function
 
     Public Sub New()
         InitializeComponent()
