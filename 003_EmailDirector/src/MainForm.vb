@@ -129,6 +129,42 @@ Partial Public Class MainForm
         End Using
     End Sub
 
+    Private Sub mnuBackupDialog_Click(sender As Object, e As System.EventArgs) Handles mnuBackupDialog.Click
+        Using fmBackupDialog As New BackupDialog
+            fmBackupDialog.ShowDialog(Me)
+        End Using
+    End Sub
+
+    Private Sub mnuClockTabsForm_Click(sender As Object, e As System.EventArgs) Handles mnuClockTabsForm.Click
+        Using fmClockTabsForm As New ClockTabsForm
+            fmClockTabsForm.ShowDialog(Me)
+        End Using
+    End Sub
+
+    Private Sub mnuTreeSettingsForm_Click(sender As Object, e As System.EventArgs) Handles mnuTreeSettingsForm.Click
+        Using fmTreeSettingsForm As New TreeSettingsForm
+            fmTreeSettingsForm.ShowDialog(Me)
+        End Using
+    End Sub
+
+    Private Sub mnuRecordsForm_Click(sender As Object, e As System.EventArgs) Handles mnuRecordsForm.Click
+        Using fmRecordsForm As New RecordsForm
+            fmRecordsForm.ShowDialog(Me)
+        End Using
+    End Sub
+
+    Private Sub mnuImportForm_Click(sender As Object, e As System.EventArgs) Handles mnuImportForm.Click
+        Using fmImportForm As New ImportForm
+            fmImportForm.ShowDialog(Me)
+        End Using
+    End Sub
+
+    Private Sub mnuImportProgressForm_Click(sender As Object, e As System.EventArgs) Handles mnuImportProgressForm.Click
+        Using fmImportProgressForm As New ImportProgressForm
+            fmImportProgressForm.ShowDialog(Me)
+        End Using
+    End Sub
+
     Private Sub mnuConfiguredMailForm_Click(sender As Object, e As System.EventArgs) Handles mnuConfiguredMailForm.Click
         CurrentView = New ConfiguredMailForm
         Using CurrentView
