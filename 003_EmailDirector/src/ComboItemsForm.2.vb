@@ -1,11 +1,6 @@
 Partial Public Class ComboItemsForm
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    ''' <summary>
-    ''' WithEvents lets methods in any part of this partial class attach with Handles. Each field is
-    ''' Nothing and raises nothing until a ComboItem is assigned, and assigning a new item moves
-    ''' those handlers to it.
-    ''' </summary>
     Private FirstItem As DevComponents.Editors.ComboItem
     Private SecondItem As DevComponents.Editors.ComboItem
 

@@ -26,9 +26,6 @@ Partial Public Class ComboItemsForm3
     Private WithEvents _item19 As ComboItem
     Private WithEvents _item20 As ComboItem
     Private WithEvents _item21 As ComboItem
-    ''' <summary>
-    ''' Renaming any WithEvents field breaks every Handles clause that names it.
-    ''' </summary>
     Private FirstItem As ComboItem
 
 End Class
