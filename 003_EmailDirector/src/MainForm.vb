@@ -105,6 +105,24 @@ Partial Public Class MainForm
         End Using
     End Sub
 
+    Private Sub mnuComboItemsForm_Click(sender As Object, e As System.EventArgs) Handles mnuComboItemsForm.Click
+        Using fmComboItemsForm As New ComboItemsForm
+            fmComboItemsForm.ShowDialog(Me)
+        End Using
+    End Sub
+
+    Private Sub mnuComboItemsForm2_Click(sender As Object, e As System.EventArgs) Handles mnuComboItemsForm2.Click
+        Using fmComboItemsForm2 As New ComboItemsForm2
+            fmComboItemsForm2.ShowDialog(Me)
+        End Using
+    End Sub
+
+    Private Sub mnuComboItemsForm3_Click(sender As Object, e As System.EventArgs) Handles mnuComboItemsForm3.Click
+        Using fmComboItemsForm3 As New ComboItemsForm3
+            fmComboItemsForm3.ShowDialog(Me)
+        End Using
+    End Sub
+
     Private Sub mnuOptionsForm_Click(sender As Object, e As System.EventArgs) Handles mnuOptionsForm.Click
         Using fmOptionsForm As New OptionsForm
             fmOptionsForm.ShowDialog(Me)

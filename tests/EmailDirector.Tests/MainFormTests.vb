@@ -106,4 +106,39 @@ Public Class MainFormTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub EachMenuItemOpensItsWindow()
+        Dim main = Ui.StartProgram()
+        Dim items As New Dictionary(Of ButtonItem, Type) From {
+            {main.mnuComboItemsForm, GetType(ComboItemsForm)}, {main.mnuComboItemsForm2, GetType(ComboItemsForm2)},
+            {main.mnuComboItemsForm3, GetType(ComboItemsForm3)}, {main.mnuOptionsForm, GetType(OptionsForm)},
+            {main.mnuOptionsForm2, GetType(OptionsForm2)}, {main.mnuBulkMailForm, GetType(BulkMailForm)},
+            {main.mnuConfiguredMailForm, GetType(ConfiguredMailForm)}, {main.mnuEmailCheckForm, GetType(EmailCheckForm)},
+            {main.mnuMailServerTestForm, GetType(MailServerTestForm)}, {main.mnuBackupDialog, GetType(BackupDialog)},
+            {main.mnuClockTabsForm, GetType(ClockTabsForm)}, {main.mnuTreeSettingsForm, GetType(TreeSettingsForm)},
+            {main.mnuConfirmationDialog, GetType(ConfirmationDialog)}, {main.mnuRecordsForm, GetType(RecordsForm)},
+            {main.mnuImportForm, GetType(ImportForm)}, {main.mnuImportProgressForm, GetType(ImportProgressForm)}}
+        For Each item In items
+            Dim expected = item.Value
+            Dim opened = False
+            Using timer As New Windows.Forms.Timer With {.Interval = 50}
+                AddHandler timer.Tick, Sub()
+                                           For Each window In Application.OpenForms.OfType(Of Form).ToList()
+                                               If window.GetType() Is expected Then
+                                                   opened = True
+                                                   window.Close()
+                                               ElseIf window.Text = main.mnuEmailCheckForm.Text AndAlso window.Controls.OfType(Of TextBox).Any() Then
+                                                   ' the main window asks for the address to check
+                                                   window.Controls.OfType(Of TextBox).First().Text = "someone@localhost"
+                                                   window.DialogResult = DialogResult.OK
+                                               End If
+                                           Next
+                                       End Sub
+                timer.Start()
+                Ui.Answering(DialogResult.No, Sub() item.Key.RaiseClick())
+            End Using
+            Assert.True(opened, expected.Name)
+        Next
+    End Sub
+
 End Class
