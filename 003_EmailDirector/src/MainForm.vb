@@ -99,87 +99,30 @@ Partial Public Class MainForm
         End Try
     End Sub
 
-    Private Sub mnuConfirmationDialog_Click(sender As Object, e As System.EventArgs) Handles mnuConfirmationDialog.Click
-        Using fmAbout As New ConfirmationDialog
-            fmAbout.ShowDialog(Me)
-        End Using
-    End Sub
-
-    Private Sub mnuComboItemsForm_Click(sender As Object, e As System.EventArgs) Handles mnuComboItemsForm.Click
-        Using fmComboItemsForm As New ComboItemsForm
-            fmComboItemsForm.ShowDialog(Me)
-        End Using
-    End Sub
-
-    Private Sub mnuComboItemsForm2_Click(sender As Object, e As System.EventArgs) Handles mnuComboItemsForm2.Click
-        Using fmComboItemsForm2 As New ComboItemsForm2
-            fmComboItemsForm2.ShowDialog(Me)
-        End Using
-    End Sub
-
-    Private Sub mnuComboItemsForm3_Click(sender As Object, e As System.EventArgs) Handles mnuComboItemsForm3.Click
-        Using fmComboItemsForm3 As New ComboItemsForm3
-            fmComboItemsForm3.ShowDialog(Me)
-        End Using
-    End Sub
-
-    Private Sub mnuOptionsForm_Click(sender As Object, e As System.EventArgs) Handles mnuOptionsForm.Click
-        Using fmOptionsForm As New OptionsForm
-            fmOptionsForm.ShowDialog(Me)
-        End Using
-    End Sub
-
-    Private Sub mnuOptionsForm2_Click(sender As Object, e As System.EventArgs) Handles mnuOptionsForm2.Click
-        Using fmOptionsForm2 As New OptionsForm2
-            fmOptionsForm2.ShowDialog(Me)
-        End Using
-    End Sub
-
-    Private Sub mnuBulkMailForm_Click(sender As Object, e As System.EventArgs) Handles mnuBulkMailForm.Click
-        Using fmBulkMailForm As New BulkMailForm
-            fmBulkMailForm.ShowDialog(Me)
-        End Using
-    End Sub
-
-    Private Sub mnuMailServerTestForm_Click(sender As Object, e As System.EventArgs) Handles mnuMailServerTestForm.Click
-        Using fmMailServerTestForm As New MailServerTestForm
-            fmMailServerTestForm.ShowDialog(Me)
-        End Using
-    End Sub
-
-    Private Sub mnuBackupDialog_Click(sender As Object, e As System.EventArgs) Handles mnuBackupDialog.Click
-        Using fmBackupDialog As New BackupDialog
-            fmBackupDialog.ShowDialog(Me)
-        End Using
-    End Sub
-
-    Private Sub mnuClockTabsForm_Click(sender As Object, e As System.EventArgs) Handles mnuClockTabsForm.Click
-        Using fmClockTabsForm As New ClockTabsForm
-            fmClockTabsForm.ShowDialog(Me)
-        End Using
-    End Sub
-
-    Private Sub mnuTreeSettingsForm_Click(sender As Object, e As System.EventArgs) Handles mnuTreeSettingsForm.Click
-        Using fmTreeSettingsForm As New TreeSettingsForm
-            fmTreeSettingsForm.ShowDialog(Me)
-        End Using
-    End Sub
-
-    Private Sub mnuRecordsForm_Click(sender As Object, e As System.EventArgs) Handles mnuRecordsForm.Click
-        Using fmRecordsForm As New RecordsForm
-            fmRecordsForm.ShowDialog(Me)
-        End Using
-    End Sub
-
-    Private Sub mnuImportForm_Click(sender As Object, e As System.EventArgs) Handles mnuImportForm.Click
-        Using fmImportForm As New ImportForm
-            fmImportForm.ShowDialog(Me)
-        End Using
-    End Sub
-
-    Private Sub mnuImportProgressForm_Click(sender As Object, e As System.EventArgs) Handles mnuImportProgressForm.Click
-        Using fmImportProgressForm As New ImportProgressForm
-            fmImportProgressForm.ShowDialog(Me)
+    ''' <summary>Each menu item opens its window, modal.</summary>
+    Private Sub OpenWindow(sender As Object, e As System.EventArgs) Handles mnuConfirmationDialog.Click, mnuComboItemsForm.Click, mnuComboItemsForm2.Click, mnuComboItemsForm3.Click, _
+            mnuOptionsForm.Click, mnuOptionsForm2.Click, mnuBulkMailForm.Click, mnuMailServerTestForm.Click, _
+            mnuBackupDialog.Click, mnuClockTabsForm.Click, mnuTreeSettingsForm.Click, mnuRecordsForm.Click, _
+            mnuImportForm.Click, mnuImportProgressForm.Click
+        Dim window As Form = Nothing
+        Select Case True
+            Case sender Is mnuConfirmationDialog : window = New ConfirmationDialog
+            Case sender Is mnuComboItemsForm : window = New ComboItemsForm
+            Case sender Is mnuComboItemsForm2 : window = New ComboItemsForm2
+            Case sender Is mnuComboItemsForm3 : window = New ComboItemsForm3
+            Case sender Is mnuOptionsForm : window = New OptionsForm
+            Case sender Is mnuOptionsForm2 : window = New OptionsForm2
+            Case sender Is mnuBulkMailForm : window = New BulkMailForm
+            Case sender Is mnuMailServerTestForm : window = New MailServerTestForm
+            Case sender Is mnuBackupDialog : window = New BackupDialog
+            Case sender Is mnuClockTabsForm : window = New ClockTabsForm
+            Case sender Is mnuTreeSettingsForm : window = New TreeSettingsForm
+            Case sender Is mnuRecordsForm : window = New RecordsForm
+            Case sender Is mnuImportForm : window = New ImportForm
+            Case sender Is mnuImportProgressForm : window = New ImportProgressForm
+        End Select
+        Using window
+            window.ShowDialog(Me)
         End Using
     End Sub
 
