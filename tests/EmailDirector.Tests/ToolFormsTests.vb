@@ -11,8 +11,10 @@ Public Class ToolFormsTests
     Private ReadOnly _configHome As String = Environment.GetEnvironmentVariable("XDG_CONFIG_HOME")
 
     Public Sub New()
-        Directory.CreateDirectory(_folder)
+        Directory.CreateDirectory(Path.Combine(_folder, "config"))
         Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Path.Combine(_folder, "config"))
+        ' The file dialogs open on the desktop folder, which a new machine may lack: here it is the test's folder.
+        File.WriteAllText(Path.Combine(_folder, "config", "user-dirs.dirs"), "XDG_DESKTOP_DIR=""" & _folder & """" & vbLf)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
