@@ -66,18 +66,11 @@ public class CssParserTests
 	}
 
 	[Fact]
-	public void GroupsSortTheirWordsAndStartTheListAfterTheLastUnitOrColour()
+	public void PlainWordsMakeAGroupAndShorthandsStayAsWritten()
 	{
-		StyleGroup g = (StyleGroup)Value("1px solid red");
-		Assert.Equal("px", g.Unit.Unit);
-		Assert.Equal("solid", g.Property.Value);
-		Assert.Equal("255,0,0", Rgb(g.Color));
-		Assert.Null(g.List);
-
-		g = (StyleGroup)Value("bold italic 10pt Times New Roman, serif");
-		Assert.Equal("bold italic", g.Property.Value);
-		Assert.Equal(10f, g.Unit.Value);
-		Assert.Equal(new[] {"Times New Roman", "serif"}, g.List.Cast<string>());
+		Assert.Equal("Times New Roman", ((StyleGroup)Value("Times New Roman")).Property.Value);
+		foreach(string shorthand in new[] {"1px solid red", "4px 8px", "#fff url(x.png) no-repeat", "italic bold 12pt Georgia, serif"})
+			Assert.Equal(shorthand, ((StyleProperty)Value(shorthand)).Value);
 	}
 
 	[Fact]

@@ -72,8 +72,9 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleParser
 		}
 
 		/// <summary>
-		/// A comma list gives a StyleList; several words give a StyleGroup, whose list starts after
-		/// the last unit or colour word when the value also has commas ("bold 10pt Times New Roman, serif").
+		/// A comma list gives a StyleList and several plain words a StyleGroup. A unit or colour among
+		/// several words makes a shorthand ("1px solid red", "bold 10pt Georgia, serif"), which no field
+		/// takes and a group would write back by one part alone: it is kept as written.
 		/// </summary>
 		private static object ParseValue(string value)
 		{
@@ -82,31 +83,23 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleParser
 			if(items.Length == 1 && words.Length == 1)
 				return ParseWord(words[0]);
 
-			int listStart = items.Length == 1 ? words.Length : 0;
-			for(int i = 0; i < words.Length && items.Length > 1; i++)
+			foreach(string word in words)
 			{
-				if(!(ParseWord(words[i]) is StyleProperty)) listStart = i + 1;
+				if(!(ParseWord(word) is StyleProperty)) return new StyleProperty(value);
 			}
-			StyleGroup g = new StyleGroup();
-			if(items.Length > 1)
+			if(items.Length == 1)
 			{
-				g.List = new StyleList();
-				g.List.Add(string.Join(" ", words, listStart, words.Length - listStart));
-				for(int i = 1; i < items.Length; i++)
-				{
-					g.List.Add(items[i].Trim());
-				}
-				if(listStart == 0) return g.List;
+				// url(...) is kept as written, so the group's text stays whole.
+				StyleGroup g = new StyleGroup();
+				g.Property = new StyleProperty(string.Join(" ", words));
+				return g;
 			}
-			for(int i = 0; i < listStart; i++)
+			StyleList list = new StyleList();
+			foreach(string item in items)
 			{
-				object part = ParseWord(words[i]);
-				if(part is StyleUnit) g.Unit = (StyleUnit)part;
-				else if(part is StyleColor) g.Color = (StyleColor)part;
-				// Other words are kept as written, url(...) included, so the group's text stays whole.
-				else g.Property = new StyleProperty(g.Property == null ? words[i] : g.Property.Value + " " + words[i]);
+				list.Add(item.Trim());
 			}
-			return g;
+			return list;
 		}
 
 		private static object ParseWord(string word)
