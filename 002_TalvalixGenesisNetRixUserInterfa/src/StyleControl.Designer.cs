@@ -150,7 +150,7 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleEditor
 			this.numericUpDownFontSize.Name = "numericUpDownFontSize";
 			this.numericUpDownFontSize.Size = new Size(70, 20);
 			this.numericUpDownFontSize.Tag = "font-size|value";
-			this.numericUpDownFontSize.TextChanged += new EventHandler(this.textBox_TextChanged);
+			this.numericUpDownFontSize.ValueChanged += new EventHandler(this.textBox_TextChanged);
 			// 
 			// comboBoxFontSizeUnit: the exclusion follows the user's choice only
 			// (SelectionChangeCommitted), so clearing the other combo does not undo it.
@@ -357,7 +357,7 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleEditor
 			this.numericUpDownLeft.Name = "numericUpDownLeft";
 			this.numericUpDownLeft.Size = new Size(70, 20);
 			this.numericUpDownLeft.Tag = "left|value";
-			this.numericUpDownLeft.TextChanged += new EventHandler(this.textBox_TextChanged);
+			this.numericUpDownLeft.ValueChanged += new EventHandler(this.textBox_TextChanged);
 			// 
 			// comboBoxLeftUnit
 			// 
@@ -384,7 +384,7 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleEditor
 			this.numericUpDownTop.Name = "numericUpDownTop";
 			this.numericUpDownTop.Size = new Size(70, 20);
 			this.numericUpDownTop.Tag = "top|value";
-			this.numericUpDownTop.TextChanged += new EventHandler(this.textBox_TextChanged);
+			this.numericUpDownTop.ValueChanged += new EventHandler(this.textBox_TextChanged);
 			// 
 			// comboBoxTopUnit
 			// 
@@ -410,7 +410,7 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleEditor
 			this.numericUpDownZIndex.Name = "numericUpDownZIndex";
 			this.numericUpDownZIndex.Size = new Size(70, 20);
 			this.numericUpDownZIndex.Tag = "z-index";
-			this.numericUpDownZIndex.TextChanged += new EventHandler(this.textBox_TextChanged);
+			this.numericUpDownZIndex.ValueChanged += new EventHandler(this.textBox_TextChanged);
 			// 
 			// StyleControl
 			// 

@@ -942,9 +942,9 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleEditor
 				if(nud != null && nud is NumericUpDown)
 				{
 					NumericUpDown numericUpDown = (NumericUpDown)nud;
-					// Detached while Enabled and DecimalPlaces change, so a reformat of the
-					// displayed text does not raise a second content change before the one below.
-					numericUpDown.TextChanged -= new EventHandler(this.textBox_TextChanged);
+					// Detached while Enabled and DecimalPlaces change, so a change of the value
+					// does not raise a second content change before the one below.
+					numericUpDown.ValueChanged -= new EventHandler(this.textBox_TextChanged);
 					//Enable / Disable
 					if(cb.SelectedItem == null || ((UnitPair)cb.SelectedItem).Value.Equals(string.Empty))
 					{
@@ -970,7 +970,7 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleEditor
 								break;
 						}
 					}
-					numericUpDown.TextChanged += new EventHandler(this.textBox_TextChanged);
+					numericUpDown.ValueChanged += new EventHandler(this.textBox_TextChanged);
 				}
 			}
 			OnContentChanged(sender);

@@ -52,14 +52,31 @@ public class StyleControlTests
 	[Fact]
 	public void EditedFieldIsWrittenBackToTheStyleString()
 	{
-		Host sc = Show("color:red; z-index:2");
+		Host sc = Show("color:red; z-index:2; border:1px solid red");
 		int changes = 0;
 		sc.ContentChanged += delegate { changes++; };
 		Field<TextBox>(sc, "textBoxBackgroundImage").Text = "b.png";
 		Assert.Equal(1, changes);
 		Assert.Contains("BACKGROUND-IMAGE:url(b.png); ", sc.StyleString);
 		Assert.Contains("COLOR:#FF0000; ", sc.StyleString);
+		Assert.Contains("BORDER:1px solid red; ", sc.StyleString);
 		Assert.Contains("\t\tZ-INDEX:2;" + System.Environment.NewLine, sc.StyleObjectToString(sc.StyleObject, true));
+	}
+
+	[Fact]
+	public void TypedNumberReachesTheStyleStringWhenTheFieldIsLeft()
+	{
+		Host sc = Show("font-size:10pt");
+		string changed = null;
+		sc.ContentChanged += delegate { changed = sc.StyleString; };
+		NumericUpDown size = Field<NumericUpDown>(sc, "numericUpDownFontSize");
+		size.Focus();
+		TextBox edit = size.Controls.OfType<TextBox>().Single();
+		edit.SelectAll();
+		foreach(char key in "24")
+			edit.SelectedText = key.ToString();
+		Field<ComboBox>(sc, "comboBoxFontSizeUnit").Focus();
+		Assert.Equal("FONT-SIZE:24pt; ", changed);
 	}
 
 	[Fact]
