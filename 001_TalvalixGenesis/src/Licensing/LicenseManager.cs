@@ -169,7 +169,9 @@ namespace Talvalix.Genesis.Licensing
 			}
 			catch (Exception ex)
 			{
-				MessageBox.Show(LicenseStorage.e.Problem ? Locker.GetString("eSell_CtrlNotRegistered_Message") : ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Hand);
+				// Where the eSellerate control is missing, eSell has said so when it was made.
+				if (!LicenseStorage.e.Problem)
+					MessageBox.Show(ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Hand);
 			}
 			if (es != null)
 			{
