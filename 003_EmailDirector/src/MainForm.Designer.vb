@@ -34,6 +34,7 @@ Partial Public Class MainForm
         Me.mnuComboItemsForm2 = New DevComponents.DotNetBar.ButtonItem()
         Me.mnuComboItemsForm3 = New DevComponents.DotNetBar.ButtonItem()
         Me.mnuBackupDialog = New DevComponents.DotNetBar.ButtonItem()
+        Me.mnuRestore = New DevComponents.DotNetBar.ButtonItem()
         Me.mnuClockTabsForm = New DevComponents.DotNetBar.ButtonItem()
         Me.mnuConfirmationDialog = New DevComponents.DotNetBar.ButtonItem()
         Me._viewRibbonBar = New DevComponents.DotNetBar.RibbonBar()
@@ -105,7 +106,7 @@ Partial Public Class MainForm
         '_toolBar
         '
         Me._toolBar.Dock = System.Windows.Forms.DockStyle.Top
-        Me._toolBar.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.mnuOptionsForm, Me.mnuOptionsForm2, Me.mnuComboItemsForm, Me.mnuComboItemsForm2, Me.mnuComboItemsForm3, Me.mnuBackupDialog, Me.mnuClockTabsForm, Me.mnuConfirmationDialog})
+        Me._toolBar.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.mnuOptionsForm, Me.mnuOptionsForm2, Me.mnuComboItemsForm, Me.mnuComboItemsForm2, Me.mnuComboItemsForm3, Me.mnuBackupDialog, Me.mnuRestore, Me.mnuClockTabsForm, Me.mnuConfirmationDialog})
         Me._toolBar.Location = New System.Drawing.Point(0, 30)
         Me._toolBar.Name = "_toolBar"
         Me._toolBar.Size = New System.Drawing.Size(904, 30)
@@ -140,6 +141,11 @@ Partial Public Class MainForm
         '
         Me.mnuBackupDialog.Name = "mnuBackupDialog"
         Me.mnuBackupDialog.Text = "Backup"
+        '
+        'mnuRestore
+        '
+        Me.mnuRestore.Name = "mnuRestore"
+        Me.mnuRestore.Text = "Restore"
         '
         'mnuClockTabsForm
         '
@@ -420,6 +426,7 @@ Partial Public Class MainForm
     Friend WithEvents mnuEmailCheckForm As DevComponents.DotNetBar.ButtonItem
     Friend WithEvents mnuMailServerTestForm As DevComponents.DotNetBar.ButtonItem
     Friend WithEvents mnuBackupDialog As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents mnuRestore As DevComponents.DotNetBar.ButtonItem
     Friend WithEvents mnuClockTabsForm As DevComponents.DotNetBar.ButtonItem
     Friend WithEvents mnuTreeSettingsForm As DevComponents.DotNetBar.ButtonItem
     Friend WithEvents mnuRecordsForm As DevComponents.DotNetBar.ButtonItem

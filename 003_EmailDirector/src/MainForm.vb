@@ -102,7 +102,7 @@ Partial Public Class MainForm
     ''' <summary>Each menu item opens its window, modal.</summary>
     Private Sub OpenWindow(sender As Object, e As System.EventArgs) Handles mnuConfirmationDialog.Click, mnuComboItemsForm.Click, mnuComboItemsForm2.Click, mnuComboItemsForm3.Click, _
             mnuOptionsForm.Click, mnuOptionsForm2.Click, mnuBulkMailForm.Click, mnuMailServerTestForm.Click, _
-            mnuBackupDialog.Click, mnuClockTabsForm.Click, mnuTreeSettingsForm.Click, mnuRecordsForm.Click, _
+            mnuBackupDialog.Click, mnuRestore.Click, mnuClockTabsForm.Click, mnuTreeSettingsForm.Click, mnuRecordsForm.Click, _
             mnuImportForm.Click, mnuImportProgressForm.Click
         Dim window As Form = Nothing
         Select Case True
@@ -115,6 +115,7 @@ Partial Public Class MainForm
             Case sender Is mnuBulkMailForm : window = New BulkMailForm
             Case sender Is mnuMailServerTestForm : window = New MailServerTestForm
             Case sender Is mnuBackupDialog : window = New BackupDialog
+            Case sender Is mnuRestore : window = New BackupDialog With {._backupPath = String.Empty}
             Case sender Is mnuClockTabsForm : window = New ClockTabsForm
             Case sender Is mnuTreeSettingsForm : window = New TreeSettingsForm
             Case sender Is mnuRecordsForm : window = New RecordsForm
