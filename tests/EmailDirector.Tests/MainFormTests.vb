@@ -115,7 +115,7 @@ Public Class MainFormTests
             {main.mnuOptionsForm2, GetType(OptionsForm2)}, {main.mnuBulkMailForm, GetType(BulkMailForm)},
             {main.mnuConfiguredMailForm, GetType(ConfiguredMailForm)}, {main.mnuEmailCheckForm, GetType(EmailCheckForm)},
             {main.mnuMailServerTestForm, GetType(MailServerTestForm)}, {main.mnuBackupDialog, GetType(BackupDialog)},
-            {main.mnuClockTabsForm, GetType(ClockTabsForm)}, {main.mnuTreeSettingsForm, GetType(TreeSettingsForm)},
+            {main.mnuRestore, GetType(BackupDialog)}, {main.mnuClockTabsForm, GetType(ClockTabsForm)}, {main.mnuTreeSettingsForm, GetType(TreeSettingsForm)},
             {main.mnuConfirmationDialog, GetType(ConfirmationDialog)}, {main.mnuRecordsForm, GetType(RecordsForm)},
             {main.mnuImportForm, GetType(ImportForm)}, {main.mnuImportProgressForm, GetType(ImportProgressForm)}}
         For Each item In items

@@ -49,24 +49,30 @@ Public Class ToolFormsTests
         End Using
     End Sub
 
-    ''' <summary>Shows the backup dialog modally, chooses the folder in its crumb bar and presses its OK button; gives back the boxes shown.</summary>
-    Private Shared Function RunBackupDialog(dialog As BackupDialog, folder As String) As List(Of String)
-        AddHandler dialog.Shown, Sub()
-                                     All(Of Email_Director.CrumbBar)(dialog).Single().SelectedPath = folder
-                                     CType(dialog.AcceptButton, Button).PerformClick()
-                                     dialog.Close()
-                                 End Sub
-        Return Ui.Answering(DialogResult.OK, Sub() dialog.ShowDialog(Ui.StartProgram()))
+    ''' <summary>Opens the backup dialog from the main window's item, chooses the folder in its crumb bar and presses its OK button; gives back the boxes shown.</summary>
+    Private Shared Function RunBackupDialog(item As ButtonItem, folder As String) As List(Of String)
+        Using timer As New Windows.Forms.Timer With {.Interval = 50}
+            AddHandler timer.Tick, Sub()
+                                       Dim dialog = Application.OpenForms.OfType(Of BackupDialog)().FirstOrDefault(Function(f) f.Visible)
+                                       If dialog Is Nothing Then Return
+                                       timer.Stop()
+                                       All(Of Email_Director.CrumbBar)(dialog).Single().SelectedPath = folder
+                                       CType(dialog.AcceptButton, Button).PerformClick()
+                                       dialog.Close()
+                                   End Sub
+            timer.Start()
+            Return Ui.Answering(DialogResult.OK, Sub() item.RaiseClick())
+        End Using
     End Function
 
     <Fact>
     Public Sub BackupWritesSchedulerBkAndTheRestoreEndsAtItsHiddenFileName()
-        Ui.StartProgram()
+        Dim main = Ui.StartProgram()
         Dim data = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & ".data"
         Directory.CreateDirectory(data)
         File.WriteAllText(Path.Combine(data, "Scheduler-Report.Log"), "scheduler ran 3 jobs")
 
-        Dim boxes = RunBackupDialog(New BackupDialog(), _folder)
+        Dim boxes = RunBackupDialog(main.mnuBackupDialog, _folder)
         Assert.Contains("BackUp Successful!", boxes.Last())
         Dim archive As New MemoryStream
         Using source As New GZipStream(File.OpenRead(Path.Combine(_folder, "Scheduler.bk")), CompressionMode.Decompress)
@@ -76,7 +82,7 @@ Public Class ToolFormsTests
         Assert.Equal("Scheduler-Report.Log", Text.Encoding.Unicode.GetString(bytes, 4, 40))
         Assert.Contains("scheduler ran 3 jobs", Text.Encoding.ASCII.GetString(bytes))
 
-        boxes = RunBackupDialog(New BackupDialog With {._backupPath = _folder}, _folder)
+        boxes = RunBackupDialog(main.mnuRestore, _folder)
         Assert.Contains("No Schedule Found!", Assert.Single(boxes))
     End Sub
 
