@@ -49,6 +49,7 @@ Partial Public Class MainForm
         Me.AttachmentSelector = New DevComponents.DotNetBar.Controls.ComboBoxEx()
         Me._homeButton = New DevComponents.DotNetBar.ButtonX()
         Me._homeSecondButton = New DevComponents.DotNetBar.ButtonX()
+        Me.btnSaveAttachments = New DevComponents.DotNetBar.ButtonX()
         Me.PanelEx2 = New DevComponents.DotNetBar.PanelEx()
         Me.TabGroupPanel1.SuspendLayout()
         Me.PanelEx1.SuspendLayout()
@@ -213,6 +214,7 @@ Partial Public Class MainForm
         Me.PanelEx1.Controls.Add(Me.AttachmentSelector)
         Me.PanelEx1.Controls.Add(Me._homeButton)
         Me.PanelEx1.Controls.Add(Me._homeSecondButton)
+        Me.PanelEx1.Controls.Add(Me.btnSaveAttachments)
         Me.PanelEx1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.PanelEx1.Location = New System.Drawing.Point(6, 22)
         Me.PanelEx1.Name = "PanelEx1"
@@ -252,6 +254,15 @@ Partial Public Class MainForm
         Me._homeSecondButton.Size = New System.Drawing.Size(104, 26)
         Me._homeSecondButton.TabIndex = 3
         Me._homeSecondButton.Text = "Program Folder"
+        '
+        'btnSaveAttachments
+        '
+        Me.btnSaveAttachments.ColorTable = DevComponents.DotNetBar.eButtonColor.BlueWithBackground
+        Me.btnSaveAttachments.Location = New System.Drawing.Point(682, 46)
+        Me.btnSaveAttachments.Name = "btnSaveAttachments"
+        Me.btnSaveAttachments.Size = New System.Drawing.Size(204, 26)
+        Me.btnSaveAttachments.TabIndex = 4
+        Me.btnSaveAttachments.Text = "Save Attachments"
         '
         'PanelEx2
         '
@@ -410,6 +421,7 @@ Partial Public Class MainForm
 
     Friend WithEvents TabGroupPanel1 As DevComponents.DotNetBar.Controls.GroupPanel
     Friend WithEvents txtFilePath As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents btnSaveAttachments As DevComponents.DotNetBar.ButtonX
     Friend WithEvents AttachmentSelector As DevComponents.DotNetBar.Controls.ComboBoxEx
     Friend WithEvents Office2007BlackStyle As DevComponents.DotNetBar.ButtonItem
     Friend WithEvents Office2007BlueStyle As DevComponents.DotNetBar.ButtonItem

@@ -82,6 +82,22 @@ Partial Public Class MainForm
         End Try
     End Sub
 
+    ''' <summary>Saves every attachment of the message file named in txtFilePath, and the files packed in them, to the folder chosen.</summary>
+    Private Sub SaveMessageAttachments(sender As Object, e As System.EventArgs) Handles btnSaveAttachments.Click
+        Try
+            Using fbd As New FolderBrowserDialog With {.SelectedPath = Path.GetDirectoryName(txtFilePath.Text)}
+                If fbd.ShowDialog(Me) <> Windows.Forms.DialogResult.OK Then Exit Sub
+                Using message As New MailBee.Mime.MailMessage
+                    message.LoadMessage(txtFilePath.Text)
+                    AttachmentExporter.SaveAttachments(message.Attachments, fbd.SelectedPath, False)
+                End Using
+            End Using
+        Catch ex As Exception
+            Dim symbol As Char = ChrW(&HF0F3)
+            DevComponents.DotNetBar.Controls.DesktopAlert.Show(ex.Message, symbol.ToString(), eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), DevComponents.DotNetBar.Controls.eAlertPosition.BottomLeft, 3, 1L, AddressOf AppState.OnAlertClick)
+        End Try
+    End Sub
+
     Private Sub LoadAttachments(sender As Object, e As System.EventArgs) Handles MyBase.Load
         Try
             Using connection As New Data.OleDb.OleDbConnection(AppState.ReportFooter)
