@@ -26,7 +26,7 @@ Public Class ToolFormsTests
         Return parent.Controls.OfType(Of T)().Concat(parent.Controls.Cast(Of Control)().SelectMany(Function(c) All(Of T)(c))).ToList()
     End Function
 
-    ''' <summary>Runs the action while each file, print or input dialog that opens is filled with the text and accepted,
+    ''' <summary>Runs the action while each file, folder, print or input dialog that opens is filled with the text and accepted,
     ''' as a user would (the print dialog prints to a file).</summary>
     Private Shared Sub Filling(text As String, action As Action)
         Using timer As New Windows.Forms.Timer With {.Interval = 50}
@@ -166,6 +166,43 @@ Public Class ToolFormsTests
         Assert.DoesNotContain(name, list.Items.Cast(Of Object).Select(Function(item) item.ToString()))
         Assert.DoesNotContain(All(Of DataGridView)(records).Single().Rows.Cast(Of DataGridViewRow), Function(row) CStr(row.Cells(0).Value) = name)
         records.Close()
+    End Sub
+
+    ''' <summary>A TNEF stream (winmail.dat) holding the files given as name and content pairs: for each, the attachment
+    ''' attributes RendData, Title and Data (level, tag, length, value, checksum).</summary>
+    Private Shared Function Tnef(ParamArray files As String()) As Byte()
+        Using data As New MemoryStream, writer As New BinaryWriter(data)
+            writer.Write(&H223E9F78) : writer.Write(0S)
+            For i = 0 To files.Length - 1 Step 2
+                For Each attribute In {(&H69002, New Byte(13) {}), (&H18010, Text.Encoding.ASCII.GetBytes(files(i) & vbNullChar)), (&H6800F, Text.Encoding.ASCII.GetBytes(files(i + 1)))}
+                    writer.Write(CByte(2)) : writer.Write(attribute.Item1) : writer.Write(attribute.Item2.Length) : writer.Write(attribute.Item2)
+                    writer.Write(CUShort(attribute.Item2.Sum(Function(b) CInt(b)) Mod 65536))
+                Next
+            Next
+            Return data.ToArray()
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub SaveAttachmentsWritesTheMessagesFilesAndThoseInItsWinmailDat()
+        Dim main = Ui.StartProgram()
+        Dim winmail = Tnef("budget.csv", "item,cost" & vbLf & "hall,120", "agenda.txt", "1. budget")
+        main.txtFilePath.Text = Path.Combine(_folder, "minutes.eml")
+        File.WriteAllText(main.txtFilePath.Text, String.Join(vbCrLf, "MIME-Version: 1.0", "Content-Type: multipart/mixed; boundary=b", "",
+            "--b", "Content-Type: text/plain", "", "Minutes attached.", "--b", "Content-Disposition: attachment; filename=notes.txt", "", "Bring the budget.",
+            "--b", "Content-Type: application/ms-tnef", "Content-Disposition: attachment; filename=winmail.dat", "Content-Transfer-Encoding: base64", "",
+            Convert.ToBase64String(winmail), "--b--"))
+
+        Filling("", Sub() main.btnSaveAttachments.PerformClick())
+        Assert.Equal("Bring the budget.", File.ReadAllText(Path.Combine(_folder, "notes.txt")))
+        Assert.Equal(winmail, File.ReadAllBytes(Path.Combine(_folder, "winmail.dat")))
+        Assert.Equal("item,cost" & vbLf & "hall,120", File.ReadAllText(Path.Combine(_folder, "budget.csv")))
+        Assert.Equal("1. budget", File.ReadAllText(Path.Combine(_folder, "agenda.txt")))
+
+        Ui.ClosePopups()
+        main.txtFilePath.Text = Path.Combine(_folder, "missing.eml")
+        Filling("", Sub() main.btnSaveAttachments.PerformClick())
+        Assert.NotEmpty(Ui.Open("DesktopAlert"))
     End Sub
 
 End Class
