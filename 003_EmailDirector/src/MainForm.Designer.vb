@@ -34,6 +34,7 @@ Partial Public Class MainForm
         Me.mnuComboItemsForm2 = New DevComponents.DotNetBar.ButtonItem()
         Me.mnuComboItemsForm3 = New DevComponents.DotNetBar.ButtonItem()
         Me.mnuBackupDialog = New DevComponents.DotNetBar.ButtonItem()
+        Me.mnuRestore = New DevComponents.DotNetBar.ButtonItem()
         Me.mnuClockTabsForm = New DevComponents.DotNetBar.ButtonItem()
         Me.mnuConfirmationDialog = New DevComponents.DotNetBar.ButtonItem()
         Me._viewRibbonBar = New DevComponents.DotNetBar.RibbonBar()
@@ -48,6 +49,7 @@ Partial Public Class MainForm
         Me.AttachmentSelector = New DevComponents.DotNetBar.Controls.ComboBoxEx()
         Me._homeButton = New DevComponents.DotNetBar.ButtonX()
         Me._homeSecondButton = New DevComponents.DotNetBar.ButtonX()
+        Me.btnSaveAttachments = New DevComponents.DotNetBar.ButtonX()
         Me.PanelEx2 = New DevComponents.DotNetBar.PanelEx()
         Me.TabGroupPanel1.SuspendLayout()
         Me.PanelEx1.SuspendLayout()
@@ -105,7 +107,7 @@ Partial Public Class MainForm
         '_toolBar
         '
         Me._toolBar.Dock = System.Windows.Forms.DockStyle.Top
-        Me._toolBar.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.mnuOptionsForm, Me.mnuOptionsForm2, Me.mnuComboItemsForm, Me.mnuComboItemsForm2, Me.mnuComboItemsForm3, Me.mnuBackupDialog, Me.mnuClockTabsForm, Me.mnuConfirmationDialog})
+        Me._toolBar.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.mnuOptionsForm, Me.mnuOptionsForm2, Me.mnuComboItemsForm, Me.mnuComboItemsForm2, Me.mnuComboItemsForm3, Me.mnuBackupDialog, Me.mnuRestore, Me.mnuClockTabsForm, Me.mnuConfirmationDialog})
         Me._toolBar.Location = New System.Drawing.Point(0, 30)
         Me._toolBar.Name = "_toolBar"
         Me._toolBar.Size = New System.Drawing.Size(904, 30)
@@ -140,6 +142,11 @@ Partial Public Class MainForm
         '
         Me.mnuBackupDialog.Name = "mnuBackupDialog"
         Me.mnuBackupDialog.Text = "Backup"
+        '
+        'mnuRestore
+        '
+        Me.mnuRestore.Name = "mnuRestore"
+        Me.mnuRestore.Text = "Restore"
         '
         'mnuClockTabsForm
         '
@@ -207,6 +214,7 @@ Partial Public Class MainForm
         Me.PanelEx1.Controls.Add(Me.AttachmentSelector)
         Me.PanelEx1.Controls.Add(Me._homeButton)
         Me.PanelEx1.Controls.Add(Me._homeSecondButton)
+        Me.PanelEx1.Controls.Add(Me.btnSaveAttachments)
         Me.PanelEx1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.PanelEx1.Location = New System.Drawing.Point(6, 22)
         Me.PanelEx1.Name = "PanelEx1"
@@ -246,6 +254,15 @@ Partial Public Class MainForm
         Me._homeSecondButton.Size = New System.Drawing.Size(104, 26)
         Me._homeSecondButton.TabIndex = 3
         Me._homeSecondButton.Text = "Program Folder"
+        '
+        'btnSaveAttachments
+        '
+        Me.btnSaveAttachments.ColorTable = DevComponents.DotNetBar.eButtonColor.BlueWithBackground
+        Me.btnSaveAttachments.Location = New System.Drawing.Point(682, 46)
+        Me.btnSaveAttachments.Name = "btnSaveAttachments"
+        Me.btnSaveAttachments.Size = New System.Drawing.Size(204, 26)
+        Me.btnSaveAttachments.TabIndex = 4
+        Me.btnSaveAttachments.Text = "Save Attachments"
         '
         'PanelEx2
         '
@@ -404,6 +421,7 @@ Partial Public Class MainForm
 
     Friend WithEvents TabGroupPanel1 As DevComponents.DotNetBar.Controls.GroupPanel
     Friend WithEvents txtFilePath As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents btnSaveAttachments As DevComponents.DotNetBar.ButtonX
     Friend WithEvents AttachmentSelector As DevComponents.DotNetBar.Controls.ComboBoxEx
     Friend WithEvents Office2007BlackStyle As DevComponents.DotNetBar.ButtonItem
     Friend WithEvents Office2007BlueStyle As DevComponents.DotNetBar.ButtonItem
@@ -420,6 +438,7 @@ Partial Public Class MainForm
     Friend WithEvents mnuEmailCheckForm As DevComponents.DotNetBar.ButtonItem
     Friend WithEvents mnuMailServerTestForm As DevComponents.DotNetBar.ButtonItem
     Friend WithEvents mnuBackupDialog As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents mnuRestore As DevComponents.DotNetBar.ButtonItem
     Friend WithEvents mnuClockTabsForm As DevComponents.DotNetBar.ButtonItem
     Friend WithEvents mnuTreeSettingsForm As DevComponents.DotNetBar.ButtonItem
     Friend WithEvents mnuRecordsForm As DevComponents.DotNetBar.ButtonItem

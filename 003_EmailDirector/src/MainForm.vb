@@ -82,6 +82,22 @@ Partial Public Class MainForm
         End Try
     End Sub
 
+    ''' <summary>Saves every attachment of the message file named in txtFilePath, and the files packed in them, to the folder chosen.</summary>
+    Private Sub SaveMessageAttachments(sender As Object, e As System.EventArgs) Handles btnSaveAttachments.Click
+        Try
+            Using fbd As New FolderBrowserDialog With {.SelectedPath = Path.GetDirectoryName(txtFilePath.Text)}
+                If fbd.ShowDialog(Me) <> Windows.Forms.DialogResult.OK Then Exit Sub
+                Using message As New MailBee.Mime.MailMessage
+                    message.LoadMessage(txtFilePath.Text)
+                    AttachmentExporter.SaveAttachments(message.Attachments, fbd.SelectedPath, False)
+                End Using
+            End Using
+        Catch ex As Exception
+            Dim symbol As Char = ChrW(&HF0F3)
+            DevComponents.DotNetBar.Controls.DesktopAlert.Show(ex.Message, symbol.ToString(), eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), DevComponents.DotNetBar.Controls.eAlertPosition.BottomLeft, 3, 1L, AddressOf AppState.OnAlertClick)
+        End Try
+    End Sub
+
     Private Sub LoadAttachments(sender As Object, e As System.EventArgs) Handles MyBase.Load
         Try
             Using connection As New Data.OleDb.OleDbConnection(AppState.ReportFooter)
@@ -102,7 +118,7 @@ Partial Public Class MainForm
     ''' <summary>Each menu item opens its window, modal.</summary>
     Private Sub OpenWindow(sender As Object, e As System.EventArgs) Handles mnuConfirmationDialog.Click, mnuComboItemsForm.Click, mnuComboItemsForm2.Click, mnuComboItemsForm3.Click, _
             mnuOptionsForm.Click, mnuOptionsForm2.Click, mnuBulkMailForm.Click, mnuMailServerTestForm.Click, _
-            mnuBackupDialog.Click, mnuClockTabsForm.Click, mnuTreeSettingsForm.Click, mnuRecordsForm.Click, _
+            mnuBackupDialog.Click, mnuRestore.Click, mnuClockTabsForm.Click, mnuTreeSettingsForm.Click, mnuRecordsForm.Click, _
             mnuImportForm.Click, mnuImportProgressForm.Click
         Dim window As Form = Nothing
         Select Case True
@@ -115,6 +131,7 @@ Partial Public Class MainForm
             Case sender Is mnuBulkMailForm : window = New BulkMailForm
             Case sender Is mnuMailServerTestForm : window = New MailServerTestForm
             Case sender Is mnuBackupDialog : window = New BackupDialog
+            Case sender Is mnuRestore : window = New BackupDialog With {._backupPath = String.Empty}
             Case sender Is mnuClockTabsForm : window = New ClockTabsForm
             Case sender Is mnuTreeSettingsForm : window = New TreeSettingsForm
             Case sender Is mnuRecordsForm : window = New RecordsForm
