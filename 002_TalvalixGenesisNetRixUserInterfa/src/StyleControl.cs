@@ -250,7 +250,7 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleEditor
 
 		private void FillColorFields(string StyleName, int R, int G, int B)
 		{
-			GetStyleControl(this, StyleName);
+			GetStyleControl(null, StyleName);
 
 			if(foundControl != null)
 			{
@@ -264,7 +264,7 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleEditor
 
 		private void FillListFields(string StyleName, string[] ListValue)
 		{
-			GetStyleControl(this, string.Format("{0}", StyleName));
+			GetStyleControl(null, string.Format("{0}", StyleName));
 
 			if(foundControl == null)
 				return;
@@ -296,7 +296,7 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleEditor
 		/// </summary>
 		private void FillStringFields(string StyleName, string Value)
 		{
-			GetStyleControl(this, StyleName);
+			GetStyleControl(null, StyleName);
 
 
 			if(foundControl == null)
@@ -365,7 +365,7 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleEditor
 		
 		private void FillUnitFields(string StyleName, float Value, string Unit)
 		{			
-			GetStyleControl(this, string.Format("{0}|unit", StyleName));
+			GetStyleControl(null, string.Format("{0}|unit", StyleName));
 
 			if(foundControl == null)
 				return;
@@ -886,7 +886,10 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleEditor
 			}
 			set 
 			{ 
+				// The fields are cleared without a content change, which would write them into the current style object.
+				SupressEvents = true;
 				this.ResetFields();
+				SupressEvents = false;
 				// The parser reads a whole style sheet, so the bare declarations are wrapped in a
 				// dummy rule; the rule name is only a wrapper and is never used by this control.
 				this.parser.StyleSheet = "b {" + value + "}";

@@ -5,6 +5,7 @@ using System.Windows.Forms;
 using Talvalix.Genesis.NetRix.UserInterface.ColorPicker;
 using Talvalix.Genesis.NetRix.UserInterface.FontPicker;
 using Talvalix.Genesis.NetRix.UserInterface.StyleEditor;
+using Talvalix.Genesis.NetRix.UserInterface.StyleParser;
 using Xunit;
 
 // The control on a shown form, as a host program has it; fields are found by their names.
@@ -47,6 +48,16 @@ public class StyleControlTests
 		Assert.True(Field<RadioButton>(sc, "radioButtonFontStyleItalic").Checked);
 		Assert.Equal("a.png", Field<TextBox>(sc, "textBoxBackgroundImage").Text);
 		Assert.Equal(3m, Field<NumericUpDown>(sc, "numericUpDownZIndex").Value);
+
+		// A group a host hands in fills a field for each part.
+		StyleGroup g = new StyleGroup();
+		g.Property = new StyleProperty("large");
+		g.Unit = new StyleUnit(12, "px");
+		sc.StyleObject = new StyleObject();
+		sc.StyleObject.Styles["font-size"] = g;
+		sc.SelectorToFields();
+		Assert.Equal("large", Field<ComboBox>(sc, "comboBoxFontSizeAbsolute").Text);
+		Assert.Equal("px", Field<ComboBox>(sc, "comboBoxFontSizeUnit").Text);
 	}
 
 	[Fact]
