@@ -36,8 +36,8 @@ Partial Public Class BackupDialog
         Try
             Using sourceinfostream = New FileStream(backupFile, FileMode.Open, FileAccess.Read, FileShare.Read)
                 Using source = New GZipStream(sourceinfostream, CompressionMode.Decompress)
-                    Dim bytes = New Byte(Len(0) - 1) {}
-                    Return source.Read(bytes, 0, Len(0)) = Len(0) AndAlso BitConverter.ToInt32(bytes, 0) > 0
+                    Dim bytes = New BinaryReader(source).ReadBytes(Len(0))
+                    Return bytes.Length = Len(0) AndAlso BitConverter.ToInt32(bytes, 0) > 0
                 End Using
             End Using
         Catch
@@ -124,12 +124,13 @@ Partial Public Class BackupDialog
     Private Sub WriteToStream(parent As String, fileortoken As String, ByVal stream As GZipStream)
         Dim bytes As Byte()
         Try
+            ' Read before the name is written, so a file that cannot be read leaves no entry behind.
+            bytes = File.ReadAllBytes(Path.Combine(parent, fileortoken))
             Dim tokens = fileortoken.ToCharArray
             stream.Write(BitConverter.GetBytes(tokens.Length), 0, Len(0))
             For Each token In tokens
                 stream.Write(BitConverter.GetBytes(token), 0, Len(Char.MinValue))
             Next
-            bytes = File.ReadAllBytes(Path.Combine(parent, fileortoken))
             stream.Write(BitConverter.GetBytes(bytes.Length), 0, Len(0))
             stream.Write(bytes, 0, bytes.Length)
         Catch ex As Exception
@@ -146,25 +147,25 @@ Partial Public Class BackupDialog
         Dim filename As String
         Dim dirPath As String
         Dim token As StringBuilder
+        ' A read of the decompressing stream may return fewer bytes than asked: ReadBytes reads on to the count.
+        Dim reader As New BinaryReader(stream)
         Try
-            bytes = New Byte(Len(0) - 1) {}
-            read = stream.Read(bytes, 0, Len(0))
+            bytes = reader.ReadBytes(Len(0))
+            read = bytes.Length
             If read >= Len(0) Then
                 size = BitConverter.ToInt32(bytes, 0)
-                bytes = New Byte(Len(Char.MinValue) - 1) {}
                 token = New StringBuilder()
 
                 For index = 0 To size - 1
-                    stream.Read(bytes, 0, Len(Char.MinValue))
+                    bytes = reader.ReadBytes(Len(Char.MinValue))
                     token.Append(BitConverter.ToChar(bytes, 0))
                 Next
 
-                bytes = New Byte(Len(0) - 1) {}
-                stream.Read(bytes, 0, Len(0))
+                bytes = reader.ReadBytes(Len(0))
 
                 length = BitConverter.ToInt32(bytes, 0)
-                bytes = New Byte(length - 1) {}
-                stream.Read(bytes, 0, bytes.Length)
+                bytes = reader.ReadBytes(length)
+                If bytes.Length < length Then Throw New EndOfStreamException("The backup ends inside the entry " & token.ToString)
 
                 Dim rootPath As String = Path.GetFullPath(root).TrimEnd(Path.DirectorySeparatorChar, Path.AltDirectorySeparatorChar) + Path.DirectorySeparatorChar
                 filename = Path.GetFullPath(Path.Combine(rootPath, token.ToString))
