@@ -41,7 +41,7 @@ Partial Class ClockTabsForm
         End Try
     End Sub
 
-    Private Sub PrintText(sender As Object, e As EventArgs) Handles Me.HelpRequested, Me.FormClosing
+    Private Sub PrintText(sender As Object, e As EventArgs)
         Try
             If String.IsNullOrWhiteSpace(GetReportText()) = False Then
                 If MessageBoxEx.Show(Me, TextLookup.GetText("", 14), TextLookup.GetText("", 14), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) <> Windows.Forms.DialogResult.No Then

@@ -42,6 +42,7 @@ Partial Class ClockTabsForm
         Me._radialMenu = New DevComponents.DotNetBar.RadialMenu()
         Me._radialMenuItemOne = New DevComponents.DotNetBar.RadialMenuItem()
         Me._radialMenuItemTwo = New DevComponents.DotNetBar.RadialMenuItem()
+        Me._radialMenuItemThree = New DevComponents.DotNetBar.RadialMenuItem()
         Me._mainTabControl.SuspendLayout()
         Me._tabPanelSix.SuspendLayout()
         Me._tabPanelOne.SuspendLayout()
@@ -202,7 +203,7 @@ Partial Class ClockTabsForm
         '_radialMenu
         '
         Me._radialMenu.BackColor = System.Drawing.Color.Transparent
-        Me._radialMenu.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me._radialMenuItemOne, Me._radialMenuItemTwo})
+        Me._radialMenu.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me._radialMenuItemOne, Me._radialMenuItemTwo, Me._radialMenuItemThree})
         Me._radialMenu.Location = New System.Drawing.Point(524, 3)
         Me._radialMenu.MenuType = DevComponents.DotNetBar.eRadialMenuType.Circular
         Me._radialMenu.Name = "_radialMenu"
@@ -217,6 +218,11 @@ Partial Class ClockTabsForm
         '
         Me._radialMenuItemTwo.Name = "_radialMenuItemTwo"
         Me._radialMenuItemTwo.Text = "Save"
+        '
+        '_radialMenuItemThree
+        '
+        Me._radialMenuItemThree.Name = "_radialMenuItemThree"
+        Me._radialMenuItemThree.Text = "Print"
         '
         'ClockTabsForm
         '

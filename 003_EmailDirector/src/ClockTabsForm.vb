@@ -62,12 +62,13 @@ Partial Public Class ClockTabsForm
     End Sub
 
     ''' <summary>
-    ''' Builds the window and joins the Copy and Save items to their jobs.
+    ''' Builds the window and joins the Copy, Save and Print items to their jobs.
     ''' </summary>
     Private Sub IntelliThreading()
         InitializeComponent()
         AddHandler _radialMenuItemOne.Click, AddressOf CopyText
         AddHandler _radialMenuItemTwo.Click, AddressOf SaveText
+        AddHandler _radialMenuItemThree.Click, AddressOf PrintText
     End Sub
 
     Private Sub SetReportDocument(ByVal document As System.Drawing.Printing.PrintDocument)
