@@ -71,7 +71,7 @@ Partial Public Class ConfiguredMailForm
         Me.ak.Enabled = False
     End Sub
 
-    Private Sub DisableControlAj() Handles MyBase.Load
+    Private Sub DisableControlAj()
         Me.aj.Enabled = False
     End Sub
 
@@ -83,7 +83,7 @@ Partial Public Class ConfiguredMailForm
         Me.aw.Enabled = False
     End Sub
 
-    Private Sub ShowOwnerDialog() Handles Me.HelpRequested, Me.FormClosing
+    Private Sub ShowOwnerDialog()
         Me.ShowOwnerDialog(Me)
     End Sub
 

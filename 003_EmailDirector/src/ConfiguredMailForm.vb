@@ -105,13 +105,13 @@ Partial Public Class ConfiguredMailForm
         pbAttach.Value = 0
     End Sub
 
-    ' After the send: what PrepareForSending disabled is enabled again (aj stays as the form's load left it).
+    ' After the send: what PrepareForSending disabled is enabled again.
     Private Sub RestoreControls()
         If Me.InvokeRequired Then
             Me.Invoke(New GeneratedMethodHolder(AddressOf RestoreControls))
             Return
         End If
-        For Each control As Control In New Control() {ai, ak, al, ControlAm, an, ControlAo, ap, ControlAq, ar, ControlAs, at, ControlAu, aw, ax, ay, ButtonThree, ButtonFour}
+        For Each control As Control In New Control() {ai, aj, ak, al, ControlAm, an, ControlAo, ap, ControlAq, ar, ControlAs, at, ControlAu, aw, ax, ay, ButtonThree, ButtonFour}
             control.Enabled = True
         Next
         FocusDefaultControl()

@@ -111,6 +111,7 @@ Public Class MailFormsTests
         Dim form = main.CurrentView
         Dim boxes = Ui.Answering(DialogResult.Yes, Sub()
                                                     form.Show(main)
+                                                    Assert.True(Find(Of Control)(form, "aj").Enabled)
                                                     Find(Of CheckBox)(form, "chkIncludeFooter").Checked = True
                                                     Find(Of CheckBox)(form, "chkIncludeSystemInfo").Checked = True
                                                     Find(Of Button)(form, "ButtonThree").PerformClick()
@@ -121,7 +122,9 @@ Public Class MailFormsTests
         Assert.EndsWith("No Yes", boxes(3))
         Assert.NotEmpty(Ui.Open("DesktopAlert"))
         Assert.Equal(0, Find(Of ProgressBar)(form, "pbAttach").Value)
-        Assert.Single(Ui.Answering(DialogResult.No, Sub() form.Close()))
+        Assert.True(Find(Of Control)(form, "aj").Enabled)
+        ' Closing the window asks nothing.
+        Assert.Empty(Ui.Answering(DialogResult.No, Sub() form.Close()))
     End Sub
 
 End Class
