@@ -153,7 +153,7 @@ Partial Class MainForm
             ToastNotification.Show(Me.TabGroupPanel1, CT.GS("a7610325bfe44fd0abbb1811f6d4954b"), My.Resources.XTFail, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
         End Try
     End Sub
-    Private Sub ApplyDefaultTheme(sender As Object, e As EventArgs) Handles Me.FormClosing, Me.HelpRequested
+    Private Sub ApplyDefaultTheme(sender As Object, e As EventArgs)
         Try
             Office2007BlackStyle.Checked = False
             Office2007BlueStyle.Checked = False

@@ -66,6 +66,10 @@ Public Class MainFormTests
             Assert.Equal(i, Array.FindIndex(items, Function(item) item.Checked))
             Assert.True(ToastOver(form.TabGroupPanel1))
         Next
+        ' Closing the window keeps the theme chosen.
+        items(3).RaiseClick()
+        form.Close()
+        Assert.Equal(eStyle.Office2010Silver, StyleManager.Style)
     End Sub
 
     <Fact>
