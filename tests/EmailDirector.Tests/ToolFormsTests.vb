@@ -81,13 +81,15 @@ Public Class ToolFormsTests
         Dim bytes = archive.ToArray()
         Assert.Equal("Scheduler-Report.Log", Text.Encoding.Unicode.GetString(bytes, 4, 40))
         Assert.Contains("scheduler ran 3 jobs", Text.Encoding.ASCII.GetString(bytes))
+        ' The log's entry alone: the second file cannot be read and leaves no name of an entry behind.
+        Assert.Equal(4 + 40 + 4 + 20, bytes.Length)
 
         boxes = RunBackupDialog(main.mnuRestore, _folder)
         Assert.Contains("No Schedule Found!", Assert.Single(boxes))
     End Sub
 
     <Fact>
-    Public Sub ReportTextIsCopiedSavedAndPrintedOnClose()
+    Public Sub ReportTextIsCopiedSavedAndPrinted()
         Dim report As New ClockTabsForm()
         report.Show(Ui.StartProgram())
         All(Of TextBox)(report).Single(Function(t) t.Name = "_inputBox").Text = "Mailing report: 3 sent"
@@ -100,12 +102,15 @@ Public Class ToolFormsTests
         Assert.Contains("Mailing report: 3 sent", File.ReadAllText(saved))
 
         Dim printed = Path.Combine(_folder, "report.ps")
-        Ui.Answering(DialogResult.Yes, Sub() Filling(printed, Sub() report.Close()))
+        Ui.Answering(DialogResult.Yes, Sub() Filling(printed, Sub() menu.Items(2).RaiseClick()))
         Dim postScript = File.ReadAllText(printed)
         Assert.Contains("%%Pages: 1", postScript)
         ' The page's font holds the glyphs of the text drawn: the colon and the 3 of the report.
         Assert.Contains("/colon put", postScript)
         Assert.Contains("/three put", postScript)
+        ' Closing the window asks nothing.
+        Assert.Empty(Ui.Answering(DialogResult.No, Sub() report.Close()))
+        Assert.False(report.Visible)
     End Sub
 
     <Fact>
