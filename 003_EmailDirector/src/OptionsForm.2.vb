@@ -1,7 +1,7 @@
 Partial Class OptionsForm
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Private Sub LoadDnsServers() Handles Me.HelpRequested, Me.FormClosing
+    Private Sub LoadDnsServers() Handles MyBase.Load
         Try
             cbx_SmarterMessaging_ToOCR_Server_IP.Enabled = True
 

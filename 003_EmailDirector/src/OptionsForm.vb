@@ -7,7 +7,7 @@ Imports System.Data.OleDb
 Partial Public Class OptionsForm
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Private Sub SaveSettings(sender As Object, e As EventArgs) Handles Me.FormClosing, Me.HelpRequested
+    Private Sub SaveSettings(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         Dim textId As Integer = 4
         Dim alertSymbol As Char
 
@@ -40,6 +40,9 @@ Partial Public Class OptionsForm
                 ToastNotification.Show(GetAccountNameTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                 Exit Sub
             End If
+
+            ' With an account name the form stays open until its entries pass the checks below; without one it closes unsaved.
+            e.Cancel = True
 
             If String.IsNullOrWhiteSpace(GetEmailAddressTextBox().Text) Then
                 GetMainTabControl().SelectedTabIndex = 0
@@ -259,6 +262,7 @@ Partial Public Class OptionsForm
         Catch
         End Try
 
+        e.Cancel = False
         Try
             Dim accountKey As String = GetEmailAddressTextBox().Text.Replace(TextLookup.GetText("", textId), TextLookup.GetText("", textId))
             Using connection As New OleDbConnection(AppState.ReportTitle)
@@ -374,11 +378,10 @@ Partial Public Class OptionsForm
                                     .Parameters.AddWithValue(TextLookup.GetText("", textId), TryCast(GetFilterTargetCombo().SelectedItem, ComboItem).Value.ToString)
 
                                     Dim protocolText As String = TextLookup.GetText("", textId)
-                                    Using protocolItem As ComboItem = TryCast(GetSecurityProtocolCombo().SelectedItem, ComboItem)
-                                        If protocolItem IsNot Nothing AndAlso protocolItem.Value IsNot Nothing Then
-                                            protocolText = protocolItem.Value.ToString.Replace(TextLookup.GetText("", textId), TextLookup.GetText("", textId))
-                                        End If
-                                    End Using
+                                    Dim protocolItem As ComboItem = TryCast(GetSecurityProtocolCombo().SelectedItem, ComboItem)
+                                    If protocolItem IsNot Nothing AndAlso protocolItem.Value IsNot Nothing Then
+                                        protocolText = protocolItem.Value.ToString.Replace(TextLookup.GetText("", textId), TextLookup.GetText("", textId))
+                                    End If
 
                                     .Parameters.AddWithValue(TextLookup.GetText("", textId), protocolText)
                                     .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.ToDbFlag(GetSignMessagesCheck().Checked))
@@ -402,6 +405,7 @@ Partial Public Class OptionsForm
                         Else
                             alertSymbol = ChrW(&HF0F3)
                             DesktopAlert.Show(TextLookup.GetText("", textId) & GetEmailAddressTextBox().Text.Trim, alertSymbol.ToString, eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), CType(2, eAlertPosition), 3, 1L, New Action(Of Long)(AddressOf AppState.OnAlertClick))
+                            e.Cancel = True
                             reader.Close()
                             connection.Close()
                             Exit Sub
@@ -425,8 +429,6 @@ Partial Public Class OptionsForm
             ElseIf GetFourthModeOption().Checked Then
                 AppState.ImportFolder = TextLookup.GetText("", textId)
             End If
-
-            Me.Close()
         Catch ex As Exception
             MessageBoxEx.Show(Me, ex.Message, TextLookup.GetText("", textId), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try

@@ -172,7 +172,7 @@ Partial Public Class OptionsForm2
                 server1.AccountDomain = Me.GetSecondTextBox.Text
             End If
 
-            If BannerTextModule.IsValidHost(Me.GetComboBox.Text) Then
+            If Me.GetSecondCheckBox.Checked AndAlso BannerTextModule.IsValidHost(Me.GetComboBox.Text) Then
                 server1.LocalEndPoint = New System.Net.IPEndPoint(System.Net.IPAddress.Parse(Me.GetComboBox.Text), Me.GetFirstIntegerInput.Value)
             End If
 
@@ -225,7 +225,7 @@ Partial Public Class OptionsForm2
                     server2.AccountDomain = Me.GetOutgoingOptionTextBox.Text
                 End If
 
-                If BannerTextModule.IsValidHost(Me.GetOutgoingHostCombo.Text) Then
+                If Me.GetOutgoingHostCheck.Checked AndAlso BannerTextModule.IsValidHost(Me.GetOutgoingHostCombo.Text) Then
                     server2.LocalEndPoint = New System.Net.IPEndPoint(System.Net.IPAddress.Parse(Me.GetOutgoingHostCombo.Text), Me.GetOutgoingTimeoutInput.Value)
                 End If
 
@@ -280,6 +280,7 @@ Partial Public Class OptionsForm2
             End If
 
         Finally
+            If Me.GetSmtpClient.IsConnected Then Me.GetSmtpClient.Disconnect()
             Me._testButton.Enabled = True
             Me._testButton.Focus()
 

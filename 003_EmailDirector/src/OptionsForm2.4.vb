@@ -8,7 +8,7 @@ Imports DevComponents.DotNetBar.Controls
 Partial Public Class OptionsForm2
     Inherits Office2007Form
 
-    Private Sub SaveSettingsClick(sender As Object, e As System.EventArgs) Handles Me.FormClosing, Me.HelpRequested
+    Private Sub SaveSettingsClick(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
 
         Try ' Trim insignificant whitespace
             GetAccountNameTextBox.Text = GetAccountNameTextBox.Text.Trim
@@ -37,6 +37,9 @@ Partial Public Class OptionsForm2
                 ToastNotification.Show(GetAccountNameTextBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
                 Exit Sub
             End If
+
+            ' With an account name the form stays open until its entries pass the checks below; without one it closes unsaved.
+            e.Cancel = True
 
             If String.IsNullOrWhiteSpace(GetEmailAddressTextBox.Text) Then
                 GetMainTabControl.SelectedTabIndex = 0
@@ -261,6 +264,7 @@ Partial Public Class OptionsForm2
             End If
         Catch : End Try
 
+        e.Cancel = False
         Try
             Dim emailKey As String = GetEmailAddressTextBox.Text.Replace("", "")
             Using connection As New OleDbConnection(AppState.ReportTitle)
@@ -271,6 +275,7 @@ Partial Public Class OptionsForm2
                         While reader.Read()
                             If reader("").ToString() <> _profileName Then
                                 DesktopAlert.Show("" & GetEmailAddressTextBox.Text.Trim(), ChrW(&HF0F3).ToString(), eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), CType(2, eAlertPosition), 3, 1L, AddressOf AppState.OnAlertClick)
+                                e.Cancel = True
                                 reader.Close()
                                 connection.Close()
                                 Exit Sub
@@ -380,11 +385,10 @@ Partial Public Class OptionsForm2
                             updateCommand.Parameters.AddWithValue("", TryCast(GetSecondOptionCombo.SelectedItem, ComboItem).Value.ToString())
 
                             Dim optionValue As String = ""
-                            Using selectedOption As ComboItem = TryCast(GetThirdOptionCombo.SelectedItem, ComboItem)
-                                If selectedOption IsNot Nothing AndAlso selectedOption.Value IsNot Nothing Then
-                                    optionValue = selectedOption.Value.ToString().Replace("", "")
-                                End If
-                            End Using
+                            Dim selectedOption As ComboItem = TryCast(GetThirdOptionCombo.SelectedItem, ComboItem)
+                            If selectedOption IsNot Nothing AndAlso selectedOption.Value IsNot Nothing Then
+                                optionValue = selectedOption.Value.ToString().Replace("", "")
+                            End If
 
                             updateCommand.Parameters.AddWithValue("", optionValue)
                             updateCommand.Parameters.AddWithValue("", AppState.ToDbFlag(GetFifthCheckBox.Checked))
@@ -430,8 +434,6 @@ Partial Public Class OptionsForm2
             If GetEnableCacheCheck.Checked Then
                 AppState.UserDisplayName = ""
             End If
-
-            Me.Close()
         Catch ex As Exception
             MessageBoxEx.Show(Me, ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try

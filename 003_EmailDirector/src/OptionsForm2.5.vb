@@ -5,7 +5,7 @@ Imports DevComponents.DotNetBar
 Partial Public Class OptionsForm2
     Inherits DevComponents.DotNetBar.Office2007Form
 
-    Private Sub LoadDnsServers() Handles Me.FormClosing, Me.HelpRequested
+    Private Sub LoadDnsServers() Handles MyBase.Load
 
         Try
 

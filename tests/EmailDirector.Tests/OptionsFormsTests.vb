@@ -6,8 +6,8 @@ Imports Email_Director
 ''' main window as the program starts it.</summary>
 Public Class OptionsFormsTests
 
-    ''' <summary>Opens the form over the main window; runs the steps once it shows, then closes it (closing runs its save).
-    ''' Each box is answered with the result; gives back the texts of the boxes.</summary>
+    ''' <summary>Opens the form over the main window; runs the steps once it shows, then closes it whatever its entries
+    ''' (closing runs its save). Each box is answered with the result; gives back the texts of the boxes.</summary>
     Private Shared Function Showing(form As Form, steps As Action, Optional answer As DialogResult = DialogResult.OK) As List(Of String)
         Dim failure As Exception = Nothing
         AddHandler form.Shown, Sub()
@@ -16,12 +16,19 @@ Public Class OptionsFormsTests
                                    Catch ex As Exception
                                        failure = ex
                                    End Try
+                                   AddHandler form.FormClosing, Sub(s, e) e.Cancel = False
                                    form.Close()
                                End Sub
         Dim texts = Ui.Answering(answer, Sub() form.ShowDialog(Ui.StartProgram()))
         If failure IsNot Nothing Then Throw New Exception(failure.ToString())
         Return texts
     End Function
+
+    ''' <summary>Closes the form, as its close box does: the save runs, and a failed check keeps the form open.</summary>
+    Private Shared Sub CloseKeepsOpen(form As Form)
+        form.Close()
+        Assert.True(form.Visible, "The form closed")
+    End Sub
 
     ''' <summary>F1: HelpRequested, as Windows raises it (Mono's Windows Forms raises it for no key).</summary>
     Private Shared Sub PressF1(form As Form)
@@ -77,6 +84,8 @@ Public Class OptionsFormsTests
                                       FillAccount(form.GetAccountNameTextBox, form.GetEmailAddressTextBox, form.GetIncomingServerTextBox)
                                       form.GetConfirmCheck.Checked = True
                                       PressF1(form)
+                                      Assert.Equal(" Office ", form.GetAccountNameTextBox.Text)
+                                      CloseKeepsOpen(form)
                                       Assert.Equal("Office", form.GetAccountNameTextBox.Text)
                                       form.GetConfirmCheck.Checked = False
                                   End Sub)
@@ -98,6 +107,8 @@ Public Class OptionsFormsTests
                                       FillAccount(form.GetAccountNameTextBox, form.GetEmailAddressTextBox, form.GetFirstTextBox)
                                       form.GetCompressCheck.Checked = True
                                       PressF1(form)
+                                      Assert.DoesNotContain(Ui.Open("DesktopAlert"), Function(a) a.Text.StartsWith("Client certificate"))
+                                      CloseKeepsOpen(form)
                                       alerts.AddRange(Ui.Open("DesktopAlert").Select(Function(a) a.Text))
                                       form.GetCompressCheck.Checked = False
                                   End Sub)
@@ -138,15 +149,13 @@ Public Class OptionsFormsTests
     End Sub
 
     <Fact>
-    Public Sub ClosingEitherFormListsTheMachinesDnsServersOnce()
+    Public Sub OpeningEitherFormListsTheMachinesDnsServersOnce()
         Dim servers = NetworkInterface.GetAllNetworkInterfaces().SelectMany(Function(n) n.GetIPProperties().DnsAddresses) _
                       .Where(Function(a) a.AddressFamily = Net.Sockets.AddressFamily.InterNetwork).Select(Function(a) a.ToString()).Distinct().ToList()
         Assert.NotEmpty(servers)
         Dim account As New OptionsForm, settings As New OptionsForm2
-        Showing(account, Sub() account.cbx_SmarterMessaging_ToOCR_Server_IP.Items.Add(servers(0)))
-        Showing(settings, Sub() settings.cboIPAddress.Items.Add(servers(0)))
-        Assert.Equal(servers, account.cbx_SmarterMessaging_ToOCR_Server_IP.Items.Cast(Of String))
-        Assert.Equal(servers, settings.cboIPAddress.Items.Cast(Of String))
+        Showing(account, Sub() Assert.Equal(servers, account.cbx_SmarterMessaging_ToOCR_Server_IP.Items.Cast(Of String)))
+        Showing(settings, Sub() Assert.Equal(servers, settings.cboIPAddress.Items.Cast(Of String)))
     End Sub
 
     <Fact>
@@ -175,8 +184,7 @@ Public Class OptionsFormsTests
                             form.GetIncomingProxyCheck, form.GetLockCheckBox, form.GetRecursiveCheck, form.GetOutgoingProxyCheck, form.GetForwardCheck,
                             form.GetReportUserTextBox, form.GetReportPasswordTextBox, form.GetReportSenderTextBox, form.GetReportRecipientTextBox)
                 form.GetFirstModeOption.Checked = True
-            End Sub, Sub() PressF1(form),
-            {form.GetAccountNameTextBox, "", form.GetAccountNameTextBox},
+            End Sub, Sub() CloseKeepsOpen(form),
             {form.GetEmailAddressTextBox, " ", form.GetEmailAddressTextBox},
             {form.GetEmailAddressTextBox, "office", form.GetEmailAddressTextBox},
             {form.GetIncomingServerTextBox, "", form.GetIncomingServerTextBox},
@@ -227,8 +235,7 @@ Public Class OptionsFormsTests
             {form.GetOutgoingHostCheck, True, form.GetOutgoingHostCombo, "10.0.0", form.GetOutgoingHostCombo})
         Showing(form, Sub()
                           ExpectToasts(fill, Sub() CType(form.Controls.Find("_testButton", True)(0), Button).PerformClick(), serverCases)
-                          ExpectToasts(fill, Sub() PressF1(form), serverCases.Concat(Cases(
-                              {form.GetAccountNameTextBox, "", form.GetAccountNameTextBox},
+                          ExpectToasts(fill, Sub() CloseKeepsOpen(form), serverCases.Concat(Cases(
                               {form.GetEmailAddressTextBox, " ", form.GetEmailAddressTextBox},
                               {form.GetEmailAddressTextBox, "office", form.GetEmailAddressTextBox},
                               {form.GetEnableProxyCheck, True, form.GetTargetTextBox, "", form.GetTargetTextBox},
