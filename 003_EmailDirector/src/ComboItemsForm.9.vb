@@ -53,8 +53,7 @@ Partial Public Class ComboItemsForm
                 Using command As OleDbCommand = New OleDbCommand("", constring)
                     command.Parameters.AddWithValue("", AppState.DateFormat)
                     Using reader As OleDbDataReader = command.ExecuteReader()
-                        reader.Read()
-                        usernam = reader("").ToString()
+                        If reader.Read() Then usernam = reader("").ToString()
                         reader.Close()
                     End Using
                     command.Parameters.Clear()

@@ -45,8 +45,7 @@ Partial Public Class ComboItemsForm2
                 Using Command As OleDbCommand = New OleDbCommand("Select Valid from tbluserstamp where [User] = @User", Con)
                     Command.Parameters.AddWithValue("User", AppState.DateFormat)
                     Using Reader As OleDbDataReader = Command.ExecuteReader
-                        Reader.Read()
-                        sq = Reader("Valid").ToString
+                        If Reader.Read() Then sq = Reader("Valid").ToString
                         Reader.Close()
                     End Using
                     Command.Parameters.Clear()

@@ -52,8 +52,7 @@ Partial Public Class ComboItemsForm3
                                          & vbNullString & " WHERE PatientDBID = ?", cn)
                     ocmdSQL.Parameters.AddWithValue("@PatientDBID", AppState.DateFormat)
                     Using ordrTemp As OleDbDataReader = ocmdSQL.ExecuteReader
-                        ordrTemp.Read()
-                        strJobID = ordrTemp.Item("JobID").ToString
+                        If ordrTemp.Read() Then strJobID = ordrTemp.Item("JobID").ToString
                         ordrTemp.Close()
                     End Using
                     ocmdSQL.Parameters.Clear()

@@ -32,12 +32,9 @@ SaveToFolder:
                        (mailbeeAttachment.ContentType.ToLowerInvariant() = "" AndAlso mailbeeAttachment.Filename = "") Then
                     'Save the TNEF container itself, then everything packed inside it:
                     mailbeeAttachment.SaveToFolder(targetPath, False)
-                    Try
-                        Dim tnefAttachments As AttachmentCollection =
-                            TnefParser.GetAttachments(mailbeeAttachment.GetData(), CType(3, TnefExtractionOptions))
-                        SaveAttachments(tnefAttachments, targetPath, asTemp)
-                    Catch
-                    End Try
+                    Dim tnefAttachments As AttachmentCollection =
+                        TnefParser.GetAttachments(mailbeeAttachment.GetData(), CType(3, TnefExtractionOptions))
+                    SaveAttachments(tnefAttachments, targetPath, asTemp)
                     Continue For
                 End If
 
