@@ -262,6 +262,7 @@ Partial Public Class OptionsForm
         Catch
         End Try
 
+        ' The entries passed: the form closes after the save below, whatever it meets.
         e.Cancel = False
         Try
             Dim accountKey As String = GetEmailAddressTextBox().Text.Replace(TextLookup.GetText("", textId), TextLookup.GetText("", textId))

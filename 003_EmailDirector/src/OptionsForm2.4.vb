@@ -264,6 +264,7 @@ Partial Public Class OptionsForm2
             End If
         Catch : End Try
 
+        ' The entries passed: the form closes after the save below, whatever it meets.
         e.Cancel = False
         Try
             Dim emailKey As String = GetEmailAddressTextBox.Text.Replace("", "")
