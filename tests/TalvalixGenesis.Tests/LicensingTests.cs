@@ -117,7 +117,7 @@ namespace TalvalixGenesis.Tests
 			return Record.Exception(() => Answered(call));
 		}
 
-		// Job 1: runtime licensing through a component's LicenseManager.Validate.
+		// Runtime licensing through a component's LicenseManager.Validate.
 		[Fact]
 		public void RuntimeLicensingRefusesWithoutLicenseAndGivesUserInterfaceTypesTheBuiltInOne()
 		{
@@ -126,7 +126,7 @@ namespace TalvalixGenesis.Tests
 			Assert.Equal("UserInterface", new UserInterface.Panel().License.LicenseKey);
 		}
 
-		// Job 2: design time without a stored serial opens the License Manager, then refuses.
+		// Design time without a stored serial opens the License Manager, then refuses.
 		[Fact]
 		public void DesignTimeLicensingOpensTheLicenseManagerAndRefusesWithoutSerial()
 		{
@@ -145,7 +145,7 @@ namespace TalvalixGenesis.Tests
 			Assert.Contains("MessageBoxForm:Get License Failed", Seen);
 		}
 
-		// Job 3: the installer's calls and UpdateLicense.
+		// The installer's calls and UpdateLicense.
 		[Fact]
 		public void InstallerSupportWritesTheRegistryAndUpdateLicenseMovesFeaturesToTheAssemblyVersion()
 		{
@@ -167,7 +167,7 @@ namespace TalvalixGenesis.Tests
 			Assert.Equal("lic", features.GetValue("Acme.Gauge, Acme, Version=1.2.3.4, Culture=neutral"));
 		}
 
-		// Job 4: a component's license description from its assembly and from its registry entry.
+		// A component's license description from its assembly and from its registry entry.
 		[Fact]
 		public void AssemblyInfoReadsTheLicenseDescriptionAndComboItemsItsOffers()
 		{

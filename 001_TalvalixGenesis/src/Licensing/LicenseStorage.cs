@@ -47,7 +47,6 @@ namespace Talvalix.Genesis.Licensing
 		}
 			#endregion
 		
-		#region added
 		public static LicenseKeys getLICKeys(Assembly assembly)
 		{
 			LicenseKeys keys = null;
@@ -137,7 +136,6 @@ namespace Talvalix.Genesis.Licensing
 			RUNTIME_SN = 1,
 			DESIGNTIME_SN = 2
 		}
-		#endregion
 		
 		public static string extractFromLicense(EXTRACT extractType, string serialNumber)
 		{
@@ -241,7 +239,7 @@ namespace Talvalix.Genesis.Licensing
 							}
                         }
 					}
-					catch (Exception e42)
+					catch (Exception)
 					{
 					}
 				}
@@ -265,8 +263,8 @@ namespace Talvalix.Genesis.Licensing
 				
 			foreach (string s in files)
 			{
-				System.Reflection.Assembly ass1 = System.Reflection.Assembly.LoadFile(s);
-				TalvalixAssemblyInfo cai = new TalvalixAssemblyInfo(ass1);
+				System.Reflection.Assembly assembly = System.Reflection.Assembly.LoadFile(s);
+				TalvalixAssemblyInfo cai = new TalvalixAssemblyInfo(assembly);
 				if (!string.IsNullOrEmpty(cai.Title))
 				{
 					assemblyHash.Add(cai.Title, cai);
@@ -506,8 +504,6 @@ namespace Talvalix.Genesis.Licensing
 			}
 		}
 		
-		#region added
-
 		internal static NetRixLicense ProcessDesignTimeLicensing(LicenseContext context, Type type, object instance, bool allowExceptions, bool ManageOnly, string path)
 		{
 			string licenseKey = getLICFileContent(type, "Features");
@@ -655,6 +651,5 @@ namespace Talvalix.Genesis.Licensing
 			
 		}
 		
-		#endregion
 	} // End of class LicenseStorage
 } // End of namespace Talvalix.Genesis.Licensing

@@ -100,16 +100,14 @@ namespace Talvalix.Genesis.Licensing
 		#endregion fields
 		static TalvalixAssemblyInfo()
 		{
-			AppDomain currentDomain = AppDomain.CurrentDomain;
-			currentDomain.AssemblyResolve +=
+			AppDomain.CurrentDomain.AssemblyResolve +=
 				new ResolveEventHandler(CurrentDomain_AssemblyResolve);
 		}
 		private static Assembly CurrentDomain_AssemblyResolve
 			(object sender, ResolveEventArgs args)
 		{
 			string requestingAssembly = args.Name;   
-			RegistryKey localMachine = Registry.CurrentUser;
-			RegistryKey subKey = localMachine.CreateSubKey(@"Software\Talvalix\NetRixPro");
+			RegistryKey subKey = Registry.CurrentUser.CreateSubKey(@"Software\Talvalix\NetRixPro");
 			object installValue = subKey.GetValue("InstallPath");
 			if (installValue == null)
 				return null;
@@ -119,8 +117,7 @@ namespace Talvalix.Genesis.Licensing
 				(0,requestingAssembly.IndexOf(",")));
 			if (!File.Exists(pathName + ".dll"))
 				return null;
-			Assembly assembly = Assembly.LoadFrom(pathName + ".dll");
-			return assembly;
+			return Assembly.LoadFrom(pathName + ".dll");
 		}
 		private XmlNodeList _ComboText = null;
 		/// <summary>
@@ -448,8 +445,7 @@ namespace Talvalix.Genesis.Licensing
 		{
 			get 
 			{
-				Type theType = _assembly.GetType(_AssemblyType, true, true);
-				return theType;
+				return _assembly.GetType(_AssemblyType, true, true);
 			}
 		}
 

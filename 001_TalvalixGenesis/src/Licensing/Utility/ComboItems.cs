@@ -19,7 +19,7 @@ namespace Talvalix.Genesis.Licensing.Utility
 		{
 			try
 			{
-				return _xn.Attributes[attribName].Value.ToString();
+				return _xn.Attributes[attribName].Value;
 			}
 			catch
 			{
