@@ -10,7 +10,7 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleEditor
 {
 	public partial class StyleControl
 	{
-		private bool _supressEvents;
+		private bool _suppressEvents;
 		private StyleObject _so;
 		private Control foundControl;
 		private int currentCaretPosition;
@@ -87,7 +87,7 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleEditor
 			this.tabControlEditor.Controls.Add(this.tabPagePosition);
 			this.tabControlEditor.Dock = DockStyle.Fill;
 			this.tabControlEditor.Name = "tabControlEditor";
-			this.tabControlEditor.SelectedIndexChanged += new EventHandler(this.tabControlStyleDialogs_SelectedIndexChanged);
+			this.tabControlEditor.SelectedIndexChanged += new EventHandler(this.tabControlEditor_SelectedIndexChanged);
 			// 
 			// tabPageFont
 			// 
@@ -150,7 +150,7 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleEditor
 			this.numericUpDownFontSize.Name = "numericUpDownFontSize";
 			this.numericUpDownFontSize.Size = new Size(70, 20);
 			this.numericUpDownFontSize.Tag = "font-size|value";
-			this.numericUpDownFontSize.ValueChanged += new EventHandler(this.textBox_TextChanged);
+			this.numericUpDownFontSize.ValueChanged += new EventHandler(this.textBoxOrNumericUpDown_Changed);
 			// 
 			// comboBoxFontSizeUnit: the exclusion follows the user's choice only
 			// (SelectionChangeCommitted), so clearing the other combo does not undo it.
@@ -162,7 +162,7 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleEditor
 			this.comboBoxFontSizeUnit.Size = new Size(68, 21);
 			this.comboBoxFontSizeUnit.Tag = "font-size|unit";
 			this.comboBoxFontSizeUnit.SelectedIndexChanged += new EventHandler(this.comboBox_SelectedIndexChanged);
-			this.comboBoxFontSizeUnit.SelectionChangeCommitted += new EventHandler(this.comboBoxFontSizeUnit_SelectedIndexChanged);
+			this.comboBoxFontSizeUnit.SelectionChangeCommitted += new EventHandler(this.comboBoxFontSizeUnit_SelectionChangeCommitted);
 			// 
 			// radioButtonFontSizeAbsolute
 			// 
@@ -182,7 +182,7 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleEditor
 			this.comboBoxFontSizeAbsolute.Size = new Size(144, 21);
 			this.comboBoxFontSizeAbsolute.Tag = "font-size|absolute";
 			this.comboBoxFontSizeAbsolute.SelectedIndexChanged += new EventHandler(this.comboBox_SelectedIndexChanged);
-			this.comboBoxFontSizeAbsolute.SelectionChangeCommitted += new EventHandler(this.comboBoxFontSizeAbsolute_SelectedIndexChanged);
+			this.comboBoxFontSizeAbsolute.SelectionChangeCommitted += new EventHandler(this.comboBoxFontSizeAbsolute_SelectionChangeCommitted);
 			// 
 			// labelFontWeight
 			// 
@@ -291,7 +291,7 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleEditor
 			this.textBoxBackgroundImage.Name = "textBoxBackgroundImage";
 			this.textBoxBackgroundImage.Size = new Size(220, 20);
 			this.textBoxBackgroundImage.Tag = "background-image";
-			this.textBoxBackgroundImage.TextChanged += new EventHandler(this.textBox_TextChanged);
+			this.textBoxBackgroundImage.TextChanged += new EventHandler(this.textBoxOrNumericUpDown_Changed);
 			// 
 			// labelDisplay
 			// 
@@ -357,7 +357,7 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleEditor
 			this.numericUpDownLeft.Name = "numericUpDownLeft";
 			this.numericUpDownLeft.Size = new Size(70, 20);
 			this.numericUpDownLeft.Tag = "left|value";
-			this.numericUpDownLeft.ValueChanged += new EventHandler(this.textBox_TextChanged);
+			this.numericUpDownLeft.ValueChanged += new EventHandler(this.textBoxOrNumericUpDown_Changed);
 			// 
 			// comboBoxLeftUnit
 			// 
@@ -384,7 +384,7 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleEditor
 			this.numericUpDownTop.Name = "numericUpDownTop";
 			this.numericUpDownTop.Size = new Size(70, 20);
 			this.numericUpDownTop.Tag = "top|value";
-			this.numericUpDownTop.ValueChanged += new EventHandler(this.textBox_TextChanged);
+			this.numericUpDownTop.ValueChanged += new EventHandler(this.textBoxOrNumericUpDown_Changed);
 			// 
 			// comboBoxTopUnit
 			// 
@@ -410,7 +410,7 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleEditor
 			this.numericUpDownZIndex.Name = "numericUpDownZIndex";
 			this.numericUpDownZIndex.Size = new Size(70, 20);
 			this.numericUpDownZIndex.Tag = "z-index";
-			this.numericUpDownZIndex.ValueChanged += new EventHandler(this.textBox_TextChanged);
+			this.numericUpDownZIndex.ValueChanged += new EventHandler(this.textBoxOrNumericUpDown_Changed);
 			// 
 			// StyleControl
 			// 

@@ -36,23 +36,23 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleEditor
 		}
 
 		
-		private bool SupressEvents
+		private bool SuppressEvents
 		{
 			get{
-				return (_supressEvents);
+				return (_suppressEvents);
 			}
 			set{
-				_supressEvents = value;
+				_suppressEvents = value;
 			}
 		}
 
 		private void OnContentChanged(object sender)
 		{
-			if (SupressEvents == false)
+			if (SuppressEvents == false)
 			{
 				// Set before FieldsToSelector and the handlers run, so any field changes they
 				// cause do not raise ContentChanged again.
-				this.SupressEvents = true;
+				this.SuppressEvents = true;
 				
 				// Copies the fields into the StyleObject first, so handlers see the new value when
 				// they read StyleString.
@@ -71,7 +71,7 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleEditor
 					}
 				}
 
-				this.SupressEvents = false;
+				this.SuppressEvents = false;
 			}
 			((Control)sender).Parent.Refresh();
 			
@@ -190,7 +190,7 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleEditor
 			return builder.ToString();
 		}
 
-		private void _ResetFields(System.Windows.Forms.Control c)
+		private void ResetFields(System.Windows.Forms.Control c)
 		{
 			foreach(Control control in c.Controls)
 			{
@@ -243,7 +243,7 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleEditor
 				}
 				if(control.HasChildren)
 				{
-					_ResetFields(control);
+					ResetFields(control);
 				}
 			}
 		}
@@ -711,13 +711,13 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleEditor
 			if(so == null)
 				return;
 
-			Hashtable a = so.Styles;
-			if(a == null)
+			Hashtable styles = so.Styles;
+			if(styles == null)
 				return;
 
 			// Keeps the field updates below from writing half-filled values back into the style
 			// object through OnContentChanged.
-			SupressEvents = true;
+			SuppressEvents = true;
 			ResetFields();
 
 			StyleUnit u;
@@ -728,7 +728,7 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleEditor
 			string[] slist;
 			string key;
 
-			foreach(DictionaryEntry item in a)
+			foreach(DictionaryEntry item in styles)
 			{
 				// Cleared for each entry because GetStyleControl returns at once while
 				// foundControl still holds the control from the previous property.
@@ -781,7 +781,7 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleEditor
 						break;
 				}
 			}
-			SupressEvents = false;
+			SuppressEvents = false;
 		}
 
 		/// <summary>
@@ -812,7 +812,7 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleEditor
 		/// </summary>
 		public void ResetFields()
 		{
-            _ResetFields(this.tabControlEditor);
+            ResetFields(this.tabControlEditor);
 		}
 
 		/// <summary>
@@ -887,9 +887,9 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleEditor
 			set 
 			{ 
 				// The fields are cleared without a content change, which would write them into the current style object.
-				SupressEvents = true;
+				SuppressEvents = true;
 				this.ResetFields();
-				SupressEvents = false;
+				SuppressEvents = false;
 				// The parser reads a whole style sheet, so the bare declarations are wrapped in a
 				// dummy rule; the rule name is only a wrapper and is never used by this control.
 				this.parser.StyleSheet = "b {" + value + "}";
@@ -925,7 +925,7 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleEditor
 			return;
 		}
 
-		private void tabControlStyleDialogs_SelectedIndexChanged(object sender, System.EventArgs e)
+		private void tabControlEditor_SelectedIndexChanged(object sender, System.EventArgs e)
 		{
 			this.Invalidate();
 			Application.DoEvents();
@@ -947,7 +947,7 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleEditor
 					NumericUpDown numericUpDown = (NumericUpDown)nud;
 					// Detached while Enabled and DecimalPlaces change, so a change of the value
 					// does not raise a second content change before the one below.
-					numericUpDown.ValueChanged -= new EventHandler(this.textBox_TextChanged);
+					numericUpDown.ValueChanged -= new EventHandler(this.textBoxOrNumericUpDown_Changed);
 					//Enable / Disable
 					if(cb.SelectedItem == null || ((UnitPair)cb.SelectedItem).Value.Equals(string.Empty))
 					{
@@ -973,7 +973,7 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleEditor
 								break;
 						}
 					}
-					numericUpDown.ValueChanged += new EventHandler(this.textBox_TextChanged);
+					numericUpDown.ValueChanged += new EventHandler(this.textBoxOrNumericUpDown_Changed);
 				}
 			}
 			OnContentChanged(sender);
@@ -990,7 +990,7 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleEditor
 			OnContentChanged(sender);
 		}
 		
-		private void textBox_TextChanged(object sender, System.EventArgs e)
+		private void textBoxOrNumericUpDown_Changed(object sender, System.EventArgs e)
 		{
 			switch(sender.GetType().Name)
 			{
@@ -1024,14 +1024,14 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleEditor
 		/// Choosing a unit size and choosing an absolute size exclude each other: each clears the
 		/// other so only one reaches the style object.
 		/// </summary>
-		private void comboBoxFontSizeUnit_SelectedIndexChanged(object sender, System.EventArgs e)
+		private void comboBoxFontSizeUnit_SelectionChangeCommitted(object sender, System.EventArgs e)
 		{
 			this.radioButtonFontSizeUnit.Checked = true;
 			this.radioButtonFontSizeAbsolute.Checked = false;
 			this.comboBoxFontSizeAbsolute.SelectedIndex = -1;
 		}
 
-		private void comboBoxFontSizeAbsolute_SelectedIndexChanged(object sender, System.EventArgs e)
+		private void comboBoxFontSizeAbsolute_SelectionChangeCommitted(object sender, System.EventArgs e)
 		{
 			this.radioButtonFontSizeUnit.Checked = false;
 			this.radioButtonFontSizeAbsolute.Checked = true;
