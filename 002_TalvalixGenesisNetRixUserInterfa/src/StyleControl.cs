@@ -95,8 +95,7 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleEditor
 				{
 					// Dropped text replaces the whole current style and goes through the same
 					// parsing as setting StyleString.
-					string csstext = drgevent.Data.GetData(DataFormats.Text).ToString();
-					this.StyleString = csstext;
+					this.StyleString = drgevent.Data.GetData(DataFormats.Text).ToString();
 				}
 			}
 		}
@@ -264,7 +263,7 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleEditor
 
 		private void FillListFields(string StyleName, string[] ListValue)
 		{
-			GetStyleControl(null, string.Format("{0}", StyleName));
+			GetStyleControl(null, StyleName);
 
 			if(foundControl == null)
 				return;
@@ -404,7 +403,7 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleEditor
 
 		private void FillSelectFields(string StyleName, string ListValue)
 		{
-			GetStyleControl(this, string.Format("{0}", StyleName));
+			GetStyleControl(this, StyleName);
 			
 			if(foundControl == null)
 				return;
@@ -426,7 +425,7 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleEditor
 		{
 			if(c == null)
 			{
-				c = (Control)this;
+				c = this;
 				foundControl = null;
 			}
 
@@ -479,7 +478,6 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleEditor
 			StyleProperty p;
 			StyleList l;
 			string key;
-			Control control;
 			string tag;
 			CheckBox chb;
 			string[] st;
@@ -488,17 +486,14 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleEditor
 			ComboBox cb;
 			string selectValue;
 			FontPickerUserControl gsp;
-			string fontlist;
 			ListBox lb;
 			NumericUpDown nud;
-			Control controlLoop;
 			ComboBox comboBoxLoop;
 			RadioButton rb;
 			string[] radioButtonValue;
 					
-			foreach(Control ctrl in c.Controls)
+			foreach(Control control in c.Controls)
 			{
-				control = ctrl;
 				if((string)control.Tag != string.Empty)
 				{
 					tag = (string)control.Tag;
@@ -551,8 +546,7 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleEditor
 								cb = (ComboBox)control;
 								if(cb.Items.Count>0 && cb.SelectedIndex != -1 && cb.SelectedItem.ToString().Length>0)
 								{
-									UnitPair up = (UnitPair)cb.SelectedItem;
-									selectValue = up.Value;
+									selectValue = ((UnitPair)cb.SelectedItem).Value;
 									if(tag.IndexOf("|absolute") != -1)
 									{
 										key = tag.Substring(0, tag.IndexOf("|absolute"));
@@ -591,8 +585,7 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleEditor
 									l = new StyleList();
 									foreach(string item in gsp.Items)
 									{
-										fontlist = item;
-										l.Add(fontlist);
+										l.Add(item);
 									}
 									ListOfStyles[tag] = l;
 								}
@@ -608,8 +601,7 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleEditor
 									l = new StyleList();
 									foreach(string item in lb.Items)
 									{
-										fontlist = item;
-										l.Add(fontlist);
+										l.Add(item);
 									}
 									ListOfStyles[tag] = l;
 								}
@@ -624,7 +616,7 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleEditor
 								{
 									// A value of zero means the property is not set, so a plain
 									// numeric field can never write 0.
-									if(nud.Value == new System.Decimal(0))
+									if(nud.Value == 0)
 									{
 										ListOfStyles.Remove(tag);
 									}
@@ -642,9 +634,8 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleEditor
 									// StyleUnit that prints as "12pt".
 									key = tag.Substring(0, tag.IndexOf("|value"));
 									u = new StyleUnit((float)nud.Value,string.Empty);
-									foreach(Control item in control.Parent.Controls)
+									foreach(Control controlLoop in control.Parent.Controls)
 									{
-										controlLoop = item;
 										if(((string)controlLoop.Tag) != string.Empty && controlLoop.GetType().Name == "ComboBox")
 										{
 											comboBoxLoop = (ComboBox)controlLoop;
@@ -796,11 +787,10 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleEditor
 
 			if(so != null)
 			{
-				// This table is replaced at once by the object's own Styles, so the merge updates
+				// The merge works on the object's own Styles, so it updates
 				// the existing table in place; keys that have no matching control stay as they
 				// were.
-				Hashtable htSelector = CollectionsUtil.CreateCaseInsensitiveHashtable(5);
-				htSelector = so.Styles;
+				Hashtable htSelector = so.Styles;
 				FieldsToObjects(this.tabControlEditor, ref htSelector);
 				so.Styles = htSelector;
 			}
@@ -1036,7 +1026,7 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleEditor
 			this.radioButtonFontSizeUnit.Checked = false;
 			this.radioButtonFontSizeAbsolute.Checked = true;
 			// Zero clears the unit size, since a zero value is dropped from the style object.
-			this.numericUpDownFontSize.Value = (decimal).0;
+			this.numericUpDownFontSize.Value = 0;
 			this.comboBoxFontSizeUnit.SelectedIndex = -1;
 		}
 
