@@ -214,8 +214,8 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleEditor
 							lb.Items.Clear();
 							break;
 						case "FontPickerUserControl":
-							FontPickerUserControl gsp = (FontPickerUserControl)control;
-							gsp.Items.Clear();
+							FontPickerUserControl fontPicker = (FontPickerUserControl)control;
+							fontPicker.Items.Clear();
 							break;
 						case "NumericUpDown":
 							NumericUpDown nud = (NumericUpDown)control;
@@ -354,9 +354,9 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleEditor
 						cb.SelectedIndex = cb.FindString(GetStylePropertyName(cb, Value));
 						break;
 					case "FontPickerUserControl":
-						FontPickerUserControl gsp = (FontPickerUserControl)foundControl;
-						gsp.Items.Clear();
-						gsp.Items.Add(Value);
+						FontPickerUserControl fontPicker = (FontPickerUserControl)foundControl;
+						fontPicker.Items.Clear();
+						fontPicker.Items.Add(Value);
 						break;
 				}
 			}
@@ -485,7 +485,7 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleEditor
 			ColorPickerUserControl gc;
 			ComboBox cb;
 			string selectValue;
-			FontPickerUserControl gsp;
+			FontPickerUserControl fontPicker;
 			ListBox lb;
 			NumericUpDown nud;
 			ComboBox comboBoxLoop;
@@ -579,11 +579,11 @@ namespace Talvalix.Genesis.NetRix.UserInterface.StyleEditor
 								}
 								break;
 							case "FontPickerUserControl":
-								gsp = (FontPickerUserControl)control;
-								if(gsp.Items.Count>0)
+								fontPicker = (FontPickerUserControl)control;
+								if(fontPicker.Items.Count>0)
 								{
 									l = new StyleList();
-									foreach(string item in gsp.Items)
+									foreach(string item in fontPicker.Items)
 									{
 										l.Add(item);
 									}
