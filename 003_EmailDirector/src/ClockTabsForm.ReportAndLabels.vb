@@ -75,83 +75,83 @@ Partial Class ClockTabsForm
         e.HasMorePages = charactersOnPage > 0 AndAlso _pendingPrintText.Length > 0
     End Sub
 
-    Private Sub DisableZControl()
+    Private Sub DisableTabControl()
         GetTabControl().Enabled = False
     End Sub
 
-    Private Sub DisableBbControl()
+    Private Sub DisableStepsProgress()
         GetStepsProgress().Enabled = False
     End Sub
 
-    Private Sub SetAcText()
+    Private Sub SetLabelOneText()
         GetLabelOne().Text = FooterTextModule.GetLabelOneText()
     End Sub
 
-    Private Sub UpdateA3Visibility()
+    Private Sub UpdateMarkerOneVisibility()
         GetMarkerOne().Visible = GetLabelOne().Text.ToLowerInvariant().Contains(TextLookup.GetText("", 16))
     End Sub
 
-    Private Sub SetAfText() Handles MyBase.Load
+    Private Sub SetLabelTwoText() Handles MyBase.Load
         GetLabelTwo().Text = FooterTextModule.GetLabelTwoText()
     End Sub
 
-    Private Sub UpdateA2Visibility() Handles Me.Shown
+    Private Sub UpdateMarkerTwoVisibility() Handles Me.Shown
         GetMarkerTwo().Visible = GetLabelTwo().Text.ToLowerInvariant().Contains(TextLookup.GetText("", 2))
     End Sub
 
-    Private Sub SetAiText()
+    Private Sub SetLabelThreeText()
         GetLabelThree().Text = FooterTextModule.GetLabelThreeText()
     End Sub
 
-    Private Sub UpdateA1Visibility()
+    Private Sub UpdateMarkerThreeVisibility()
         GetMarkerThree().Visible = GetLabelThree().Text.ToLowerInvariant().Contains(TextLookup.GetText("", 5))
     End Sub
 
-    Private Sub SetAlText()
+    Private Sub SetLabelFourText()
         GetLabelFour().Text = FooterTextModule.GetLabelFourText()
     End Sub
 
-    Private Sub ClearA0StyleImage()
+    Private Sub ClearStepPanelStyleImage()
         GetStepPanel().StyleMouseDown.BackgroundImage = Nothing
     End Sub
 
-    Private Sub ShowA0()
+    Private Sub ShowStepPanel()
         GetStepPanel().Visible = True
     End Sub
 
-    Private Sub CopyA0StyleImage()
+    Private Sub CopyStepPanelStyleImage()
         GetStepPanel().Style.BackgroundImage = GetStepPanel().StyleMouseDown.BackgroundImage
     End Sub
 
-    Private Sub ResetA0StyleImage()
+    Private Sub ResetStepPanelStyleImage()
         GetStepPanel().StyleMouseDown.BackgroundImage = Nothing
     End Sub
 
-    Private Sub ShowA0Style()
+    Private Sub ShowStepPanelStyle()
         GetStepPanel().Visible = True
     End Sub
 
-    Private Sub SetAzText()
+    Private Sub SetInfoLabelThreeText()
         GetInfoLabelThree().Text = FooterTextModule.GetInfoThreeText()
     End Sub
 
-    Private Sub SetApText()
+    Private Sub SetInputBoxText()
         GetInputBox().Text = FooterTextModule.GetInputText()
     End Sub
 
-    Private Sub SetAuText()
+    Private Sub SetInfoLabelTwoText()
         GetInfoLabelTwo().Text = FooterTextModule.GetInfoTwoText(True)
     End Sub
 
-    Private Sub SetAxText()
+    Private Sub SetInfoLabelOneText()
         GetInfoLabelOne().Text = FooterTextModule.GetInfoOneText()
     End Sub
 
-    Private Sub EnableZControl()
+    Private Sub EnableTabControl()
         GetTabControl().Enabled = True
     End Sub
 
-    Private Sub EnableBbControl()
+    Private Sub EnableStepsProgress()
         GetStepsProgress().Enabled = True
     End Sub
 

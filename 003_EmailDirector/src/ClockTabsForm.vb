@@ -55,16 +55,16 @@ Partial Public Class ClockTabsForm
 
     Public Sub New()
 
-        ' A new print document is assigned here, before IntelliThreading is called.
+        ' A new print document is assigned here, before BuildWindow is called.
         Me.SetReportDocument(New System.Drawing.Printing.PrintDocument)
-        IntelliThreading()
+        BuildWindow()
 
     End Sub
 
     ''' <summary>
     ''' Builds the window and joins the Copy, Save and Print items to their jobs.
     ''' </summary>
-    Private Sub IntelliThreading()
+    Private Sub BuildWindow()
         InitializeComponent()
         AddHandler _radialMenuItemOne.Click, AddressOf CopyText
         AddHandler _radialMenuItemTwo.Click, AddressOf SaveText
