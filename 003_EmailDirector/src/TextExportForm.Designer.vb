@@ -29,7 +29,7 @@ Partial Class TextExportForm
         Me.TextBoxX1 = New DevComponents.DotNetBar.Controls.TextBoxX()
         Me.PanelEx1 = New DevComponents.DotNetBar.PanelEx()
         Me.RadialMenu = New DevComponents.DotNetBar.RadialMenu()
-        Me.Tag = New DevComponents.DotNetBar.RadialMenuItem()
+        Me.ToggleColors = New DevComponents.DotNetBar.RadialMenuItem()
         Me.Save = New DevComponents.DotNetBar.RadialMenuItem()
         Me.Print = New DevComponents.DotNetBar.RadialMenuItem()
         Me.Copy = New DevComponents.DotNetBar.RadialMenuItem()
@@ -90,7 +90,7 @@ Partial Class TextExportForm
         '
         Me.RadialMenu.BackColor = System.Drawing.Color.Transparent
         Me.RadialMenu.Colors.RadialMenuItemDisabledForeground = System.Drawing.Color.Empty
-        Me.RadialMenu.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.Tag, Me.Save, Me.Print, Me.Copy})
+        Me.RadialMenu.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.ToggleColors, Me.Save, Me.Print, Me.Copy})
         Me.RadialMenu.Location = New System.Drawing.Point(373, 3)
         Me.RadialMenu.MenuType = DevComponents.DotNetBar.eRadialMenuType.Circular
         Me.RadialMenu.Name = ""
@@ -99,13 +99,13 @@ Partial Class TextExportForm
         Me.RadialMenu.SymbolSize = 11.0!
         Me.RadialMenu.TabIndex = 2
         '
-        'Tag
+        'ToggleColors
         '
-        Me.Tag.CircularBackColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.Tag.CircularBorderColor = System.Drawing.Color.Navy
-        Me.Tag.Name = ""
-        Me.Tag.Symbol = ""
-        Me.Tag.Text = ""
+        Me.ToggleColors.CircularBackColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.ToggleColors.CircularBorderColor = System.Drawing.Color.Navy
+        Me.ToggleColors.Name = ""
+        Me.ToggleColors.Symbol = ""
+        Me.ToggleColors.Text = ""
         '
         'Save
         '
@@ -164,7 +164,7 @@ Partial Class TextExportForm
     Private WithEvents TextBoxX1 As DevComponents.DotNetBar.Controls.TextBoxX
     Private WithEvents PanelEx1 As DevComponents.DotNetBar.PanelEx
     Private WithEvents RadialMenu As DevComponents.DotNetBar.RadialMenu
-    Private WithEvents Tag As DevComponents.DotNetBar.RadialMenuItem
+    Private WithEvents ToggleColors As DevComponents.DotNetBar.RadialMenuItem
     Private WithEvents Save As DevComponents.DotNetBar.RadialMenuItem
     Private WithEvents Print As DevComponents.DotNetBar.RadialMenuItem
     Private WithEvents Copy As DevComponents.DotNetBar.RadialMenuItem

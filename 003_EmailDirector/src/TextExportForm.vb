@@ -19,7 +19,7 @@ Partial Public Class TextExportForm
 
     Friend Shared _cachedText As String
 
-    Private Sub Light(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tag.Click
+    Private Sub ToggleColors_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToggleColors.Click
         Try
             If LogMode = False Then
                 TextBoxX1.ForeColor = Color.Lime
