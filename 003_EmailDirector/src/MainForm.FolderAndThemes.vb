@@ -20,7 +20,6 @@ Partial Class MainForm
             Office2007SilverStyle.Checked = False
             Office2010BlackStyle.Checked = False
             Office2010BlueStyle.Checked = False
-            'start
             Me.PanelEx1.Style.BackColor1.Color = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(193, Byte), Integer), CType(CType(212, Byte), Integer), CType(CType(236, Byte), Integer))
             Me.PanelEx1.Style.BackColor2.Color = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
 
@@ -28,7 +27,6 @@ Partial Class MainForm
             Me.PanelEx2.Style.BackColor2.Color = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(193, Byte), Integer), CType(CType(212, Byte), Integer), CType(CType(236, Byte), Integer))
 
             DevComponents.DotNetBar.StyleManager.ChangeStyle(DevComponents.DotNetBar.eStyle.Windows7Blue, System.Drawing.Color.Black)
-            'end
 
         Catch ex As Exception
             ToastNotification.Show(Me.TabGroupPanel1, CT.GS("a7610325bfe44fd0abbb1811f6d4954b"), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
@@ -55,7 +53,6 @@ Partial Class MainForm
             Office2007SilverStyle.Checked = False
             Office2010BlackStyle.Checked = False
             Office2010BlueStyle.Checked = False
-            'start
             Me.PanelEx1.Style.BackColor1.Color = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(133, Byte), Integer), CType(CType(158, Byte), Integer), CType(CType(189, Byte), Integer))
             Me.PanelEx1.Style.BackColor2.Color = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(194, Byte), Integer), CType(CType(217, Byte), Integer), CType(CType(247, Byte), Integer))
 
@@ -63,7 +60,6 @@ Partial Class MainForm
             Me.PanelEx2.Style.BackColor2.Color = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(133, Byte), Integer), CType(CType(158, Byte), Integer), CType(CType(189, Byte), Integer))
 
             DevComponents.DotNetBar.StyleManager.ChangeStyle(DevComponents.DotNetBar.eStyle.Office2010Blue, System.Drawing.Color.Black)
-            'end
 
         Catch ex As Exception
             ToastNotification.Show(Me.TabGroupPanel1, CT.GS("a7610325bfe44fd0abbb1811f6d4954b"), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
@@ -90,7 +86,6 @@ Partial Class MainForm
             Office2007SilverStyle.Checked = True
             Office2010BlackStyle.Checked = False
             Office2010BlueStyle.Checked = False
-            'start
             Me.PanelEx1.Style.BackColor1.Color = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(111, Byte), Integer), CType(CType(111, Byte), Integer), CType(CType(111, Byte), Integer))
             Me.PanelEx1.Style.BackColor2.Color = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(211, Byte), Integer), CType(CType(205, Byte), Integer))
 
@@ -98,7 +93,6 @@ Partial Class MainForm
             Me.PanelEx2.Style.BackColor2.Color = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(111, Byte), Integer), CType(CType(111, Byte), Integer), CType(CType(111, Byte), Integer))
 
             DevComponents.DotNetBar.StyleManager.ChangeStyle(DevComponents.DotNetBar.eStyle.Office2010Black, System.Drawing.Color.Black)
-            'end
 
         Catch ex As Exception
             ToastNotification.Show(Me.TabGroupPanel1, CT.GS("a7610325bfe44fd0abbb1811f6d4954b"), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
@@ -125,7 +119,6 @@ Partial Class MainForm
             Office2007SilverStyle.Checked = False
             Office2010BlackStyle.Checked = True
             Office2010BlueStyle.Checked = False
-            'start
             Me.PanelEx1.Style.BackColor1.Color = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(211, Byte), Integer), CType(CType(217, Byte), Integer), CType(CType(225, Byte), Integer))
             Me.PanelEx1.Style.BackColor2.Color = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(252, Byte), Integer), CType(CType(252, Byte), Integer), CType(CType(252, Byte), Integer))
 
@@ -133,7 +126,6 @@ Partial Class MainForm
             Me.PanelEx2.Style.BackColor2.Color = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(211, Byte), Integer), CType(CType(217, Byte), Integer), CType(CType(225, Byte), Integer))
 
             DevComponents.DotNetBar.StyleManager.ChangeStyle(DevComponents.DotNetBar.eStyle.Office2010Silver, System.Drawing.Color.Black)
-            'end
 
         Catch ex As Exception
             ToastNotification.Show(Me.TabGroupPanel1, CT.GS("a7610325bfe44fd0abbb1811f6d4954b"), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
@@ -160,7 +152,6 @@ Partial Class MainForm
             Office2007SilverStyle.Checked = False
             Office2010BlackStyle.Checked = False
             Office2010BlueStyle.Checked = True
-            'start
             Me.PanelEx1.Style.BackColor1.Color = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
             Me.PanelEx1.Style.BackColor2.Color = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
 
@@ -168,7 +159,6 @@ Partial Class MainForm
             Me.PanelEx2.Style.BackColor2.Color = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
 
             DevComponents.DotNetBar.StyleManager.ChangeStyle(DevComponents.DotNetBar.eStyle.Metro, System.Drawing.Color.Empty)
-            'end
 
         Catch ex As Exception
             ToastNotification.Show(Me.TabGroupPanel1, CT.GS("a7610325bfe44fd0abbb1811f6d4954b"), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
@@ -188,7 +178,7 @@ Partial Class MainForm
             ToastNotification.Show(Me.TabGroupPanel1, CT.GS("a7610325bfe44fd0abbb1811f6d4954b"), My.Resources.XTFail, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
         End Try
     End Sub
-#End Region '(end of region)
+#End Region
 
 
-End Class '(end of class)
+End Class
