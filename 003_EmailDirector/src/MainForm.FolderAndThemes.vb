@@ -20,11 +20,11 @@ Partial Class MainForm
             Office2007SilverStyle.Checked = False
             Office2010BlackStyle.Checked = False
             Office2010BlueStyle.Checked = False
-            Me.PanelEx1.Style.BackColor1.Color = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(193, Byte), Integer), CType(CType(212, Byte), Integer), CType(CType(236, Byte), Integer))
-            Me.PanelEx1.Style.BackColor2.Color = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+            Me.PanelEx1.Style.BackColor1.Color = System.Drawing.Color.FromArgb(0, 193, 212, 236)
+            Me.PanelEx1.Style.BackColor2.Color = System.Drawing.Color.FromArgb(0, 255, 255, 255)
 
-            Me.PanelEx2.Style.BackColor1.Color = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
-            Me.PanelEx2.Style.BackColor2.Color = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(193, Byte), Integer), CType(CType(212, Byte), Integer), CType(CType(236, Byte), Integer))
+            Me.PanelEx2.Style.BackColor1.Color = System.Drawing.Color.FromArgb(0, 255, 255, 255)
+            Me.PanelEx2.Style.BackColor2.Color = System.Drawing.Color.FromArgb(0, 193, 212, 236)
 
             DevComponents.DotNetBar.StyleManager.ChangeStyle(DevComponents.DotNetBar.eStyle.Windows7Blue, System.Drawing.Color.Black)
 
@@ -53,11 +53,11 @@ Partial Class MainForm
             Office2007SilverStyle.Checked = False
             Office2010BlackStyle.Checked = False
             Office2010BlueStyle.Checked = False
-            Me.PanelEx1.Style.BackColor1.Color = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(133, Byte), Integer), CType(CType(158, Byte), Integer), CType(CType(189, Byte), Integer))
-            Me.PanelEx1.Style.BackColor2.Color = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(194, Byte), Integer), CType(CType(217, Byte), Integer), CType(CType(247, Byte), Integer))
+            Me.PanelEx1.Style.BackColor1.Color = System.Drawing.Color.FromArgb(0, 133, 158, 189)
+            Me.PanelEx1.Style.BackColor2.Color = System.Drawing.Color.FromArgb(0, 194, 217, 247)
 
-            Me.PanelEx2.Style.BackColor1.Color = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(194, Byte), Integer), CType(CType(217, Byte), Integer), CType(CType(247, Byte), Integer))
-            Me.PanelEx2.Style.BackColor2.Color = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(133, Byte), Integer), CType(CType(158, Byte), Integer), CType(CType(189, Byte), Integer))
+            Me.PanelEx2.Style.BackColor1.Color = System.Drawing.Color.FromArgb(0, 194, 217, 247)
+            Me.PanelEx2.Style.BackColor2.Color = System.Drawing.Color.FromArgb(0, 133, 158, 189)
 
             DevComponents.DotNetBar.StyleManager.ChangeStyle(DevComponents.DotNetBar.eStyle.Office2010Blue, System.Drawing.Color.Black)
 
@@ -86,11 +86,11 @@ Partial Class MainForm
             Office2007SilverStyle.Checked = True
             Office2010BlackStyle.Checked = False
             Office2010BlueStyle.Checked = False
-            Me.PanelEx1.Style.BackColor1.Color = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(111, Byte), Integer), CType(CType(111, Byte), Integer), CType(CType(111, Byte), Integer))
-            Me.PanelEx1.Style.BackColor2.Color = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(211, Byte), Integer), CType(CType(205, Byte), Integer))
+            Me.PanelEx1.Style.BackColor1.Color = System.Drawing.Color.FromArgb(0, 111, 111, 111)
+            Me.PanelEx1.Style.BackColor2.Color = System.Drawing.Color.FromArgb(0, 216, 211, 205)
 
-            Me.PanelEx2.Style.BackColor1.Color = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(211, Byte), Integer), CType(CType(205, Byte), Integer))
-            Me.PanelEx2.Style.BackColor2.Color = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(111, Byte), Integer), CType(CType(111, Byte), Integer), CType(CType(111, Byte), Integer))
+            Me.PanelEx2.Style.BackColor1.Color = System.Drawing.Color.FromArgb(0, 216, 211, 205)
+            Me.PanelEx2.Style.BackColor2.Color = System.Drawing.Color.FromArgb(0, 111, 111, 111)
 
             DevComponents.DotNetBar.StyleManager.ChangeStyle(DevComponents.DotNetBar.eStyle.Office2010Black, System.Drawing.Color.Black)
 
@@ -119,11 +119,11 @@ Partial Class MainForm
             Office2007SilverStyle.Checked = False
             Office2010BlackStyle.Checked = True
             Office2010BlueStyle.Checked = False
-            Me.PanelEx1.Style.BackColor1.Color = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(211, Byte), Integer), CType(CType(217, Byte), Integer), CType(CType(225, Byte), Integer))
-            Me.PanelEx1.Style.BackColor2.Color = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(252, Byte), Integer), CType(CType(252, Byte), Integer), CType(CType(252, Byte), Integer))
+            Me.PanelEx1.Style.BackColor1.Color = System.Drawing.Color.FromArgb(0, 211, 217, 225)
+            Me.PanelEx1.Style.BackColor2.Color = System.Drawing.Color.FromArgb(0, 252, 252, 252)
 
-            Me.PanelEx2.Style.BackColor1.Color = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(252, Byte), Integer), CType(CType(252, Byte), Integer), CType(CType(252, Byte), Integer))
-            Me.PanelEx2.Style.BackColor2.Color = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(211, Byte), Integer), CType(CType(217, Byte), Integer), CType(CType(225, Byte), Integer))
+            Me.PanelEx2.Style.BackColor1.Color = System.Drawing.Color.FromArgb(0, 252, 252, 252)
+            Me.PanelEx2.Style.BackColor2.Color = System.Drawing.Color.FromArgb(0, 211, 217, 225)
 
             DevComponents.DotNetBar.StyleManager.ChangeStyle(DevComponents.DotNetBar.eStyle.Office2010Silver, System.Drawing.Color.Black)
 
@@ -152,11 +152,11 @@ Partial Class MainForm
             Office2007SilverStyle.Checked = False
             Office2010BlackStyle.Checked = False
             Office2010BlueStyle.Checked = True
-            Me.PanelEx1.Style.BackColor1.Color = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
-            Me.PanelEx1.Style.BackColor2.Color = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
+            Me.PanelEx1.Style.BackColor1.Color = System.Drawing.Color.FromArgb(0, 255, 255, 255)
+            Me.PanelEx1.Style.BackColor2.Color = System.Drawing.Color.FromArgb(0, 192, 192, 192)
 
-            Me.PanelEx2.Style.BackColor1.Color = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
-            Me.PanelEx2.Style.BackColor2.Color = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+            Me.PanelEx2.Style.BackColor1.Color = System.Drawing.Color.FromArgb(0, 192, 192, 192)
+            Me.PanelEx2.Style.BackColor2.Color = System.Drawing.Color.FromArgb(0, 255, 255, 255)
 
             DevComponents.DotNetBar.StyleManager.ChangeStyle(DevComponents.DotNetBar.eStyle.Metro, System.Drawing.Color.Empty)
 
