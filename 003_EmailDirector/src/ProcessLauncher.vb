@@ -4,7 +4,7 @@ Module ProcessLauncher
         Try
             System.Diagnostics.Process.Start(TextLookup.GetText("", 14))
         Catch
-            DevComponents.DotNetBar.Controls.DesktopAlert.Show(TextLookup.GetText("", 14), Convert.ToChar(61683).ToString, DevComponents.DotNetBar.eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), CType(2, DevComponents.DotNetBar.Controls.eAlertPosition), 3, 1, New Action(Of Long)(AddressOf AppState.OnAlertClick))
+            DevComponents.DotNetBar.Controls.DesktopAlert.Show(TextLookup.GetText("", 14), Convert.ToChar(61683).ToString, DevComponents.DotNetBar.eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), DevComponents.DotNetBar.Controls.eAlertPosition.BottomRight, 3, 1, AddressOf AppState.OnAlertClick)
         End Try
     End Sub
 
@@ -12,7 +12,7 @@ Module ProcessLauncher
         Try
             System.Diagnostics.Process.Start(TextLookup.GetText("", 3))
         Catch
-            DevComponents.DotNetBar.Controls.DesktopAlert.Show(TextLookup.GetText("^ҩԛ֬؆شҶ̩DҖҰЫϕۉЌήښߦ", 3), Convert.ToChar(61683).ToString, DevComponents.DotNetBar.eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), CType(2, DevComponents.DotNetBar.Controls.eAlertPosition), 3, 1, New Action(Of Long)(AddressOf AppState.OnAlertClick))
+            DevComponents.DotNetBar.Controls.DesktopAlert.Show(TextLookup.GetText("^ҩԛ֬؆شҶ̩DҖҰЫϕۉЌήښߦ", 3), Convert.ToChar(61683).ToString, DevComponents.DotNetBar.eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), DevComponents.DotNetBar.Controls.eAlertPosition.BottomRight, 3, 1, AddressOf AppState.OnAlertClick)
         End Try
     End Sub
 
@@ -20,7 +20,7 @@ Module ProcessLauncher
         Try
             System.Diagnostics.Process.Start(TextLookup.GetText("", 11))
         Catch
-            DevComponents.DotNetBar.Controls.DesktopAlert.Show(TextLookup.GetText("qѾғښ϶бҪ^ӔӾԛԬگߠ֑ΫԉՍҿ", 11), Convert.ToChar(61683).ToString, DevComponents.DotNetBar.eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), CType(2, DevComponents.DotNetBar.Controls.eAlertPosition), 3, 1, New Action(Of Long)(AddressOf AppState.OnAlertClick))
+            DevComponents.DotNetBar.Controls.DesktopAlert.Show(TextLookup.GetText("qѾғښ϶бҪ^ӔӾԛԬگߠ֑ΫԉՍҿ", 11), Convert.ToChar(61683).ToString, DevComponents.DotNetBar.eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), DevComponents.DotNetBar.Controls.eAlertPosition.BottomRight, 3, 1, AddressOf AppState.OnAlertClick)
         End Try
     End Sub
 
@@ -28,7 +28,7 @@ Module ProcessLauncher
         Try
             System.Diagnostics.Process.Start(TextLookup.GetText("", 11))
         Catch
-            DevComponents.DotNetBar.Controls.DesktopAlert.Show(TextLookup.GetText("ѻԍՍҿϽwѥޫҮэӪӶI۴ԽΖҨ", 11), Convert.ToChar(61683).ToString, DevComponents.DotNetBar.eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), CType(2, DevComponents.DotNetBar.Controls.eAlertPosition), 3, 1, New Action(Of Long)(AddressOf AppState.OnAlertClick))
+            DevComponents.DotNetBar.Controls.DesktopAlert.Show(TextLookup.GetText("ѻԍՍҿϽwѥޫҮэӪӶI۴ԽΖҨ", 11), Convert.ToChar(61683).ToString, DevComponents.DotNetBar.eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), DevComponents.DotNetBar.Controls.eAlertPosition.BottomRight, 3, 1, AddressOf AppState.OnAlertClick)
         End Try
     End Sub
 
@@ -36,7 +36,7 @@ Module ProcessLauncher
         Try
             System.Diagnostics.Process.Start(TextLookup.GetText("", 12))
         Catch
-            DevComponents.DotNetBar.Controls.DesktopAlert.Show(TextLookup.GetText("Ւٶ[лԛպeָӞҲタY϶էhۧ˪׽ػМ՞ӦԖ", 12), Convert.ToChar(61683).ToString, DevComponents.DotNetBar.eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), CType(2, DevComponents.DotNetBar.Controls.eAlertPosition), 3, 1, New Action(Of Long)(AddressOf AppState.OnAlertClick))
+            DevComponents.DotNetBar.Controls.DesktopAlert.Show(TextLookup.GetText("Ւٶ[лԛպeָӞҲタY϶էhۧ˪׽ػМ՞ӦԖ", 12), Convert.ToChar(61683).ToString, DevComponents.DotNetBar.eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), DevComponents.DotNetBar.Controls.eAlertPosition.BottomRight, 3, 1, AddressOf AppState.OnAlertClick)
         End Try
     End Sub
 
@@ -44,7 +44,7 @@ Module ProcessLauncher
         Try
             System.Diagnostics.Process.Start(TextLookup.GetText("", 10))
         Catch
-            DevComponents.DotNetBar.Controls.DesktopAlert.Show(TextLookup.GetText("_޳ԊխԆؼѵԙꂣ޶ڥʳӭӥޡ߈ظҤҼ޾ҳҩſờү■оҪǿҿѤ", 10), Convert.ToChar(61683).ToString, DevComponents.DotNetBar.eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), CType(2, DevComponents.DotNetBar.Controls.eAlertPosition), 3, 1, New Action(Of Long)(AddressOf AppState.OnAlertClick))
+            DevComponents.DotNetBar.Controls.DesktopAlert.Show(TextLookup.GetText("_޳ԊխԆؼѵԙꂣ޶ڥʳӭӥޡ߈ظҤҼ޾ҳҩſờү■оҪǿҿѤ", 10), Convert.ToChar(61683).ToString, DevComponents.DotNetBar.eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), DevComponents.DotNetBar.Controls.eAlertPosition.BottomRight, 3, 1, AddressOf AppState.OnAlertClick)
         End Try
     End Sub
 
@@ -52,7 +52,7 @@ Module ProcessLauncher
         Try
             System.Diagnostics.Process.Start(TextLookup.GetText("", 2))
         Catch
-            DevComponents.DotNetBar.Controls.DesktopAlert.Show(TextLookup.GetText("axռ^ɇ˝ӍՂҚэݮwۅ֋ܤӖ٠", 2), Convert.ToChar(61683).ToString, DevComponents.DotNetBar.eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), CType(2, DevComponents.DotNetBar.Controls.eAlertPosition), 3, 1, New Action(Of Long)(AddressOf AppState.OnAlertClick))
+            DevComponents.DotNetBar.Controls.DesktopAlert.Show(TextLookup.GetText("axռ^ɇ˝ӍՂҚэݮwۅ֋ܤӖ٠", 2), Convert.ToChar(61683).ToString, DevComponents.DotNetBar.eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), DevComponents.DotNetBar.Controls.eAlertPosition.BottomRight, 3, 1, AddressOf AppState.OnAlertClick)
         End Try
     End Sub
 
@@ -60,7 +60,7 @@ Module ProcessLauncher
         Try
             System.Diagnostics.Process.Start(TextLookup.GetText("", 13))
         Catch
-            DevComponents.DotNetBar.Controls.DesktopAlert.Show(TextLookup.GetText("պ@֝yபԒ֧؞׃ӢׯӚ_ݼڭء֙ӧΧӤֺʽ߾", 13), Convert.ToChar(61683).ToString, DevComponents.DotNetBar.eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), CType(2, DevComponents.DotNetBar.Controls.eAlertPosition), 3, 1, New Action(Of Long)(AddressOf AppState.OnAlertClick))
+            DevComponents.DotNetBar.Controls.DesktopAlert.Show(TextLookup.GetText("պ@֝yபԒ֧؞׃ӢׯӚ_ݼڭء֙ӧΧӤֺʽ߾", 13), Convert.ToChar(61683).ToString, DevComponents.DotNetBar.eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), DevComponents.DotNetBar.Controls.eAlertPosition.BottomRight, 3, 1, AddressOf AppState.OnAlertClick)
         End Try
     End Sub
 
