@@ -11,38 +11,38 @@ Partial Public Class ImportProgressForm
         ' This call is required by the Windows Form Designer.
         InitializeComponent()
 
-        AddHandler Me.HelpRequested, AddressOf AeroWizard_HelpRequested
-        AddHandler Me.Load, AddressOf AeroWizard_Load
-        AddHandler Me.FormClosing, AddressOf Wizard_Cancel
+        AddHandler Me.HelpRequested, AddressOf ImportProgressForm_HelpRequested
+        AddHandler Me.Load, AddressOf ImportProgressForm_Load
+        AddHandler Me.FormClosing, AddressOf StopSaving
     End Sub
 
     ''' <summary>
     ''' Saves the rows handed over in AppState.SelectedRows once the window is up; the bar counts the rows added.
     ''' </summary>
-    Private Sub AeroWizard_Load(sender As Object, e As EventArgs)
+    Private Sub ImportProgressForm_Load(sender As Object, e As EventArgs)
         If AppState.SelectedRows IsNot Nothing Then pb_WaitForUpdate.Maximum = AppState.SelectedRows.Count
         SetBarText()
         BeginInvoke(New MethodInvoker(AddressOf SaveNewEMail))
     End Sub
 
-    Private Sub AeroWizard_HelpRequested(sender As Object, e As EventArgs)
-        Wizard_Cancel(sender, e)
+    Private Sub ImportProgressForm_HelpRequested(sender As Object, e As EventArgs)
+        StopSaving(sender, e)
     End Sub
 
     ''' <summary>
     ''' Closing the window stops the saving after the row in hand.
     ''' </summary>
-    Private Sub Wizard_Cancel(sender As Object, e As EventArgs)
+    Private Sub StopSaving(sender As Object, e As EventArgs)
         DoneProcessing = True
     End Sub
 
-    Private Sub UpdateAddressBook()
+    Private Sub AdvanceProgress()
         Increment1Bar()
         SetBarText()
         Application.DoEvents()
     End Sub
 
-    Private Sub CloseAddressBook()
+    Private Sub CloseWindow()
         btn_Cancel_Click()
     End Sub
 
@@ -63,7 +63,7 @@ Partial Public Class ImportProgressForm
                                     Dim added As Integer = cmSave.ExecuteNonQuery
                                     If added > 0 Then
                                         AppState.IsSelectionMode = True
-                                        Call UpdateAddressBook()
+                                        Call AdvanceProgress()
                                     End If
                                     cmSave.Parameters.Clear()
                                 End Using
@@ -80,7 +80,7 @@ Partial Public Class ImportProgressForm
             MessageBoxEx.Show(Me, ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         Finally
             DoneProcessing = True
-            Call CloseAddressBook()
+            Call CloseWindow()
         End Try
     End Sub
 
