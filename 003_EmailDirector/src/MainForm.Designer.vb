@@ -10,7 +10,7 @@ Partial Public Class MainForm
         AddHandler Office2010BlackStyle.Click, AddressOf ApplySilverTheme
         AddHandler Office2010BlueStyle.Click, AddressOf ApplyDefaultTheme
         AddHandler _homeButton.Click, AddressOf OpenAttachment
-        AddHandler _homeSecondButton.Click, AddressOf OpenAppFolder
+        AddHandler _programFolderButton.Click, AddressOf OpenAppFolder
     End Sub
 
     'NOTE: The following procedure is required by the Windows Form Designer
@@ -48,7 +48,7 @@ Partial Public Class MainForm
         Me.txtFilePath = New DevComponents.DotNetBar.Controls.TextBoxX()
         Me.AttachmentSelector = New DevComponents.DotNetBar.Controls.ComboBoxEx()
         Me._homeButton = New DevComponents.DotNetBar.ButtonX()
-        Me._homeSecondButton = New DevComponents.DotNetBar.ButtonX()
+        Me._programFolderButton = New DevComponents.DotNetBar.ButtonX()
         Me.btnSaveAttachments = New DevComponents.DotNetBar.ButtonX()
         Me.PanelEx2 = New DevComponents.DotNetBar.PanelEx()
         Me.TabGroupPanel1.SuspendLayout()
@@ -213,7 +213,7 @@ Partial Public Class MainForm
         Me.PanelEx1.Controls.Add(Me.txtFilePath)
         Me.PanelEx1.Controls.Add(Me.AttachmentSelector)
         Me.PanelEx1.Controls.Add(Me._homeButton)
-        Me.PanelEx1.Controls.Add(Me._homeSecondButton)
+        Me.PanelEx1.Controls.Add(Me._programFolderButton)
         Me.PanelEx1.Controls.Add(Me.btnSaveAttachments)
         Me.PanelEx1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.PanelEx1.Location = New System.Drawing.Point(6, 22)
@@ -246,14 +246,14 @@ Partial Public Class MainForm
         Me._homeButton.TabIndex = 2
         Me._homeButton.Text = "Open"
         '
-        '_homeSecondButton
+        '_programFolderButton
         '
-        Me._homeSecondButton.ColorTable = DevComponents.DotNetBar.eButtonColor.BlueWithBackground
-        Me._homeSecondButton.Location = New System.Drawing.Point(782, 12)
-        Me._homeSecondButton.Name = "_homeSecondButton"
-        Me._homeSecondButton.Size = New System.Drawing.Size(104, 26)
-        Me._homeSecondButton.TabIndex = 3
-        Me._homeSecondButton.Text = "Program Folder"
+        Me._programFolderButton.ColorTable = DevComponents.DotNetBar.eButtonColor.BlueWithBackground
+        Me._programFolderButton.Location = New System.Drawing.Point(782, 12)
+        Me._programFolderButton.Name = "_programFolderButton"
+        Me._programFolderButton.Size = New System.Drawing.Size(104, 26)
+        Me._programFolderButton.TabIndex = 3
+        Me._programFolderButton.Text = "Program Folder"
         '
         'btnSaveAttachments
         '
@@ -314,7 +314,7 @@ Partial Public Class MainForm
     Friend WithEvents PanelEx1 As DevComponents.DotNetBar.PanelEx
     Private _homeRibbonBar As DevComponents.DotNetBar.RibbonBar
     Private _homeButton As DevComponents.DotNetBar.ButtonX
-    Private _homeSecondButton As DevComponents.DotNetBar.ButtonX
+    Private _programFolderButton As DevComponents.DotNetBar.ButtonX
     Private _insertRibbonBar As DevComponents.DotNetBar.RibbonBar
     Private _layoutRibbonBar As DevComponents.DotNetBar.RibbonBar
     Private _viewRibbonBar As DevComponents.DotNetBar.RibbonBar
