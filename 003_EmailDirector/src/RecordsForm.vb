@@ -26,7 +26,7 @@ Partial Public Class RecordsForm
         End Try
 
         Try
-            Dim AttachmentRecord As String
+            Dim attachmentFilePath As String
 
             Using connection As New OleDbConnection(AppState.ReportFooter)
                 connection.Open()
@@ -38,7 +38,7 @@ Partial Public Class RecordsForm
                     Using reader As OleDbDataReader = command.ExecuteReader()
                         reader.Read()
 
-                        AttachmentRecord = reader.Item("AttachmentPath").ToString
+                        attachmentFilePath = reader.Item("AttachmentPath").ToString
 
                         Using command2 As OleDbCommand = New OleDbCommand("DELETE " _
                                                                           & "FROM tblAttachments " _
@@ -50,12 +50,12 @@ Partial Public Class RecordsForm
 
                         End Using
 
-                        If String.IsNullOrWhiteSpace(AttachmentRecord) = False Then
+                        If String.IsNullOrWhiteSpace(attachmentFilePath) = False Then
                             Using command3 As OleDbCommand = New OleDbCommand("DELETE " _
                                                                               & "FROM tblCommunicationAttachments " _
                                                                               & "WHERE AttachmentPath = ?", connection)
 
-                                command3.Parameters.AddWithValue("AttachmentPath", AttachmentRecord)
+                                command3.Parameters.AddWithValue("AttachmentPath", attachmentFilePath)
                                 command3.ExecuteNonQuery()
                                 command3.Parameters.Clear()
 
@@ -81,7 +81,7 @@ Partial Public Class RecordsForm
 
             ' Remove from Data Grid View
             DataGridView1.Rows.Clear()
-            attachmentView()
+            FillAttachmentGrid()
 
         Catch ex As Exception
 
@@ -98,13 +98,13 @@ Partial Public Class RecordsForm
     ''' </summary>
     Private Sub RecordsForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         AttachmentListSelector.Items.AddRange(My.Forms.MainForm.AttachmentSelector.Items.Cast(Of Object).ToArray())
-        attachmentView()
+        FillAttachmentGrid()
     End Sub
 
     ''' <summary>
     ''' Fills the grid with the records of tblAttachments.
     ''' </summary>
-    Private Sub attachmentView()
+    Private Sub FillAttachmentGrid()
         Try
             Using connection As New OleDbConnection(AppState.ReportFooter)
                 connection.Open()
