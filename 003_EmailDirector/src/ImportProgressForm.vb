@@ -53,9 +53,9 @@ Partial Public Class ImportProgressForm
                     cn.Open()
                     Using cm As OleDbCommand = New OleDbCommand("", cn)
                         cm.Parameters.AddWithValue("", AppState.TimeFormat)
-                        Using c As OleDbDataReader = cm.ExecuteReader
-                            c.Read()
-                            Dim newAddressBookID As String = c("").ToString
+                        Using reader As OleDbDataReader = cm.ExecuteReader
+                            reader.Read()
+                            Dim newAddressBookID As String = reader("").ToString
                             If Not String.IsNullOrWhiteSpace(newAddressBookID) Then
                                 Using cmSave As New OleDbCommand("", cn)
                                     cmSave.Parameters.AddWithValue("", newAddressBookID)
@@ -68,7 +68,7 @@ Partial Public Class ImportProgressForm
                                     cmSave.Parameters.Clear()
                                 End Using
                             End If
-                            c.Close()
+                            reader.Close()
                         End Using
                         cm.Parameters.Clear()
                     End Using
