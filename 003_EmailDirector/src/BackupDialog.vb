@@ -121,12 +121,12 @@ Partial Public Class BackupDialog
 
     End Sub
 
-    Private Sub WriteToStream(parent As String, fileortoken As String, ByVal stream As GZipStream)
+    Private Sub WriteToStream(parent As String, fileName As String, ByVal stream As GZipStream)
         Dim bytes As Byte()
         Try
             ' Read before the name is written, so a file that cannot be read leaves no entry behind.
-            bytes = File.ReadAllBytes(Path.Combine(parent, fileortoken))
-            Dim tokens = fileortoken.ToCharArray
+            bytes = File.ReadAllBytes(Path.Combine(parent, fileName))
+            Dim tokens = fileName.ToCharArray
             stream.Write(BitConverter.GetBytes(tokens.Length), 0, Len(0))
             For Each token In tokens
                 stream.Write(BitConverter.GetBytes(token), 0, Len(Char.MinValue))
