@@ -2,7 +2,7 @@ Partial Class ClockTabsForm
     Inherits DevComponents.DotNetBar.Office2007Form
 
     Private WithEvents _radialMenu2 As DevComponents.DotNetBar.RadialMenuItem
-    Private WithEvents _panelSeven As DevComponents.DotNetBar.PanelEx
+    Private WithEvents _stepPanel As DevComponents.DotNetBar.PanelEx
     Private WithEvents _progressSteps As DevComponents.DotNetBar.ProgressSteps
     Private WithEvents _stepItemOne As DevComponents.DotNetBar.StepItem
     Private WithEvents _stepItemTwo As DevComponents.DotNetBar.StepItem
@@ -25,29 +25,29 @@ Partial Class ClockTabsForm
         Me._tabItemSix = New DevComponents.DotNetBar.TabItem()
         Me._tabPanelOne = New DevComponents.DotNetBar.TabControlPanel()
         Me._labelOne = New DevComponents.DotNetBar.LabelX()
-        Me._panelTwo = New DevComponents.DotNetBar.PanelEx()
+        Me._markerOne = New DevComponents.DotNetBar.PanelEx()
         Me._labelTwo = New DevComponents.DotNetBar.LabelX()
-        Me._panelThree = New DevComponents.DotNetBar.PanelEx()
+        Me._markerTwo = New DevComponents.DotNetBar.PanelEx()
         Me._labelThree = New DevComponents.DotNetBar.LabelX()
-        Me._panelFour = New DevComponents.DotNetBar.PanelEx()
+        Me._markerThree = New DevComponents.DotNetBar.PanelEx()
         Me._labelFour = New DevComponents.DotNetBar.LabelX()
         Me._tabItemOne = New DevComponents.DotNetBar.TabItem()
         Me._tabPanelEight = New DevComponents.DotNetBar.TabControlPanel()
-        Me._labelFive = New DevComponents.DotNetBar.LabelX()
-        Me._labelSix = New DevComponents.DotNetBar.LabelX()
-        Me._textBoxTwo = New System.Windows.Forms.TextBox()
+        Me._infoLabelOne = New DevComponents.DotNetBar.LabelX()
+        Me._infoLabelTwo = New DevComponents.DotNetBar.LabelX()
+        Me._infoTextBox = New System.Windows.Forms.TextBox()
         Me._tabItemEight = New DevComponents.DotNetBar.TabItem()
-        Me._panelSeven = New DevComponents.DotNetBar.PanelEx()
+        Me._stepPanel = New DevComponents.DotNetBar.PanelEx()
         Me._progressSteps = New DevComponents.DotNetBar.ProgressSteps()
         Me._radialMenu = New DevComponents.DotNetBar.RadialMenu()
-        Me._radialMenuItemOne = New DevComponents.DotNetBar.RadialMenuItem()
-        Me._radialMenuItemTwo = New DevComponents.DotNetBar.RadialMenuItem()
-        Me._radialMenuItemThree = New DevComponents.DotNetBar.RadialMenuItem()
+        Me._copyItem = New DevComponents.DotNetBar.RadialMenuItem()
+        Me._saveItem = New DevComponents.DotNetBar.RadialMenuItem()
+        Me._printItem = New DevComponents.DotNetBar.RadialMenuItem()
         Me._mainTabControl.SuspendLayout()
         Me._tabPanelSix.SuspendLayout()
         Me._tabPanelOne.SuspendLayout()
         Me._tabPanelEight.SuspendLayout()
-        Me._panelSeven.SuspendLayout()
+        Me._stepPanel.SuspendLayout()
         Me.SuspendLayout()
         '
         '_mainTabControl
@@ -89,11 +89,11 @@ Partial Class ClockTabsForm
         '_tabPanelOne
         '
         Me._tabPanelOne.Controls.Add(Me._labelOne)
-        Me._tabPanelOne.Controls.Add(Me._panelTwo)
+        Me._tabPanelOne.Controls.Add(Me._markerOne)
         Me._tabPanelOne.Controls.Add(Me._labelTwo)
-        Me._tabPanelOne.Controls.Add(Me._panelThree)
+        Me._tabPanelOne.Controls.Add(Me._markerTwo)
         Me._tabPanelOne.Controls.Add(Me._labelThree)
-        Me._tabPanelOne.Controls.Add(Me._panelFour)
+        Me._tabPanelOne.Controls.Add(Me._markerThree)
         Me._tabPanelOne.Controls.Add(Me._labelFour)
         Me._tabPanelOne.Name = "_tabPanelOne"
         Me._tabPanelOne.TabItem = Me._tabItemOne
@@ -104,12 +104,12 @@ Partial Class ClockTabsForm
         Me._labelOne.Name = "_labelOne"
         Me._labelOne.Size = New System.Drawing.Size(480, 23)
         '
-        '_panelTwo
+        '_markerOne
         '
-        Me._panelTwo.Location = New System.Drawing.Point(16, 20)
-        Me._panelTwo.Name = "_panelTwo"
-        Me._panelTwo.Size = New System.Drawing.Size(16, 16)
-        Me._panelTwo.Visible = False
+        Me._markerOne.Location = New System.Drawing.Point(16, 20)
+        Me._markerOne.Name = "_markerOne"
+        Me._markerOne.Size = New System.Drawing.Size(16, 16)
+        Me._markerOne.Visible = False
         '
         '_labelTwo
         '
@@ -117,12 +117,12 @@ Partial Class ClockTabsForm
         Me._labelTwo.Name = "_labelTwo"
         Me._labelTwo.Size = New System.Drawing.Size(480, 23)
         '
-        '_panelThree
+        '_markerTwo
         '
-        Me._panelThree.Location = New System.Drawing.Point(16, 52)
-        Me._panelThree.Name = "_panelThree"
-        Me._panelThree.Size = New System.Drawing.Size(16, 16)
-        Me._panelThree.Visible = False
+        Me._markerTwo.Location = New System.Drawing.Point(16, 52)
+        Me._markerTwo.Name = "_markerTwo"
+        Me._markerTwo.Size = New System.Drawing.Size(16, 16)
+        Me._markerTwo.Visible = False
         '
         '_labelThree
         '
@@ -130,12 +130,12 @@ Partial Class ClockTabsForm
         Me._labelThree.Name = "_labelThree"
         Me._labelThree.Size = New System.Drawing.Size(480, 23)
         '
-        '_panelFour
+        '_markerThree
         '
-        Me._panelFour.Location = New System.Drawing.Point(16, 84)
-        Me._panelFour.Name = "_panelFour"
-        Me._panelFour.Size = New System.Drawing.Size(16, 16)
-        Me._panelFour.Visible = False
+        Me._markerThree.Location = New System.Drawing.Point(16, 84)
+        Me._markerThree.Name = "_markerThree"
+        Me._markerThree.Size = New System.Drawing.Size(16, 16)
+        Me._markerThree.Visible = False
         '
         '_labelFour
         '
@@ -151,32 +151,32 @@ Partial Class ClockTabsForm
         '
         '_tabPanelEight
         '
-        Me._tabPanelEight.Controls.Add(Me._labelFive)
-        Me._tabPanelEight.Controls.Add(Me._labelSix)
-        Me._tabPanelEight.Controls.Add(Me._textBoxTwo)
+        Me._tabPanelEight.Controls.Add(Me._infoLabelOne)
+        Me._tabPanelEight.Controls.Add(Me._infoLabelTwo)
+        Me._tabPanelEight.Controls.Add(Me._infoTextBox)
         Me._tabPanelEight.Name = "_tabPanelEight"
         Me._tabPanelEight.TabItem = Me._tabItemEight
         '
-        '_labelFive
+        '_infoLabelOne
         '
-        Me._labelFive.Location = New System.Drawing.Point(16, 16)
-        Me._labelFive.Name = "_labelFive"
-        Me._labelFive.Size = New System.Drawing.Size(504, 23)
+        Me._infoLabelOne.Location = New System.Drawing.Point(16, 16)
+        Me._infoLabelOne.Name = "_infoLabelOne"
+        Me._infoLabelOne.Size = New System.Drawing.Size(504, 23)
         '
-        '_labelSix
+        '_infoLabelTwo
         '
-        Me._labelSix.Location = New System.Drawing.Point(16, 48)
-        Me._labelSix.Name = "_labelSix"
-        Me._labelSix.Size = New System.Drawing.Size(504, 23)
+        Me._infoLabelTwo.Location = New System.Drawing.Point(16, 48)
+        Me._infoLabelTwo.Name = "_infoLabelTwo"
+        Me._infoLabelTwo.Size = New System.Drawing.Size(504, 23)
         '
-        '_textBoxTwo
+        '_infoTextBox
         '
-        Me._textBoxTwo.Location = New System.Drawing.Point(16, 80)
-        Me._textBoxTwo.Multiline = True
-        Me._textBoxTwo.Name = "_textBoxTwo"
-        Me._textBoxTwo.ReadOnly = True
-        Me._textBoxTwo.Size = New System.Drawing.Size(504, 180)
-        Me._textBoxTwo.TabIndex = 0
+        Me._infoTextBox.Location = New System.Drawing.Point(16, 80)
+        Me._infoTextBox.Multiline = True
+        Me._infoTextBox.Name = "_infoTextBox"
+        Me._infoTextBox.ReadOnly = True
+        Me._infoTextBox.Size = New System.Drawing.Size(504, 180)
+        Me._infoTextBox.TabIndex = 0
         '
         '_tabItemEight
         '
@@ -184,15 +184,15 @@ Partial Class ClockTabsForm
         Me._tabItemEight.Name = "_tabItemEight"
         Me._tabItemEight.Text = "Info"
         '
-        '_panelSeven
+        '_stepPanel
         '
-        Me._panelSeven.Controls.Add(Me._progressSteps)
-        Me._panelSeven.Controls.Add(Me._radialMenu)
-        Me._panelSeven.Dock = System.Windows.Forms.DockStyle.Bottom
-        Me._panelSeven.Location = New System.Drawing.Point(0, 330)
-        Me._panelSeven.Name = "_panelSeven"
-        Me._panelSeven.Size = New System.Drawing.Size(560, 34)
-        Me._panelSeven.TabIndex = 1
+        Me._stepPanel.Controls.Add(Me._progressSteps)
+        Me._stepPanel.Controls.Add(Me._radialMenu)
+        Me._stepPanel.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me._stepPanel.Location = New System.Drawing.Point(0, 330)
+        Me._stepPanel.Name = "_stepPanel"
+        Me._stepPanel.Size = New System.Drawing.Size(560, 34)
+        Me._stepPanel.TabIndex = 1
         '
         '_progressSteps
         '
@@ -203,32 +203,32 @@ Partial Class ClockTabsForm
         '_radialMenu
         '
         Me._radialMenu.BackColor = System.Drawing.Color.Transparent
-        Me._radialMenu.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me._radialMenuItemOne, Me._radialMenuItemTwo, Me._radialMenuItemThree})
+        Me._radialMenu.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me._copyItem, Me._saveItem, Me._printItem})
         Me._radialMenu.Location = New System.Drawing.Point(524, 3)
         Me._radialMenu.MenuType = DevComponents.DotNetBar.eRadialMenuType.Circular
         Me._radialMenu.Name = "_radialMenu"
         Me._radialMenu.Size = New System.Drawing.Size(28, 28)
         '
-        '_radialMenuItemOne
+        '_copyItem
         '
-        Me._radialMenuItemOne.Name = "_radialMenuItemOne"
-        Me._radialMenuItemOne.Text = "Copy"
+        Me._copyItem.Name = "_copyItem"
+        Me._copyItem.Text = "Copy"
         '
-        '_radialMenuItemTwo
+        '_saveItem
         '
-        Me._radialMenuItemTwo.Name = "_radialMenuItemTwo"
-        Me._radialMenuItemTwo.Text = "Save"
+        Me._saveItem.Name = "_saveItem"
+        Me._saveItem.Text = "Save"
         '
-        '_radialMenuItemThree
+        '_printItem
         '
-        Me._radialMenuItemThree.Name = "_radialMenuItemThree"
-        Me._radialMenuItemThree.Text = "Print"
+        Me._printItem.Name = "_printItem"
+        Me._printItem.Text = "Print"
         '
         'ClockTabsForm
         '
         Me.ClientSize = New System.Drawing.Size(560, 364)
         Me.Controls.Add(Me._mainTabControl)
-        Me.Controls.Add(Me._panelSeven)
+        Me.Controls.Add(Me._stepPanel)
         Me.EnableGlass = False
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.MaximizeBox = False
@@ -242,7 +242,7 @@ Partial Class ClockTabsForm
         Me._tabPanelOne.ResumeLayout(False)
         Me._tabPanelEight.ResumeLayout(False)
         Me._tabPanelEight.PerformLayout()
-        Me._panelSeven.ResumeLayout(False)
+        Me._stepPanel.ResumeLayout(False)
         Me.ResumeLayout(False)
 
     End Sub

@@ -29,21 +29,21 @@ Partial Public Class ClockTabsForm
     Private _tabPanelSeven As TabControlPanel
     Private _tabItemSeven As TabItem
     Private _panelOne As PanelEx
-    Private _labelFive As LabelX
+    Private _infoLabelOne As LabelX
     Private _tabPanelEight As TabControlPanel
     Private _tabItemEight As TabItem
-    Private _labelSix As LabelX
+    Private _infoLabelTwo As LabelX
     Private _buttonOne As ButtonX
-    Private _textBoxTwo As TextBox
-    Private _panelTwo As PanelEx
-    Private _panelThree As PanelEx
-    Private _panelFour As PanelEx
+    Private _infoTextBox As TextBox
+    Private _markerOne As PanelEx
+    Private _markerTwo As PanelEx
+    Private _markerThree As PanelEx
     Private _panelFive As PanelEx
     Private _panelSix As PanelEx
     Private _radialMenu As DevComponents.DotNetBar.RadialMenu
-    Private _radialMenuItemOne As DevComponents.DotNetBar.RadialMenuItem
-    Private _radialMenuItemTwo As DevComponents.DotNetBar.RadialMenuItem
-    Private _radialMenuItemThree As DevComponents.DotNetBar.RadialMenuItem
+    Private _copyItem As DevComponents.DotNetBar.RadialMenuItem
+    Private _saveItem As DevComponents.DotNetBar.RadialMenuItem
+    Private _printItem As DevComponents.DotNetBar.RadialMenuItem
 
     Private _workerThread As System.Threading.Thread
     Private _isReady As Boolean = True
@@ -66,9 +66,9 @@ Partial Public Class ClockTabsForm
     ''' </summary>
     Private Sub BuildWindow()
         InitializeComponent()
-        AddHandler _radialMenuItemOne.Click, AddressOf CopyText
-        AddHandler _radialMenuItemTwo.Click, AddressOf SaveText
-        AddHandler _radialMenuItemThree.Click, AddressOf PrintText
+        AddHandler _copyItem.Click, AddressOf CopyText
+        AddHandler _saveItem.Click, AddressOf SaveText
+        AddHandler _printItem.Click, AddressOf PrintText
     End Sub
 
     Private Sub SetReportDocument(ByVal document As System.Drawing.Printing.PrintDocument)
@@ -99,7 +99,7 @@ Partial Public Class ClockTabsForm
     End Function
 
     Private Function GetStepPanel() As PanelEx
-        Return _panelSeven
+        Return _stepPanel
     End Function
 
     Private Function GetLabelOne() As LabelX
@@ -119,27 +119,27 @@ Partial Public Class ClockTabsForm
     End Function
 
     Private Function GetMarkerOne() As PanelEx
-        Return _panelTwo
+        Return _markerOne
     End Function
 
     Private Function GetMarkerTwo() As PanelEx
-        Return _panelThree
+        Return _markerTwo
     End Function
 
     Private Function GetMarkerThree() As PanelEx
-        Return _panelFour
+        Return _markerThree
     End Function
 
     Private Function GetInfoLabelOne() As LabelX
-        Return _labelFive
+        Return _infoLabelOne
     End Function
 
     Private Function GetInfoLabelTwo() As LabelX
-        Return _labelSix
+        Return _infoLabelTwo
     End Function
 
     Private Function GetInfoLabelThree() As TextBox
-        Return _textBoxTwo
+        Return _infoTextBox
     End Function
 
     'Form overrides dispose to clean up the component list.
