@@ -1,13 +1,7 @@
 ''' <summary>
-''' The program's own context: its application and its main window.
+''' The program's own context: its main window.
 ''' </summary>
 Friend Module AppContext
-
-    Friend ReadOnly Property Application As My.MyApplication
-        Get
-            Return My.Application
-        End Get
-    End Property
 
     ''' <summary>
     ''' The main window, My.Forms.MainForm.

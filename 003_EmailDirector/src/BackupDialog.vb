@@ -73,7 +73,7 @@ Partial Public Class BackupDialog
                     If crumbDestination.IsFolderSelected Then
                         Dim backupFile As String = Path.Combine(crumbDestination.SelectedPath, "Scheduler.bk")
                         If File.Exists(backupFile) Then
-                            MessageBoxEx.Show(Me, "", AppContext.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                            MessageBoxEx.Show(Me, "", My.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                         ElseIf AppState.CanWriteToFolder(crumbDestination.SelectedPath) Then
                             Using destinfostream = New FileStream(backupFile, FileMode.Create, FileAccess.Write, FileShare.None)
                                 Using dest = New GZipStream(destinfostream, CompressionMode.Compress)
@@ -81,13 +81,13 @@ Partial Public Class BackupDialog
                                     WriteToStream(backing, "\", dest)
                                 End Using
                             End Using
-                            MessageBoxEx.Show(Me, "BackUp Successful! ", AppContext.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                            MessageBoxEx.Show(Me, "BackUp Successful! ", My.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                             Try
                                 Close()
                             Catch
                             End Try
                         Else
-                            MessageBoxEx.Show(Me, "", AppContext.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                            MessageBoxEx.Show(Me, "", My.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                         End If
                     Else
                         ToastNotification.Show(pnlDestination, "Select Destination", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
@@ -97,7 +97,7 @@ Partial Public Class BackupDialog
                 Case ""
                     Dim restoreFile As String = Path.Combine(crumbDestination.SelectedPath, "")
                     If Not File.Exists(restoreFile) Then
-                        MessageBoxEx.Show(Me, "No Schedule Found!", AppContext.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                        MessageBoxEx.Show(Me, "No Schedule Found!", My.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     ElseIf IsValidBackup(restoreFile) Then
                         Using sourceinfostream = New FileStream(restoreFile, FileMode.Open, FileAccess.Read, FileShare.None)
                             Using source = New GZipStream(sourceinfostream, CompressionMode.Decompress, True)
@@ -105,18 +105,18 @@ Partial Public Class BackupDialog
                                 Loop
                             End Using
                         End Using
-                        MessageBoxEx.Show(Me, "", AppContext.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                        MessageBoxEx.Show(Me, "", My.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                         Try
                             End
                         Catch
                         End Try
                     Else
-                        MessageBoxEx.Show(Me, "", AppContext.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                        MessageBoxEx.Show(Me, "", My.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     End If
             End Select
 
         Catch ex As Exception
-            MessageBoxEx.Show(Me, ex.Message, AppContext.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            MessageBoxEx.Show(Me, ex.Message, My.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
 
     End Sub
@@ -134,7 +134,7 @@ Partial Public Class BackupDialog
             stream.Write(BitConverter.GetBytes(bytes.Length), 0, Len(0))
             stream.Write(bytes, 0, bytes.Length)
         Catch ex As Exception
-            MessageBoxEx.Show(Me, ex.Message, AppContext.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            MessageBoxEx.Show(Me, ex.Message, My.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
     End Sub
 
@@ -187,7 +187,7 @@ Partial Public Class BackupDialog
             End If
 
         Catch ex As Exception
-            MessageBoxEx.Show(Me, ex.Message, AppContext.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            MessageBoxEx.Show(Me, ex.Message, My.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
 
         Return result

@@ -9,7 +9,7 @@ Friend Module TempFileWriter
 
     Friend Sub WriteFile(ByVal filePath As String, ByVal replaceIfExists As Boolean)
         If File.Exists(filePath) AndAlso Not replaceIfExists Then Return
-        Dim window As MainForm = AppContext.MainWindow
+        Dim window As MainForm = My.Forms.MainForm
         Using message As New MailMessage
             message.LoadMessage(window.txtFilePath.Text)
             For Each attachment As Attachment In message.Attachments

@@ -140,7 +140,7 @@ Friend Module AppState
     Friend BackupFolder As String
     Friend TemplateFolder As String
     Friend IsDirty As Boolean
-    Friend AppDataFolder As String = Path.Combine(AppContext.Application.Info.DirectoryPath, "")
+    Friend AppDataFolder As String = Path.Combine(My.Application.Info.DirectoryPath, "")
     Friend CurrentFolder As String
     Friend MessageBuilder As StringBuilder
 #End Region
