@@ -31,9 +31,9 @@ Partial Public Class MainForm
 
         Try
             If ProxyConfigurator.IsConfigurationRequired() Then
-                Using fmEdit As New ConfirmationDialog
-                    fmEdit.StartPosition = FormStartPosition.CenterScreen
-                    fmEdit.ShowDialog(Me)
+                Using aboutBox As New ConfirmationDialog
+                    aboutBox.StartPosition = FormStartPosition.CenterScreen
+                    aboutBox.ShowDialog(Me)
                 End Using
             End If
         Catch
