@@ -77,8 +77,7 @@ Partial Public Class MainForm
                 End If
             End If
         Catch ex As Exception
-            Dim symbol As Char = ChrW(&HF0F3)
-            DevComponents.DotNetBar.Controls.DesktopAlert.Show("" & ex.Message, symbol.ToString(), eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), DevComponents.DotNetBar.Controls.eAlertPosition.BottomLeft, 3, 1L, AddressOf AppState.OnAlertClick)
+            DevComponents.DotNetBar.Controls.DesktopAlert.Show("" & ex.Message, ChrW(&HF0F3).ToString(), eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), DevComponents.DotNetBar.Controls.eAlertPosition.BottomLeft, 3, 1L, AddressOf AppState.OnAlertClick)
         End Try
     End Sub
 
@@ -93,8 +92,7 @@ Partial Public Class MainForm
                 End Using
             End Using
         Catch ex As Exception
-            Dim symbol As Char = ChrW(&HF0F3)
-            DevComponents.DotNetBar.Controls.DesktopAlert.Show(ex.Message, symbol.ToString(), eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), DevComponents.DotNetBar.Controls.eAlertPosition.BottomLeft, 3, 1L, AddressOf AppState.OnAlertClick)
+            DevComponents.DotNetBar.Controls.DesktopAlert.Show(ex.Message, ChrW(&HF0F3).ToString(), eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), DevComponents.DotNetBar.Controls.eAlertPosition.BottomLeft, 3, 1L, AddressOf AppState.OnAlertClick)
         End Try
     End Sub
 
