@@ -60,10 +60,10 @@ Partial Public Class BackupDialog
         Catch
         End Try
 
-        Dim backing As String = String.Empty
+        Dim dataFolder As String = String.Empty
 
         Try
-            backing = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + ".data"
+            dataFolder = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + ".data"
         Catch
         End Try
 
@@ -77,8 +77,8 @@ Partial Public Class BackupDialog
                         ElseIf AppState.CanWriteToFolder(crumbDestination.SelectedPath) Then
                             Using destinfostream = New FileStream(backupFile, FileMode.Create, FileAccess.Write, FileShare.None)
                                 Using dest = New GZipStream(destinfostream, CompressionMode.Compress)
-                                    WriteToStream(backing, "Scheduler-Report.Log", dest)
-                                    WriteToStream(backing, "\", dest)
+                                    WriteToStream(dataFolder, "Scheduler-Report.Log", dest)
+                                    WriteToStream(dataFolder, "\", dest)
                                 End Using
                             End Using
                             MessageBoxEx.Show(Me, "BackUp Successful! ", My.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -101,7 +101,7 @@ Partial Public Class BackupDialog
                     ElseIf IsValidBackup(restoreFile) Then
                         Using sourceinfostream = New FileStream(restoreFile, FileMode.Open, FileAccess.Read, FileShare.None)
                             Using source = New GZipStream(sourceinfostream, CompressionMode.Decompress, True)
-                                Do While ReadFromStream(backing, source)
+                                Do While ReadFromStream(dataFolder, source)
                                 Loop
                             End Using
                         End Using
