@@ -60,10 +60,10 @@ Partial Public Class BackupDialog
         Catch
         End Try
 
-        Dim backing As String = String.Empty
+        Dim dataFolder As String = String.Empty
 
         Try
-            backing = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + ".data"
+            dataFolder = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) + ".data"
         Catch
         End Try
 
@@ -73,21 +73,21 @@ Partial Public Class BackupDialog
                     If crumbDestination.IsFolderSelected Then
                         Dim backupFile As String = Path.Combine(crumbDestination.SelectedPath, "Scheduler.bk")
                         If File.Exists(backupFile) Then
-                            MessageBoxEx.Show(Me, "", AppContext.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                            MessageBoxEx.Show(Me, "", My.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                         ElseIf AppState.CanWriteToFolder(crumbDestination.SelectedPath) Then
                             Using destinfostream = New FileStream(backupFile, FileMode.Create, FileAccess.Write, FileShare.None)
                                 Using dest = New GZipStream(destinfostream, CompressionMode.Compress)
-                                    WriteToStream(backing, "Scheduler-Report.Log", dest)
-                                    WriteToStream(backing, "\", dest)
+                                    WriteToStream(dataFolder, "Scheduler-Report.Log", dest)
+                                    WriteToStream(dataFolder, "\", dest)
                                 End Using
                             End Using
-                            MessageBoxEx.Show(Me, "BackUp Successful! ", AppContext.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                            MessageBoxEx.Show(Me, "BackUp Successful! ", My.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                             Try
                                 Close()
                             Catch
                             End Try
                         Else
-                            MessageBoxEx.Show(Me, "", AppContext.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                            MessageBoxEx.Show(Me, "", My.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                         End If
                     Else
                         ToastNotification.Show(pnlDestination, "Select Destination", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
@@ -97,36 +97,36 @@ Partial Public Class BackupDialog
                 Case ""
                     Dim restoreFile As String = Path.Combine(crumbDestination.SelectedPath, "")
                     If Not File.Exists(restoreFile) Then
-                        MessageBoxEx.Show(Me, "No Schedule Found!", AppContext.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                        MessageBoxEx.Show(Me, "No Schedule Found!", My.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     ElseIf IsValidBackup(restoreFile) Then
                         Using sourceinfostream = New FileStream(restoreFile, FileMode.Open, FileAccess.Read, FileShare.None)
                             Using source = New GZipStream(sourceinfostream, CompressionMode.Decompress, True)
-                                Do While ReadFromStream(backing, source)
+                                Do While ReadFromStream(dataFolder, source)
                                 Loop
                             End Using
                         End Using
-                        MessageBoxEx.Show(Me, "", AppContext.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                        MessageBoxEx.Show(Me, "", My.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                         Try
                             End
                         Catch
                         End Try
                     Else
-                        MessageBoxEx.Show(Me, "", AppContext.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                        MessageBoxEx.Show(Me, "", My.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     End If
             End Select
 
         Catch ex As Exception
-            MessageBoxEx.Show(Me, ex.Message, AppContext.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            MessageBoxEx.Show(Me, ex.Message, My.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
 
     End Sub
 
-    Private Sub WriteToStream(parent As String, fileortoken As String, ByVal stream As GZipStream)
+    Private Sub WriteToStream(parent As String, fileName As String, ByVal stream As GZipStream)
         Dim bytes As Byte()
         Try
             ' Read before the name is written, so a file that cannot be read leaves no entry behind.
-            bytes = File.ReadAllBytes(Path.Combine(parent, fileortoken))
-            Dim tokens = fileortoken.ToCharArray
+            bytes = File.ReadAllBytes(Path.Combine(parent, fileName))
+            Dim tokens = fileName.ToCharArray
             stream.Write(BitConverter.GetBytes(tokens.Length), 0, Len(0))
             For Each token In tokens
                 stream.Write(BitConverter.GetBytes(token), 0, Len(Char.MinValue))
@@ -134,7 +134,7 @@ Partial Public Class BackupDialog
             stream.Write(BitConverter.GetBytes(bytes.Length), 0, Len(0))
             stream.Write(bytes, 0, bytes.Length)
         Catch ex As Exception
-            MessageBoxEx.Show(Me, ex.Message, AppContext.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            MessageBoxEx.Show(Me, ex.Message, My.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
     End Sub
 
@@ -187,7 +187,7 @@ Partial Public Class BackupDialog
             End If
 
         Catch ex As Exception
-            MessageBoxEx.Show(Me, ex.Message, AppContext.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            MessageBoxEx.Show(Me, ex.Message, My.Application.Info.AssemblyName, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
 
         Return result
