@@ -344,8 +344,8 @@ Partial Class ComboItemsForm
         Me.Item_Others = New DevComponents.Editors.ComboItem()
         Me.LabelX2 = New DevComponents.DotNetBar.LabelX()
         Me.LabelX5 = New DevComponents.DotNetBar.LabelX()
-        Me.btnOK = New DevComponents.DotNetBar.ButtonX()
         Me.btnCancel = New DevComponents.DotNetBar.ButtonX()
+        Me.btnOK = New DevComponents.DotNetBar.ButtonX()
         Me.GroupPanel1.SuspendLayout()
         Me.pnlGradientBackground.SuspendLayout()
         Me.SuspendLayout()
@@ -2411,41 +2411,41 @@ Partial Class ComboItemsForm
         Me.LabelX5.TabIndex = 1
         Me.LabelX5.Text = "Name:"
         '
-        'btnOK
-        '
-        Me.btnOK.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
-        Me.btnOK.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
-        Me.btnOK.DialogResult = System.Windows.Forms.DialogResult.Cancel
-        Me.btnOK.FocusCuesEnabled = False
-        Me.btnOK.Location = New System.Drawing.Point(255, 768)
-        Me.btnOK.Name = "btnOK"
-        Me.btnOK.Shape = New DevComponents.DotNetBar.RoundRectangleShapeDescriptor()
-        Me.btnOK.Size = New System.Drawing.Size(135, 38)
-        Me.btnOK.TabIndex = 40
-        Me.btnOK.Text = "Cancel"
-        '
         'btnCancel
         '
         Me.btnCancel.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
         Me.btnCancel.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
+        Me.btnCancel.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.btnCancel.FocusCuesEnabled = False
-        Me.btnCancel.Location = New System.Drawing.Point(111, 768)
+        Me.btnCancel.Location = New System.Drawing.Point(255, 768)
         Me.btnCancel.Name = "btnCancel"
         Me.btnCancel.Shape = New DevComponents.DotNetBar.RoundRectangleShapeDescriptor()
         Me.btnCancel.Size = New System.Drawing.Size(135, 38)
-        Me.btnCancel.TabIndex = 39
-        Me.btnCancel.Text = "OK"
+        Me.btnCancel.TabIndex = 40
+        Me.btnCancel.Text = "Cancel"
+        '
+        'btnOK
+        '
+        Me.btnOK.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
+        Me.btnOK.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
+        Me.btnOK.FocusCuesEnabled = False
+        Me.btnOK.Location = New System.Drawing.Point(111, 768)
+        Me.btnOK.Name = "btnOK"
+        Me.btnOK.Shape = New DevComponents.DotNetBar.RoundRectangleShapeDescriptor()
+        Me.btnOK.Size = New System.Drawing.Size(135, 38)
+        Me.btnOK.TabIndex = 39
+        Me.btnOK.Text = "OK"
         '
         'frmAddressEmail
         '
-        Me.AcceptButton = Me.btnCancel
+        Me.AcceptButton = Me.btnOK
         Me.AutoScaleDimensions = New System.Drawing.SizeF(9.0!, 20.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.CancelButton = Me.btnOK
+        Me.CancelButton = Me.btnCancel
         Me.ClientSize = New System.Drawing.Size(501, 815)
         Me.Controls.Add(Me.GroupPanel1)
-        Me.Controls.Add(Me.btnOK)
         Me.Controls.Add(Me.btnCancel)
+        Me.Controls.Add(Me.btnOK)
         Me.DoubleBuffered = True
         Me.EnableGlass = False
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
@@ -2793,6 +2793,6 @@ Partial Class ComboItemsForm
     Friend WithEvents Item_Others As DevComponents.Editors.ComboItem
     Friend WithEvents LabelX2 As DevComponents.DotNetBar.LabelX
     Friend WithEvents LabelX5 As DevComponents.DotNetBar.LabelX
-    Friend WithEvents btnOK As DevComponents.DotNetBar.ButtonX
     Friend WithEvents btnCancel As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnOK As DevComponents.DotNetBar.ButtonX
 End Class

@@ -7,7 +7,7 @@ Partial Public Class ComboItemsForm
 
     Private WithEvents InputTextBox As TextBoxX
 
-    Private Sub SaveButtonClick(ByVal sender As Object, ByVal e As EventArgs) Handles btnCancel.Click
+    Private Sub SaveButtonClick(ByVal sender As Object, ByVal e As EventArgs) Handles btnOK.Click
         Try
 
             InputTextBox.Text = InputTextBox.Text.Trim
