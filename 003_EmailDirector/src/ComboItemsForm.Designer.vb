@@ -334,11 +334,11 @@ Partial Class ComboItemsForm
         Me.Item610 = New DevComponents.Editors.ComboItem()
         Me.Item611 = New DevComponents.Editors.ComboItem()
         Me.LabelX26 = New DevComponents.DotNetBar.LabelX()
-        Me.drpContacts_POP3Let0 = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.txtDepartment = New DevComponents.DotNetBar.Controls.TextBoxX()
         Me.LabelX25 = New DevComponents.DotNetBar.LabelX()
-        Me.txtPOP3Address = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.txtJobTitle = New DevComponents.DotNetBar.Controls.TextBoxX()
         Me.LabelX1 = New DevComponents.DotNetBar.LabelX()
-        Me.txtSMTPAddress = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me.drpType = New DevComponents.DotNetBar.Controls.ComboBoxEx()
         Me.Item_POP3 = New DevComponents.Editors.ComboItem()
         Me.Item_SMTP = New DevComponents.Editors.ComboItem()
         Me.Item_Others = New DevComponents.Editors.ComboItem()
@@ -382,11 +382,11 @@ Partial Class ComboItemsForm
         Me.GroupPanel1.Controls.Add(Me.LabelX27)
         Me.GroupPanel1.Controls.Add(Me.drpItem2_1)
         Me.GroupPanel1.Controls.Add(Me.LabelX26)
-        Me.GroupPanel1.Controls.Add(Me.drpContacts_POP3Let0)
+        Me.GroupPanel1.Controls.Add(Me.txtDepartment)
         Me.GroupPanel1.Controls.Add(Me.LabelX25)
-        Me.GroupPanel1.Controls.Add(Me.txtPOP3Address)
+        Me.GroupPanel1.Controls.Add(Me.txtJobTitle)
         Me.GroupPanel1.Controls.Add(Me.LabelX1)
-        Me.GroupPanel1.Controls.Add(Me.txtSMTPAddress)
+        Me.GroupPanel1.Controls.Add(Me.drpType)
         Me.GroupPanel1.Controls.Add(Me.LabelX2)
         Me.GroupPanel1.Controls.Add(Me.LabelX5)
         Me.GroupPanel1.DisabledBackColor = System.Drawing.Color.Empty
@@ -2305,18 +2305,18 @@ Partial Class ComboItemsForm
         Me.LabelX26.TabIndex = 11
         Me.LabelX26.Text = "Y_LN3"
         '
-        'drpContacts_POP3Let0
+        'txtDepartment
         '
         '
         '
         '
-        Me.drpContacts_POP3Let0.Border.Class = ""
-        Me.drpContacts_POP3Let0.Border.CornerType = DevComponents.DotNetBar.eCornerType.Square
-        Me.drpContacts_POP3Let0.Location = New System.Drawing.Point(107, 135)
-        Me.drpContacts_POP3Let0.MaxLength = 64
-        Me.drpContacts_POP3Let0.Name = "drpContacts_POP3Let0"
-        Me.drpContacts_POP3Let0.Size = New System.Drawing.Size(351, 26)
-        Me.drpContacts_POP3Let0.TabIndex = 10
+        Me.txtDepartment.Border.Class = ""
+        Me.txtDepartment.Border.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.txtDepartment.Location = New System.Drawing.Point(107, 135)
+        Me.txtDepartment.MaxLength = 64
+        Me.txtDepartment.Name = "txtDepartment"
+        Me.txtDepartment.Size = New System.Drawing.Size(351, 26)
+        Me.txtDepartment.TabIndex = 10
         '
         'LabelX25
         '
@@ -2332,18 +2332,18 @@ Partial Class ComboItemsForm
         Me.LabelX25.TabIndex = 9
         Me.LabelX25.Text = "Department:"
         '
-        'txtPOP3Address
+        'txtJobTitle
         '
         '
         '
         '
-        Me.txtPOP3Address.Border.Class = ""
-        Me.txtPOP3Address.Border.CornerType = DevComponents.DotNetBar.eCornerType.Square
-        Me.txtPOP3Address.Location = New System.Drawing.Point(107, 95)
-        Me.txtPOP3Address.MaxLength = 64
-        Me.txtPOP3Address.Name = "txtPOP3Address"
-        Me.txtPOP3Address.Size = New System.Drawing.Size(351, 26)
-        Me.txtPOP3Address.TabIndex = 8
+        Me.txtJobTitle.Border.Class = ""
+        Me.txtJobTitle.Border.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.txtJobTitle.Location = New System.Drawing.Point(107, 95)
+        Me.txtJobTitle.MaxLength = 64
+        Me.txtJobTitle.Name = "txtJobTitle"
+        Me.txtJobTitle.Size = New System.Drawing.Size(351, 26)
+        Me.txtJobTitle.TabIndex = 8
         '
         'LabelX1
         '
@@ -2359,17 +2359,17 @@ Partial Class ComboItemsForm
         Me.LabelX1.TabIndex = 7
         Me.LabelX1.Text = "Job title:"
         '
-        'txtSMTPAddress
+        'drpType
         '
-        Me.txtSMTPAddress.DisplayMember = "Text"
-        Me.txtSMTPAddress.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed
-        Me.txtSMTPAddress.FocusCuesEnabled = False
-        Me.txtSMTPAddress.Items.AddRange(New Object() {Me.Item_POP3, Me.Item_SMTP, Me.Item_Others})
-        Me.txtSMTPAddress.Location = New System.Drawing.Point(107, 54)
-        Me.txtSMTPAddress.MaxLength = 16
-        Me.txtSMTPAddress.Name = "txtSMTPAddress"
-        Me.txtSMTPAddress.Size = New System.Drawing.Size(349, 27)
-        Me.txtSMTPAddress.TabIndex = 6
+        Me.drpType.DisplayMember = "Text"
+        Me.drpType.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed
+        Me.drpType.FocusCuesEnabled = False
+        Me.drpType.Items.AddRange(New Object() {Me.Item_POP3, Me.Item_SMTP, Me.Item_Others})
+        Me.drpType.Location = New System.Drawing.Point(107, 54)
+        Me.drpType.MaxLength = 16
+        Me.drpType.Name = "drpType"
+        Me.drpType.Size = New System.Drawing.Size(349, 27)
+        Me.drpType.TabIndex = 6
         '
         'Item_POP3
         '
@@ -2783,11 +2783,11 @@ Partial Class ComboItemsForm
     Friend WithEvents Item610 As DevComponents.Editors.ComboItem
     Friend WithEvents Item611 As DevComponents.Editors.ComboItem
     Friend WithEvents LabelX26 As DevComponents.DotNetBar.LabelX
-    Friend WithEvents drpContacts_POP3Let0 As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents txtDepartment As DevComponents.DotNetBar.Controls.TextBoxX
     Friend WithEvents LabelX25 As DevComponents.DotNetBar.LabelX
-    Friend WithEvents txtPOP3Address As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents txtJobTitle As DevComponents.DotNetBar.Controls.TextBoxX
     Friend WithEvents LabelX1 As DevComponents.DotNetBar.LabelX
-    Friend WithEvents txtSMTPAddress As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend WithEvents drpType As DevComponents.DotNetBar.Controls.ComboBoxEx
     Friend WithEvents Item_POP3 As DevComponents.Editors.ComboItem
     Friend WithEvents Item_SMTP As DevComponents.Editors.ComboItem
     Friend WithEvents Item_Others As DevComponents.Editors.ComboItem

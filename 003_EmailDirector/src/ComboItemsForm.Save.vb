@@ -11,9 +11,9 @@ Partial Public Class ComboItemsForm
         Try
 
             InputTextBox.Text = InputTextBox.Text.Trim
-            txtSMTPAddress.Text = txtSMTPAddress.Text.Trim
-            txtPOP3Address.Text = txtPOP3Address.Text.Trim
-            drpContacts_POP3Let0.Text = drpContacts_POP3Let0.Text.Trim
+            drpType.Text = drpType.Text.Trim
+            txtJobTitle.Text = txtJobTitle.Text.Trim
+            txtDepartment.Text = txtDepartment.Text.Trim
             drpItem2_1.Text = drpItem2_1.Text.Trim
             drpItem2_2.Text = drpItem2_2.Text.Trim
             txtYomiLastName.Text = txtYomiLastName.Text.Trim
@@ -86,9 +86,9 @@ Partial Public Class ComboItemsForm
                 Using insertCommand As OleDbCommand = New OleDbCommand("", constring)
                     insertCommand.Parameters.AddWithValue("", usernam)
                     insertCommand.Parameters.AddWithValue("", InputTextBox.Text)
-                    insertCommand.Parameters.AddWithValue("", txtSMTPAddress.Text)
-                    insertCommand.Parameters.AddWithValue("", txtPOP3Address.Text)
-                    insertCommand.Parameters.AddWithValue("", drpContacts_POP3Let0.Text)
+                    insertCommand.Parameters.AddWithValue("", drpType.Text)
+                    insertCommand.Parameters.AddWithValue("", txtJobTitle.Text)
+                    insertCommand.Parameters.AddWithValue("", txtDepartment.Text)
                     insertCommand.Parameters.AddWithValue("", drpItem2_1.Text)
                     insertCommand.Parameters.AddWithValue("", drpItem2_2.Text)
                     insertCommand.Parameters.AddWithValue("", txtYomiLastName.Text)
@@ -108,8 +108,8 @@ Partial Public Class ComboItemsForm
                 End Using
 
                 AppState.IsSelectionMode = True
-                AppState.DatabaseName = txtPOP3Address.Text
-                AppState.UserName = drpContacts_POP3Let0.Text
+                AppState.DatabaseName = txtJobTitle.Text
+                AppState.UserName = txtDepartment.Text
                 AppState.PasswordHint = InputTextBox.Text
                 constring.Close()
             End Using
