@@ -46,11 +46,11 @@ Partial Public Class ComboItemsForm
         Catch : End Try
         Try
 
-            Using constring As OleDbConnection = New OleDbConnection(AppState.ReportFooter)
-                constring.Open()
+            Using connection As OleDbConnection = New OleDbConnection(AppState.ReportFooter)
+                connection.Open()
                 Dim usernam As String = String.Empty
 
-                Using command As OleDbCommand = New OleDbCommand("", constring)
+                Using command As OleDbCommand = New OleDbCommand("", connection)
                     command.Parameters.AddWithValue("", AppState.DateFormat)
                     Using reader As OleDbDataReader = command.ExecuteReader()
                         If reader.Read() Then usernam = reader("").ToString()
@@ -62,11 +62,11 @@ Partial Public Class ComboItemsForm
                 If String.IsNullOrWhiteSpace(usernam) Then
                     DesktopAlert.Show("" & AppState.DateFormat, ChrW(&HF0F3).ToString, eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), eAlertPosition.BottomLeft, 3, 1L, AddressOf AppState.OnAlertClick)
                     ToastNotification.Show(Me, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
-                    constring.Close()
+                    connection.Close()
                     Exit Sub
                 End If
 
-                Using checkCommand As OleDbCommand = New OleDbCommand("", constring)
+                Using checkCommand As OleDbCommand = New OleDbCommand("", connection)
                     checkCommand.Parameters.AddWithValue("", usernam)
                     checkCommand.Parameters.AddWithValue("", InputTextBox.Text)
                     Using reader As OleDbDataReader = checkCommand.ExecuteReader()
@@ -75,7 +75,7 @@ Partial Public Class ComboItemsForm
                             DesktopAlert.Show("", ChrW(&HF0F3).ToString, eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), eAlertPosition.BottomLeft, 3, 1L, AddressOf AppState.OnAlertClick)
                             ToastNotification.Show(GroupPanel1, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                             reader.Close()
-                            constring.Close()
+                            connection.Close()
                             Exit Sub
                         End If
                         reader.Close()
@@ -83,7 +83,7 @@ Partial Public Class ComboItemsForm
                     checkCommand.Parameters.Clear()
                 End Using
 
-                Using insertCommand As OleDbCommand = New OleDbCommand("", constring)
+                Using insertCommand As OleDbCommand = New OleDbCommand("", connection)
                     insertCommand.Parameters.AddWithValue("", usernam)
                     insertCommand.Parameters.AddWithValue("", InputTextBox.Text)
                     insertCommand.Parameters.AddWithValue("", drpType.Text)
@@ -111,7 +111,7 @@ Partial Public Class ComboItemsForm
                 AppState.DatabaseName = txtJobTitle.Text
                 AppState.UserName = txtDepartment.Text
                 AppState.PasswordHint = InputTextBox.Text
-                constring.Close()
+                connection.Close()
             End Using
 
             Me.Close()
