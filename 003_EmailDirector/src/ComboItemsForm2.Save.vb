@@ -40,18 +40,18 @@ Partial Public Class ComboItemsForm2
         Try
             Using Con As New OleDbConnection(AppState.ReportFooter)
                 Con.Open()
-                Dim sq As String
-                sq = String.Empty
+                Dim valid As String
+                valid = String.Empty
                 Using Command As OleDbCommand = New OleDbCommand("Select Valid from tbluserstamp where [User] = @User", Con)
                     Command.Parameters.AddWithValue("User", AppState.DateFormat)
                     Using Reader As OleDbDataReader = Command.ExecuteReader
-                        If Reader.Read() Then sq = Reader("Valid").ToString
+                        If Reader.Read() Then valid = Reader("Valid").ToString
                         Reader.Close()
                     End Using
                     Command.Parameters.Clear()
                 End Using
 
-                If String.IsNullOrWhiteSpace(sq) Then
+                If String.IsNullOrWhiteSpace(valid) Then
                     DesktopAlert.Show("" & AppState.DateFormat, ChrW(&HF0F3).ToString(), eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), eAlertPosition.BottomLeft, 3, 1L, AddressOf AppState.OnAlertClick)
                     ToastNotification.Show(Me, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Con.Close()
