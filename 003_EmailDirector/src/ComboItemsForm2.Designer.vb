@@ -6,8 +6,8 @@ Partial Class ComboItemsForm2
     End Sub
 
     Private MainPanel As DevComponents.DotNetBar.Controls.GroupPanel
-    Private ClientNameBox, UsernameBox, PasswordBox, FirstnameBox, MiddlenameBox, SurnameBox, AddressBox, SearchBox, CodeBox,
-        KeyBox, ModeBox, TagBox, NoteBox, DateBox, OwnerBox, SizeBox, PathBox, TitleBox As DevComponents.DotNetBar.Controls.TextBoxX
+    Private ClientNameBox, UsernameBox, PasswordBox, FirstnameBox, MiddlenameBox, SurnameBox, AddressBox, SuburbBox, PostcodeBox,
+        StateBox, CountryBox, MobileBox, PhoneBox, EmailBox, CommentBox, CreditCardBox, UserBox, TypeBox As DevComponents.DotNetBar.Controls.TextBoxX
     Private WithEvents btnOK As DevComponents.DotNetBar.ButtonX
     Private btnCancel As DevComponents.DotNetBar.ButtonX
 
@@ -27,27 +27,27 @@ Partial Class ComboItemsForm2
     Private Function GetFromFaxBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return AddressBox : End Function
     Private Function GetSearchBox() As DevComponents.DotNetBar.Controls.TextBoxX
-        Return SearchBox : End Function
+        Return SuburbBox : End Function
     Private Function GetCodeBox() As DevComponents.DotNetBar.Controls.TextBoxX
-        Return CodeBox : End Function
+        Return PostcodeBox : End Function
     Private Function GetKeyBox() As DevComponents.DotNetBar.Controls.TextBoxX
-        Return KeyBox : End Function
+        Return StateBox : End Function
     Private Function GetModeBox() As DevComponents.DotNetBar.Controls.TextBoxX
-        Return ModeBox : End Function
+        Return CountryBox : End Function
     Private Function GetTagBox() As DevComponents.DotNetBar.Controls.TextBoxX
-        Return TagBox : End Function
+        Return MobileBox : End Function
     Private Function GetNoteBox() As DevComponents.DotNetBar.Controls.TextBoxX
-        Return NoteBox : End Function
+        Return PhoneBox : End Function
     Private Function GetDateBox() As DevComponents.DotNetBar.Controls.TextBoxX
-        Return DateBox : End Function
+        Return EmailBox : End Function
     Private Function GetOwnerBox() As DevComponents.DotNetBar.Controls.TextBoxX
-        Return OwnerBox : End Function
+        Return CommentBox : End Function
     Private Function GetSizeBox() As DevComponents.DotNetBar.Controls.TextBoxX
-        Return SizeBox : End Function
+        Return CreditCardBox : End Function
     Private Function GetPathBox() As DevComponents.DotNetBar.Controls.TextBoxX
-        Return PathBox : End Function
+        Return UserBox : End Function
     Private Function GetTitleBox() As DevComponents.DotNetBar.Controls.TextBoxX
-        Return TitleBox : End Function
+        Return TypeBox : End Function
 
     ' The client account's 18 fields in one panel, labelled by the tblUsers columns SaveRecord writes, as in ComboItemsForm.
     <System.Diagnostics.DebuggerStepThrough()>
@@ -60,14 +60,14 @@ Partial Class ComboItemsForm2
         ClientNameBox = New DevComponents.DotNetBar.Controls.TextBoxX() : UsernameBox = New DevComponents.DotNetBar.Controls.TextBoxX()
         PasswordBox = New DevComponents.DotNetBar.Controls.TextBoxX() : FirstnameBox = New DevComponents.DotNetBar.Controls.TextBoxX()
         MiddlenameBox = New DevComponents.DotNetBar.Controls.TextBoxX() : SurnameBox = New DevComponents.DotNetBar.Controls.TextBoxX()
-        AddressBox = New DevComponents.DotNetBar.Controls.TextBoxX() : SearchBox = New DevComponents.DotNetBar.Controls.TextBoxX()
-        CodeBox = New DevComponents.DotNetBar.Controls.TextBoxX() : KeyBox = New DevComponents.DotNetBar.Controls.TextBoxX()
-        ModeBox = New DevComponents.DotNetBar.Controls.TextBoxX() : TagBox = New DevComponents.DotNetBar.Controls.TextBoxX()
-        NoteBox = New DevComponents.DotNetBar.Controls.TextBoxX() : DateBox = New DevComponents.DotNetBar.Controls.TextBoxX()
-        OwnerBox = New DevComponents.DotNetBar.Controls.TextBoxX() : SizeBox = New DevComponents.DotNetBar.Controls.TextBoxX()
-        PathBox = New DevComponents.DotNetBar.Controls.TextBoxX() : TitleBox = New DevComponents.DotNetBar.Controls.TextBoxX()
-        Dim boxes() As DevComponents.DotNetBar.Controls.TextBoxX = {ClientNameBox, UsernameBox, PasswordBox, FirstnameBox, MiddlenameBox, SurnameBox, AddressBox, SearchBox, CodeBox,
-            KeyBox, ModeBox, TagBox, NoteBox, DateBox, OwnerBox, SizeBox, PathBox, TitleBox}
+        AddressBox = New DevComponents.DotNetBar.Controls.TextBoxX() : SuburbBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        PostcodeBox = New DevComponents.DotNetBar.Controls.TextBoxX() : StateBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        CountryBox = New DevComponents.DotNetBar.Controls.TextBoxX() : MobileBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        PhoneBox = New DevComponents.DotNetBar.Controls.TextBoxX() : EmailBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        CommentBox = New DevComponents.DotNetBar.Controls.TextBoxX() : CreditCardBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        UserBox = New DevComponents.DotNetBar.Controls.TextBoxX() : TypeBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Dim boxes() As DevComponents.DotNetBar.Controls.TextBoxX = {ClientNameBox, UsernameBox, PasswordBox, FirstnameBox, MiddlenameBox, SurnameBox, AddressBox, SuburbBox, PostcodeBox,
+            StateBox, CountryBox, MobileBox, PhoneBox, EmailBox, CommentBox, CreditCardBox, UserBox, TypeBox}
         Me.MainPanel.SuspendLayout()
         Me.SuspendLayout()
         '

@@ -14,17 +14,17 @@ Partial Public Class ComboItemsForm2
             MiddlenameBox.Text = MiddlenameBox.Text.Trim
             SurnameBox.Text = SurnameBox.Text.Trim
             AddressBox.Text = AddressBox.Text.Trim
-            SearchBox.Text = SearchBox.Text.Trim
-            CodeBox.Text = CodeBox.Text.Trim
-            KeyBox.Text = KeyBox.Text.Trim
-            ModeBox.Text = ModeBox.Text.Trim
-            TagBox.Text = TagBox.Text.Trim
-            NoteBox.Text = NoteBox.Text.Trim
-            DateBox.Text = DateBox.Text.Trim
-            OwnerBox.Text = OwnerBox.Text.Trim
-            SizeBox.Text = SizeBox.Text.Trim
-            PathBox.Text = PathBox.Text.Trim
-            TitleBox.Text = TitleBox.Text.Trim
+            SuburbBox.Text = SuburbBox.Text.Trim
+            PostcodeBox.Text = PostcodeBox.Text.Trim
+            StateBox.Text = StateBox.Text.Trim
+            CountryBox.Text = CountryBox.Text.Trim
+            MobileBox.Text = MobileBox.Text.Trim
+            PhoneBox.Text = PhoneBox.Text.Trim
+            EmailBox.Text = EmailBox.Text.Trim
+            CommentBox.Text = CommentBox.Text.Trim
+            CreditCardBox.Text = CreditCardBox.Text.Trim
+            UserBox.Text = UserBox.Text.Trim
+            TypeBox.Text = TypeBox.Text.Trim
             If String.IsNullOrWhiteSpace(ClientNameBox.Text) Then
                 ToastNotification.Show(MainPanel, "Client Name cannot be Empty.", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                 ClientNameBox.Focus()
@@ -84,17 +84,17 @@ Partial Public Class ComboItemsForm2
                     command2.Parameters.AddWithValue("Middlename", MiddlenameBox.Text)
                     command2.Parameters.AddWithValue("Surname", SurnameBox.Text)
                     command2.Parameters.AddWithValue("Address", AddressBox.Text)
-                    command2.Parameters.AddWithValue("Suburb", SearchBox.Text)
-                    command2.Parameters.AddWithValue("Postcode", CodeBox.Text)
-                    command2.Parameters.AddWithValue("State", KeyBox.Text)
-                    command2.Parameters.AddWithValue("Country", ModeBox.Text)
-                    command2.Parameters.AddWithValue("ContactMobile", TagBox.Text)
-                    command2.Parameters.AddWithValue("ContactPhone", NoteBox.Text)
-                    command2.Parameters.AddWithValue("ContactEmail", DateBox.Text)
-                    command2.Parameters.AddWithValue("Comment", OwnerBox.Text)
-                    command2.Parameters.AddWithValue("CreditCard", SizeBox.Text)
-                    command2.Parameters.AddWithValue("User", PathBox.Text)
-                    command2.Parameters.AddWithValue("Type", TitleBox.Text)
+                    command2.Parameters.AddWithValue("Suburb", SuburbBox.Text)
+                    command2.Parameters.AddWithValue("Postcode", PostcodeBox.Text)
+                    command2.Parameters.AddWithValue("State", StateBox.Text)
+                    command2.Parameters.AddWithValue("Country", CountryBox.Text)
+                    command2.Parameters.AddWithValue("ContactMobile", MobileBox.Text)
+                    command2.Parameters.AddWithValue("ContactPhone", PhoneBox.Text)
+                    command2.Parameters.AddWithValue("ContactEmail", EmailBox.Text)
+                    command2.Parameters.AddWithValue("Comment", CommentBox.Text)
+                    command2.Parameters.AddWithValue("CreditCard", CreditCardBox.Text)
+                    command2.Parameters.AddWithValue("User", UserBox.Text)
+                    command2.Parameters.AddWithValue("Type", TypeBox.Text)
                     command2.Parameters.AddWithValue("EncryptedBy", LoadedCode)
                     command2.ExecuteNonQuery()
                     command2.Parameters.Clear()
