@@ -12,41 +12,41 @@ Partial Class ComboItemsForm2
     Private btnCancel As DevComponents.DotNetBar.ButtonX
 
     ' The boxes LoadRecordDetails fills are the ones SaveRecord saves, in the same order.
-    Private Function GetFromCompanyBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Private Function GetClientNameBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return ClientNameBox : End Function
-    Private Function GetFromStreetBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Private Function GetUsernameBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return UsernameBox : End Function
-    Private Function GetFromCityBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Private Function GetPasswordBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return PasswordBox : End Function
-    Private Function GetFromStateBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Private Function GetFirstnameBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return FirstnameBox : End Function
-    Private Function GetFromZipBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Private Function GetMiddlenameBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return MiddlenameBox : End Function
-    Private Function GetFromPhoneBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Private Function GetSurnameBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return SurnameBox : End Function
-    Private Function GetFromFaxBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Private Function GetAddressBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return AddressBox : End Function
-    Private Function GetSearchBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Private Function GetSuburbBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return SuburbBox : End Function
-    Private Function GetCodeBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Private Function GetPostcodeBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return PostcodeBox : End Function
-    Private Function GetKeyBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Private Function GetStateBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return StateBox : End Function
-    Private Function GetModeBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Private Function GetCountryBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return CountryBox : End Function
-    Private Function GetTagBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Private Function GetMobileBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return MobileBox : End Function
-    Private Function GetNoteBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Private Function GetPhoneBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return PhoneBox : End Function
-    Private Function GetDateBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Private Function GetEmailBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return EmailBox : End Function
-    Private Function GetOwnerBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Private Function GetCommentBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return CommentBox : End Function
-    Private Function GetSizeBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Private Function GetCreditCardBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return CreditCardBox : End Function
-    Private Function GetPathBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Private Function GetUserBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return UserBox : End Function
-    Private Function GetTitleBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Private Function GetTypeBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return TypeBox : End Function
 
     ' The client account's 18 fields in one panel, labelled by the tblUsers columns SaveRecord writes, as in ComboItemsForm.

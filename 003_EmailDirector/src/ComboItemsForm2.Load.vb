@@ -8,42 +8,42 @@ Partial Public Class ComboItemsForm2
 
     Private Sub LoadRecordDetails(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         Try
-            GetFromCompanyBox().ContextMenu = New ContextMenu
-            GetFromCompanyBox().ContextMenuStrip = New ContextMenuStrip
-            GetFromStreetBox().ContextMenu = New ContextMenu
-            GetFromStreetBox().ContextMenuStrip = New ContextMenuStrip
-            GetFromCityBox().ContextMenu = New ContextMenu
-            GetFromCityBox().ContextMenuStrip = New ContextMenuStrip
-            GetFromStateBox().ContextMenu = New ContextMenu
-            GetFromStateBox().ContextMenuStrip = New ContextMenuStrip
-            GetFromZipBox().ContextMenu = New ContextMenu
-            GetFromZipBox().ContextMenuStrip = New ContextMenuStrip
-            GetFromPhoneBox().ContextMenu = New ContextMenu
-            GetFromPhoneBox().ContextMenuStrip = New ContextMenuStrip
-            GetFromFaxBox().ContextMenu = New ContextMenu
-            GetFromFaxBox().ContextMenuStrip = New ContextMenuStrip
-            GetSearchBox().ContextMenu = New ContextMenu
-            GetSearchBox().ContextMenuStrip = New ContextMenuStrip
-            GetCodeBox().ContextMenu = New ContextMenu
-            GetCodeBox().ContextMenuStrip = New ContextMenuStrip
-            GetKeyBox().ContextMenu = New ContextMenu
-            GetKeyBox().ContextMenuStrip = New ContextMenuStrip
-            GetModeBox().ContextMenu = New ContextMenu
-            GetModeBox().ContextMenuStrip = New ContextMenuStrip
-            GetTagBox().ContextMenu = New ContextMenu
-            GetTagBox().ContextMenuStrip = New ContextMenuStrip
-            GetNoteBox().ContextMenu = New ContextMenu
-            GetNoteBox().ContextMenuStrip = New ContextMenuStrip
-            GetDateBox().ContextMenu = New ContextMenu
-            GetDateBox().ContextMenuStrip = New ContextMenuStrip
-            GetOwnerBox().ContextMenu = New ContextMenu
-            GetOwnerBox().ContextMenuStrip = New ContextMenuStrip
-            GetSizeBox().ContextMenu = New ContextMenu
-            GetSizeBox().ContextMenuStrip = New ContextMenuStrip
-            GetPathBox().ContextMenu = New ContextMenu
-            GetPathBox().ContextMenuStrip = New ContextMenuStrip
-            GetTitleBox().ContextMenu = New ContextMenu
-            GetTitleBox().ContextMenuStrip = New ContextMenuStrip
+            GetClientNameBox().ContextMenu = New ContextMenu
+            GetClientNameBox().ContextMenuStrip = New ContextMenuStrip
+            GetUsernameBox().ContextMenu = New ContextMenu
+            GetUsernameBox().ContextMenuStrip = New ContextMenuStrip
+            GetPasswordBox().ContextMenu = New ContextMenu
+            GetPasswordBox().ContextMenuStrip = New ContextMenuStrip
+            GetFirstnameBox().ContextMenu = New ContextMenu
+            GetFirstnameBox().ContextMenuStrip = New ContextMenuStrip
+            GetMiddlenameBox().ContextMenu = New ContextMenu
+            GetMiddlenameBox().ContextMenuStrip = New ContextMenuStrip
+            GetSurnameBox().ContextMenu = New ContextMenu
+            GetSurnameBox().ContextMenuStrip = New ContextMenuStrip
+            GetAddressBox().ContextMenu = New ContextMenu
+            GetAddressBox().ContextMenuStrip = New ContextMenuStrip
+            GetSuburbBox().ContextMenu = New ContextMenu
+            GetSuburbBox().ContextMenuStrip = New ContextMenuStrip
+            GetPostcodeBox().ContextMenu = New ContextMenu
+            GetPostcodeBox().ContextMenuStrip = New ContextMenuStrip
+            GetStateBox().ContextMenu = New ContextMenu
+            GetStateBox().ContextMenuStrip = New ContextMenuStrip
+            GetCountryBox().ContextMenu = New ContextMenu
+            GetCountryBox().ContextMenuStrip = New ContextMenuStrip
+            GetMobileBox().ContextMenu = New ContextMenu
+            GetMobileBox().ContextMenuStrip = New ContextMenuStrip
+            GetPhoneBox().ContextMenu = New ContextMenu
+            GetPhoneBox().ContextMenuStrip = New ContextMenuStrip
+            GetEmailBox().ContextMenu = New ContextMenu
+            GetEmailBox().ContextMenuStrip = New ContextMenuStrip
+            GetCommentBox().ContextMenu = New ContextMenu
+            GetCommentBox().ContextMenuStrip = New ContextMenuStrip
+            GetCreditCardBox().ContextMenu = New ContextMenu
+            GetCreditCardBox().ContextMenuStrip = New ContextMenuStrip
+            GetUserBox().ContextMenu = New ContextMenu
+            GetUserBox().ContextMenuStrip = New ContextMenuStrip
+            GetTypeBox().ContextMenu = New ContextMenu
+            GetTypeBox().ContextMenuStrip = New ContextMenuStrip
 
         Catch ex As Exception
         End Try
@@ -64,24 +64,24 @@ Partial Public Class ComboItemsForm2
                                 Using reader2 As OleDbDataReader = command2.ExecuteReader()
                                     reader2.Read()
                                     LoadedCode = reader2(TextLookup.GetText("2evg1g==", 5)).ToString()
-                                    GetFromCompanyBox().Text = reader2(TextLookup.GetText("ydHt5g==", 5)).ToString()
-                                    GetFromStreetBox().Text = reader2(TextLookup.GetText("rdXZ3Q==", 5)).ToString()
-                                    GetFromCityBox().Text = reader2(TextLookup.GetText("nfXl4g==", 5)).ToString()
-                                    GetFromStateBox().Text = reader2(TextLookup.GetText("nfXh6g==", 5)).ToString()
-                                    GetFromZipBox().Text = reader2(TextLookup.GetText("ndXf6A==", 5)).ToString()
-                                    GetFromPhoneBox().Text = reader2(TextLookup.GetText("ydTt4g==", 5)).ToString()
-                                    GetFromFaxBox().Text = reader2(TextLookup.GetText("qeDdwQ==", 5)).ToString()
-                                    GetSearchBox().Text = reader2(TextLookup.GetText("pdW/sg==", 5)).ToString()
-                                    GetCodeBox().Text = reader2(TextLookup.GetText("qsnBuA==", 5)).ToString()
-                                    GetKeyBox().Text = reader2(TextLookup.GetText("tc3Bxg==", 5)).ToString()
-                                    GetModeBox().Text = reader2(TextLookup.GetText("msLgxQ==", 5)).ToString()
-                                    GetTagBox().Text = reader2(TextLookup.GetText("msTlzg==", 5)).ToString()
-                                    GetNoteBox().Text = reader2(TextLookup.GetText("ssfkxw==", 5)).ToString()
-                                    GetDateBox().Text = reader2(TextLookup.GetText("qvDUxg==", 5)).ToString()
-                                    GetOwnerBox().Text = reader2(TextLookup.GetText("q+DCsw==", 5)).ToString()
-                                    GetSizeBox().Text = reader2(TextLookup.GetText("q/fLvQ==", 5)).ToString()
-                                    GetPathBox().Text = reader2(TextLookup.GetText("r/bBuA==", 5)).ToString()
-                                    GetTitleBox().Text = reader2(TextLookup.GetText("oOXgsA==", 5)).ToString()
+                                    GetClientNameBox().Text = reader2(TextLookup.GetText("ydHt5g==", 5)).ToString()
+                                    GetUsernameBox().Text = reader2(TextLookup.GetText("rdXZ3Q==", 5)).ToString()
+                                    GetPasswordBox().Text = reader2(TextLookup.GetText("nfXl4g==", 5)).ToString()
+                                    GetFirstnameBox().Text = reader2(TextLookup.GetText("nfXh6g==", 5)).ToString()
+                                    GetMiddlenameBox().Text = reader2(TextLookup.GetText("ndXf6A==", 5)).ToString()
+                                    GetSurnameBox().Text = reader2(TextLookup.GetText("ydTt4g==", 5)).ToString()
+                                    GetAddressBox().Text = reader2(TextLookup.GetText("qeDdwQ==", 5)).ToString()
+                                    GetSuburbBox().Text = reader2(TextLookup.GetText("pdW/sg==", 5)).ToString()
+                                    GetPostcodeBox().Text = reader2(TextLookup.GetText("qsnBuA==", 5)).ToString()
+                                    GetStateBox().Text = reader2(TextLookup.GetText("tc3Bxg==", 5)).ToString()
+                                    GetCountryBox().Text = reader2(TextLookup.GetText("msLgxQ==", 5)).ToString()
+                                    GetMobileBox().Text = reader2(TextLookup.GetText("msTlzg==", 5)).ToString()
+                                    GetPhoneBox().Text = reader2(TextLookup.GetText("ssfkxw==", 5)).ToString()
+                                    GetEmailBox().Text = reader2(TextLookup.GetText("qvDUxg==", 5)).ToString()
+                                    GetCommentBox().Text = reader2(TextLookup.GetText("q+DCsw==", 5)).ToString()
+                                    GetCreditCardBox().Text = reader2(TextLookup.GetText("q/fLvQ==", 5)).ToString()
+                                    GetUserBox().Text = reader2(TextLookup.GetText("r/bBuA==", 5)).ToString()
+                                    GetTypeBox().Text = reader2(TextLookup.GetText("oOXgsA==", 5)).ToString()
                                     reader2.Close()
                                 End Using
 
