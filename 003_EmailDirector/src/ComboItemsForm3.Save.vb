@@ -59,8 +59,7 @@ Partial Public Class ComboItemsForm3
                 End Using
 
                 If String.IsNullOrWhiteSpace(strJobID) Then
-                    Dim strMessage As String = "" & AppState.DateFormat
-                    DesktopAlert.Show(strMessage, ChrW(&HF0F3).ToString, eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), CType(2, eAlertPosition), 3, 1L, AddressOf AppState.OnAlertClick)
+                    DesktopAlert.Show("" & AppState.DateFormat, ChrW(&HF0F3).ToString, eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), eAlertPosition.BottomRight, 3, 1L, AddressOf AppState.OnAlertClick)
                     ToastNotification.Show(Me, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     cn.Close()
                     Exit Sub
@@ -74,8 +73,7 @@ Partial Public Class ComboItemsForm3
                         ordrCheck.Read()
                         If ordrCheck.HasRows Then
                             If ordrCheck.Item("").ToString <> strJobID Then
-                                Dim strAlert As String = ""
-                                DesktopAlert.Show(strAlert, ChrW(&HF0F3).ToString, eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), CType(2, eAlertPosition), 3, 1L, AddressOf AppState.OnAlertClick)
+                                DesktopAlert.Show("", ChrW(&HF0F3).ToString, eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), eAlertPosition.BottomRight, 3, 1L, AddressOf AppState.OnAlertClick)
                                 ToastNotification.Show(txtSrcAcct, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                                 ordrCheck.Close()
                                 cn.Close()
