@@ -126,8 +126,8 @@ Partial Public Class ComboItemsForm3
                 cn.Close()
             End Using
             Me.Close()
-        Catch e1 As Exception
-            MessageBoxEx.Show(Me, e1.Message, "PMS", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        Catch ex As Exception
+            MessageBoxEx.Show(Me, ex.Message, "PMS", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
     End Sub
 End Class
