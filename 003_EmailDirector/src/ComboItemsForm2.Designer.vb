@@ -6,48 +6,48 @@ Partial Class ComboItemsForm2
     End Sub
 
     Private MainPanel As DevComponents.DotNetBar.Controls.GroupPanel
-    Private ClientNameBox, UsernameBox, PasswordBox, FirstnameBox, MiddlenameBox, SurnameBox, AddressBox, SearchBox, CodeBox,
-        KeyBox, ModeBox, TagBox, NoteBox, DateBox, OwnerBox, SizeBox, PathBox, TitleBox As DevComponents.DotNetBar.Controls.TextBoxX
+    Private ClientNameBox, UsernameBox, PasswordBox, FirstnameBox, MiddlenameBox, SurnameBox, AddressBox, SuburbBox, PostcodeBox,
+        StateBox, CountryBox, MobileBox, PhoneBox, EmailBox, CommentBox, CreditCardBox, UserBox, TypeBox As DevComponents.DotNetBar.Controls.TextBoxX
     Private WithEvents btnOK As DevComponents.DotNetBar.ButtonX
     Private btnCancel As DevComponents.DotNetBar.ButtonX
 
     ' The boxes LoadRecordDetails fills are the ones SaveRecord saves, in the same order.
-    Private Function GetFromCompanyBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Private Function GetClientNameBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return ClientNameBox : End Function
-    Private Function GetFromStreetBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Private Function GetUsernameBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return UsernameBox : End Function
-    Private Function GetFromCityBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Private Function GetPasswordBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return PasswordBox : End Function
-    Private Function GetFromStateBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Private Function GetFirstnameBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return FirstnameBox : End Function
-    Private Function GetFromZipBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Private Function GetMiddlenameBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return MiddlenameBox : End Function
-    Private Function GetFromPhoneBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Private Function GetSurnameBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return SurnameBox : End Function
-    Private Function GetFromFaxBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Private Function GetAddressBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return AddressBox : End Function
-    Private Function GetSearchBox() As DevComponents.DotNetBar.Controls.TextBoxX
-        Return SearchBox : End Function
-    Private Function GetCodeBox() As DevComponents.DotNetBar.Controls.TextBoxX
-        Return CodeBox : End Function
-    Private Function GetKeyBox() As DevComponents.DotNetBar.Controls.TextBoxX
-        Return KeyBox : End Function
-    Private Function GetModeBox() As DevComponents.DotNetBar.Controls.TextBoxX
-        Return ModeBox : End Function
-    Private Function GetTagBox() As DevComponents.DotNetBar.Controls.TextBoxX
-        Return TagBox : End Function
-    Private Function GetNoteBox() As DevComponents.DotNetBar.Controls.TextBoxX
-        Return NoteBox : End Function
-    Private Function GetDateBox() As DevComponents.DotNetBar.Controls.TextBoxX
-        Return DateBox : End Function
-    Private Function GetOwnerBox() As DevComponents.DotNetBar.Controls.TextBoxX
-        Return OwnerBox : End Function
-    Private Function GetSizeBox() As DevComponents.DotNetBar.Controls.TextBoxX
-        Return SizeBox : End Function
-    Private Function GetPathBox() As DevComponents.DotNetBar.Controls.TextBoxX
-        Return PathBox : End Function
-    Private Function GetTitleBox() As DevComponents.DotNetBar.Controls.TextBoxX
-        Return TitleBox : End Function
+    Private Function GetSuburbBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return SuburbBox : End Function
+    Private Function GetPostcodeBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return PostcodeBox : End Function
+    Private Function GetStateBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return StateBox : End Function
+    Private Function GetCountryBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return CountryBox : End Function
+    Private Function GetMobileBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return MobileBox : End Function
+    Private Function GetPhoneBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return PhoneBox : End Function
+    Private Function GetEmailBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return EmailBox : End Function
+    Private Function GetCommentBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return CommentBox : End Function
+    Private Function GetCreditCardBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return CreditCardBox : End Function
+    Private Function GetUserBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return UserBox : End Function
+    Private Function GetTypeBox() As DevComponents.DotNetBar.Controls.TextBoxX
+        Return TypeBox : End Function
 
     ' The client account's 18 fields in one panel, labelled by the tblUsers columns SaveRecord writes, as in ComboItemsForm.
     <System.Diagnostics.DebuggerStepThrough()>
@@ -60,14 +60,14 @@ Partial Class ComboItemsForm2
         ClientNameBox = New DevComponents.DotNetBar.Controls.TextBoxX() : UsernameBox = New DevComponents.DotNetBar.Controls.TextBoxX()
         PasswordBox = New DevComponents.DotNetBar.Controls.TextBoxX() : FirstnameBox = New DevComponents.DotNetBar.Controls.TextBoxX()
         MiddlenameBox = New DevComponents.DotNetBar.Controls.TextBoxX() : SurnameBox = New DevComponents.DotNetBar.Controls.TextBoxX()
-        AddressBox = New DevComponents.DotNetBar.Controls.TextBoxX() : SearchBox = New DevComponents.DotNetBar.Controls.TextBoxX()
-        CodeBox = New DevComponents.DotNetBar.Controls.TextBoxX() : KeyBox = New DevComponents.DotNetBar.Controls.TextBoxX()
-        ModeBox = New DevComponents.DotNetBar.Controls.TextBoxX() : TagBox = New DevComponents.DotNetBar.Controls.TextBoxX()
-        NoteBox = New DevComponents.DotNetBar.Controls.TextBoxX() : DateBox = New DevComponents.DotNetBar.Controls.TextBoxX()
-        OwnerBox = New DevComponents.DotNetBar.Controls.TextBoxX() : SizeBox = New DevComponents.DotNetBar.Controls.TextBoxX()
-        PathBox = New DevComponents.DotNetBar.Controls.TextBoxX() : TitleBox = New DevComponents.DotNetBar.Controls.TextBoxX()
-        Dim boxes() As DevComponents.DotNetBar.Controls.TextBoxX = {ClientNameBox, UsernameBox, PasswordBox, FirstnameBox, MiddlenameBox, SurnameBox, AddressBox, SearchBox, CodeBox,
-            KeyBox, ModeBox, TagBox, NoteBox, DateBox, OwnerBox, SizeBox, PathBox, TitleBox}
+        AddressBox = New DevComponents.DotNetBar.Controls.TextBoxX() : SuburbBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        PostcodeBox = New DevComponents.DotNetBar.Controls.TextBoxX() : StateBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        CountryBox = New DevComponents.DotNetBar.Controls.TextBoxX() : MobileBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        PhoneBox = New DevComponents.DotNetBar.Controls.TextBoxX() : EmailBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        CommentBox = New DevComponents.DotNetBar.Controls.TextBoxX() : CreditCardBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        UserBox = New DevComponents.DotNetBar.Controls.TextBoxX() : TypeBox = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Dim boxes() As DevComponents.DotNetBar.Controls.TextBoxX = {ClientNameBox, UsernameBox, PasswordBox, FirstnameBox, MiddlenameBox, SurnameBox, AddressBox, SuburbBox, PostcodeBox,
+            StateBox, CountryBox, MobileBox, PhoneBox, EmailBox, CommentBox, CreditCardBox, UserBox, TypeBox}
         Me.MainPanel.SuspendLayout()
         Me.SuspendLayout()
         '
