@@ -23,84 +23,84 @@ Partial Class ConfiguredMailForm
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.ContentPanel = New DevComponents.DotNetBar.PanelEx()
-        Me.ControlAo = New DevComponents.DotNetBar.LabelX()
-        Me.at = New DevComponents.DotNetBar.Controls.GroupPanel()
-        Me.ai = New DevComponents.DotNetBar.LabelX()
-        Me.ControlAs = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.lblHeading = New DevComponents.DotNetBar.LabelX()
+        Me.grpSender = New DevComponents.DotNetBar.Controls.GroupPanel()
+        Me.lblSenderName = New DevComponents.DotNetBar.LabelX()
+        Me.txtSenderName = New DevComponents.DotNetBar.Controls.TextBoxX()
         Me.aj = New DevComponents.DotNetBar.LabelX()
-        Me.ControlAq = New DevComponents.DotNetBar.Controls.TextBoxX()
-        Me.ar = New DevComponents.DotNetBar.Controls.GroupPanel()
-        Me.ak = New DevComponents.DotNetBar.LabelX()
-        Me.ControlAm = New DevComponents.DotNetBar.Controls.TextBoxX()
-        Me.al = New DevComponents.DotNetBar.LabelX()
-        Me.ControlAu = New DevComponents.DotNetBar.Controls.TextBoxX()
-        Me.ax = New DevComponents.DotNetBar.Controls.GroupPanel()
-        Me.aw = New DevComponents.DotNetBar.LabelX()
+        Me.txtSenderAddress = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.grpAlert = New DevComponents.DotNetBar.Controls.GroupPanel()
+        Me.lblAlert = New DevComponents.DotNetBar.LabelX()
+        Me.txtAlert = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.lblReference = New DevComponents.DotNetBar.LabelX()
+        Me.txtReference = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.grpMessage = New DevComponents.DotNetBar.Controls.GroupPanel()
+        Me.lblMessage = New DevComponents.DotNetBar.LabelX()
         Me.txtMessage = New DevComponents.DotNetBar.Controls.TextBoxX()
-        Me.ap = New DevComponents.DotNetBar.LabelX()
+        Me.lblCC = New DevComponents.DotNetBar.LabelX()
         Me.txtCC = New DevComponents.DotNetBar.Controls.TextBoxX()
         Me.chkSendCopy = New DevComponents.DotNetBar.Controls.CheckBoxX()
-        Me.an = New DevComponents.DotNetBar.LabelX()
+        Me.lblAttach = New DevComponents.DotNetBar.LabelX()
         Me.txtAttach = New DevComponents.DotNetBar.Controls.TextBoxX()
-        Me.ay = New DevComponents.DotNetBar.Controls.GroupPanel()
+        Me.grpOptions = New DevComponents.DotNetBar.Controls.GroupPanel()
         Me.chkIncludeFooter = New DevComponents.DotNetBar.Controls.CheckBoxX()
         Me.chkIncludeSystemInfo = New DevComponents.DotNetBar.Controls.CheckBoxX()
         Me.pbAttach = New DevComponents.DotNetBar.Controls.ProgressBarX()
-        Me.av = New DevComponents.DotNetBar.LabelX()
+        Me.lblStatus = New DevComponents.DotNetBar.LabelX()
         Me.ButtonThree = New DevComponents.DotNetBar.ButtonX()
-        Me.ButtonFour = New DevComponents.DotNetBar.ButtonX()
+        Me.btnClose = New DevComponents.DotNetBar.ButtonX()
         Me.ContentPanel.SuspendLayout()
-        Me.at.SuspendLayout()
-        Me.ar.SuspendLayout()
-        Me.ax.SuspendLayout()
-        Me.ay.SuspendLayout()
+        Me.grpSender.SuspendLayout()
+        Me.grpAlert.SuspendLayout()
+        Me.grpMessage.SuspendLayout()
+        Me.grpOptions.SuspendLayout()
         Me.SuspendLayout()
         '
         'ContentPanel
         '
-        Me.ContentPanel.Controls.Add(Me.ControlAo)
-        Me.ContentPanel.Controls.Add(Me.at)
-        Me.ContentPanel.Controls.Add(Me.ar)
-        Me.ContentPanel.Controls.Add(Me.ax)
-        Me.ContentPanel.Controls.Add(Me.ay)
+        Me.ContentPanel.Controls.Add(Me.lblHeading)
+        Me.ContentPanel.Controls.Add(Me.grpSender)
+        Me.ContentPanel.Controls.Add(Me.grpAlert)
+        Me.ContentPanel.Controls.Add(Me.grpMessage)
+        Me.ContentPanel.Controls.Add(Me.grpOptions)
         Me.ContentPanel.Controls.Add(Me.pbAttach)
-        Me.ContentPanel.Controls.Add(Me.av)
+        Me.ContentPanel.Controls.Add(Me.lblStatus)
         Me.ContentPanel.Controls.Add(Me.ButtonThree)
-        Me.ContentPanel.Controls.Add(Me.ButtonFour)
+        Me.ContentPanel.Controls.Add(Me.btnClose)
         Me.ContentPanel.Dock = System.Windows.Forms.DockStyle.Fill
         Me.ContentPanel.Name = "ContentPanel"
         '
-        'ControlAo
+        'lblHeading
         '
-        Me.ControlAo.Location = New System.Drawing.Point(12, 8)
-        Me.ControlAo.Name = "ControlAo"
-        Me.ControlAo.Size = New System.Drawing.Size(590, 22)
-        Me.ControlAo.Text = ""
+        Me.lblHeading.Location = New System.Drawing.Point(12, 8)
+        Me.lblHeading.Name = "lblHeading"
+        Me.lblHeading.Size = New System.Drawing.Size(590, 22)
+        Me.lblHeading.Text = ""
         '
-        'at
+        'grpSender
         '
-        Me.at.Controls.Add(Me.ai)
-        Me.at.Controls.Add(Me.ControlAs)
-        Me.at.Controls.Add(Me.aj)
-        Me.at.Controls.Add(Me.ControlAq)
-        Me.at.Location = New System.Drawing.Point(12, 35)
-        Me.at.Name = "at"
-        Me.at.Size = New System.Drawing.Size(590, 62)
-        Me.at.Text = "Sender"
+        Me.grpSender.Controls.Add(Me.lblSenderName)
+        Me.grpSender.Controls.Add(Me.txtSenderName)
+        Me.grpSender.Controls.Add(Me.aj)
+        Me.grpSender.Controls.Add(Me.txtSenderAddress)
+        Me.grpSender.Location = New System.Drawing.Point(12, 35)
+        Me.grpSender.Name = "grpSender"
+        Me.grpSender.Size = New System.Drawing.Size(590, 62)
+        Me.grpSender.Text = "Sender"
         '
-        'ai
+        'lblSenderName
         '
-        Me.ai.Location = New System.Drawing.Point(10, 26)
-        Me.ai.Name = "ai"
-        Me.ai.Size = New System.Drawing.Size(60, 22)
-        Me.ai.Text = "Name"
+        Me.lblSenderName.Location = New System.Drawing.Point(10, 26)
+        Me.lblSenderName.Name = "lblSenderName"
+        Me.lblSenderName.Size = New System.Drawing.Size(60, 22)
+        Me.lblSenderName.Text = "Name"
         '
-        'ControlAs
+        'txtSenderName
         '
-        Me.ControlAs.Location = New System.Drawing.Point(75, 26)
-        Me.ControlAs.Name = "ControlAs"
-        Me.ControlAs.Size = New System.Drawing.Size(210, 22)
-        Me.ControlAs.TabIndex = 0
+        Me.txtSenderName.Location = New System.Drawing.Point(75, 26)
+        Me.txtSenderName.Name = "txtSenderName"
+        Me.txtSenderName.Size = New System.Drawing.Size(210, 22)
+        Me.txtSenderName.TabIndex = 0
         '
         'aj
         '
@@ -109,72 +109,72 @@ Partial Class ConfiguredMailForm
         Me.aj.Size = New System.Drawing.Size(70, 22)
         Me.aj.Text = "Address"
         '
-        'ControlAq
+        'txtSenderAddress
         '
-        Me.ControlAq.Location = New System.Drawing.Point(370, 26)
-        Me.ControlAq.Name = "ControlAq"
-        Me.ControlAq.Size = New System.Drawing.Size(205, 22)
-        Me.ControlAq.TabIndex = 1
+        Me.txtSenderAddress.Location = New System.Drawing.Point(370, 26)
+        Me.txtSenderAddress.Name = "txtSenderAddress"
+        Me.txtSenderAddress.Size = New System.Drawing.Size(205, 22)
+        Me.txtSenderAddress.TabIndex = 1
         '
-        'ar
+        'grpAlert
         '
-        Me.ar.Controls.Add(Me.ak)
-        Me.ar.Controls.Add(Me.ControlAm)
-        Me.ar.Controls.Add(Me.al)
-        Me.ar.Controls.Add(Me.ControlAu)
-        Me.ar.Location = New System.Drawing.Point(12, 102)
-        Me.ar.Name = "ar"
-        Me.ar.Size = New System.Drawing.Size(590, 62)
-        Me.ar.Text = "Alert"
+        Me.grpAlert.Controls.Add(Me.lblAlert)
+        Me.grpAlert.Controls.Add(Me.txtAlert)
+        Me.grpAlert.Controls.Add(Me.lblReference)
+        Me.grpAlert.Controls.Add(Me.txtReference)
+        Me.grpAlert.Location = New System.Drawing.Point(12, 102)
+        Me.grpAlert.Name = "grpAlert"
+        Me.grpAlert.Size = New System.Drawing.Size(590, 62)
+        Me.grpAlert.Text = "Alert"
         '
-        'ak
+        'lblAlert
         '
-        Me.ak.Location = New System.Drawing.Point(10, 26)
-        Me.ak.Name = "ak"
-        Me.ak.Size = New System.Drawing.Size(60, 22)
-        Me.ak.Text = "Alert"
+        Me.lblAlert.Location = New System.Drawing.Point(10, 26)
+        Me.lblAlert.Name = "lblAlert"
+        Me.lblAlert.Size = New System.Drawing.Size(60, 22)
+        Me.lblAlert.Text = "Alert"
         '
-        'ControlAm
+        'txtAlert
         '
-        Me.ControlAm.Location = New System.Drawing.Point(75, 26)
-        Me.ControlAm.Name = "ControlAm"
-        Me.ControlAm.Size = New System.Drawing.Size(210, 22)
-        Me.ControlAm.TabIndex = 2
+        Me.txtAlert.Location = New System.Drawing.Point(75, 26)
+        Me.txtAlert.Name = "txtAlert"
+        Me.txtAlert.Size = New System.Drawing.Size(210, 22)
+        Me.txtAlert.TabIndex = 2
         '
-        'al
+        'lblReference
         '
-        Me.al.Location = New System.Drawing.Point(295, 26)
-        Me.al.Name = "al"
-        Me.al.Size = New System.Drawing.Size(70, 22)
-        Me.al.Text = "Reference"
+        Me.lblReference.Location = New System.Drawing.Point(295, 26)
+        Me.lblReference.Name = "lblReference"
+        Me.lblReference.Size = New System.Drawing.Size(70, 22)
+        Me.lblReference.Text = "Reference"
         '
-        'ControlAu
+        'txtReference
         '
-        Me.ControlAu.Location = New System.Drawing.Point(370, 26)
-        Me.ControlAu.Name = "ControlAu"
-        Me.ControlAu.Size = New System.Drawing.Size(205, 22)
-        Me.ControlAu.TabIndex = 3
+        Me.txtReference.Location = New System.Drawing.Point(370, 26)
+        Me.txtReference.Name = "txtReference"
+        Me.txtReference.Size = New System.Drawing.Size(205, 22)
+        Me.txtReference.TabIndex = 3
         '
-        'ax
+        'grpMessage
         '
-        Me.ax.Controls.Add(Me.aw)
-        Me.ax.Controls.Add(Me.txtMessage)
-        Me.ax.Controls.Add(Me.ap)
-        Me.ax.Controls.Add(Me.txtCC)
-        Me.ax.Controls.Add(Me.chkSendCopy)
-        Me.ax.Controls.Add(Me.an)
-        Me.ax.Controls.Add(Me.txtAttach)
-        Me.ax.Location = New System.Drawing.Point(12, 169)
-        Me.ax.Name = "ax"
-        Me.ax.Size = New System.Drawing.Size(590, 240)
-        Me.ax.Text = "Message"
+        Me.grpMessage.Controls.Add(Me.lblMessage)
+        Me.grpMessage.Controls.Add(Me.txtMessage)
+        Me.grpMessage.Controls.Add(Me.lblCC)
+        Me.grpMessage.Controls.Add(Me.txtCC)
+        Me.grpMessage.Controls.Add(Me.chkSendCopy)
+        Me.grpMessage.Controls.Add(Me.lblAttach)
+        Me.grpMessage.Controls.Add(Me.txtAttach)
+        Me.grpMessage.Location = New System.Drawing.Point(12, 169)
+        Me.grpMessage.Name = "grpMessage"
+        Me.grpMessage.Size = New System.Drawing.Size(590, 240)
+        Me.grpMessage.Text = "Message"
         '
-        'aw
+        'lblMessage
         '
-        Me.aw.Location = New System.Drawing.Point(10, 26)
-        Me.aw.Name = "aw"
-        Me.aw.Size = New System.Drawing.Size(72, 22)
-        Me.aw.Text = "Text"
+        Me.lblMessage.Location = New System.Drawing.Point(10, 26)
+        Me.lblMessage.Name = "lblMessage"
+        Me.lblMessage.Size = New System.Drawing.Size(72, 22)
+        Me.lblMessage.Text = "Text"
         '
         'txtMessage
         '
@@ -185,12 +185,12 @@ Partial Class ConfiguredMailForm
         Me.txtMessage.Size = New System.Drawing.Size(490, 140)
         Me.txtMessage.TabIndex = 4
         '
-        'ap
+        'lblCC
         '
-        Me.ap.Location = New System.Drawing.Point(10, 176)
-        Me.ap.Name = "ap"
-        Me.ap.Size = New System.Drawing.Size(72, 22)
-        Me.ap.Text = "Cc"
+        Me.lblCC.Location = New System.Drawing.Point(10, 176)
+        Me.lblCC.Name = "lblCC"
+        Me.lblCC.Size = New System.Drawing.Size(72, 22)
+        Me.lblCC.Text = "Cc"
         '
         'txtCC
         '
@@ -207,12 +207,12 @@ Partial Class ConfiguredMailForm
         Me.chkSendCopy.TabIndex = 6
         Me.chkSendCopy.Text = "Send a copy"
         '
-        'an
+        'lblAttach
         '
-        Me.an.Location = New System.Drawing.Point(10, 206)
-        Me.an.Name = "an"
-        Me.an.Size = New System.Drawing.Size(72, 22)
-        Me.an.Text = "Attachment"
+        Me.lblAttach.Location = New System.Drawing.Point(10, 206)
+        Me.lblAttach.Name = "lblAttach"
+        Me.lblAttach.Size = New System.Drawing.Size(72, 22)
+        Me.lblAttach.Text = "Attachment"
         '
         'txtAttach
         '
@@ -221,14 +221,14 @@ Partial Class ConfiguredMailForm
         Me.txtAttach.Size = New System.Drawing.Size(490, 22)
         Me.txtAttach.TabIndex = 7
         '
-        'ay
+        'grpOptions
         '
-        Me.ay.Controls.Add(Me.chkIncludeFooter)
-        Me.ay.Controls.Add(Me.chkIncludeSystemInfo)
-        Me.ay.Location = New System.Drawing.Point(12, 414)
-        Me.ay.Name = "ay"
-        Me.ay.Size = New System.Drawing.Size(590, 58)
-        Me.ay.Text = "Options"
+        Me.grpOptions.Controls.Add(Me.chkIncludeFooter)
+        Me.grpOptions.Controls.Add(Me.chkIncludeSystemInfo)
+        Me.grpOptions.Location = New System.Drawing.Point(12, 414)
+        Me.grpOptions.Name = "grpOptions"
+        Me.grpOptions.Size = New System.Drawing.Size(590, 58)
+        Me.grpOptions.Text = "Options"
         '
         'chkIncludeFooter
         '
@@ -252,12 +252,12 @@ Partial Class ConfiguredMailForm
         Me.pbAttach.Name = "pbAttach"
         Me.pbAttach.Size = New System.Drawing.Size(590, 20)
         '
-        'av
+        'lblStatus
         '
-        Me.av.Location = New System.Drawing.Point(12, 508)
-        Me.av.Name = "av"
-        Me.av.Size = New System.Drawing.Size(350, 22)
-        Me.av.Text = ""
+        Me.lblStatus.Location = New System.Drawing.Point(12, 508)
+        Me.lblStatus.Name = "lblStatus"
+        Me.lblStatus.Size = New System.Drawing.Size(350, 22)
+        Me.lblStatus.Text = ""
         '
         'ButtonThree
         '
@@ -268,20 +268,20 @@ Partial Class ConfiguredMailForm
         Me.ButtonThree.TabIndex = 10
         Me.ButtonThree.Text = "Send"
         '
-        'ButtonFour
+        'btnClose
         '
-        Me.ButtonFour.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
-        Me.ButtonFour.DialogResult = System.Windows.Forms.DialogResult.Cancel
-        Me.ButtonFour.Location = New System.Drawing.Point(492, 545)
-        Me.ButtonFour.Name = "ButtonFour"
-        Me.ButtonFour.Size = New System.Drawing.Size(110, 32)
-        Me.ButtonFour.TabIndex = 11
-        Me.ButtonFour.Text = "Close"
+        Me.btnClose.ColorTable = DevComponents.DotNetBar.eButtonColor.OrangeWithBackground
+        Me.btnClose.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.btnClose.Location = New System.Drawing.Point(492, 545)
+        Me.btnClose.Name = "btnClose"
+        Me.btnClose.Size = New System.Drawing.Size(110, 32)
+        Me.btnClose.TabIndex = 11
+        Me.btnClose.Text = "Close"
         '
         'ConfiguredMailForm
         '
         Me.AcceptButton = Me.ButtonThree
-        Me.CancelButton = Me.ButtonFour
+        Me.CancelButton = Me.btnClose
         Me.ClientSize = New System.Drawing.Size(615, 590)
         Me.Controls.Add(Me.ContentPanel)
         Me.EnableGlass = False
@@ -292,36 +292,36 @@ Partial Class ConfiguredMailForm
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
         Me.Text = "Configured Mail"
-        Me.ay.ResumeLayout(False)
-        Me.ax.ResumeLayout(False)
-        Me.ar.ResumeLayout(False)
-        Me.at.ResumeLayout(False)
+        Me.grpOptions.ResumeLayout(False)
+        Me.grpMessage.ResumeLayout(False)
+        Me.grpAlert.ResumeLayout(False)
+        Me.grpSender.ResumeLayout(False)
         Me.ContentPanel.ResumeLayout(False)
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents ControlAo As DevComponents.DotNetBar.LabelX
-    Friend WithEvents at As DevComponents.DotNetBar.Controls.GroupPanel
-    Friend WithEvents ai As DevComponents.DotNetBar.LabelX
-    Friend WithEvents ControlAs As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents lblHeading As DevComponents.DotNetBar.LabelX
+    Friend WithEvents grpSender As DevComponents.DotNetBar.Controls.GroupPanel
+    Friend WithEvents lblSenderName As DevComponents.DotNetBar.LabelX
+    Friend WithEvents txtSenderName As DevComponents.DotNetBar.Controls.TextBoxX
     Friend WithEvents aj As DevComponents.DotNetBar.LabelX
-    Friend WithEvents ControlAq As DevComponents.DotNetBar.Controls.TextBoxX
-    Friend WithEvents ar As DevComponents.DotNetBar.Controls.GroupPanel
-    Friend WithEvents ak As DevComponents.DotNetBar.LabelX
-    Friend WithEvents ControlAm As DevComponents.DotNetBar.Controls.TextBoxX
-    Friend WithEvents al As DevComponents.DotNetBar.LabelX
-    Friend WithEvents ControlAu As DevComponents.DotNetBar.Controls.TextBoxX
-    Friend WithEvents ax As DevComponents.DotNetBar.Controls.GroupPanel
-    Friend WithEvents aw As DevComponents.DotNetBar.LabelX
+    Friend WithEvents txtSenderAddress As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents grpAlert As DevComponents.DotNetBar.Controls.GroupPanel
+    Friend WithEvents lblAlert As DevComponents.DotNetBar.LabelX
+    Friend WithEvents txtAlert As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents lblReference As DevComponents.DotNetBar.LabelX
+    Friend WithEvents txtReference As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents grpMessage As DevComponents.DotNetBar.Controls.GroupPanel
+    Friend WithEvents lblMessage As DevComponents.DotNetBar.LabelX
     Friend WithEvents txtMessage As DevComponents.DotNetBar.Controls.TextBoxX
-    Friend WithEvents ap As DevComponents.DotNetBar.LabelX
+    Friend WithEvents lblCC As DevComponents.DotNetBar.LabelX
     Friend WithEvents txtCC As DevComponents.DotNetBar.Controls.TextBoxX
     Friend WithEvents chkSendCopy As DevComponents.DotNetBar.Controls.CheckBoxX
-    Friend WithEvents an As DevComponents.DotNetBar.LabelX
+    Friend WithEvents lblAttach As DevComponents.DotNetBar.LabelX
     Friend WithEvents txtAttach As DevComponents.DotNetBar.Controls.TextBoxX
-    Friend WithEvents ay As DevComponents.DotNetBar.Controls.GroupPanel
+    Friend WithEvents grpOptions As DevComponents.DotNetBar.Controls.GroupPanel
     Friend WithEvents chkIncludeFooter As DevComponents.DotNetBar.Controls.CheckBoxX
     Friend WithEvents chkIncludeSystemInfo As DevComponents.DotNetBar.Controls.CheckBoxX
     Friend WithEvents pbAttach As DevComponents.DotNetBar.Controls.ProgressBarX
-    Friend WithEvents av As DevComponents.DotNetBar.LabelX
+    Friend WithEvents lblStatus As DevComponents.DotNetBar.LabelX
 End Class

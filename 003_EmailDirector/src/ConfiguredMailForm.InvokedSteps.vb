@@ -4,11 +4,11 @@ Partial Public Class ConfiguredMailForm
 #Region " Methods "
 
     Private Sub ClearCaptionText()
-        Me.av.Text = TextLookup.GetText("", 15)
+        Me.lblStatus.Text = TextLookup.GetText("", 15)
     End Sub
 
     Private Sub FocusDefaultControl()
-        Me.aw.Focus()
+        Me.lblMessage.Focus()
     End Sub
 
     Private Sub SetProgressColorTable()
@@ -19,68 +19,68 @@ Partial Public Class ConfiguredMailForm
         Me.pbAttach.Value = Me.pbAttach.Maximum
     End Sub
 
-    Private Sub DisableControlAt()
-        Me.at.Enabled = False
+    Private Sub DisableSenderGroup()
+        Me.grpSender.Enabled = False
     End Sub
 
-    Private Sub DisableControlAs()
-        Me.ControlAs.Enabled = False
+    Private Sub DisableSenderName()
+        Me.txtSenderName.Enabled = False
     End Sub
 
-    Private Sub DisableControlAr()
-        Me.ar.Enabled = False
+    Private Sub DisableAlertGroup()
+        Me.grpAlert.Enabled = False
     End Sub
 
-    Private Sub DisableControlAq()
-        Me.ControlAq.Enabled = False
+    Private Sub DisableSenderAddress()
+        Me.txtSenderAddress.Enabled = False
     End Sub
 
-    Private Sub DisableControlAp()
-        Me.ap.Enabled = False
+    Private Sub DisableCCLabel()
+        Me.lblCC.Enabled = False
     End Sub
 
-    Private Sub DisableControlAo()
-        Me.ControlAo.Enabled = False
+    Private Sub DisableHeading()
+        Me.lblHeading.Enabled = False
     End Sub
 
-    Private Sub DisableControlAn()
-        Me.an.Enabled = False
+    Private Sub DisableAttachLabel()
+        Me.lblAttach.Enabled = False
     End Sub
 
-    Private Sub DisableControlAm()
-        Me.ControlAm.Enabled = False
+    Private Sub DisableAlert()
+        Me.txtAlert.Enabled = False
     End Sub
 
-    Private Sub DisableControlAy()
-        Me.ay.Enabled = False
+    Private Sub DisableOptionsGroup()
+        Me.grpOptions.Enabled = False
     End Sub
 
-    Private Sub DisableControlAx()
-        Me.ax.Enabled = False
+    Private Sub DisableMessageGroup()
+        Me.grpMessage.Enabled = False
     End Sub
 
-    Private Sub DisableControlAl()
-        Me.al.Enabled = False
+    Private Sub DisableReferenceLabel()
+        Me.lblReference.Enabled = False
     End Sub
 
-    Private Sub DisableControlAu()
-        Me.ControlAu.Enabled = False
+    Private Sub DisableReference()
+        Me.txtReference.Enabled = False
     End Sub
 
-    Private Sub DisableControlAk()
-        Me.ak.Enabled = False
+    Private Sub DisableAlertLabel()
+        Me.lblAlert.Enabled = False
     End Sub
 
-    Private Sub DisableControlAj()
+    Private Sub DisableAddressLabel()
         Me.aj.Enabled = False
     End Sub
 
-    Private Sub DisableControlAi()
-        Me.ai.Enabled = False
+    Private Sub DisableSenderNameLabel()
+        Me.lblSenderName.Enabled = False
     End Sub
 
-    Private Sub DisableControlAw()
-        Me.aw.Enabled = False
+    Private Sub DisableMessageLabel()
+        Me.lblMessage.Enabled = False
     End Sub
 
     Private Sub ShowOwnerDialog()

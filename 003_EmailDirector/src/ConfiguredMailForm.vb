@@ -6,7 +6,7 @@ Partial Public Class ConfiguredMailForm
     Inherits Office2007Form
 
     Private WithEvents ButtonThree As ButtonX
-    Private WithEvents ButtonFour As ButtonX
+    Private WithEvents btnClose As ButtonX
     Private WithEvents ContentPanel As PanelEx
     Private WithEvents MailClient As Smtp
 
@@ -15,19 +15,19 @@ Partial Public Class ConfiguredMailForm
     Friend _secondText As String = String.Empty
     Private _dialogResult As DialogResult
 
-    Private Sub DisableControlAj(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub LoadSender(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim lookupIndex As Integer = 1
 
         Try
-            ControlAs.ContextMenu = New ContextMenu()
-            ControlAs.ContextMenuStrip = New ContextMenuStrip()
-            ControlAq.ContextMenu = New ContextMenu()
-            ControlAq.ContextMenuStrip = New ContextMenuStrip()
-            ControlAm.ContextMenu = New ContextMenu()
-            ControlAm.ContextMenuStrip = New ContextMenuStrip()
-            ControlAu.ContextMenu = New ContextMenu()
-            ControlAu.ContextMenuStrip = New ContextMenuStrip()
-            ControlAo.Text = TextLookup.GetText("", lookupIndex)
+            txtSenderName.ContextMenu = New ContextMenu()
+            txtSenderName.ContextMenuStrip = New ContextMenuStrip()
+            txtSenderAddress.ContextMenu = New ContextMenu()
+            txtSenderAddress.ContextMenuStrip = New ContextMenuStrip()
+            txtAlert.ContextMenu = New ContextMenu()
+            txtAlert.ContextMenuStrip = New ContextMenuStrip()
+            txtReference.ContextMenu = New ContextMenu()
+            txtReference.ContextMenuStrip = New ContextMenuStrip()
+            lblHeading.Text = TextLookup.GetText("", lookupIndex)
         Catch ex As Exception
 
         End Try
@@ -36,11 +36,11 @@ Partial Public Class ConfiguredMailForm
             Using connection = New OleDbConnection(AppState.ReportTitle)
                 connection.Open()
                 Using command = New OleDbCommand(TextLookup.GetText("", lookupIndex), connection)
-                    command.Parameters.AddWithValue(TextLookup.GetText("", lookupIndex), AppContext.MainWindow.CurrentView.ControlAm.Text.Substring(AppContext.MainWindow.CurrentView.ControlAm.Text.LastIndexOf(TextLookup.GetText("", lookupIndex)) + 1, (AppContext.MainWindow.CurrentView.ControlAm.Text.LastIndexOf(TextLookup.GetText("", lookupIndex)) - AppContext.MainWindow.CurrentView.ControlAm.Text.LastIndexOf(TextLookup.GetText("", lookupIndex))) - 1))
+                    command.Parameters.AddWithValue(TextLookup.GetText("", lookupIndex), AppContext.MainWindow.CurrentView.txtAlert.Text.Substring(AppContext.MainWindow.CurrentView.txtAlert.Text.LastIndexOf(TextLookup.GetText("", lookupIndex)) + 1, (AppContext.MainWindow.CurrentView.txtAlert.Text.LastIndexOf(TextLookup.GetText("", lookupIndex)) - AppContext.MainWindow.CurrentView.txtAlert.Text.LastIndexOf(TextLookup.GetText("", lookupIndex))) - 1))
                     Using reader As OleDbDataReader = command.ExecuteReader
                         reader.Read()
-                        ControlAs.Text = reader(TextLookup.GetText("", lookupIndex)).ToString
-                        ControlAq.Text = reader(TextLookup.GetText("", lookupIndex)).ToString
+                        txtSenderName.Text = reader(TextLookup.GetText("", lookupIndex)).ToString
+                        txtSenderAddress.Text = reader(TextLookup.GetText("", lookupIndex)).ToString
                         reader.Close()
                     End Using
                     command.Parameters.Clear()
@@ -57,23 +57,23 @@ Partial Public Class ConfiguredMailForm
     ' The send runs on its own thread; the form stays open until it ends.
     Private Sub StartSending(ByVal sender As Object, ByVal e As EventArgs) Handles ButtonThree.Click
         ButtonThree.Enabled = False
-        ButtonFour.Enabled = False
+        btnClose.Enabled = False
         Dim worker As New Threading.Thread(AddressOf SendConfiguredMail)
         worker.IsBackground = True
         worker.Start()
     End Sub
 
     Private Sub KeepOpenWhileSending(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
-        e.Cancel = Not ButtonFour.Enabled
+        e.Cancel = Not btnClose.Enabled
     End Sub
 
     ' Before the send: the form's controls are disabled and the caption cleared, on the window's thread.
     Private Sub PrepareForSending()
         For Each prepare As GeneratedMethodHolder In New GeneratedMethodHolder() {
-                AddressOf DisableControlAi, AddressOf DisableControlAj, AddressOf DisableControlAk, AddressOf DisableControlAl,
-                AddressOf DisableControlAm, AddressOf DisableControlAn, AddressOf DisableControlAo, AddressOf DisableControlAp,
-                AddressOf DisableControlAq, AddressOf DisableControlAr, AddressOf DisableControlAs, AddressOf DisableControlAt,
-                AddressOf DisableControlAu, AddressOf DisableControlAw, AddressOf DisableControlAx, AddressOf DisableControlAy,
+                AddressOf DisableSenderNameLabel, AddressOf DisableAddressLabel, AddressOf DisableAlertLabel, AddressOf DisableReferenceLabel,
+                AddressOf DisableAlert, AddressOf DisableAttachLabel, AddressOf DisableHeading, AddressOf DisableCCLabel,
+                AddressOf DisableSenderAddress, AddressOf DisableAlertGroup, AddressOf DisableSenderName, AddressOf DisableSenderGroup,
+                AddressOf DisableReference, AddressOf DisableMessageLabel, AddressOf DisableMessageGroup, AddressOf DisableOptionsGroup,
                 AddressOf ClearCaptionText}
             Me.Invoke(prepare)
         Next
@@ -111,7 +111,7 @@ Partial Public Class ConfiguredMailForm
             Me.Invoke(New GeneratedMethodHolder(AddressOf RestoreControls))
             Return
         End If
-        For Each control As Control In New Control() {ai, aj, ak, al, ControlAm, an, ControlAo, ap, ControlAq, ar, ControlAs, at, ControlAu, aw, ax, ay, ButtonThree, ButtonFour}
+        For Each control As Control In New Control() {lblSenderName, aj, lblAlert, lblReference, txtAlert, lblAttach, lblHeading, lblCC, txtSenderAddress, grpAlert, txtSenderName, grpSender, txtReference, lblMessage, grpMessage, grpOptions, ButtonThree, btnClose}
             control.Enabled = True
         Next
         FocusDefaultControl()
