@@ -83,8 +83,8 @@ Partial Public Class ConfiguredMailForm
         Me.lblMessage.Enabled = False
     End Sub
 
-    Private Sub ShowOwnerDialog()
-        Me.ShowOwnerDialog(Me)
+    Private Sub AskForConfirmation()
+        Me.AskForConfirmation(Me)
     End Sub
 
 #End Region

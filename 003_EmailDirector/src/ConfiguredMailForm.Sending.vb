@@ -64,7 +64,7 @@ Partial Public Class ConfiguredMailForm
                     cn.Open()
 
                     Using cmdInfo As OleDbCommand = New OleDbCommand("", cn)
-                        cmdInfo.Parameters.AddWithValue("", _secondText)
+                        cmdInfo.Parameters.AddWithValue("", _alertName)
                         Using drInfo As OleDbDataReader = cmdInfo.ExecuteReader
                             drInfo.Read()
                             If drInfo.HasRows Then
@@ -334,7 +334,7 @@ Partial Public Class ConfiguredMailForm
                 cn.Open()
 
                 Using cmd2 As OleDbCommand = New OleDbCommand("", cn)
-                    cmd2.Parameters.AddWithValue("@AlertName", _secondText)
+                    cmd2.Parameters.AddWithValue("@AlertName", _alertName)
 
                     Using dr As OleDbDataReader = cmd2.ExecuteReader
                         dr.Read()
@@ -348,7 +348,7 @@ Partial Public Class ConfiguredMailForm
                             objMsg.Cc.Add(Me.txtCC.Text, Me.txtCC.Text)
                         End If
 
-                        objMsg.Subject = _firstText
+                        objMsg.Subject = _subject
                         objMsg.MailTransferEncodingHtml = MailTransferEncoding.QuotedPrintable
 
                         'check for attachments
@@ -454,7 +454,7 @@ Partial Public Class ConfiguredMailForm
             If blStatus = True Then
                 Me.ShowMessageBox(Me, "", MessageBoxIcon.Asterisk, "")
             Else
-                Me.Invoke(New GeneratedMethodHolder(AddressOf ShowOwnerDialog))
+                Me.Invoke(New GeneratedMethodHolder(AddressOf AskForConfirmation))
 
                 If _dialogResult = DialogResult.Yes Then
                     ProcessLauncher.LaunchProcess5()

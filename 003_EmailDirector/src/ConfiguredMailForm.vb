@@ -11,8 +11,8 @@ Partial Public Class ConfiguredMailForm
     Private WithEvents MailClient As Smtp
 
     ' The subject of the mail and the name of the alert that configures it, handed in by the opener.
-    Friend _firstText As String = String.Empty
-    Friend _secondText As String = String.Empty
+    Friend _subject As String = String.Empty
+    Friend _alertName As String = String.Empty
     Private _dialogResult As DialogResult
 
     Private Sub LoadSender(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -85,7 +85,7 @@ Partial Public Class ConfiguredMailForm
     End Sub
 
     ' Asks for the confirmation on the window's thread; the answer is kept in _dialogResult.
-    Private Sub ShowOwnerDialog(ByVal owner As IWin32Window)
+    Private Sub AskForConfirmation(ByVal owner As IWin32Window)
         Dim confirmation As New ConfirmationState(Nothing) With {.Owner = owner, .Host = Me}
         Me.Invoke(New GeneratedMethodHolder(AddressOf confirmation.ShowConfirmation))
     End Sub
