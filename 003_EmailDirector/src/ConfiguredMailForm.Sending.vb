@@ -18,8 +18,8 @@ Partial Public Class ConfiguredMailForm
         Me.MailClient = New Smtp
 
         Dim objMsg As New MailMessage
-        Dim objHelloServer As New SmtpServer
-        Dim objAccountServer As New SmtpServer
+        Dim objPrimaryServer As New SmtpServer
+        Dim objBackupServer As New SmtpServer
         Dim strSubject As String = String.Empty
         Dim strDefaultSignature As String = String.Empty
         Dim strFullBody As String = String.Empty
@@ -369,71 +369,71 @@ Partial Public Class ConfiguredMailForm
                         Me.pbAttach.Maximum = objMsg.Size
 
                         'start sending
-                        objHelloServer.Name = dr("ReportHost").ToString
-                        objHelloServer.Port = Convert.ToInt32(dr("ReportPort"))
+                        objPrimaryServer.Name = dr("ReportHost").ToString
+                        objPrimaryServer.Port = Convert.ToInt32(dr("ReportPort"))
 
                         If Convert.ToBoolean(dr("")) Then
-                            objHelloServer.AccountName = dr("ReportAccount").ToString
-                            objHelloServer.Password = HexCodec.Decode(dr("ReportPassword").ToString)
-                            objHelloServer.AuthMethods = Convert.ToInt32(dr("ReportAuth"))
+                            objPrimaryServer.AccountName = dr("ReportAccount").ToString
+                            objPrimaryServer.Password = HexCodec.Decode(dr("ReportPassword").ToString)
+                            objPrimaryServer.AuthMethods = Convert.ToInt32(dr("ReportAuth"))
                         Else
-                            objHelloServer.AuthMethods = AuthenticationMethods.None
+                            objPrimaryServer.AuthMethods = AuthenticationMethods.None
                         End If
 
                         If Convert.ToBoolean(dr("")) Then
-                            objHelloServer.HelloDomain = dr("ReportServer").ToString
+                            objPrimaryServer.HelloDomain = dr("ReportServer").ToString
                         End If
 
                         If Convert.ToBoolean(dr("")) Then
-                            objHelloServer.AccountDomain = dr("AccountDomain").ToString
+                            objPrimaryServer.AccountDomain = dr("AccountDomain").ToString
                         End If
 
                         If BannerTextModule.IsValidHost(dr("").ToString) Then
-                            objHelloServer.LocalEndPoint = New System.Net.IPEndPoint(System.Net.IPAddress.Parse(dr("").ToString), Convert.ToInt32(dr("")))
+                            objPrimaryServer.LocalEndPoint = New System.Net.IPEndPoint(System.Net.IPAddress.Parse(dr("").ToString), Convert.ToInt32(dr("")))
                         End If
 
-                        objHelloServer.SslMode = Convert.ToInt32(dr("SSL"))
-                        objHelloServer.SslProtocol = Convert.ToInt32(dr("SslProtocol"))
+                        objPrimaryServer.SslMode = Convert.ToInt32(dr("SSL"))
+                        objPrimaryServer.SslProtocol = Convert.ToInt32(dr("SslProtocol"))
 
-                        ProxyConfigurator.Configure(objHelloServer.Proxy)
+                        ProxyConfigurator.Configure(objPrimaryServer.Proxy)
 
-                        objHelloServer.Priority = 0
+                        objPrimaryServer.Priority = 0
 
-                        Me.MailClient.SmtpServers.Add(objHelloServer)
+                        Me.MailClient.SmtpServers.Add(objPrimaryServer)
 
                         'backup server
                         If Not String.IsNullOrWhiteSpace(dr("").ToString) Then
-                            objAccountServer.Name = dr("IncomingHost").ToString
-                            objAccountServer.Port = Convert.ToInt32(dr("IncomingPort"))
+                            objBackupServer.Name = dr("IncomingHost").ToString
+                            objBackupServer.Port = Convert.ToInt32(dr("IncomingPort"))
 
                             If Convert.ToBoolean(dr("")) Then
-                                objAccountServer.AccountName = dr("IncomingAccount").ToString
-                                objAccountServer.Password = HexCodec.Decode(dr("IncomingPassword").ToString)
-                                objAccountServer.AuthMethods = Convert.ToInt32(dr("IncomingAuth"))
+                                objBackupServer.AccountName = dr("IncomingAccount").ToString
+                                objBackupServer.Password = HexCodec.Decode(dr("IncomingPassword").ToString)
+                                objBackupServer.AuthMethods = Convert.ToInt32(dr("IncomingAuth"))
                             Else
-                                objAccountServer.AuthMethods = AuthenticationMethods.None
+                                objBackupServer.AuthMethods = AuthenticationMethods.None
                             End If
 
                             If Convert.ToBoolean(dr("")) Then
-                                objAccountServer.HelloDomain = dr("").ToString
+                                objBackupServer.HelloDomain = dr("").ToString
                             End If
 
                             If Convert.ToBoolean(dr("")) Then
-                                objAccountServer.AccountDomain = dr("IncomingAccountDomain").ToString
+                                objBackupServer.AccountDomain = dr("IncomingAccountDomain").ToString
                             End If
 
                             If BannerTextModule.IsValidHost(dr("").ToString) Then
-                                objAccountServer.LocalEndPoint = New System.Net.IPEndPoint(System.Net.IPAddress.Parse(dr("").ToString), Convert.ToInt32(dr("")))
+                                objBackupServer.LocalEndPoint = New System.Net.IPEndPoint(System.Net.IPAddress.Parse(dr("").ToString), Convert.ToInt32(dr("")))
                             End If
 
-                            objAccountServer.SslMode = Convert.ToInt32(dr("IncomingSSL"))
-                            objAccountServer.SslProtocol = Convert.ToInt32(dr("IncomingSslProtocol"))
+                            objBackupServer.SslMode = Convert.ToInt32(dr("IncomingSSL"))
+                            objBackupServer.SslProtocol = Convert.ToInt32(dr("IncomingSslProtocol"))
 
-                            ProxyConfigurator.Configure(objAccountServer.Proxy)
+                            ProxyConfigurator.Configure(objBackupServer.Proxy)
 
-                            objAccountServer.Priority = 1
+                            objBackupServer.Priority = 1
 
-                            Me.MailClient.SmtpServers.Add(objAccountServer)
+                            Me.MailClient.SmtpServers.Add(objBackupServer)
                         End If
 
                         Me.MailClient.Message = objMsg
