@@ -47,13 +47,11 @@ Partial Public Class BulkMailForm
 
         Dim sw As New Stopwatch
 
-        Dim proxy As ProxyServer
-
         Dim tableName, filter, idList As String
 
         Dim Field As GroupField
 
-        Dim Query As String
+        Dim subject As String
 
         Try
 
@@ -104,8 +102,7 @@ Partial Public Class BulkMailForm
                         SendSMTP.SslMode = CType(Convert.ToInt32(sqlReader("")), SslStartupMode)
                         SendSMTP.SslProtocol = CType(Convert.ToInt32(sqlReader("")), SecurityProtocol)
 
-                        proxy = SendSMTP.Proxy
-                        ProxyConfigurator.Configure(proxy)
+                        ProxyConfigurator.Configure(SendSMTP.Proxy)
 
                         SendSMTP.Priority = 0
 
@@ -140,8 +137,7 @@ Partial Public Class BulkMailForm
                             TempSMTP.SslMode = CType(Convert.ToInt32(sqlReader("")), SslStartupMode)
                             TempSMTP.SslProtocol = CType(Convert.ToInt32(sqlReader("")), SecurityProtocol)
 
-                            proxy = TempSMTP.Proxy
-                            ProxyConfigurator.Configure(proxy)
+                            ProxyConfigurator.Configure(TempSMTP.Proxy)
 
                             TempSMTP.Priority = 1
 
@@ -253,9 +249,9 @@ Partial Public Class BulkMailForm
                                             Send.Charset = sqlReader("").ToString()
 
                                             If Convert.ToBoolean(sqlReader("")) Then
-                                                Send.Builder.HtmlToPlainMode = CType(1, HtmlToPlainAutoConvert)
+                                                Send.Builder.HtmlToPlainMode = HtmlToPlainAutoConvert.IfNoPlain
                                             Else
-                                                Send.Builder.HtmlToPlainMode = CType(2, HtmlToPlainAutoConvert)
+                                                Send.Builder.HtmlToPlainMode = HtmlToPlainAutoConvert.Never
                                             End If
 
                                             Send.XMailer = ConfigTextModule.GetApplicationName()
@@ -278,28 +274,28 @@ Partial Public Class BulkMailForm
 
                                             Send.To.Add(recipientReader("").ToString(), recipientReader(Field.ToString()).ToString())
 
-                                            Query = SubjectText
+                                            subject = SubjectText
 
-                                            Query = Query.Replace("", recipientReader("").ToString())
-                                            Query = Query.Replace("", recipientReader("").ToString())
-                                            Query = Query.Replace("", recipientReader("").ToString())
-                                            Query = Query.Replace("", recipientReader("").ToString())
-                                            Query = Query.Replace("", recipientReader("").ToString())
-                                            Query = Query.Replace("", recipientReader("").ToString())
-                                            Query = Query.Replace("", recipientReader("").ToString())
-                                            Query = Query.Replace("", recipientReader("").ToString())
-                                            Query = Query.Replace("", recipientReader("").ToString())
-                                            Query = Query.Replace("", recipientReader("").ToString())
-                                            Query = Query.Replace("", recipientReader("").ToString())
-                                            Query = Query.Replace("", recipientReader("").ToString())
-                                            Query = Query.Replace("", recipientReader("").ToString())
-                                            Query = Query.Replace("", recipientReader("").ToString())
-                                            Query = Query.Replace("", recipientReader("").ToString())
-                                            Query = Query.Replace("", recipientReader("").ToString())
-                                            Query = Query.Replace("", recipientReader("").ToString())
-                                            Query = Query.Replace("", recipientReader("").ToString())
+                                            subject = subject.Replace("", recipientReader("").ToString())
+                                            subject = subject.Replace("", recipientReader("").ToString())
+                                            subject = subject.Replace("", recipientReader("").ToString())
+                                            subject = subject.Replace("", recipientReader("").ToString())
+                                            subject = subject.Replace("", recipientReader("").ToString())
+                                            subject = subject.Replace("", recipientReader("").ToString())
+                                            subject = subject.Replace("", recipientReader("").ToString())
+                                            subject = subject.Replace("", recipientReader("").ToString())
+                                            subject = subject.Replace("", recipientReader("").ToString())
+                                            subject = subject.Replace("", recipientReader("").ToString())
+                                            subject = subject.Replace("", recipientReader("").ToString())
+                                            subject = subject.Replace("", recipientReader("").ToString())
+                                            subject = subject.Replace("", recipientReader("").ToString())
+                                            subject = subject.Replace("", recipientReader("").ToString())
+                                            subject = subject.Replace("", recipientReader("").ToString())
+                                            subject = subject.Replace("", recipientReader("").ToString())
+                                            subject = subject.Replace("", recipientReader("").ToString())
+                                            subject = subject.Replace("", recipientReader("").ToString())
 
-                                            Send.Subject = Query
+                                            Send.Subject = subject
 
                                             Select Case BodyFormat
 
