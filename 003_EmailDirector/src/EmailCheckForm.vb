@@ -149,14 +149,13 @@ Partial Public Class EmailCheckForm
     Private Sub ToggleOutputColors(ByVal sender As Object, ByVal e As EventArgs) _
                 Handles ColorMenuItem.Click
         Dim tm As Integer = 0
-        Dim l As Boolean = True
         Try
             Select Case Me._limeMode
                 Case False
                     'Black/Lime Mode 2
                     Me.OutputBox.ForeColor = Color.Lime
                     Me.OutputBox.BackColor = Color.Black
-                Case l
+                Case True
                     'Gray/White Mode 1
                     Me.OutputBox.ForeColor = Color.White
                     Me.OutputBox.BackColor = Color.FromArgb(64, 64, 64)
@@ -196,8 +195,8 @@ Partial Public Class EmailCheckForm
         Dim tm As Integer = 19
         Try
             If Not String.IsNullOrWhiteSpace(Me.OutputBox.Text) Then
-                Using svf As New SaveFileDialog
-                    With svf
+                Using saveDialog As New SaveFileDialog
+                    With saveDialog
                         .FileName = String.Empty
                         .Filter = TextLookup.GetText("", tm)
                         .Title = TextLookup.GetText("", tm)
@@ -231,8 +230,8 @@ Partial Public Class EmailCheckForm
                                      MessageBoxButtons.YesNo, MessageBoxIcon.Question, _
                                      MessageBoxDefaultButton.Button2) <> DialogResult.No _
                 Then
-                    Using hp As New PrintDialog
-                        With hp
+                    Using printerDialog As New PrintDialog
+                        With printerDialog
                             Me.OutputPrintDocument.DocumentName = Me.Text
                             .Document = Me.OutputPrintDocument
                             .UseEXDialog = True
