@@ -93,7 +93,7 @@ Partial Public Class MailServerTestForm
 		Dim textIndex As Integer = 3
 
 		Dim sw As Stopwatch = New Stopwatch
-		Dim sp As MailBee.SmtpMail.SmtpServer = Nothing
+		Dim smtpServer As MailBee.SmtpMail.SmtpServer = Nothing
 
 		Try
 			Me.SetControlsEnabled(False)
@@ -101,7 +101,7 @@ Partial Public Class MailServerTestForm
 			pop3Client = New MailBee.Pop3Mail.Pop3
 			Me.imapClient = New MailBee.ImapMail.Imap
 			sw = Stopwatch.StartNew
-			sp = New MailBee.SmtpMail.SmtpServer
+			smtpServer = New MailBee.SmtpMail.SmtpServer
 
 			Select Case Me.protocolName
 
@@ -109,23 +109,23 @@ Partial Public Class MailServerTestForm
 
 					Me.AppendOutput(TextLookup.GetText("", textIndex) & Me.serverName & TextLookup.GetText("", textIndex) & Me.serverPort.ToString() & TextLookup.GetText("", textIndex))
 
-					sp.Name = Me.serverName
-					sp.Port = Me.serverPort
+					smtpServer.Name = Me.serverName
+					smtpServer.Port = Me.serverPort
 
 					If Me.useStartTls Then
-						sp.SslMode = MailBee.Security.SslStartupMode.UseStartTls
+						smtpServer.SslMode = MailBee.Security.SslStartupMode.UseStartTls
 					Else
-						sp.SslMode = MailBee.Security.SslStartupMode.OnConnect
+						smtpServer.SslMode = MailBee.Security.SslStartupMode.OnConnect
 					End If
 
-					sp.SslProtocol = MailBee.Security.SecurityProtocol.Tls1 Or MailBee.Security.SecurityProtocol.Tls11 Or MailBee.Security.SecurityProtocol.Tls12
-					ProxyConfigurator.Configure(sp.Proxy)
+					smtpServer.SslProtocol = MailBee.Security.SecurityProtocol.Tls1 Or MailBee.Security.SecurityProtocol.Tls11 Or MailBee.Security.SecurityProtocol.Tls12
+					ProxyConfigurator.Configure(smtpServer.Proxy)
 
-					smtpClient.SmtpServers.Add(sp)
+					smtpClient.SmtpServers.Add(smtpServer)
 					smtpClient.Connect()
 					smtpClient.Hello()
 
-					sslValidationResult = sp.SslCertificates.Server.Validate()
+					sslValidationResult = smtpServer.SslCertificates.Server.Validate()
 
 					If Not String.IsNullOrWhiteSpace(Me.GetSettings().GetCertificateFolder()) Then
 
@@ -134,16 +134,16 @@ Partial Public Class MailServerTestForm
 						Select Case Me.certificateFormat
 
 							Case TextLookup.GetText("", textIndex)
-								sp.SslCertificates.Server.SaveToFile(smtpSslCertFilePath, MailBee.Security.CertFileType.Der, Nothing)
+								smtpServer.SslCertificates.Server.SaveToFile(smtpSslCertFilePath, MailBee.Security.CertFileType.Der, Nothing)
 
 							Case TextLookup.GetText("", textIndex)
-								sp.SslCertificates.Server.SaveToFile(smtpSslCertFilePath, MailBee.Security.CertFileType.Pem, Nothing)
+								smtpServer.SslCertificates.Server.SaveToFile(smtpSslCertFilePath, MailBee.Security.CertFileType.Pem, Nothing)
 
 							Case TextLookup.GetText("", textIndex)
-								File.WriteAllBytes(smtpSslCertFilePath, sp.SslCertificates.Server.AsX509Certificate.Export(System.Security.Cryptography.X509Certificates.X509ContentType.SerializedCert))
+								File.WriteAllBytes(smtpSslCertFilePath, smtpServer.SslCertificates.Server.AsX509Certificate.Export(System.Security.Cryptography.X509Certificates.X509ContentType.SerializedCert))
 
 							Case TextLookup.GetText("", textIndex)
-								sp.SslCertificates.Server.SaveToFile(smtpSslCertFilePath, MailBee.Security.CertFileType.Pfx, CType(Me.GetPasswordControl(), TextBox).Text)
+								smtpServer.SslCertificates.Server.SaveToFile(smtpSslCertFilePath, MailBee.Security.CertFileType.Pfx, CType(Me.GetPasswordControl(), TextBox).Text)
 
 						End Select
 
