@@ -3,7 +3,7 @@ Partial Public Class ConfiguredMailForm
 
 #Region " Methods "
 
-    Private Sub ClearCaptionText()
+    Private Sub ClearStatusText()
         Me.lblStatus.Text = TextLookup.GetText("", 15)
     End Sub
 

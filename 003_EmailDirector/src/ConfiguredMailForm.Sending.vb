@@ -333,10 +333,10 @@ Partial Public Class ConfiguredMailForm
             Using cn As New OleDbConnection(AppState.ReportTitle)
                 cn.Open()
 
-                Using cmd2 As OleDbCommand = New OleDbCommand("", cn)
-                    cmd2.Parameters.AddWithValue("@AlertName", _alertName)
+                Using cmd As OleDbCommand = New OleDbCommand("", cn)
+                    cmd.Parameters.AddWithValue("@AlertName", _alertName)
 
-                    Using dr As OleDbDataReader = cmd2.ExecuteReader
+                    Using dr As OleDbDataReader = cmd.ExecuteReader
                         dr.Read()
 
                         'Sender
@@ -442,7 +442,7 @@ Partial Public Class ConfiguredMailForm
                         dr.Close()
                     End Using
 
-                    cmd2.Parameters.Clear()
+                    cmd.Parameters.Clear()
                 End Using
 
                 cn.Close()

@@ -67,14 +67,14 @@ Partial Public Class ConfiguredMailForm
         e.Cancel = Not btnClose.Enabled
     End Sub
 
-    ' Before the send: the form's controls are disabled and the caption cleared, on the window's thread.
+    ' Before the send: the form's controls are disabled and the status cleared, on the window's thread.
     Private Sub PrepareForSending()
         For Each prepare As GeneratedMethodHolder In New GeneratedMethodHolder() {
                 AddressOf DisableSenderNameLabel, AddressOf DisableAddressLabel, AddressOf DisableAlertLabel, AddressOf DisableReferenceLabel,
                 AddressOf DisableAlert, AddressOf DisableAttachLabel, AddressOf DisableHeading, AddressOf DisableCCLabel,
                 AddressOf DisableSenderAddress, AddressOf DisableAlertGroup, AddressOf DisableSenderName, AddressOf DisableSenderGroup,
                 AddressOf DisableReference, AddressOf DisableMessageLabel, AddressOf DisableMessageGroup, AddressOf DisableOptionsGroup,
-                AddressOf ClearCaptionText}
+                AddressOf ClearStatusText}
             Me.Invoke(prepare)
         Next
     End Sub
