@@ -148,18 +148,18 @@ Partial Public Class BulkMailForm
                         MailClient.DeliveryNotification.NotifyCondition = CType(Convert.ToInt32(sqlReader("")), DsnNotifyCondition)
                         MailClient.DeliveryNotification.ReturnPortion = CType(Convert.ToInt32(sqlReader("")), DsnReturnPortion)
 
-                        Using connection1 As New OleDbConnection(AppState.ReportFooter)
+                        Using recipientConnection As New OleDbConnection(AppState.ReportFooter)
 
-                            connection1.Open()
+                            recipientConnection.Open()
 
-                            Using command1 As New OleDbCommand("", connection1)
+                            Using tableCommand As New OleDbCommand("", recipientConnection)
 
-                                command1.Parameters.AddWithValue("", AppState.DateFormat)
+                                tableCommand.Parameters.AddWithValue("", AppState.DateFormat)
 
                                 tableName = String.Empty
                                 filter = String.Empty
 
-                                Using fieldReader As OleDbDataReader = command1.ExecuteReader()
+                                Using fieldReader As OleDbDataReader = tableCommand.ExecuteReader()
 
                                     fieldReader.Read()
 
@@ -187,7 +187,7 @@ Partial Public Class BulkMailForm
 
                                 idList &= ""
 
-                                Using recipientCommand As New OleDbCommand("" & tableName & "" & idList & filter, connection1)
+                                Using recipientCommand As New OleDbCommand("" & tableName & "" & idList & filter, recipientConnection)
 
                                     Using recipientReader As OleDbDataReader = recipientCommand.ExecuteReader()
 
@@ -220,7 +220,7 @@ Partial Public Class BulkMailForm
 
                                                         Try
 
-                                                            Send.Attachments.Add(AttachmentsDir(i).ToString(), Path.GetFileName(AttachmentsDir(i).ToString()), Nothing, Nothing, Nothing, CType(8, NewAttachmentOptions), CType(Convert.ToInt32(sqlReader("")), MailTransferEncoding))
+                                                            Send.Attachments.Add(AttachmentsDir(i), Path.GetFileName(AttachmentsDir(i)), Nothing, Nothing, Nothing, CType(8, NewAttachmentOptions), CType(Convert.ToInt32(sqlReader("")), MailTransferEncoding))
 
                                                         Catch ex As Exception
 
@@ -232,7 +232,7 @@ Partial Public Class BulkMailForm
 
                                                         Try
 
-                                                            Send.Attachments.Add(AttachmentsDir(i).ToString(), Path.GetFileName(AttachmentsDir(i).ToString()), Nothing, Nothing, Nothing, NewAttachmentOptions.None, CType(Convert.ToInt32(sqlReader("")), MailTransferEncoding))
+                                                            Send.Attachments.Add(AttachmentsDir(i), Path.GetFileName(AttachmentsDir(i)), Nothing, Nothing, Nothing, NewAttachmentOptions.None, CType(Convert.ToInt32(sqlReader("")), MailTransferEncoding))
 
                                                         Catch ex As Exception
 
@@ -471,11 +471,11 @@ Partial Public Class BulkMailForm
 
                                 End Using
 
-                                command1.Parameters.Clear()
+                                tableCommand.Parameters.Clear()
 
                             End Using
 
-                            connection1.Close()
+                            recipientConnection.Close()
 
                         End Using
 
