@@ -47,13 +47,11 @@ Partial Public Class BulkMailForm
 
         Dim sw As New Stopwatch
 
-        Dim proxy As ProxyServer
-
         Dim tableName, filter, idList As String
 
         Dim Field As GroupField
 
-        Dim Query As String
+        Dim subject As String
 
         Try
 
@@ -104,8 +102,7 @@ Partial Public Class BulkMailForm
                         SendSMTP.SslMode = CType(Convert.ToInt32(sqlReader("")), SslStartupMode)
                         SendSMTP.SslProtocol = CType(Convert.ToInt32(sqlReader("")), SecurityProtocol)
 
-                        proxy = SendSMTP.Proxy
-                        ProxyConfigurator.Configure(proxy)
+                        ProxyConfigurator.Configure(SendSMTP.Proxy)
 
                         SendSMTP.Priority = 0
 
@@ -140,8 +137,7 @@ Partial Public Class BulkMailForm
                             TempSMTP.SslMode = CType(Convert.ToInt32(sqlReader("")), SslStartupMode)
                             TempSMTP.SslProtocol = CType(Convert.ToInt32(sqlReader("")), SecurityProtocol)
 
-                            proxy = TempSMTP.Proxy
-                            ProxyConfigurator.Configure(proxy)
+                            ProxyConfigurator.Configure(TempSMTP.Proxy)
 
                             TempSMTP.Priority = 1
 
@@ -152,18 +148,18 @@ Partial Public Class BulkMailForm
                         MailClient.DeliveryNotification.NotifyCondition = CType(Convert.ToInt32(sqlReader("")), DsnNotifyCondition)
                         MailClient.DeliveryNotification.ReturnPortion = CType(Convert.ToInt32(sqlReader("")), DsnReturnPortion)
 
-                        Using connection1 As New OleDbConnection(AppState.ReportFooter)
+                        Using recipientConnection As New OleDbConnection(AppState.ReportFooter)
 
-                            connection1.Open()
+                            recipientConnection.Open()
 
-                            Using command1 As New OleDbCommand("", connection1)
+                            Using tableCommand As New OleDbCommand("", recipientConnection)
 
-                                command1.Parameters.AddWithValue("", AppState.DateFormat)
+                                tableCommand.Parameters.AddWithValue("", AppState.DateFormat)
 
                                 tableName = String.Empty
                                 filter = String.Empty
 
-                                Using fieldReader As OleDbDataReader = command1.ExecuteReader()
+                                Using fieldReader As OleDbDataReader = tableCommand.ExecuteReader()
 
                                     fieldReader.Read()
 
@@ -191,7 +187,7 @@ Partial Public Class BulkMailForm
 
                                 idList &= ""
 
-                                Using recipientCommand As New OleDbCommand("" & tableName & "" & idList & filter, connection1)
+                                Using recipientCommand As New OleDbCommand("" & tableName & "" & idList & filter, recipientConnection)
 
                                     Using recipientReader As OleDbDataReader = recipientCommand.ExecuteReader()
 
@@ -224,7 +220,7 @@ Partial Public Class BulkMailForm
 
                                                         Try
 
-                                                            Send.Attachments.Add(AttachmentsDir(i).ToString(), Path.GetFileName(AttachmentsDir(i).ToString()), Nothing, Nothing, Nothing, CType(8, NewAttachmentOptions), CType(Convert.ToInt32(sqlReader("")), MailTransferEncoding))
+                                                            Send.Attachments.Add(AttachmentsDir(i), Path.GetFileName(AttachmentsDir(i)), Nothing, Nothing, Nothing, CType(8, NewAttachmentOptions), CType(Convert.ToInt32(sqlReader("")), MailTransferEncoding))
 
                                                         Catch ex As Exception
 
@@ -236,7 +232,7 @@ Partial Public Class BulkMailForm
 
                                                         Try
 
-                                                            Send.Attachments.Add(AttachmentsDir(i).ToString(), Path.GetFileName(AttachmentsDir(i).ToString()), Nothing, Nothing, Nothing, NewAttachmentOptions.None, CType(Convert.ToInt32(sqlReader("")), MailTransferEncoding))
+                                                            Send.Attachments.Add(AttachmentsDir(i), Path.GetFileName(AttachmentsDir(i)), Nothing, Nothing, Nothing, NewAttachmentOptions.None, CType(Convert.ToInt32(sqlReader("")), MailTransferEncoding))
 
                                                         Catch ex As Exception
 
@@ -253,9 +249,9 @@ Partial Public Class BulkMailForm
                                             Send.Charset = sqlReader("").ToString()
 
                                             If Convert.ToBoolean(sqlReader("")) Then
-                                                Send.Builder.HtmlToPlainMode = CType(1, HtmlToPlainAutoConvert)
+                                                Send.Builder.HtmlToPlainMode = HtmlToPlainAutoConvert.IfNoPlain
                                             Else
-                                                Send.Builder.HtmlToPlainMode = CType(2, HtmlToPlainAutoConvert)
+                                                Send.Builder.HtmlToPlainMode = HtmlToPlainAutoConvert.Never
                                             End If
 
                                             Send.XMailer = ConfigTextModule.GetApplicationName()
@@ -278,28 +274,28 @@ Partial Public Class BulkMailForm
 
                                             Send.To.Add(recipientReader("").ToString(), recipientReader(Field.ToString()).ToString())
 
-                                            Query = SubjectText
+                                            subject = SubjectText
 
-                                            Query = Query.Replace("", recipientReader("").ToString())
-                                            Query = Query.Replace("", recipientReader("").ToString())
-                                            Query = Query.Replace("", recipientReader("").ToString())
-                                            Query = Query.Replace("", recipientReader("").ToString())
-                                            Query = Query.Replace("", recipientReader("").ToString())
-                                            Query = Query.Replace("", recipientReader("").ToString())
-                                            Query = Query.Replace("", recipientReader("").ToString())
-                                            Query = Query.Replace("", recipientReader("").ToString())
-                                            Query = Query.Replace("", recipientReader("").ToString())
-                                            Query = Query.Replace("", recipientReader("").ToString())
-                                            Query = Query.Replace("", recipientReader("").ToString())
-                                            Query = Query.Replace("", recipientReader("").ToString())
-                                            Query = Query.Replace("", recipientReader("").ToString())
-                                            Query = Query.Replace("", recipientReader("").ToString())
-                                            Query = Query.Replace("", recipientReader("").ToString())
-                                            Query = Query.Replace("", recipientReader("").ToString())
-                                            Query = Query.Replace("", recipientReader("").ToString())
-                                            Query = Query.Replace("", recipientReader("").ToString())
+                                            subject = subject.Replace("", recipientReader("").ToString())
+                                            subject = subject.Replace("", recipientReader("").ToString())
+                                            subject = subject.Replace("", recipientReader("").ToString())
+                                            subject = subject.Replace("", recipientReader("").ToString())
+                                            subject = subject.Replace("", recipientReader("").ToString())
+                                            subject = subject.Replace("", recipientReader("").ToString())
+                                            subject = subject.Replace("", recipientReader("").ToString())
+                                            subject = subject.Replace("", recipientReader("").ToString())
+                                            subject = subject.Replace("", recipientReader("").ToString())
+                                            subject = subject.Replace("", recipientReader("").ToString())
+                                            subject = subject.Replace("", recipientReader("").ToString())
+                                            subject = subject.Replace("", recipientReader("").ToString())
+                                            subject = subject.Replace("", recipientReader("").ToString())
+                                            subject = subject.Replace("", recipientReader("").ToString())
+                                            subject = subject.Replace("", recipientReader("").ToString())
+                                            subject = subject.Replace("", recipientReader("").ToString())
+                                            subject = subject.Replace("", recipientReader("").ToString())
+                                            subject = subject.Replace("", recipientReader("").ToString())
 
-                                            Send.Subject = Query
+                                            Send.Subject = subject
 
                                             Select Case BodyFormat
 
@@ -475,11 +471,11 @@ Partial Public Class BulkMailForm
 
                                 End Using
 
-                                command1.Parameters.Clear()
+                                tableCommand.Parameters.Clear()
 
                             End Using
 
-                            connection1.Close()
+                            recipientConnection.Close()
 
                         End Using
 
