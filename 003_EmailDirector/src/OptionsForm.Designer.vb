@@ -426,73 +426,73 @@ Partial Class OptionsForm
     Friend Function GetIncomingAuthMethodCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
         Return _comboBoxOne
     End Function
-    Friend Function GetIncomingDomainCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetIncomingHeloDomainCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _checkBoxTwo
     End Function
-    Friend Function GetIncomingDomainTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetIncomingHeloDomainTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _textBoxSix
     End Function
-    Friend Function GetIncomingPrefixCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetIncomingAccountDomainCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _checkBoxThree
     End Function
-    Friend Function GetIncomingPrefixTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetIncomingAccountDomainTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _textBoxSeven
     End Function
-    Friend Function GetIncomingProxyCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetIncomingLocalAddressCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _checkBoxFour
     End Function
-    Friend Function GetIncomingProxyTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetIncomingLocalAddressTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _textBoxEight
     End Function
-    Friend Function GetIncomingTimeoutInput() As DevComponents.Editors.IntegerInput
+    Friend Function GetIncomingLocalPortInput() As DevComponents.Editors.IntegerInput
         Return _integerInputTwo
     End Function
     Friend Function GetIncomingSslCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _checkBoxFive
     End Function
-    Friend Function GetBackupCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetIncomingStartTlsCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _backupCheck
     End Function
-    Friend Function GetEncodingComboBox() As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend Function GetIncomingSslProtocolCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
         Return _comboBoxTwo
     End Function
-    Friend Function GetTitleTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetOutgoingServerTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _textBoxNine
     End Function
     Friend Function GetOutgoingPortInput() As DevComponents.Editors.IntegerInput
         Return _integerInputThree
     End Function
-    Friend Function GetLockCheckBox() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetOutgoingAuthCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _checkBoxSix
     End Function
-    Friend Function GetPathTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetOutgoingUserTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _pathTextBox
     End Function
-    Friend Function GetBrowseTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetOutgoingPasswordTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _browseTextBox
     End Function
-    Friend Function GetCategoryComboBox() As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend Function GetOutgoingAuthMethodCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
         Return _categoryComboBox
     End Function
-    Friend Function GetRecursiveCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetOutgoingHeloDomainCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _checkBoxSeven
     End Function
-    Friend Function GetPathTextBox2() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetOutgoingHeloDomainTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _pathTextBox2
     End Function
-    Friend Function GetEnabledCheckBox() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetOutgoingAccountDomainCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _checkBoxEight
     End Function
-    Friend Function GetSubtitleTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetOutgoingAccountDomainTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _subtitleTextBox
     End Function
-    Friend Function GetOutgoingProxyCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetOutgoingLocalAddressCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _checkBoxNine
     End Function
-    Friend Function GetOutgoingProxyTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetOutgoingLocalAddressTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _textBoxTen
     End Function
-    Friend Function GetOutgoingTimeoutInput() As DevComponents.Editors.IntegerInput
+    Friend Function GetOutgoingLocalPortInput() As DevComponents.Editors.IntegerInput
         Return _integerInputFour
     End Function
     Friend Function GetOutgoingSslCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
@@ -591,7 +591,7 @@ Partial Class OptionsForm
     Friend Function GetSystemCheckBox() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _checkBoxTwentyEight
     End Function
-    Friend Function GetConfirmCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetCertificateCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _checkBoxTwentyNine
     End Function
     Friend Function GetPreviewCheck() As DevComponents.DotNetBar.Controls.CheckBoxX

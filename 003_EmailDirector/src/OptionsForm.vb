@@ -17,13 +17,13 @@ Partial Public Class OptionsForm
             GetEmailAddressTextBox().Text = GetEmailAddressTextBox().Text.Trim
             GetIncomingServerTextBox().Text = GetIncomingServerTextBox().Text.Trim
             GetIncomingUserTextBox().Text = GetIncomingUserTextBox().Text.Trim
-            GetIncomingDomainTextBox().Text = GetIncomingDomainTextBox().Text.Trim
-            GetIncomingPrefixTextBox().Text = GetIncomingPrefixTextBox().Text.Trim
-            GetIncomingProxyTextBox().Text = GetIncomingProxyTextBox().Text.Trim
-            GetTitleTextBox().Text = GetTitleTextBox().Text.Trim
-            GetPathTextBox().Text = GetPathTextBox().Text.Trim
-            GetSubtitleTextBox().Text = GetSubtitleTextBox().Text.Trim
-            GetOutgoingProxyTextBox().Text = GetOutgoingProxyTextBox().Text.Trim
+            GetIncomingHeloDomainTextBox().Text = GetIncomingHeloDomainTextBox().Text.Trim
+            GetIncomingAccountDomainTextBox().Text = GetIncomingAccountDomainTextBox().Text.Trim
+            GetIncomingLocalAddressTextBox().Text = GetIncomingLocalAddressTextBox().Text.Trim
+            GetOutgoingServerTextBox().Text = GetOutgoingServerTextBox().Text.Trim
+            GetOutgoingUserTextBox().Text = GetOutgoingUserTextBox().Text.Trim
+            GetOutgoingAccountDomainTextBox().Text = GetOutgoingAccountDomainTextBox().Text.Trim
+            GetOutgoingLocalAddressTextBox().Text = GetOutgoingLocalAddressTextBox().Text.Trim
             GetSecondModeTextBox().Text = GetSecondModeTextBox().Text.Trim
             GetReportUserTextBox().Text = GetReportUserTextBox().Text.Trim
             GetReportPasswordTextBox().Text = GetReportPasswordTextBox().Text.Trim
@@ -85,73 +85,73 @@ Partial Public Class OptionsForm
                 End If
             End If
 
-            If GetIncomingDomainCheck().Checked Then
-                If String.IsNullOrWhiteSpace(GetIncomingDomainTextBox().Text) Then
+            If GetIncomingHeloDomainCheck().Checked Then
+                If String.IsNullOrWhiteSpace(GetIncomingHeloDomainTextBox().Text) Then
                     GetMainTabControl().SelectedTabIndex = 0
                     GetServerTabControl().SelectedTabIndex = 0
-                    GetIncomingDomainTextBox().Focus()
-                    ToastNotification.Show(GetIncomingDomainTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
+                    GetIncomingHeloDomainTextBox().Focus()
+                    ToastNotification.Show(GetIncomingHeloDomainTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
             End If
 
-            If GetIncomingProxyCheck().Checked Then
-                If String.IsNullOrWhiteSpace(GetIncomingProxyTextBox().Text) Then
+            If GetIncomingLocalAddressCheck().Checked Then
+                If String.IsNullOrWhiteSpace(GetIncomingLocalAddressTextBox().Text) Then
                     GetMainTabControl().SelectedTabIndex = 0
                     GetServerTabControl().SelectedTabIndex = 0
-                    GetIncomingProxyTextBox().Focus()
-                    ToastNotification.Show(GetIncomingProxyTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
+                    GetIncomingLocalAddressTextBox().Focus()
+                    ToastNotification.Show(GetIncomingLocalAddressTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
-                If Not BannerTextModule.IsValidHost(GetIncomingProxyTextBox().Text) Then
+                If Not BannerTextModule.IsValidHost(GetIncomingLocalAddressTextBox().Text) Then
                     GetMainTabControl().SelectedTabIndex = 0
                     GetServerTabControl().SelectedTabIndex = 0
-                    GetIncomingProxyTextBox().Focus()
-                    ToastNotification.Show(GetIncomingProxyTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
+                    GetIncomingLocalAddressTextBox().Focus()
+                    ToastNotification.Show(GetIncomingLocalAddressTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
             End If
 
-            If GetLockCheckBox().Checked Then
-                If String.IsNullOrWhiteSpace(GetPathTextBox().Text) Then
+            If GetOutgoingAuthCheck().Checked Then
+                If String.IsNullOrWhiteSpace(GetOutgoingUserTextBox().Text) Then
                     GetMainTabControl().SelectedTabIndex = 0
                     GetServerTabControl().SelectedTabIndex = 1
-                    GetPathTextBox().Focus()
-                    ToastNotification.Show(GetPathTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
+                    GetOutgoingUserTextBox().Focus()
+                    ToastNotification.Show(GetOutgoingUserTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
-                If String.IsNullOrWhiteSpace(GetBrowseTextBox().Text) Then
+                If String.IsNullOrWhiteSpace(GetOutgoingPasswordTextBox().Text) Then
                     GetMainTabControl().SelectedTabIndex = 0
                     GetServerTabControl().SelectedTabIndex = 1
-                    GetBrowseTextBox().Focus()
-                    ToastNotification.Show(GetBrowseTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
-                    Exit Sub
-                End If
-            End If
-
-            If GetRecursiveCheck().Checked Then
-                If String.IsNullOrWhiteSpace(GetPathTextBox2().Text) Then
-                    GetMainTabControl().SelectedTabIndex = 0
-                    GetServerTabControl().SelectedTabIndex = 1
-                    GetPathTextBox2().Focus()
-                    ToastNotification.Show(GetPathTextBox2(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
+                    GetOutgoingPasswordTextBox().Focus()
+                    ToastNotification.Show(GetOutgoingPasswordTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
             End If
 
-            If GetOutgoingProxyCheck().Checked Then
-                If String.IsNullOrWhiteSpace(GetOutgoingProxyTextBox().Text) Then
+            If GetOutgoingHeloDomainCheck().Checked Then
+                If String.IsNullOrWhiteSpace(GetOutgoingHeloDomainTextBox().Text) Then
                     GetMainTabControl().SelectedTabIndex = 0
                     GetServerTabControl().SelectedTabIndex = 1
-                    GetOutgoingProxyTextBox().Focus()
-                    ToastNotification.Show(GetOutgoingProxyTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
+                    GetOutgoingHeloDomainTextBox().Focus()
+                    ToastNotification.Show(GetOutgoingHeloDomainTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
-                If Not BannerTextModule.IsValidHost(GetOutgoingProxyTextBox().Text) Then
+            End If
+
+            If GetOutgoingLocalAddressCheck().Checked Then
+                If String.IsNullOrWhiteSpace(GetOutgoingLocalAddressTextBox().Text) Then
                     GetMainTabControl().SelectedTabIndex = 0
                     GetServerTabControl().SelectedTabIndex = 1
-                    GetOutgoingProxyTextBox().Focus()
-                    ToastNotification.Show(GetOutgoingProxyTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
+                    GetOutgoingLocalAddressTextBox().Focus()
+                    ToastNotification.Show(GetOutgoingLocalAddressTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
+                    Exit Sub
+                End If
+                If Not BannerTextModule.IsValidHost(GetOutgoingLocalAddressTextBox().Text) Then
+                    GetMainTabControl().SelectedTabIndex = 0
+                    GetServerTabControl().SelectedTabIndex = 1
+                    GetOutgoingLocalAddressTextBox().Focus()
+                    ToastNotification.Show(GetOutgoingLocalAddressTextBox(), TextLookup.GetText("", textId), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
             End If
@@ -213,12 +213,12 @@ Partial Public Class OptionsForm
         End Try
 
         Try
-            If GetConfirmCheck().Checked Then
+            If GetCertificateCheck().Checked Then
                 Using store As New CertificateStore(TextLookup.GetText("", textId), CType(10, CertStoreType), Nothing)
                     Dim certificates As CertificateCollection = store.FindCertificates(GetEmailAddressTextBox().Text, CType(32, CertificateFields))
                     If certificates.Count = 0 OrElse Not certificates(0).HasPrivateKey Then
                         GetMainTabControl().SelectedTabIndex = 2
-                        GetConfirmCheck().Focus()
+                        GetCertificateCheck().Focus()
                         alertSymbol = ChrW(&HF0F3)
                         DesktopAlert.Show(TextLookup.GetText("", textId) & GetEmailAddressTextBox().Text, alertSymbol.ToString, eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), CType(2, eAlertPosition), 3, 1L, New Action(Of Long)(AddressOf AppState.OnAlertClick))
                         Exit Sub
@@ -285,19 +285,19 @@ Partial Public Class OptionsForm
                                     .Parameters.AddWithValue(TextLookup.GetText("", textId), GetIncomingUserTextBox().Text)
                                     .Parameters.AddWithValue(TextLookup.GetText("", textId), HexCodec.Encode(GetIncomingPasswordTextBox().Text))
                                     .Parameters.AddWithValue(TextLookup.GetText("", textId), TryCast(GetIncomingAuthMethodCombo().SelectedItem, ComboItem).Value.ToString)
-                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.ToDbFlag(GetIncomingDomainCheck().Checked))
-                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), GetIncomingDomainTextBox().Text)
-                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.ToDbFlag(GetIncomingPrefixCheck().Checked))
-                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), GetIncomingPrefixTextBox().Text)
-                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), GetIncomingProxyTextBox().Text)
-                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), GetIncomingTimeoutInput().Value.ToString)
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.ToDbFlag(GetIncomingHeloDomainCheck().Checked))
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), GetIncomingHeloDomainTextBox().Text)
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.ToDbFlag(GetIncomingAccountDomainCheck().Checked))
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), GetIncomingAccountDomainTextBox().Text)
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), GetIncomingLocalAddressTextBox().Text)
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), GetIncomingLocalPortInput().Value.ToString)
 
                                     Dim incomingSslMode As SslStartupMode = SslStartupMode.Manual
                                     Select Case GetIncomingSslCheck().Checked
                                         Case False
                                             incomingSslMode = SslStartupMode.Manual
                                         Case True
-                                            Select Case GetBackupCheck().Checked
+                                            Select Case GetIncomingStartTlsCheck().Checked
                                                 Case False
                                                     incomingSslMode = SslStartupMode.OnConnect
                                                 Case True
@@ -306,19 +306,19 @@ Partial Public Class OptionsForm
                                     End Select
 
                                     .Parameters.AddWithValue(TextLookup.GetText("", textId), incomingSslMode)
-                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), TryCast(GetEncodingComboBox().SelectedItem, ComboItem).Value.ToString)
-                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), GetTitleTextBox().Text)
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), TryCast(GetIncomingSslProtocolCombo().SelectedItem, ComboItem).Value.ToString)
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), GetOutgoingServerTextBox().Text)
                                     .Parameters.AddWithValue(TextLookup.GetText("", textId), GetOutgoingPortInput().Value.ToString)
-                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.ToDbFlag(GetLockCheckBox().Checked))
-                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), GetPathTextBox().Text)
-                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), HexCodec.Encode(GetBrowseTextBox().Text))
-                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), TryCast(GetCategoryComboBox().SelectedItem, ComboItem).Value.ToString)
-                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.ToDbFlag(GetRecursiveCheck().Checked))
-                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), GetPathTextBox2().Text)
-                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.ToDbFlag(GetEnabledCheckBox().Checked))
-                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), GetSubtitleTextBox().Text)
-                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), GetOutgoingProxyTextBox().Text)
-                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), GetOutgoingTimeoutInput().Value.ToString)
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.ToDbFlag(GetOutgoingAuthCheck().Checked))
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), GetOutgoingUserTextBox().Text)
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), HexCodec.Encode(GetOutgoingPasswordTextBox().Text))
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), TryCast(GetOutgoingAuthMethodCombo().SelectedItem, ComboItem).Value.ToString)
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.ToDbFlag(GetOutgoingHeloDomainCheck().Checked))
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), GetOutgoingHeloDomainTextBox().Text)
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.ToDbFlag(GetOutgoingAccountDomainCheck().Checked))
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), GetOutgoingAccountDomainTextBox().Text)
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), GetOutgoingLocalAddressTextBox().Text)
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), GetOutgoingLocalPortInput().Value.ToString)
 
                                     Dim outgoingSslMode As SslStartupMode = SslStartupMode.Manual
                                     Select Case GetOutgoingSslCheck().Checked
@@ -387,7 +387,7 @@ Partial Public Class OptionsForm
                                     .Parameters.AddWithValue(TextLookup.GetText("", textId), protocolText)
                                     .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.ToDbFlag(GetSignMessagesCheck().Checked))
                                     .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.ToDbFlag(GetSystemCheckBox().Checked))
-                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.ToDbFlag(GetConfirmCheck().Checked))
+                                    .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.ToDbFlag(GetCertificateCheck().Checked))
                                     .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.ToDbFlag(GetPreviewCheck().Checked))
                                     .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.ToDbFlag(GetAutoSaveCheck().Checked))
                                     .Parameters.AddWithValue(TextLookup.GetText("", textId), AppState.ToDbFlag(GetShowTooltipsCheck().Checked))

@@ -82,12 +82,12 @@ Public Class OptionsFormsTests
         Dim form As New OptionsForm
         Dim texts = Showing(form, Sub()
                                       FillAccount(form.GetAccountNameTextBox, form.GetEmailAddressTextBox, form.GetIncomingServerTextBox)
-                                      form.GetConfirmCheck.Checked = True
+                                      form.GetCertificateCheck.Checked = True
                                       PressF1(form)
                                       Assert.Equal(" Office ", form.GetAccountNameTextBox.Text)
                                       CloseKeepsOpen(form)
                                       Assert.Equal("Office", form.GetAccountNameTextBox.Text)
-                                      form.GetConfirmCheck.Checked = False
+                                      form.GetCertificateCheck.Checked = False
                                   End Sub)
         ' The store's name is hidden; without the check the save reaches String.Replace with the hidden key.
         Assert.Equal({"OK  Invalid store name (null or empty).", "OK  String cannot be of zero length."}, texts.Select(Function(t) t.Split({vbLf, vbCr}, StringSplitOptions.None)(0)))
@@ -180,8 +180,8 @@ Public Class OptionsFormsTests
         Dim missing = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString())
         Showing(form, Sub() ExpectToasts(
             Sub()
-                FillAccount(form.GetAccountNameTextBox, form.GetEmailAddressTextBox, form.GetIncomingServerTextBox, form.GetIncomingAuthCheck, form.GetIncomingDomainCheck,
-                            form.GetIncomingProxyCheck, form.GetLockCheckBox, form.GetRecursiveCheck, form.GetOutgoingProxyCheck, form.GetForwardCheck,
+                FillAccount(form.GetAccountNameTextBox, form.GetEmailAddressTextBox, form.GetIncomingServerTextBox, form.GetIncomingAuthCheck, form.GetIncomingHeloDomainCheck,
+                            form.GetIncomingLocalAddressCheck, form.GetOutgoingAuthCheck, form.GetOutgoingHeloDomainCheck, form.GetOutgoingLocalAddressCheck, form.GetForwardCheck,
                             form.GetReportUserTextBox, form.GetReportPasswordTextBox, form.GetReportSenderTextBox, form.GetReportRecipientTextBox)
                 form.GetFirstModeOption.Checked = True
             End Sub, Sub() CloseKeepsOpen(form),
@@ -190,14 +190,14 @@ Public Class OptionsFormsTests
             {form.GetIncomingServerTextBox, "", form.GetIncomingServerTextBox},
             {form.GetIncomingAuthCheck, True, form.GetIncomingUserTextBox, "", form.GetIncomingUserTextBox},
             {form.GetIncomingAuthCheck, True, form.GetIncomingUserTextBox, "u", form.GetIncomingPasswordTextBox, "", form.GetIncomingPasswordTextBox},
-            {form.GetIncomingDomainCheck, True, form.GetIncomingDomainTextBox, "", form.GetIncomingDomainTextBox},
-            {form.GetIncomingProxyCheck, True, form.GetIncomingProxyTextBox, "", form.GetIncomingProxyTextBox},
-            {form.GetIncomingProxyCheck, True, form.GetIncomingProxyTextBox, "10.0.0", form.GetIncomingProxyTextBox},
-            {form.GetLockCheckBox, True, form.GetPathTextBox, "", form.GetPathTextBox},
-            {form.GetLockCheckBox, True, form.GetPathTextBox, "u", form.GetBrowseTextBox, "", form.GetBrowseTextBox},
-            {form.GetRecursiveCheck, True, form.GetPathTextBox2, "", form.GetPathTextBox2},
-            {form.GetOutgoingProxyCheck, True, form.GetOutgoingProxyTextBox, "", form.GetOutgoingProxyTextBox},
-            {form.GetOutgoingProxyCheck, True, form.GetOutgoingProxyTextBox, "10.0.0", form.GetOutgoingProxyTextBox},
+            {form.GetIncomingHeloDomainCheck, True, form.GetIncomingHeloDomainTextBox, "", form.GetIncomingHeloDomainTextBox},
+            {form.GetIncomingLocalAddressCheck, True, form.GetIncomingLocalAddressTextBox, "", form.GetIncomingLocalAddressTextBox},
+            {form.GetIncomingLocalAddressCheck, True, form.GetIncomingLocalAddressTextBox, "10.0.0", form.GetIncomingLocalAddressTextBox},
+            {form.GetOutgoingAuthCheck, True, form.GetOutgoingUserTextBox, "", form.GetOutgoingUserTextBox},
+            {form.GetOutgoingAuthCheck, True, form.GetOutgoingUserTextBox, "u", form.GetOutgoingPasswordTextBox, "", form.GetOutgoingPasswordTextBox},
+            {form.GetOutgoingHeloDomainCheck, True, form.GetOutgoingHeloDomainTextBox, "", form.GetOutgoingHeloDomainTextBox},
+            {form.GetOutgoingLocalAddressCheck, True, form.GetOutgoingLocalAddressTextBox, "", form.GetOutgoingLocalAddressTextBox},
+            {form.GetOutgoingLocalAddressCheck, True, form.GetOutgoingLocalAddressTextBox, "10.0.0", form.GetOutgoingLocalAddressTextBox},
             {form.GetSecondModeOption, True, form.GetSecondModeTextBox, "", form.GetSecondModeTextBox},
             {form.GetThirdModeOption, True, form.GetThirdModeSelector, "", form.GetThirdModeControl},
             {form.GetThirdModeOption, True, form.GetThirdModeSelector, missing, form.GetThirdModeControl},
