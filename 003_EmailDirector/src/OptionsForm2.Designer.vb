@@ -347,10 +347,10 @@ Partial Class OptionsForm2
     Friend Function GetEmailAddressTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _domainTextBox
     End Function
-    Friend Function GetFirstTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetIncomingServerTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _firstTextBox
     End Function
-    Friend Function GetSecondIntegerInput() As DevComponents.Editors.IntegerInput
+    Friend Function GetIncomingPortInput() As DevComponents.Editors.IntegerInput
         Return _bypassPortInput
     End Function
     Friend Function GetIncomingAuthCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
@@ -365,25 +365,25 @@ Partial Class OptionsForm2
     Friend Function GetIncomingAuthCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
         Return _authMethodComboBox
     End Function
-    Friend Function GetFourthCheckBox() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetIncomingHeloDomainCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _fourthCheckBox
     End Function
-    Friend Function GetThirdTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetIncomingHeloDomainTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _proxyDomainTextBox
     End Function
-    Friend Function GetThirdCheckBox() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetIncomingAccountDomainCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _proxyBypassCheck
     End Function
-    Friend Function GetSecondTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetIncomingAccountDomainTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _proxyPortTextBox
     End Function
-    Friend Function GetSecondCheckBox() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetIncomingLocalAddressCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _bypassLocalCheck
     End Function
-    Friend Function GetComboBox() As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend Function GetIncomingLocalAddressCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
         Return _comboBox
     End Function
-    Friend Function GetFirstIntegerInput() As DevComponents.Editors.IntegerInput
+    Friend Function GetIncomingLocalPortInput() As DevComponents.Editors.IntegerInput
         Return _firstIntegerInput
     End Function
     Friend Function GetIncomingStartTlsCheck() As DevComponents.DotNetBar.Controls.CheckBoxX

@@ -26,18 +26,18 @@ Partial Public Class OptionsForm2
             GetAccountNameTextBox().ContextMenuStrip = New ContextMenuStrip
             GetEmailAddressTextBox().ContextMenu = New ContextMenu
             GetEmailAddressTextBox().ContextMenuStrip = New ContextMenuStrip
-            GetFirstTextBox().ContextMenu = New ContextMenu
-            GetFirstTextBox().ContextMenuStrip = New ContextMenuStrip
+            GetIncomingServerTextBox().ContextMenu = New ContextMenu
+            GetIncomingServerTextBox().ContextMenuStrip = New ContextMenuStrip
             GetIncomingUserTextBox().ContextMenu = New ContextMenu
             GetIncomingUserTextBox().ContextMenuStrip = New ContextMenuStrip
             GetIncomingPasswordTextBox().ContextMenu = New ContextMenu
             GetIncomingPasswordTextBox().ContextMenuStrip = New ContextMenuStrip
-            GetThirdTextBox().ContextMenu = New ContextMenu
-            GetThirdTextBox().ContextMenuStrip = New ContextMenuStrip
-            GetSecondTextBox().ContextMenu = New ContextMenu
-            GetSecondTextBox().ContextMenuStrip = New ContextMenuStrip
-            GetComboBox().ContextMenu = New ContextMenu
-            GetComboBox().ContextMenuStrip = New ContextMenuStrip
+            GetIncomingHeloDomainTextBox().ContextMenu = New ContextMenu
+            GetIncomingHeloDomainTextBox().ContextMenuStrip = New ContextMenuStrip
+            GetIncomingAccountDomainTextBox().ContextMenu = New ContextMenu
+            GetIncomingAccountDomainTextBox().ContextMenuStrip = New ContextMenuStrip
+            GetIncomingLocalAddressCombo().ContextMenu = New ContextMenu
+            GetIncomingLocalAddressCombo().ContextMenuStrip = New ContextMenuStrip
             GetOutgoingServerTextBox().ContextMenu = New ContextMenu
             GetOutgoingServerTextBox().ContextMenuStrip = New ContextMenuStrip
             GetOutgoingUserTextBox().ContextMenu = New ContextMenu
@@ -111,7 +111,7 @@ Partial Public Class OptionsForm2
 
                         GetEmailAddressTextBox().Text = reader.Item(TextLookup.GetText("", 9)).ToString
 
-                        GetFirstTextBox().Text = reader.Item(TextLookup.GetText("", 9)).ToString
+                        GetIncomingServerTextBox().Text = reader.Item(TextLookup.GetText("", 9)).ToString
 
                         GetIncomingAuthCheck().Checked = _
                         Convert.ToBoolean(reader.Item(TextLookup.GetText("", 9)))
@@ -139,53 +139,53 @@ Partial Public Class OptionsForm2
                         Next
 
 
-                        GetFourthCheckBox().Checked = _
+                        GetIncomingHeloDomainCheck().Checked = _
                         Convert.ToBoolean(reader.Item(TextLookup.GetText("", 9)))
 
-                        GetThirdTextBox().Text = reader.Item(TextLookup.GetText("", 9)).ToString
+                        GetIncomingHeloDomainTextBox().Text = reader.Item(TextLookup.GetText("", 9)).ToString
 
-                        GetThirdCheckBox().Checked = _
+                        GetIncomingAccountDomainCheck().Checked = _
                         Convert.ToBoolean(reader.Item(TextLookup.GetText("", 9)))
 
 
                         If GetIncomingAuthCombo().Text = TextLookup.GetText("", 9) OrElse _
                            GetIncomingAuthCombo().Text = TextLookup.GetText("", 9) Then
 
-                            GetThirdCheckBox().Enabled = True
+                            GetIncomingAccountDomainCheck().Enabled = True
 
                         End If
 
 
-                        GetSecondTextBox().Text = reader.Item(TextLookup.GetText("", 9)).ToString
+                        GetIncomingAccountDomainTextBox().Text = reader.Item(TextLookup.GetText("", 9)).ToString
 
 
                         ' Wypełnia się ComboBox adresami IPv4 komputera.
                         For Each address As IPAddress In Dns.GetHostEntry(Dns.GetHostName()).AddressList
 
                             If address.AddressFamily = AddressFamily.InterNetwork AndAlso _
-                               GetComboBox().FindStringExact(address.ToString) = -1 Then
+                               GetIncomingLocalAddressCombo().FindStringExact(address.ToString) = -1 Then
 
-                                GetComboBox().Items.Add(address.ToString)
+                                GetIncomingLocalAddressCombo().Items.Add(address.ToString)
 
                             End If
 
                         Next
 
 
-                        GetSecondCheckBox().Checked = _
+                        GetIncomingLocalAddressCheck().Checked = _
                         Not String.IsNullOrWhiteSpace(reader.Item(TextLookup.GetText("", 9)).ToString)
 
-                        GetComboBox().Text = reader.Item(TextLookup.GetText("", 9)).ToString
+                        GetIncomingLocalAddressCombo().Text = reader.Item(TextLookup.GetText("", 9)).ToString
 
 
                         If Convert.ToInt32(reader.Item(TextLookup.GetText("", 9))) > 0 Then
 
-                            GetFirstIntegerInput().LockUpdateChecked = True
+                            GetIncomingLocalPortInput().LockUpdateChecked = True
 
                         End If
 
 
-                        GetFirstIntegerInput().Value = _
+                        GetIncomingLocalPortInput().Value = _
                         Convert.ToInt32(reader.Item(TextLookup.GetText("", 9)))
 
 
@@ -240,7 +240,7 @@ Partial Public Class OptionsForm2
                         End Select
 
 
-                        GetSecondIntegerInput().Value = _
+                        GetIncomingPortInput().Value = _
                         Convert.ToInt32(reader.Item(TextLookup.GetText("", 9)))
 
                         GetOutgoingServerTextBox().Text = reader.Item(TextLookup.GetText("", 9)).ToString

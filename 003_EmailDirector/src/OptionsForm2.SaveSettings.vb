@@ -13,11 +13,11 @@ Partial Public Class OptionsForm2
         Try ' Trim insignificant whitespace
             GetAccountNameTextBox.Text = GetAccountNameTextBox.Text.Trim
             GetEmailAddressTextBox.Text = GetEmailAddressTextBox.Text.Trim
-            GetFirstTextBox.Text = GetFirstTextBox.Text.Trim
+            GetIncomingServerTextBox.Text = GetIncomingServerTextBox.Text.Trim
             GetIncomingUserTextBox.Text = GetIncomingUserTextBox.Text.Trim
-            GetThirdTextBox.Text = GetThirdTextBox.Text.Trim
-            GetSecondTextBox.Text = GetSecondTextBox.Text.Trim
-            GetComboBox.Text = GetComboBox.Text.Trim
+            GetIncomingHeloDomainTextBox.Text = GetIncomingHeloDomainTextBox.Text.Trim
+            GetIncomingAccountDomainTextBox.Text = GetIncomingAccountDomainTextBox.Text.Trim
+            GetIncomingLocalAddressCombo.Text = GetIncomingLocalAddressCombo.Text.Trim
             GetOutgoingServerTextBox.Text = GetOutgoingServerTextBox.Text.Trim
             GetOutgoingUserTextBox.Text = GetOutgoingUserTextBox.Text.Trim
             GetOutgoingOptionTextBox.Text = GetOutgoingOptionTextBox.Text.Trim
@@ -57,11 +57,11 @@ Partial Public Class OptionsForm2
                 Exit Sub
             End If
 
-            If String.IsNullOrWhiteSpace(GetFirstTextBox.Text) Then
+            If String.IsNullOrWhiteSpace(GetIncomingServerTextBox.Text) Then
                 GetMainTabControl.SelectedTabIndex = 0
                 GetTabControl.SelectedTabIndex = 0
-                GetFirstTextBox.Focus()
-                ToastNotification.Show(GetFirstTextBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
+                GetIncomingServerTextBox.Focus()
+                ToastNotification.Show(GetIncomingServerTextBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
                 Exit Sub
             End If
 
@@ -83,30 +83,30 @@ Partial Public Class OptionsForm2
                 End If
             End If
 
-            If GetFourthCheckBox.Checked Then
-                If String.IsNullOrWhiteSpace(GetThirdTextBox.Text) Then
+            If GetIncomingHeloDomainCheck.Checked Then
+                If String.IsNullOrWhiteSpace(GetIncomingHeloDomainTextBox.Text) Then
                     GetMainTabControl.SelectedTabIndex = 0
                     GetTabControl.SelectedTabIndex = 0
-                    GetThirdTextBox.Focus()
-                    ToastNotification.Show(GetThirdTextBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
+                    GetIncomingHeloDomainTextBox.Focus()
+                    ToastNotification.Show(GetIncomingHeloDomainTextBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
                     Exit Sub
                 End If
             End If
 
-            If GetSecondCheckBox.Checked Then
-                If String.IsNullOrWhiteSpace(GetComboBox.Text) Then
+            If GetIncomingLocalAddressCheck.Checked Then
+                If String.IsNullOrWhiteSpace(GetIncomingLocalAddressCombo.Text) Then
                     GetMainTabControl.SelectedTabIndex = 0
                     GetTabControl.SelectedTabIndex = 0
-                    GetComboBox.Focus()
-                    ToastNotification.Show(GetComboBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
+                    GetIncomingLocalAddressCombo.Focus()
+                    ToastNotification.Show(GetIncomingLocalAddressCombo, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
                     Exit Sub
                 End If
 
-                If Not BannerTextModule.IsValidHost(GetComboBox.Text) Then
+                If Not BannerTextModule.IsValidHost(GetIncomingLocalAddressCombo.Text) Then
                     GetMainTabControl.SelectedTabIndex = 0
                     GetTabControl.SelectedTabIndex = 0
-                    GetComboBox.Focus()
-                    ToastNotification.Show(GetComboBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
+                    GetIncomingLocalAddressCombo.Focus()
+                    ToastNotification.Show(GetIncomingLocalAddressCombo, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
                     Exit Sub
                 End If
             End If
@@ -286,18 +286,18 @@ Partial Public Class OptionsForm2
                         Using updateCommand As New OleDbCommand("", connection)
                             updateCommand.Parameters.AddWithValue("", GetAccountNameTextBox.Text)
                             updateCommand.Parameters.AddWithValue("", GetEmailAddressTextBox.Text)
-                            updateCommand.Parameters.AddWithValue("", GetFirstTextBox.Text)
-                            updateCommand.Parameters.AddWithValue("", GetSecondIntegerInput.Value.ToString())
+                            updateCommand.Parameters.AddWithValue("", GetIncomingServerTextBox.Text)
+                            updateCommand.Parameters.AddWithValue("", GetIncomingPortInput.Value.ToString())
                             updateCommand.Parameters.AddWithValue("", AppState.ToDbFlag(GetIncomingAuthCheck.Checked))
                             updateCommand.Parameters.AddWithValue("", GetIncomingUserTextBox.Text)
                             updateCommand.Parameters.AddWithValue("", HexCodec.Encode(GetIncomingPasswordTextBox.Text))
                             updateCommand.Parameters.AddWithValue("", TryCast(GetIncomingAuthCombo.SelectedItem, ComboItem).Value.ToString())
-                            updateCommand.Parameters.AddWithValue("", AppState.ToDbFlag(GetFourthCheckBox.Checked))
-                            updateCommand.Parameters.AddWithValue("", GetThirdTextBox.Text)
-                            updateCommand.Parameters.AddWithValue("", AppState.ToDbFlag(GetThirdCheckBox.Checked))
-                            updateCommand.Parameters.AddWithValue("", GetSecondTextBox.Text)
-                            updateCommand.Parameters.AddWithValue("", GetComboBox.Text)
-                            updateCommand.Parameters.AddWithValue("", GetFirstIntegerInput.Value.ToString())
+                            updateCommand.Parameters.AddWithValue("", AppState.ToDbFlag(GetIncomingHeloDomainCheck.Checked))
+                            updateCommand.Parameters.AddWithValue("", GetIncomingHeloDomainTextBox.Text)
+                            updateCommand.Parameters.AddWithValue("", AppState.ToDbFlag(GetIncomingAccountDomainCheck.Checked))
+                            updateCommand.Parameters.AddWithValue("", GetIncomingAccountDomainTextBox.Text)
+                            updateCommand.Parameters.AddWithValue("", GetIncomingLocalAddressCombo.Text)
+                            updateCommand.Parameters.AddWithValue("", GetIncomingLocalPortInput.Value.ToString())
 
                             Dim incomingSsl As SslStartupMode = SslStartupMode.OnConnect
                             Select Case GetIncomingStartTlsCheck.Checked

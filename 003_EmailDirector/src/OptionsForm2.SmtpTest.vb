@@ -13,11 +13,11 @@ Partial Public Class OptionsForm2
         Try
             Me.GetAccountNameTextBox.Text = Me.GetAccountNameTextBox.Text.Trim
             Me.GetEmailAddressTextBox.Text = Me.GetEmailAddressTextBox.Text.Trim
-            Me.GetFirstTextBox.Text = Me.GetFirstTextBox.Text.Trim
+            Me.GetIncomingServerTextBox.Text = Me.GetIncomingServerTextBox.Text.Trim
             Me.GetIncomingUserTextBox.Text = Me.GetIncomingUserTextBox.Text.Trim
-            Me.GetThirdTextBox.Text = Me.GetThirdTextBox.Text.Trim
-            Me.GetSecondTextBox.Text = Me.GetSecondTextBox.Text.Trim
-            Me.GetComboBox.Text = Me.GetComboBox.Text.Trim
+            Me.GetIncomingHeloDomainTextBox.Text = Me.GetIncomingHeloDomainTextBox.Text.Trim
+            Me.GetIncomingAccountDomainTextBox.Text = Me.GetIncomingAccountDomainTextBox.Text.Trim
+            Me.GetIncomingLocalAddressCombo.Text = Me.GetIncomingLocalAddressCombo.Text.Trim
             Me.GetOutgoingServerTextBox.Text = Me.GetOutgoingServerTextBox.Text.Trim
             Me.GetOutgoingUserTextBox.Text = Me.GetOutgoingUserTextBox.Text.Trim
             Me.GetPathTextBox2.Text = Me.GetPathTextBox2.Text.Trim
@@ -33,11 +33,11 @@ Partial Public Class OptionsForm2
         End Try
 
         Try
-            If String.IsNullOrWhiteSpace(Me.GetFirstTextBox.Text) Then
+            If String.IsNullOrWhiteSpace(Me.GetIncomingServerTextBox.Text) Then
                 Me.GetMainTabControl.SelectedTabIndex = 0
                 Me.GetTabControl.SelectedTabIndex = 0
-                Me.GetFirstTextBox.Focus()
-                ToastNotification.Show(Me.GetFirstTextBox, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
+                Me.GetIncomingServerTextBox.Focus()
+                ToastNotification.Show(Me.GetIncomingServerTextBox, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                 Return
             End If
 
@@ -58,29 +58,29 @@ Partial Public Class OptionsForm2
                 End If
             End If
 
-            If Me.GetFourthCheckBox.Checked Then
-                If String.IsNullOrWhiteSpace(Me.GetThirdTextBox.Text) Then
+            If Me.GetIncomingHeloDomainCheck.Checked Then
+                If String.IsNullOrWhiteSpace(Me.GetIncomingHeloDomainTextBox.Text) Then
                     Me.GetMainTabControl.SelectedTabIndex = 0
                     Me.GetTabControl.SelectedTabIndex = 0
-                    Me.GetThirdTextBox.Focus()
-                    ToastNotification.Show(Me.GetThirdTextBox, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
+                    Me.GetIncomingHeloDomainTextBox.Focus()
+                    ToastNotification.Show(Me.GetIncomingHeloDomainTextBox, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Return
                 End If
             End If
 
-            If Me.GetSecondCheckBox.Checked Then
-                If String.IsNullOrWhiteSpace(Me.GetComboBox.Text) Then
+            If Me.GetIncomingLocalAddressCheck.Checked Then
+                If String.IsNullOrWhiteSpace(Me.GetIncomingLocalAddressCombo.Text) Then
                     Me.GetMainTabControl.SelectedTabIndex = 0
                     Me.GetTabControl.SelectedTabIndex = 0
-                    Me.GetComboBox.Focus()
-                    ToastNotification.Show(Me.GetComboBox, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
+                    Me.GetIncomingLocalAddressCombo.Focus()
+                    ToastNotification.Show(Me.GetIncomingLocalAddressCombo, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Return
                 End If
-                If Not BannerTextModule.IsValidHost(Me.GetComboBox.Text) Then
+                If Not BannerTextModule.IsValidHost(Me.GetIncomingLocalAddressCombo.Text) Then
                     Me.GetMainTabControl.SelectedTabIndex = 0
                     Me.GetTabControl.SelectedTabIndex = 0
-                    Me.GetComboBox.Focus()
-                    ToastNotification.Show(Me.GetComboBox, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
+                    Me.GetIncomingLocalAddressCombo.Focus()
+                    ToastNotification.Show(Me.GetIncomingLocalAddressCombo, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Return
                 End If
             End If
@@ -140,8 +140,8 @@ Partial Public Class OptionsForm2
             Me._testButton.Enabled = False
             Me.GetMainTabControl.Focus()
 
-            server1.Name = Me.GetFirstTextBox.Text
-            server1.Port = Me.GetSecondIntegerInput.Value
+            server1.Name = Me.GetIncomingServerTextBox.Text
+            server1.Port = Me.GetIncomingPortInput.Value
 
             If Me.GetIncomingAuthCheck.Checked Then
                 server1.AccountName = Me.GetIncomingUserTextBox.Text
@@ -164,16 +164,16 @@ Partial Public Class OptionsForm2
                 server1.AuthMethods = MailBee.AuthenticationMethods.None
             End If
 
-            If Me.GetFourthCheckBox.Checked Then
-                server1.HelloDomain = Me.GetThirdTextBox.Text
+            If Me.GetIncomingHeloDomainCheck.Checked Then
+                server1.HelloDomain = Me.GetIncomingHeloDomainTextBox.Text
             End If
 
-            If Me.GetThirdCheckBox.Checked Then
-                server1.AccountDomain = Me.GetSecondTextBox.Text
+            If Me.GetIncomingAccountDomainCheck.Checked Then
+                server1.AccountDomain = Me.GetIncomingAccountDomainTextBox.Text
             End If
 
-            If Me.GetSecondCheckBox.Checked AndAlso BannerTextModule.IsValidHost(Me.GetComboBox.Text) Then
-                server1.LocalEndPoint = New System.Net.IPEndPoint(System.Net.IPAddress.Parse(Me.GetComboBox.Text), Me.GetFirstIntegerInput.Value)
+            If Me.GetIncomingLocalAddressCheck.Checked AndAlso BannerTextModule.IsValidHost(Me.GetIncomingLocalAddressCombo.Text) Then
+                server1.LocalEndPoint = New System.Net.IPEndPoint(System.Net.IPAddress.Parse(Me.GetIncomingLocalAddressCombo.Text), Me.GetIncomingLocalPortInput.Value)
             End If
 
             If Me.GetIncomingStartTlsCheck.Checked Then

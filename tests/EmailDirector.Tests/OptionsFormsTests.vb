@@ -104,7 +104,7 @@ Public Class OptionsFormsTests
         Dim form As New OptionsForm2
         Dim alerts As New List(Of String)
         Dim texts = Showing(form, Sub()
-                                      FillAccount(form.GetAccountNameTextBox, form.GetEmailAddressTextBox, form.GetFirstTextBox)
+                                      FillAccount(form.GetAccountNameTextBox, form.GetEmailAddressTextBox, form.GetIncomingServerTextBox)
                                       form.GetCompressCheck.Checked = True
                                       PressF1(form)
                                       Assert.DoesNotContain(Ui.Open("DesktopAlert"), Function(a) a.Text.StartsWith("Client certificate"))
@@ -133,8 +133,8 @@ Public Class OptionsFormsTests
                                      End Sub
             viewers.Start()
             Showing(form, Sub()
-                              form.GetFirstTextBox.Text = "127.0.0.1"
-                              form.GetSecondIntegerInput.Value = closedPort
+                              form.GetIncomingServerTextBox.Text = "127.0.0.1"
+                              form.GetIncomingPortInput.Value = closedPort
                               form.GetOutgoingServerTextBox.Text = "127.0.0.1"
                               form.GetOutgoingPortInput.Value = server.Port
                               form.GetOutgoingAuthCheck.Checked = True
@@ -216,18 +216,18 @@ Public Class OptionsFormsTests
         Dim form As New OptionsForm2
         Dim missing = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString())
         Dim fill = Sub()
-                       FillAccount(form.GetAccountNameTextBox, form.GetEmailAddressTextBox, form.GetFirstTextBox, form.GetIncomingAuthCheck, form.GetFourthCheckBox,
-                                   form.GetSecondCheckBox, form.GetOutgoingAuthCheck, form.GetConfirmCheck, form.GetOutgoingHostCheck, form.GetEnabledCheckBox,
+                       FillAccount(form.GetAccountNameTextBox, form.GetEmailAddressTextBox, form.GetIncomingServerTextBox, form.GetIncomingAuthCheck, form.GetIncomingHeloDomainCheck,
+                                   form.GetIncomingLocalAddressCheck, form.GetOutgoingAuthCheck, form.GetConfirmCheck, form.GetOutgoingHostCheck, form.GetEnabledCheckBox,
                                    form.GetServerTextBox, form.GetUserTextBox, form.GetPathTextBox, form.GetPortTextBox)
                        form.GetEnableSslCheck.Checked = True
                    End Sub
         Dim serverCases = Cases(
-            {form.GetFirstTextBox, "", form.GetFirstTextBox},
+            {form.GetIncomingServerTextBox, "", form.GetIncomingServerTextBox},
             {form.GetIncomingAuthCheck, True, form.GetIncomingUserTextBox, "", form.GetIncomingUserTextBox},
             {form.GetIncomingAuthCheck, True, form.GetIncomingUserTextBox, "u", form.GetIncomingPasswordTextBox, "", form.GetIncomingPasswordTextBox},
-            {form.GetFourthCheckBox, True, form.GetThirdTextBox, "", form.GetThirdTextBox},
-            {form.GetSecondCheckBox, True, form.GetComboBox, "", form.GetComboBox},
-            {form.GetSecondCheckBox, True, form.GetComboBox, "10.0.0", form.GetComboBox},
+            {form.GetIncomingHeloDomainCheck, True, form.GetIncomingHeloDomainTextBox, "", form.GetIncomingHeloDomainTextBox},
+            {form.GetIncomingLocalAddressCheck, True, form.GetIncomingLocalAddressCombo, "", form.GetIncomingLocalAddressCombo},
+            {form.GetIncomingLocalAddressCheck, True, form.GetIncomingLocalAddressCombo, "10.0.0", form.GetIncomingLocalAddressCombo},
             {form.GetOutgoingAuthCheck, True, form.GetOutgoingUserTextBox, "", form.GetOutgoingUserTextBox},
             {form.GetOutgoingAuthCheck, True, form.GetOutgoingUserTextBox, "u", form.GetOutgoingPasswordTextBox, "", form.GetOutgoingPasswordTextBox},
             {form.GetConfirmCheck, True, form.GetPathTextBox2, "", form.GetPathTextBox2},
