@@ -389,7 +389,7 @@ Partial Class OptionsForm2
     Friend Function GetIncomingStartTlsCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _useSslCheck
     End Function
-    Friend Function GetPreviewCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetIncomingStartTlsIfSupportedCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _rememberPasswordCheck
     End Function
     Friend Function GetSecondEncryptionLabel() As DevComponents.DotNetBar.LabelX
@@ -416,16 +416,16 @@ Partial Class OptionsForm2
     Friend Function GetOutgoingAuthCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
         Return _certComboBox
     End Function
-    Friend Function GetConfirmCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetOutgoingHeloDomainCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _confirmCheck
     End Function
-    Friend Function GetPathTextBox2() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetOutgoingHeloDomainTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _logMaxSizeTextBox
     End Function
-    Friend Function GetOutgoingOptionCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetOutgoingAccountDomainCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _htmlBodyCheck
     End Function
-    Friend Function GetOutgoingOptionTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend Function GetOutgoingAccountDomainTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _logRotateTextBox
     End Function
     Friend Function GetOutgoingHostCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
@@ -434,7 +434,7 @@ Partial Class OptionsForm2
     Friend Function GetOutgoingHostCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
         Return _hostComboBox
     End Function
-    Friend Function GetOutgoingTimeoutInput() As DevComponents.Editors.IntegerInput
+    Friend Function GetOutgoingLocalPortInput() As DevComponents.Editors.IntegerInput
         Return _timeoutInput
     End Function
     Friend Function GetOutgoingStartTlsCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
@@ -545,7 +545,7 @@ Partial Class OptionsForm2
     Friend Function GetSixthCheckBox() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _certValidateCheck
     End Function
-    Friend Function GetCompressCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend Function GetCertificateCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _compressCheck
     End Function
     Friend Function GetShowHintsCheck() As DevComponents.DotNetBar.Controls.CheckBoxX

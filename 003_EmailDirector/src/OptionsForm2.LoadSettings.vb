@@ -44,10 +44,10 @@ Partial Public Class OptionsForm2
             GetOutgoingUserTextBox().ContextMenuStrip = New ContextMenuStrip
             GetOutgoingPasswordTextBox().ContextMenu = New ContextMenu
             GetOutgoingPasswordTextBox().ContextMenuStrip = New ContextMenuStrip
-            GetPathTextBox2().ContextMenu = New ContextMenu
-            GetPathTextBox2().ContextMenuStrip = New ContextMenuStrip
-            GetOutgoingOptionTextBox().ContextMenu = New ContextMenu
-            GetOutgoingOptionTextBox().ContextMenuStrip = New ContextMenuStrip
+            GetOutgoingHeloDomainTextBox().ContextMenu = New ContextMenu
+            GetOutgoingHeloDomainTextBox().ContextMenuStrip = New ContextMenuStrip
+            GetOutgoingAccountDomainTextBox().ContextMenu = New ContextMenu
+            GetOutgoingAccountDomainTextBox().ContextMenuStrip = New ContextMenuStrip
             GetOutgoingHostCombo().ContextMenu = New ContextMenu
             GetOutgoingHostCombo().ContextMenuStrip = New ContextMenuStrip
             GetTargetTextBox().ContextMenu = New ContextMenu
@@ -194,17 +194,17 @@ Partial Public Class OptionsForm2
                             Case 0
 
                                 GetIncomingStartTlsCheck().Checked = False
-                                GetPreviewCheck().Checked = False
+                                GetIncomingStartTlsIfSupportedCheck().Checked = False
 
                             Case 1
 
                                 GetIncomingStartTlsCheck().Checked = True
-                                GetPreviewCheck().Checked = False
+                                GetIncomingStartTlsIfSupportedCheck().Checked = False
 
                             Case 2
 
                                 GetIncomingStartTlsCheck().Checked = True
-                                GetPreviewCheck().Checked = True
+                                GetIncomingStartTlsIfSupportedCheck().Checked = True
 
                         End Select
 
@@ -228,14 +228,14 @@ Partial Public Class OptionsForm2
                                 GetSecondEncryptionLabel().Enabled = False
                                 GetFormatComboBox().SelectedIndex = 1
                                 GetFormatComboBox().Enabled = False
-                                GetPreviewCheck().Checked = False
-                                GetPreviewCheck().Enabled = False
+                                GetIncomingStartTlsIfSupportedCheck().Checked = False
+                                GetIncomingStartTlsIfSupportedCheck().Enabled = False
 
                             Case True
 
                                 GetSecondEncryptionLabel().Enabled = True
                                 GetFormatComboBox().Enabled = True
-                                GetPreviewCheck().Enabled = True
+                                GetIncomingStartTlsIfSupportedCheck().Enabled = True
 
                         End Select
 
@@ -271,24 +271,24 @@ Partial Public Class OptionsForm2
                         Next
 
 
-                        GetConfirmCheck().Checked = _
+                        GetOutgoingHeloDomainCheck().Checked = _
                         Convert.ToBoolean(reader.Item(TextLookup.GetText("", 9)))
 
-                        GetPathTextBox2().Text = reader.Item(TextLookup.GetText("", 9)).ToString
+                        GetOutgoingHeloDomainTextBox().Text = reader.Item(TextLookup.GetText("", 9)).ToString
 
-                        GetOutgoingOptionCheck().Checked = _
+                        GetOutgoingAccountDomainCheck().Checked = _
                         Convert.ToBoolean(reader.Item(TextLookup.GetText("", 9)))
 
 
                         If GetOutgoingAuthCombo().Text = TextLookup.GetText("", 9) OrElse _
                            GetOutgoingAuthCombo().Text = TextLookup.GetText("", 9) Then
 
-                            GetOutgoingOptionCheck().Enabled = True
+                            GetOutgoingAccountDomainCheck().Enabled = True
 
                         End If
 
 
-                        GetOutgoingOptionTextBox().Text = reader.Item(TextLookup.GetText("", 9)).ToString
+                        GetOutgoingAccountDomainTextBox().Text = reader.Item(TextLookup.GetText("", 9)).ToString
 
 
                         ' Wypełnia się ComboBox adresami IPv4 komputera.
@@ -312,12 +312,12 @@ Partial Public Class OptionsForm2
 
                         If Convert.ToInt32(reader.Item(TextLookup.GetText("", 9))) > 0 Then
 
-                            GetOutgoingTimeoutInput().LockUpdateChecked = True
+                            GetOutgoingLocalPortInput().LockUpdateChecked = True
 
                         End If
 
 
-                        GetOutgoingTimeoutInput().Value = _
+                        GetOutgoingLocalPortInput().Value = _
                         Convert.ToInt32(reader.Item(TextLookup.GetText("", 9)))
 
 
@@ -566,14 +566,14 @@ Partial Public Class OptionsForm2
                         GetSixthCheckBox().Checked = _
                         Convert.ToBoolean(reader.Item(TextLookup.GetText("", 9)))
 
-                        GetCompressCheck().Checked = _
+                        GetCertificateCheck().Checked = _
                         Convert.ToBoolean(reader.Item(TextLookup.GetText("", 9)))
 
                         GetShowHintsCheck().Checked = _
                         Convert.ToBoolean(reader.Item(TextLookup.GetText("", 9)))
 
 
-                        Select Case GetCompressCheck().Checked
+                        Select Case GetCertificateCheck().Checked
 
                             Case False
 

@@ -8,7 +8,7 @@ Imports DevComponents.DotNetBar.Controls
 Partial Public Class OptionsForm2
     Inherits Office2007Form
 
-    Private Sub SaveSettingsClick(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub SaveSettings(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
 
         Try ' Trim insignificant whitespace
             GetAccountNameTextBox.Text = GetAccountNameTextBox.Text.Trim
@@ -20,7 +20,7 @@ Partial Public Class OptionsForm2
             GetIncomingLocalAddressCombo.Text = GetIncomingLocalAddressCombo.Text.Trim
             GetOutgoingServerTextBox.Text = GetOutgoingServerTextBox.Text.Trim
             GetOutgoingUserTextBox.Text = GetOutgoingUserTextBox.Text.Trim
-            GetOutgoingOptionTextBox.Text = GetOutgoingOptionTextBox.Text.Trim
+            GetOutgoingAccountDomainTextBox.Text = GetOutgoingAccountDomainTextBox.Text.Trim
             GetOutgoingHostCombo.Text = GetOutgoingHostCombo.Text.Trim
             GetTargetTextBox.Text = GetTargetTextBox.Text.Trim
             GetServerTextBox.Text = GetServerTextBox.Text.Trim
@@ -129,12 +129,12 @@ Partial Public Class OptionsForm2
                 End If
             End If
 
-            If GetConfirmCheck.Checked Then
-                If String.IsNullOrWhiteSpace(GetPathTextBox2.Text) Then
+            If GetOutgoingHeloDomainCheck.Checked Then
+                If String.IsNullOrWhiteSpace(GetOutgoingHeloDomainTextBox.Text) Then
                     GetMainTabControl.SelectedTabIndex = 0
                     GetTabControl.SelectedTabIndex = 1
-                    GetPathTextBox2.Focus()
-                    ToastNotification.Show(GetPathTextBox2, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
+                    GetOutgoingHeloDomainTextBox.Focus()
+                    ToastNotification.Show(GetOutgoingHeloDomainTextBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
                     Exit Sub
                 End If
             End If
@@ -216,12 +216,12 @@ Partial Public Class OptionsForm2
         Catch : End Try
 
         Try
-            If GetCompressCheck.Checked Then
+            If GetCertificateCheck.Checked Then
                 Using CertificateStore1 As New CertificateStore("My", CType(10, CertStoreType), Nothing)
                     Dim _Certificates As CertificateCollection = CertificateStore1.FindCertificates(GetEmailAddressTextBox.Text, CType(32, CertificateFields))
                     If _Certificates.Count = 0 OrElse Not _Certificates(0).HasPrivateKey Then
                         GetMainTabControl.SelectedTabIndex = 2
-                        GetCompressCheck.Focus()
+                        GetCertificateCheck.Focus()
                         DesktopAlert.Show("Client certificate " & GetEmailAddressTextBox.Text, ChrW(&HF0F3).ToString(), eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), CType(2, eAlertPosition), 3, 1L, AddressOf AppState.OnAlertClick)
                         Exit Sub
                     Else
@@ -304,7 +304,7 @@ Partial Public Class OptionsForm2
                                 Case False
                                     incomingSsl = SslStartupMode.OnConnect
                                 Case True
-                                    Select Case GetPreviewCheck.Checked
+                                    Select Case GetIncomingStartTlsIfSupportedCheck.Checked
                                         Case False
                                             incomingSsl = SslStartupMode.UseStartTls
                                         Case True
@@ -320,12 +320,12 @@ Partial Public Class OptionsForm2
                             updateCommand.Parameters.AddWithValue("", GetOutgoingUserTextBox.Text)
                             updateCommand.Parameters.AddWithValue("", HexCodec.Encode(GetOutgoingPasswordTextBox.Text))
                             updateCommand.Parameters.AddWithValue("", TryCast(GetOutgoingAuthCombo.SelectedItem, ComboItem).Value.ToString())
-                            updateCommand.Parameters.AddWithValue("", AppState.ToDbFlag(GetConfirmCheck.Checked))
-                            updateCommand.Parameters.AddWithValue("", GetPathTextBox2.Text)
-                            updateCommand.Parameters.AddWithValue("", AppState.ToDbFlag(GetOutgoingOptionCheck.Checked))
-                            updateCommand.Parameters.AddWithValue("", GetOutgoingOptionTextBox.Text)
+                            updateCommand.Parameters.AddWithValue("", AppState.ToDbFlag(GetOutgoingHeloDomainCheck.Checked))
+                            updateCommand.Parameters.AddWithValue("", GetOutgoingHeloDomainTextBox.Text)
+                            updateCommand.Parameters.AddWithValue("", AppState.ToDbFlag(GetOutgoingAccountDomainCheck.Checked))
+                            updateCommand.Parameters.AddWithValue("", GetOutgoingAccountDomainTextBox.Text)
                             updateCommand.Parameters.AddWithValue("", GetOutgoingHostCombo.Text)
-                            updateCommand.Parameters.AddWithValue("", GetOutgoingTimeoutInput.Value.ToString())
+                            updateCommand.Parameters.AddWithValue("", GetOutgoingLocalPortInput.Value.ToString())
 
                             Dim outgoingSsl As SslStartupMode = SslStartupMode.OnConnect
                             Select Case GetOutgoingStartTlsCheck.Checked
@@ -394,7 +394,7 @@ Partial Public Class OptionsForm2
                             updateCommand.Parameters.AddWithValue("", optionValue)
                             updateCommand.Parameters.AddWithValue("", AppState.ToDbFlag(GetFifthCheckBox.Checked))
                             updateCommand.Parameters.AddWithValue("", AppState.ToDbFlag(GetSixthCheckBox.Checked))
-                            updateCommand.Parameters.AddWithValue("", AppState.ToDbFlag(GetCompressCheck.Checked))
+                            updateCommand.Parameters.AddWithValue("", AppState.ToDbFlag(GetCertificateCheck.Checked))
                             updateCommand.Parameters.AddWithValue("", AppState.ToDbFlag(GetShowHintsCheck.Checked))
                             updateCommand.Parameters.AddWithValue("", AppState.ToDbFlag(GetAutoSaveCheck.Checked))
                             updateCommand.Parameters.AddWithValue("", AppState.ToDbFlag(GetReadOnlyCheck.Checked))

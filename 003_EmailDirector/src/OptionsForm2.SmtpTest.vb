@@ -20,8 +20,8 @@ Partial Public Class OptionsForm2
             Me.GetIncomingLocalAddressCombo.Text = Me.GetIncomingLocalAddressCombo.Text.Trim
             Me.GetOutgoingServerTextBox.Text = Me.GetOutgoingServerTextBox.Text.Trim
             Me.GetOutgoingUserTextBox.Text = Me.GetOutgoingUserTextBox.Text.Trim
-            Me.GetPathTextBox2.Text = Me.GetPathTextBox2.Text.Trim
-            Me.GetOutgoingOptionTextBox.Text = Me.GetOutgoingOptionTextBox.Text.Trim
+            Me.GetOutgoingHeloDomainTextBox.Text = Me.GetOutgoingHeloDomainTextBox.Text.Trim
+            Me.GetOutgoingAccountDomainTextBox.Text = Me.GetOutgoingAccountDomainTextBox.Text.Trim
             Me.GetOutgoingHostCombo.Text = Me.GetOutgoingHostCombo.Text.Trim
             Me.GetTargetTextBox.Text = Me.GetTargetTextBox.Text.Trim
             Me.GetServerTextBox.Text = Me.GetServerTextBox.Text.Trim
@@ -102,12 +102,12 @@ Partial Public Class OptionsForm2
                 End If
             End If
 
-            If Me.GetConfirmCheck.Checked Then
-                If String.IsNullOrWhiteSpace(Me.GetPathTextBox2.Text) Then
+            If Me.GetOutgoingHeloDomainCheck.Checked Then
+                If String.IsNullOrWhiteSpace(Me.GetOutgoingHeloDomainTextBox.Text) Then
                     Me.GetMainTabControl.SelectedTabIndex = 0
                     Me.GetTabControl.SelectedTabIndex = 1
-                    Me.GetPathTextBox2.Focus()
-                    ToastNotification.Show(Me.GetPathTextBox2, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
+                    Me.GetOutgoingHeloDomainTextBox.Focus()
+                    ToastNotification.Show(Me.GetOutgoingHeloDomainTextBox, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Return
                 End If
             End If
@@ -177,7 +177,7 @@ Partial Public Class OptionsForm2
             End If
 
             If Me.GetIncomingStartTlsCheck.Checked Then
-                If Me.GetPreviewCheck.Checked Then
+                If Me.GetIncomingStartTlsIfSupportedCheck.Checked Then
                     server1.SslMode = MailBee.Security.SslStartupMode.UseStartTls
                 Else
                     server1.SslMode = MailBee.Security.SslStartupMode.OnConnect
@@ -217,16 +217,16 @@ Partial Public Class OptionsForm2
                     server2.AuthMethods = MailBee.AuthenticationMethods.None
                 End If
 
-                If Me.GetConfirmCheck.Checked Then
-                    server2.HelloDomain = Me.GetPathTextBox2.Text
+                If Me.GetOutgoingHeloDomainCheck.Checked Then
+                    server2.HelloDomain = Me.GetOutgoingHeloDomainTextBox.Text
                 End If
 
-                If Me.GetOutgoingOptionCheck.Checked Then
-                    server2.AccountDomain = Me.GetOutgoingOptionTextBox.Text
+                If Me.GetOutgoingAccountDomainCheck.Checked Then
+                    server2.AccountDomain = Me.GetOutgoingAccountDomainTextBox.Text
                 End If
 
                 If Me.GetOutgoingHostCheck.Checked AndAlso BannerTextModule.IsValidHost(Me.GetOutgoingHostCombo.Text) Then
-                    server2.LocalEndPoint = New System.Net.IPEndPoint(System.Net.IPAddress.Parse(Me.GetOutgoingHostCombo.Text), Me.GetOutgoingTimeoutInput.Value)
+                    server2.LocalEndPoint = New System.Net.IPEndPoint(System.Net.IPAddress.Parse(Me.GetOutgoingHostCombo.Text), Me.GetOutgoingLocalPortInput.Value)
                 End If
 
                 If Me.GetOutgoingStartTlsCheck.Checked Then

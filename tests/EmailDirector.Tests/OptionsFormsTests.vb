@@ -105,12 +105,12 @@ Public Class OptionsFormsTests
         Dim alerts As New List(Of String)
         Dim texts = Showing(form, Sub()
                                       FillAccount(form.GetAccountNameTextBox, form.GetEmailAddressTextBox, form.GetIncomingServerTextBox)
-                                      form.GetCompressCheck.Checked = True
+                                      form.GetCertificateCheck.Checked = True
                                       PressF1(form)
                                       Assert.DoesNotContain(Ui.Open("DesktopAlert"), Function(a) a.Text.StartsWith("Client certificate"))
                                       CloseKeepsOpen(form)
                                       alerts.AddRange(Ui.Open("DesktopAlert").Select(Function(a) a.Text))
-                                      form.GetCompressCheck.Checked = False
+                                      form.GetCertificateCheck.Checked = False
                                   End Sub)
         Assert.Contains("Client certificate office@example.com", alerts)
         Assert.Equal("OK  String cannot be of zero length.", texts.Last().Split({vbLf, vbCr}, StringSplitOptions.None)(0))
@@ -217,7 +217,7 @@ Public Class OptionsFormsTests
         Dim missing = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString())
         Dim fill = Sub()
                        FillAccount(form.GetAccountNameTextBox, form.GetEmailAddressTextBox, form.GetIncomingServerTextBox, form.GetIncomingAuthCheck, form.GetIncomingHeloDomainCheck,
-                                   form.GetIncomingLocalAddressCheck, form.GetOutgoingAuthCheck, form.GetConfirmCheck, form.GetOutgoingHostCheck, form.GetEnabledCheckBox,
+                                   form.GetIncomingLocalAddressCheck, form.GetOutgoingAuthCheck, form.GetOutgoingHeloDomainCheck, form.GetOutgoingHostCheck, form.GetEnabledCheckBox,
                                    form.GetServerTextBox, form.GetUserTextBox, form.GetPathTextBox, form.GetPortTextBox)
                        form.GetEnableSslCheck.Checked = True
                    End Sub
@@ -230,7 +230,7 @@ Public Class OptionsFormsTests
             {form.GetIncomingLocalAddressCheck, True, form.GetIncomingLocalAddressCombo, "10.0.0", form.GetIncomingLocalAddressCombo},
             {form.GetOutgoingAuthCheck, True, form.GetOutgoingUserTextBox, "", form.GetOutgoingUserTextBox},
             {form.GetOutgoingAuthCheck, True, form.GetOutgoingUserTextBox, "u", form.GetOutgoingPasswordTextBox, "", form.GetOutgoingPasswordTextBox},
-            {form.GetConfirmCheck, True, form.GetPathTextBox2, "", form.GetPathTextBox2},
+            {form.GetOutgoingHeloDomainCheck, True, form.GetOutgoingHeloDomainTextBox, "", form.GetOutgoingHeloDomainTextBox},
             {form.GetOutgoingHostCheck, True, form.GetOutgoingHostCombo, "", form.GetOutgoingHostCombo},
             {form.GetOutgoingHostCheck, True, form.GetOutgoingHostCombo, "10.0.0", form.GetOutgoingHostCombo})
         Showing(form, Sub()
