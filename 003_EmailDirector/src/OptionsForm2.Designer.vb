@@ -33,8 +33,8 @@ Partial Class OptionsForm2
         Me._proxyGroup = New DevComponents.DotNetBar.Controls.GroupPanel()
         Me._logGroup = New DevComponents.DotNetBar.Controls.GroupPanel()
         Me._sendGroup = New DevComponents.DotNetBar.Controls.GroupPanel()
-        Me._footerPanel = New DevComponents.DotNetBar.PanelEx()
-        Me._mailOperation = New CrumbBar(Me._components)
+        Me._folderPickerPanel = New DevComponents.DotNetBar.PanelEx()
+        Me._folderPicker = New CrumbBar(Me._components)
         Me._containerPanel = New System.Windows.Forms.Panel()
         Me._testButton = New DevComponents.DotNetBar.ButtonX()
         Me.TitleTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
@@ -130,7 +130,7 @@ Partial Class OptionsForm2
         Me.UserTextBox.PasswordChar = "*"c
         Me._bypassPortInput.Value = 25
         Me._keepAliveInput.Value = 25
-        AddFolderPicker(Me._footerPanel, Me._mailOperation)
+        AddFolderPicker(Me._folderPickerPanel, Me._folderPicker)
         AddItems(Me._authMethodComboBox, AuthMethodValues)
         AddItems(Me._certComboBox, AuthMethodValues)
         AddItems(Me._cipherComboBox, SslProtocolValues)
@@ -138,7 +138,7 @@ Partial Class OptionsForm2
         For Each combo As DevComponents.DotNetBar.Controls.ComboBoxEx In {Me._delayComboBox, Me._replyComboBox, Me._recipientComboBox, Me._proxyTypeComboBox, Me.ProfileCombo}
             AddItems(combo, 0, 1, 2)
         Next
-        For Each field As System.Windows.Forms.Control In {Me._targetTextBox, Me._targetOptionBox, Me._footerPanel, Me.ShowHelpCheck, Me.EnableTraceCheck, Me._fromComboBox, Me._logDebugCheck, Me._logFlushCheck}
+        For Each field As System.Windows.Forms.Control In {Me._targetTextBox, Me._targetOptionBox, Me._folderPickerPanel, Me.ShowHelpCheck, Me.EnableTraceCheck, Me._fromComboBox, Me._logDebugCheck, Me._logFlushCheck}
             field.Enabled = False
         Next
         AddChoices(Me._proxyGroup, "Mode 1", Me.EnableSslCheck, "Mode 2", Me.EnableProxyCheck, "Mode 3", Me.EnableLogCheck, "Mode 4", Me.EnableCacheCheck)
@@ -158,7 +158,7 @@ Partial Class OptionsForm2
         AddRows(Me._detailPanelTwo, 330, "HELO domain", Me._confirmCheck, Me._logMaxSizeTextBox, "Account domain", Me._htmlBodyCheck, Me._logRotateTextBox,
                 "Local address", Me._keepAliveCheck, Me._hostComboBox, "Local port", Me._timeoutInput, "SSL", Me._proxyEnabledCheck, "STARTTLS", Me._autoReconnectCheck, Me._certLabel, Me._userComboBox)
         AddRows(Me._securityTabPanel, 8, "Mode", Me._proxyGroup, "Mode format", Me._delayComboBox, "Option", Me._logGroup, "Mode 2 text", Me._targetTextBox,
-                "Mode 2 detail", Me._targetOptionBox, "Mode 3 folder", Me._footerPanel)
+                "Mode 2 detail", Me._targetOptionBox, "Mode 3 folder", Me._folderPickerPanel)
         AddRows(Me._securityTabPanel, 330, "Delivery", Me._sendGroup, "Relay server", Me._fromComboBox, "Relay login", Me._logDebugCheck, "Relay SSL", Me._logFlushCheck,
                 "Forward", Me.EnabledCheckBox, Me.CategoryComboBox, "Forward port", Me.LimitInput, "Filter", Me._logCompressCheck, Me._logPathLabel, Me._secondaryTextBox,
                 Me._timeoutLabel, Me.CategoryInput, "Filter pattern", Me._secondaryNameTextBox, "Filter action", Me._replyComboBox, Me._delayLabel, Me._recipientComboBox,
@@ -326,9 +326,9 @@ Partial Class OptionsForm2
     Private ZoneItem38 As DevComponents.Editors.ComboItem
     Private ZoneItem39 As DevComponents.Editors.ComboItem
     Private ZoneItem40 As DevComponents.Editors.ComboItem
-    Private _footerPanel As DevComponents.DotNetBar.PanelEx
+    Private _folderPickerPanel As DevComponents.DotNetBar.PanelEx
     Private _footerButton As DevComponents.DotNetBar.ButtonX
-    Private _mailOperation As CrumbBar
+    Private _folderPicker As CrumbBar
     Private _profileName As String
     Private _statusText As String
     Private _isLoaded As Boolean = False
@@ -392,7 +392,7 @@ Partial Class OptionsForm2
     Friend Function GetIncomingStartTlsIfSupportedCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _rememberPasswordCheck
     End Function
-    Friend Function GetSecondEncryptionLabel() As DevComponents.DotNetBar.LabelX
+    Friend Function GetIncomingEncryptionLabel() As DevComponents.DotNetBar.LabelX
         Return _cipherLabel
     End Function
     Friend Function GetFormatComboBox() As DevComponents.DotNetBar.Controls.ComboBoxEx
@@ -479,11 +479,11 @@ Partial Class OptionsForm2
     Friend Function GetTargetOptionBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _targetOptionBox
     End Function
-    Friend Function GetMailOperation() As CrumbBar
-        Return _mailOperation
+    Friend Function GetFolderPicker() As CrumbBar
+        Return _folderPicker
     End Function
-    Friend Function GetHeaderPanel() As DevComponents.DotNetBar.PanelEx
-        Return _footerPanel
+    Friend Function GetFolderPickerPanel() As DevComponents.DotNetBar.PanelEx
+        Return _folderPickerPanel
     End Function
     Friend Function GetShowHelpCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return ShowHelpCheck

@@ -225,7 +225,7 @@ Partial Public Class OptionsForm2
 
                             Case False
 
-                                GetSecondEncryptionLabel().Enabled = False
+                                GetIncomingEncryptionLabel().Enabled = False
                                 GetFormatComboBox().SelectedIndex = 1
                                 GetFormatComboBox().Enabled = False
                                 GetIncomingStartTlsIfSupportedCheck().Checked = False
@@ -233,7 +233,7 @@ Partial Public Class OptionsForm2
 
                             Case True
 
-                                GetSecondEncryptionLabel().Enabled = True
+                                GetIncomingEncryptionLabel().Enabled = True
                                 GetFormatComboBox().Enabled = True
                                 GetIncomingStartTlsIfSupportedCheck().Enabled = True
 
@@ -467,12 +467,12 @@ Partial Public Class OptionsForm2
                                 If parts(index).ToString.EndsWith(CStr(Path.VolumeSeparatorChar)) Then
 
                                     pathText &= parts(index).ToString.ToLowerInvariant
-                                    GetMailOperation().SelectedItem = GetMailOperation().FindByName(pathText)
+                                    GetFolderPicker().SelectedItem = GetFolderPicker().FindByName(pathText)
 
                                 Else
 
                                     pathText = pathText & Path.DirectorySeparatorChar & parts(index).ToString.ToLowerInvariant
-                                    GetMailOperation().SelectedItem = GetMailOperation().FindByName(pathText)
+                                    GetFolderPicker().SelectedItem = GetFolderPicker().FindByName(pathText)
 
                                 End If
 

@@ -167,17 +167,17 @@ Partial Public Class OptionsForm2
             End If
 
             If GetEnableLogCheck.Checked Then
-                If String.IsNullOrWhiteSpace(GetMailOperation.SelectedPath) Then
+                If String.IsNullOrWhiteSpace(GetFolderPicker.SelectedPath) Then
                     GetMainTabControl.SelectedTabIndex = 1
-                    GetHeaderPanel.Focus()
-                    ToastNotification.Show(GetHeaderPanel, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
+                    GetFolderPickerPanel.Focus()
+                    ToastNotification.Show(GetFolderPickerPanel, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
                     Exit Sub
                 End If
 
-                If Not GetMailOperation.IsFolderSelected Then
+                If Not GetFolderPicker.IsFolderSelected Then
                     GetMainTabControl.SelectedTabIndex = 1
-                    GetHeaderPanel.Focus()
-                    ToastNotification.Show(GetHeaderPanel, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
+                    GetFolderPickerPanel.Focus()
+                    ToastNotification.Show(GetFolderPickerPanel, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
                     Exit Sub
                 End If
             End If
@@ -365,7 +365,7 @@ Partial Public Class OptionsForm2
 
                             updateCommand.Parameters.AddWithValue("", GetTargetTextBox.Text)
                             updateCommand.Parameters.AddWithValue("", GetTargetOptionBox.Text)
-                            updateCommand.Parameters.AddWithValue("", GetMailOperation.SelectedPath)
+                            updateCommand.Parameters.AddWithValue("", GetFolderPicker.SelectedPath)
 
                             If GetShowHelpCheck.Checked Then
                                 updateCommand.Parameters.AddWithValue("", "")

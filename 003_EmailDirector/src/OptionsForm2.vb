@@ -48,7 +48,7 @@ Partial Public Class OptionsForm2
     End Sub
 
     Private Sub EnableLogCheckChanged(ByVal sender As Object, ByVal e As EventArgs) Handles EnableLogCheck.CheckedChanged
-        GetHeaderPanel.Enabled = GetEnableLogCheck.Checked
+        GetFolderPickerPanel.Enabled = GetEnableLogCheck.Checked
     End Sub
 
     Private Sub EnableCacheCheckChanged(ByVal sender As Object, ByVal e As EventArgs) Handles EnableCacheCheck.CheckedChanged

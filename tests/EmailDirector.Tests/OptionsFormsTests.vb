@@ -163,7 +163,7 @@ Public Class OptionsFormsTests
         Dim form As New OptionsForm2
         Showing(form, Sub()
                           Dim modes = {form.GetEnableSslCheck, form.GetEnableProxyCheck, form.GetEnableLogCheck, form.GetEnableCacheCheck}
-                          Dim fields = {form.GetFirstModeCheck, form.GetTargetTextBox, form.GetHeaderPanel, form.GetRelayHostTextBox}
+                          Dim fields = {form.GetFirstModeCheck, form.GetTargetTextBox, form.GetFolderPickerPanel, form.GetRelayHostTextBox}
                           For i = 0 To modes.Length - 1
                               modes(i).Checked = True
                               Assert.Equal(Enumerable.Range(0, 4).Select(Function(j) j = i), fields.Select(Function(f) CType(f, Control).Enabled))
@@ -239,8 +239,8 @@ Public Class OptionsFormsTests
                               {form.GetEmailAddressTextBox, " ", form.GetEmailAddressTextBox},
                               {form.GetEmailAddressTextBox, "office", form.GetEmailAddressTextBox},
                               {form.GetEnableProxyCheck, True, form.GetTargetTextBox, "", form.GetTargetTextBox},
-                              {form.GetEnableLogCheck, True, form.GetMailOperation, "", form.GetHeaderPanel},
-                              {form.GetEnableLogCheck, True, form.GetMailOperation, missing, form.GetHeaderPanel},
+                              {form.GetEnableLogCheck, True, form.GetFolderPicker, "", form.GetFolderPickerPanel},
+                              {form.GetEnableLogCheck, True, form.GetFolderPicker, missing, form.GetFolderPickerPanel},
                               {form.GetEnableCacheCheck, True, form.GetEnableTraceCheck, True, form.GetRelayHostTextBox, "", form.GetRelayHostTextBox},
                               {form.GetEnableCacheCheck, True, form.GetEnableTraceCheck, True, form.GetRelayHostTextBox, "10.0.0", form.GetRelayHostTextBox},
                               {form.GetEnabledCheckBox, True, form.GetCategoryComboBox, "", form.GetCategoryComboBox},
