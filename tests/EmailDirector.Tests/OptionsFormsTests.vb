@@ -82,12 +82,12 @@ Public Class OptionsFormsTests
         Dim form As New OptionsForm
         Dim texts = Showing(form, Sub()
                                       FillAccount(form.GetAccountNameTextBox, form.GetEmailAddressTextBox, form.GetIncomingServerTextBox)
-                                      form.GetConfirmCheck.Checked = True
+                                      form.GetCertificateCheck.Checked = True
                                       PressF1(form)
                                       Assert.Equal(" Office ", form.GetAccountNameTextBox.Text)
                                       CloseKeepsOpen(form)
                                       Assert.Equal("Office", form.GetAccountNameTextBox.Text)
-                                      form.GetConfirmCheck.Checked = False
+                                      form.GetCertificateCheck.Checked = False
                                   End Sub)
         ' The store's name is hidden; without the check the save reaches String.Replace with the hidden key.
         Assert.Equal({"OK  Invalid store name (null or empty).", "OK  String cannot be of zero length."}, texts.Select(Function(t) t.Split({vbLf, vbCr}, StringSplitOptions.None)(0)))
@@ -104,13 +104,13 @@ Public Class OptionsFormsTests
         Dim form As New OptionsForm2
         Dim alerts As New List(Of String)
         Dim texts = Showing(form, Sub()
-                                      FillAccount(form.GetAccountNameTextBox, form.GetEmailAddressTextBox, form.GetFirstTextBox)
-                                      form.GetCompressCheck.Checked = True
+                                      FillAccount(form.GetAccountNameTextBox, form.GetEmailAddressTextBox, form.GetIncomingServerTextBox)
+                                      form.GetCertificateCheck.Checked = True
                                       PressF1(form)
                                       Assert.DoesNotContain(Ui.Open("DesktopAlert"), Function(a) a.Text.StartsWith("Client certificate"))
                                       CloseKeepsOpen(form)
                                       alerts.AddRange(Ui.Open("DesktopAlert").Select(Function(a) a.Text))
-                                      form.GetCompressCheck.Checked = False
+                                      form.GetCertificateCheck.Checked = False
                                   End Sub)
         Assert.Contains("Client certificate office@example.com", alerts)
         Assert.Equal("OK  String cannot be of zero length.", texts.Last().Split({vbLf, vbCr}, StringSplitOptions.None)(0))
@@ -133,8 +133,8 @@ Public Class OptionsFormsTests
                                      End Sub
             viewers.Start()
             Showing(form, Sub()
-                              form.GetFirstTextBox.Text = "127.0.0.1"
-                              form.GetSecondIntegerInput.Value = closedPort
+                              form.GetIncomingServerTextBox.Text = "127.0.0.1"
+                              form.GetIncomingPortInput.Value = closedPort
                               form.GetOutgoingServerTextBox.Text = "127.0.0.1"
                               form.GetOutgoingPortInput.Value = server.Port
                               form.GetOutgoingAuthCheck.Checked = True
@@ -163,7 +163,7 @@ Public Class OptionsFormsTests
         Dim form As New OptionsForm2
         Showing(form, Sub()
                           Dim modes = {form.GetEnableSslCheck, form.GetEnableProxyCheck, form.GetEnableLogCheck, form.GetEnableCacheCheck}
-                          Dim fields = {form.GetFirstModeCheck, form.GetTargetTextBox, form.GetHeaderPanel, form.GetRelayHostTextBox}
+                          Dim fields = {form.GetFirstModeCheck, form.GetTargetTextBox, form.GetFolderPickerPanel, form.GetRelayHostTextBox}
                           For i = 0 To modes.Length - 1
                               modes(i).Checked = True
                               Assert.Equal(Enumerable.Range(0, 4).Select(Function(j) j = i), fields.Select(Function(f) CType(f, Control).Enabled))
@@ -180,8 +180,8 @@ Public Class OptionsFormsTests
         Dim missing = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString())
         Showing(form, Sub() ExpectToasts(
             Sub()
-                FillAccount(form.GetAccountNameTextBox, form.GetEmailAddressTextBox, form.GetIncomingServerTextBox, form.GetIncomingAuthCheck, form.GetIncomingDomainCheck,
-                            form.GetIncomingProxyCheck, form.GetLockCheckBox, form.GetRecursiveCheck, form.GetOutgoingProxyCheck, form.GetForwardCheck,
+                FillAccount(form.GetAccountNameTextBox, form.GetEmailAddressTextBox, form.GetIncomingServerTextBox, form.GetIncomingAuthCheck, form.GetIncomingHeloDomainCheck,
+                            form.GetIncomingLocalAddressCheck, form.GetOutgoingAuthCheck, form.GetOutgoingHeloDomainCheck, form.GetOutgoingLocalAddressCheck, form.GetForwardCheck,
                             form.GetReportUserTextBox, form.GetReportPasswordTextBox, form.GetReportSenderTextBox, form.GetReportRecipientTextBox)
                 form.GetFirstModeOption.Checked = True
             End Sub, Sub() CloseKeepsOpen(form),
@@ -190,14 +190,14 @@ Public Class OptionsFormsTests
             {form.GetIncomingServerTextBox, "", form.GetIncomingServerTextBox},
             {form.GetIncomingAuthCheck, True, form.GetIncomingUserTextBox, "", form.GetIncomingUserTextBox},
             {form.GetIncomingAuthCheck, True, form.GetIncomingUserTextBox, "u", form.GetIncomingPasswordTextBox, "", form.GetIncomingPasswordTextBox},
-            {form.GetIncomingDomainCheck, True, form.GetIncomingDomainTextBox, "", form.GetIncomingDomainTextBox},
-            {form.GetIncomingProxyCheck, True, form.GetIncomingProxyTextBox, "", form.GetIncomingProxyTextBox},
-            {form.GetIncomingProxyCheck, True, form.GetIncomingProxyTextBox, "10.0.0", form.GetIncomingProxyTextBox},
-            {form.GetLockCheckBox, True, form.GetPathTextBox, "", form.GetPathTextBox},
-            {form.GetLockCheckBox, True, form.GetPathTextBox, "u", form.GetBrowseTextBox, "", form.GetBrowseTextBox},
-            {form.GetRecursiveCheck, True, form.GetPathTextBox2, "", form.GetPathTextBox2},
-            {form.GetOutgoingProxyCheck, True, form.GetOutgoingProxyTextBox, "", form.GetOutgoingProxyTextBox},
-            {form.GetOutgoingProxyCheck, True, form.GetOutgoingProxyTextBox, "10.0.0", form.GetOutgoingProxyTextBox},
+            {form.GetIncomingHeloDomainCheck, True, form.GetIncomingHeloDomainTextBox, "", form.GetIncomingHeloDomainTextBox},
+            {form.GetIncomingLocalAddressCheck, True, form.GetIncomingLocalAddressTextBox, "", form.GetIncomingLocalAddressTextBox},
+            {form.GetIncomingLocalAddressCheck, True, form.GetIncomingLocalAddressTextBox, "10.0.0", form.GetIncomingLocalAddressTextBox},
+            {form.GetOutgoingAuthCheck, True, form.GetOutgoingUserTextBox, "", form.GetOutgoingUserTextBox},
+            {form.GetOutgoingAuthCheck, True, form.GetOutgoingUserTextBox, "u", form.GetOutgoingPasswordTextBox, "", form.GetOutgoingPasswordTextBox},
+            {form.GetOutgoingHeloDomainCheck, True, form.GetOutgoingHeloDomainTextBox, "", form.GetOutgoingHeloDomainTextBox},
+            {form.GetOutgoingLocalAddressCheck, True, form.GetOutgoingLocalAddressTextBox, "", form.GetOutgoingLocalAddressTextBox},
+            {form.GetOutgoingLocalAddressCheck, True, form.GetOutgoingLocalAddressTextBox, "10.0.0", form.GetOutgoingLocalAddressTextBox},
             {form.GetSecondModeOption, True, form.GetSecondModeTextBox, "", form.GetSecondModeTextBox},
             {form.GetThirdModeOption, True, form.GetThirdModeSelector, "", form.GetThirdModeControl},
             {form.GetThirdModeOption, True, form.GetThirdModeSelector, missing, form.GetThirdModeControl},
@@ -216,21 +216,21 @@ Public Class OptionsFormsTests
         Dim form As New OptionsForm2
         Dim missing = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString())
         Dim fill = Sub()
-                       FillAccount(form.GetAccountNameTextBox, form.GetEmailAddressTextBox, form.GetFirstTextBox, form.GetIncomingAuthCheck, form.GetFourthCheckBox,
-                                   form.GetSecondCheckBox, form.GetOutgoingAuthCheck, form.GetConfirmCheck, form.GetOutgoingHostCheck, form.GetEnabledCheckBox,
+                       FillAccount(form.GetAccountNameTextBox, form.GetEmailAddressTextBox, form.GetIncomingServerTextBox, form.GetIncomingAuthCheck, form.GetIncomingHeloDomainCheck,
+                                   form.GetIncomingLocalAddressCheck, form.GetOutgoingAuthCheck, form.GetOutgoingHeloDomainCheck, form.GetOutgoingHostCheck, form.GetEnabledCheckBox,
                                    form.GetServerTextBox, form.GetUserTextBox, form.GetPathTextBox, form.GetPortTextBox)
                        form.GetEnableSslCheck.Checked = True
                    End Sub
         Dim serverCases = Cases(
-            {form.GetFirstTextBox, "", form.GetFirstTextBox},
+            {form.GetIncomingServerTextBox, "", form.GetIncomingServerTextBox},
             {form.GetIncomingAuthCheck, True, form.GetIncomingUserTextBox, "", form.GetIncomingUserTextBox},
             {form.GetIncomingAuthCheck, True, form.GetIncomingUserTextBox, "u", form.GetIncomingPasswordTextBox, "", form.GetIncomingPasswordTextBox},
-            {form.GetFourthCheckBox, True, form.GetThirdTextBox, "", form.GetThirdTextBox},
-            {form.GetSecondCheckBox, True, form.GetComboBox, "", form.GetComboBox},
-            {form.GetSecondCheckBox, True, form.GetComboBox, "10.0.0", form.GetComboBox},
+            {form.GetIncomingHeloDomainCheck, True, form.GetIncomingHeloDomainTextBox, "", form.GetIncomingHeloDomainTextBox},
+            {form.GetIncomingLocalAddressCheck, True, form.GetIncomingLocalAddressCombo, "", form.GetIncomingLocalAddressCombo},
+            {form.GetIncomingLocalAddressCheck, True, form.GetIncomingLocalAddressCombo, "10.0.0", form.GetIncomingLocalAddressCombo},
             {form.GetOutgoingAuthCheck, True, form.GetOutgoingUserTextBox, "", form.GetOutgoingUserTextBox},
             {form.GetOutgoingAuthCheck, True, form.GetOutgoingUserTextBox, "u", form.GetOutgoingPasswordTextBox, "", form.GetOutgoingPasswordTextBox},
-            {form.GetConfirmCheck, True, form.GetPathTextBox2, "", form.GetPathTextBox2},
+            {form.GetOutgoingHeloDomainCheck, True, form.GetOutgoingHeloDomainTextBox, "", form.GetOutgoingHeloDomainTextBox},
             {form.GetOutgoingHostCheck, True, form.GetOutgoingHostCombo, "", form.GetOutgoingHostCombo},
             {form.GetOutgoingHostCheck, True, form.GetOutgoingHostCombo, "10.0.0", form.GetOutgoingHostCombo})
         Showing(form, Sub()
@@ -239,8 +239,8 @@ Public Class OptionsFormsTests
                               {form.GetEmailAddressTextBox, " ", form.GetEmailAddressTextBox},
                               {form.GetEmailAddressTextBox, "office", form.GetEmailAddressTextBox},
                               {form.GetEnableProxyCheck, True, form.GetTargetTextBox, "", form.GetTargetTextBox},
-                              {form.GetEnableLogCheck, True, form.GetMailOperation, "", form.GetHeaderPanel},
-                              {form.GetEnableLogCheck, True, form.GetMailOperation, missing, form.GetHeaderPanel},
+                              {form.GetEnableLogCheck, True, form.GetFolderPicker, "", form.GetFolderPickerPanel},
+                              {form.GetEnableLogCheck, True, form.GetFolderPicker, missing, form.GetFolderPickerPanel},
                               {form.GetEnableCacheCheck, True, form.GetEnableTraceCheck, True, form.GetRelayHostTextBox, "", form.GetRelayHostTextBox},
                               {form.GetEnableCacheCheck, True, form.GetEnableTraceCheck, True, form.GetRelayHostTextBox, "10.0.0", form.GetRelayHostTextBox},
                               {form.GetEnabledCheckBox, True, form.GetCategoryComboBox, "", form.GetCategoryComboBox},

@@ -26,28 +26,28 @@ Partial Public Class OptionsForm2
             GetAccountNameTextBox().ContextMenuStrip = New ContextMenuStrip
             GetEmailAddressTextBox().ContextMenu = New ContextMenu
             GetEmailAddressTextBox().ContextMenuStrip = New ContextMenuStrip
-            GetFirstTextBox().ContextMenu = New ContextMenu
-            GetFirstTextBox().ContextMenuStrip = New ContextMenuStrip
+            GetIncomingServerTextBox().ContextMenu = New ContextMenu
+            GetIncomingServerTextBox().ContextMenuStrip = New ContextMenuStrip
             GetIncomingUserTextBox().ContextMenu = New ContextMenu
             GetIncomingUserTextBox().ContextMenuStrip = New ContextMenuStrip
             GetIncomingPasswordTextBox().ContextMenu = New ContextMenu
             GetIncomingPasswordTextBox().ContextMenuStrip = New ContextMenuStrip
-            GetThirdTextBox().ContextMenu = New ContextMenu
-            GetThirdTextBox().ContextMenuStrip = New ContextMenuStrip
-            GetSecondTextBox().ContextMenu = New ContextMenu
-            GetSecondTextBox().ContextMenuStrip = New ContextMenuStrip
-            GetComboBox().ContextMenu = New ContextMenu
-            GetComboBox().ContextMenuStrip = New ContextMenuStrip
+            GetIncomingHeloDomainTextBox().ContextMenu = New ContextMenu
+            GetIncomingHeloDomainTextBox().ContextMenuStrip = New ContextMenuStrip
+            GetIncomingAccountDomainTextBox().ContextMenu = New ContextMenu
+            GetIncomingAccountDomainTextBox().ContextMenuStrip = New ContextMenuStrip
+            GetIncomingLocalAddressCombo().ContextMenu = New ContextMenu
+            GetIncomingLocalAddressCombo().ContextMenuStrip = New ContextMenuStrip
             GetOutgoingServerTextBox().ContextMenu = New ContextMenu
             GetOutgoingServerTextBox().ContextMenuStrip = New ContextMenuStrip
             GetOutgoingUserTextBox().ContextMenu = New ContextMenu
             GetOutgoingUserTextBox().ContextMenuStrip = New ContextMenuStrip
             GetOutgoingPasswordTextBox().ContextMenu = New ContextMenu
             GetOutgoingPasswordTextBox().ContextMenuStrip = New ContextMenuStrip
-            GetPathTextBox2().ContextMenu = New ContextMenu
-            GetPathTextBox2().ContextMenuStrip = New ContextMenuStrip
-            GetOutgoingOptionTextBox().ContextMenu = New ContextMenu
-            GetOutgoingOptionTextBox().ContextMenuStrip = New ContextMenuStrip
+            GetOutgoingHeloDomainTextBox().ContextMenu = New ContextMenu
+            GetOutgoingHeloDomainTextBox().ContextMenuStrip = New ContextMenuStrip
+            GetOutgoingAccountDomainTextBox().ContextMenu = New ContextMenu
+            GetOutgoingAccountDomainTextBox().ContextMenuStrip = New ContextMenuStrip
             GetOutgoingHostCombo().ContextMenu = New ContextMenu
             GetOutgoingHostCombo().ContextMenuStrip = New ContextMenuStrip
             GetTargetTextBox().ContextMenu = New ContextMenu
@@ -111,7 +111,7 @@ Partial Public Class OptionsForm2
 
                         GetEmailAddressTextBox().Text = reader.Item(TextLookup.GetText("", 9)).ToString
 
-                        GetFirstTextBox().Text = reader.Item(TextLookup.GetText("", 9)).ToString
+                        GetIncomingServerTextBox().Text = reader.Item(TextLookup.GetText("", 9)).ToString
 
                         GetIncomingAuthCheck().Checked = _
                         Convert.ToBoolean(reader.Item(TextLookup.GetText("", 9)))
@@ -139,53 +139,53 @@ Partial Public Class OptionsForm2
                         Next
 
 
-                        GetFourthCheckBox().Checked = _
+                        GetIncomingHeloDomainCheck().Checked = _
                         Convert.ToBoolean(reader.Item(TextLookup.GetText("", 9)))
 
-                        GetThirdTextBox().Text = reader.Item(TextLookup.GetText("", 9)).ToString
+                        GetIncomingHeloDomainTextBox().Text = reader.Item(TextLookup.GetText("", 9)).ToString
 
-                        GetThirdCheckBox().Checked = _
+                        GetIncomingAccountDomainCheck().Checked = _
                         Convert.ToBoolean(reader.Item(TextLookup.GetText("", 9)))
 
 
                         If GetIncomingAuthCombo().Text = TextLookup.GetText("", 9) OrElse _
                            GetIncomingAuthCombo().Text = TextLookup.GetText("", 9) Then
 
-                            GetThirdCheckBox().Enabled = True
+                            GetIncomingAccountDomainCheck().Enabled = True
 
                         End If
 
 
-                        GetSecondTextBox().Text = reader.Item(TextLookup.GetText("", 9)).ToString
+                        GetIncomingAccountDomainTextBox().Text = reader.Item(TextLookup.GetText("", 9)).ToString
 
 
                         ' Wypełnia się ComboBox adresami IPv4 komputera.
                         For Each address As IPAddress In Dns.GetHostEntry(Dns.GetHostName()).AddressList
 
                             If address.AddressFamily = AddressFamily.InterNetwork AndAlso _
-                               GetComboBox().FindStringExact(address.ToString) = -1 Then
+                               GetIncomingLocalAddressCombo().FindStringExact(address.ToString) = -1 Then
 
-                                GetComboBox().Items.Add(address.ToString)
+                                GetIncomingLocalAddressCombo().Items.Add(address.ToString)
 
                             End If
 
                         Next
 
 
-                        GetSecondCheckBox().Checked = _
+                        GetIncomingLocalAddressCheck().Checked = _
                         Not String.IsNullOrWhiteSpace(reader.Item(TextLookup.GetText("", 9)).ToString)
 
-                        GetComboBox().Text = reader.Item(TextLookup.GetText("", 9)).ToString
+                        GetIncomingLocalAddressCombo().Text = reader.Item(TextLookup.GetText("", 9)).ToString
 
 
                         If Convert.ToInt32(reader.Item(TextLookup.GetText("", 9))) > 0 Then
 
-                            GetFirstIntegerInput().LockUpdateChecked = True
+                            GetIncomingLocalPortInput().LockUpdateChecked = True
 
                         End If
 
 
-                        GetFirstIntegerInput().Value = _
+                        GetIncomingLocalPortInput().Value = _
                         Convert.ToInt32(reader.Item(TextLookup.GetText("", 9)))
 
 
@@ -194,17 +194,17 @@ Partial Public Class OptionsForm2
                             Case 0
 
                                 GetIncomingStartTlsCheck().Checked = False
-                                GetPreviewCheck().Checked = False
+                                GetIncomingStartTlsIfSupportedCheck().Checked = False
 
                             Case 1
 
                                 GetIncomingStartTlsCheck().Checked = True
-                                GetPreviewCheck().Checked = False
+                                GetIncomingStartTlsIfSupportedCheck().Checked = False
 
                             Case 2
 
                                 GetIncomingStartTlsCheck().Checked = True
-                                GetPreviewCheck().Checked = True
+                                GetIncomingStartTlsIfSupportedCheck().Checked = True
 
                         End Select
 
@@ -225,22 +225,22 @@ Partial Public Class OptionsForm2
 
                             Case False
 
-                                GetSecondEncryptionLabel().Enabled = False
+                                GetIncomingEncryptionLabel().Enabled = False
                                 GetFormatComboBox().SelectedIndex = 1
                                 GetFormatComboBox().Enabled = False
-                                GetPreviewCheck().Checked = False
-                                GetPreviewCheck().Enabled = False
+                                GetIncomingStartTlsIfSupportedCheck().Checked = False
+                                GetIncomingStartTlsIfSupportedCheck().Enabled = False
 
                             Case True
 
-                                GetSecondEncryptionLabel().Enabled = True
+                                GetIncomingEncryptionLabel().Enabled = True
                                 GetFormatComboBox().Enabled = True
-                                GetPreviewCheck().Enabled = True
+                                GetIncomingStartTlsIfSupportedCheck().Enabled = True
 
                         End Select
 
 
-                        GetSecondIntegerInput().Value = _
+                        GetIncomingPortInput().Value = _
                         Convert.ToInt32(reader.Item(TextLookup.GetText("", 9)))
 
                         GetOutgoingServerTextBox().Text = reader.Item(TextLookup.GetText("", 9)).ToString
@@ -271,24 +271,24 @@ Partial Public Class OptionsForm2
                         Next
 
 
-                        GetConfirmCheck().Checked = _
+                        GetOutgoingHeloDomainCheck().Checked = _
                         Convert.ToBoolean(reader.Item(TextLookup.GetText("", 9)))
 
-                        GetPathTextBox2().Text = reader.Item(TextLookup.GetText("", 9)).ToString
+                        GetOutgoingHeloDomainTextBox().Text = reader.Item(TextLookup.GetText("", 9)).ToString
 
-                        GetOutgoingOptionCheck().Checked = _
+                        GetOutgoingAccountDomainCheck().Checked = _
                         Convert.ToBoolean(reader.Item(TextLookup.GetText("", 9)))
 
 
                         If GetOutgoingAuthCombo().Text = TextLookup.GetText("", 9) OrElse _
                            GetOutgoingAuthCombo().Text = TextLookup.GetText("", 9) Then
 
-                            GetOutgoingOptionCheck().Enabled = True
+                            GetOutgoingAccountDomainCheck().Enabled = True
 
                         End If
 
 
-                        GetOutgoingOptionTextBox().Text = reader.Item(TextLookup.GetText("", 9)).ToString
+                        GetOutgoingAccountDomainTextBox().Text = reader.Item(TextLookup.GetText("", 9)).ToString
 
 
                         ' Wypełnia się ComboBox adresami IPv4 komputera.
@@ -312,12 +312,12 @@ Partial Public Class OptionsForm2
 
                         If Convert.ToInt32(reader.Item(TextLookup.GetText("", 9))) > 0 Then
 
-                            GetOutgoingTimeoutInput().LockUpdateChecked = True
+                            GetOutgoingLocalPortInput().LockUpdateChecked = True
 
                         End If
 
 
-                        GetOutgoingTimeoutInput().Value = _
+                        GetOutgoingLocalPortInput().Value = _
                         Convert.ToInt32(reader.Item(TextLookup.GetText("", 9)))
 
 
@@ -467,12 +467,12 @@ Partial Public Class OptionsForm2
                                 If parts(index).ToString.EndsWith(CStr(Path.VolumeSeparatorChar)) Then
 
                                     pathText &= parts(index).ToString.ToLowerInvariant
-                                    GetMailOperation().SelectedItem = GetMailOperation().FindByName(pathText)
+                                    GetFolderPicker().SelectedItem = GetFolderPicker().FindByName(pathText)
 
                                 Else
 
                                     pathText = pathText & Path.DirectorySeparatorChar & parts(index).ToString.ToLowerInvariant
-                                    GetMailOperation().SelectedItem = GetMailOperation().FindByName(pathText)
+                                    GetFolderPicker().SelectedItem = GetFolderPicker().FindByName(pathText)
 
                                 End If
 
@@ -566,14 +566,14 @@ Partial Public Class OptionsForm2
                         GetSixthCheckBox().Checked = _
                         Convert.ToBoolean(reader.Item(TextLookup.GetText("", 9)))
 
-                        GetCompressCheck().Checked = _
+                        GetCertificateCheck().Checked = _
                         Convert.ToBoolean(reader.Item(TextLookup.GetText("", 9)))
 
                         GetShowHintsCheck().Checked = _
                         Convert.ToBoolean(reader.Item(TextLookup.GetText("", 9)))
 
 
-                        Select Case GetCompressCheck().Checked
+                        Select Case GetCertificateCheck().Checked
 
                             Case False
 

@@ -8,19 +8,19 @@ Imports DevComponents.DotNetBar.Controls
 Partial Public Class OptionsForm2
     Inherits Office2007Form
 
-    Private Sub SaveSettingsClick(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub SaveSettings(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
 
         Try ' Trim insignificant whitespace
             GetAccountNameTextBox.Text = GetAccountNameTextBox.Text.Trim
             GetEmailAddressTextBox.Text = GetEmailAddressTextBox.Text.Trim
-            GetFirstTextBox.Text = GetFirstTextBox.Text.Trim
+            GetIncomingServerTextBox.Text = GetIncomingServerTextBox.Text.Trim
             GetIncomingUserTextBox.Text = GetIncomingUserTextBox.Text.Trim
-            GetThirdTextBox.Text = GetThirdTextBox.Text.Trim
-            GetSecondTextBox.Text = GetSecondTextBox.Text.Trim
-            GetComboBox.Text = GetComboBox.Text.Trim
+            GetIncomingHeloDomainTextBox.Text = GetIncomingHeloDomainTextBox.Text.Trim
+            GetIncomingAccountDomainTextBox.Text = GetIncomingAccountDomainTextBox.Text.Trim
+            GetIncomingLocalAddressCombo.Text = GetIncomingLocalAddressCombo.Text.Trim
             GetOutgoingServerTextBox.Text = GetOutgoingServerTextBox.Text.Trim
             GetOutgoingUserTextBox.Text = GetOutgoingUserTextBox.Text.Trim
-            GetOutgoingOptionTextBox.Text = GetOutgoingOptionTextBox.Text.Trim
+            GetOutgoingAccountDomainTextBox.Text = GetOutgoingAccountDomainTextBox.Text.Trim
             GetOutgoingHostCombo.Text = GetOutgoingHostCombo.Text.Trim
             GetTargetTextBox.Text = GetTargetTextBox.Text.Trim
             GetServerTextBox.Text = GetServerTextBox.Text.Trim
@@ -57,11 +57,11 @@ Partial Public Class OptionsForm2
                 Exit Sub
             End If
 
-            If String.IsNullOrWhiteSpace(GetFirstTextBox.Text) Then
+            If String.IsNullOrWhiteSpace(GetIncomingServerTextBox.Text) Then
                 GetMainTabControl.SelectedTabIndex = 0
                 GetTabControl.SelectedTabIndex = 0
-                GetFirstTextBox.Focus()
-                ToastNotification.Show(GetFirstTextBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
+                GetIncomingServerTextBox.Focus()
+                ToastNotification.Show(GetIncomingServerTextBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
                 Exit Sub
             End If
 
@@ -83,30 +83,30 @@ Partial Public Class OptionsForm2
                 End If
             End If
 
-            If GetFourthCheckBox.Checked Then
-                If String.IsNullOrWhiteSpace(GetThirdTextBox.Text) Then
+            If GetIncomingHeloDomainCheck.Checked Then
+                If String.IsNullOrWhiteSpace(GetIncomingHeloDomainTextBox.Text) Then
                     GetMainTabControl.SelectedTabIndex = 0
                     GetTabControl.SelectedTabIndex = 0
-                    GetThirdTextBox.Focus()
-                    ToastNotification.Show(GetThirdTextBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
+                    GetIncomingHeloDomainTextBox.Focus()
+                    ToastNotification.Show(GetIncomingHeloDomainTextBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
                     Exit Sub
                 End If
             End If
 
-            If GetSecondCheckBox.Checked Then
-                If String.IsNullOrWhiteSpace(GetComboBox.Text) Then
+            If GetIncomingLocalAddressCheck.Checked Then
+                If String.IsNullOrWhiteSpace(GetIncomingLocalAddressCombo.Text) Then
                     GetMainTabControl.SelectedTabIndex = 0
                     GetTabControl.SelectedTabIndex = 0
-                    GetComboBox.Focus()
-                    ToastNotification.Show(GetComboBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
+                    GetIncomingLocalAddressCombo.Focus()
+                    ToastNotification.Show(GetIncomingLocalAddressCombo, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
                     Exit Sub
                 End If
 
-                If Not BannerTextModule.IsValidHost(GetComboBox.Text) Then
+                If Not BannerTextModule.IsValidHost(GetIncomingLocalAddressCombo.Text) Then
                     GetMainTabControl.SelectedTabIndex = 0
                     GetTabControl.SelectedTabIndex = 0
-                    GetComboBox.Focus()
-                    ToastNotification.Show(GetComboBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
+                    GetIncomingLocalAddressCombo.Focus()
+                    ToastNotification.Show(GetIncomingLocalAddressCombo, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
                     Exit Sub
                 End If
             End If
@@ -129,12 +129,12 @@ Partial Public Class OptionsForm2
                 End If
             End If
 
-            If GetConfirmCheck.Checked Then
-                If String.IsNullOrWhiteSpace(GetPathTextBox2.Text) Then
+            If GetOutgoingHeloDomainCheck.Checked Then
+                If String.IsNullOrWhiteSpace(GetOutgoingHeloDomainTextBox.Text) Then
                     GetMainTabControl.SelectedTabIndex = 0
                     GetTabControl.SelectedTabIndex = 1
-                    GetPathTextBox2.Focus()
-                    ToastNotification.Show(GetPathTextBox2, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
+                    GetOutgoingHeloDomainTextBox.Focus()
+                    ToastNotification.Show(GetOutgoingHeloDomainTextBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
                     Exit Sub
                 End If
             End If
@@ -167,17 +167,17 @@ Partial Public Class OptionsForm2
             End If
 
             If GetEnableLogCheck.Checked Then
-                If String.IsNullOrWhiteSpace(GetMailOperation.SelectedPath) Then
+                If String.IsNullOrWhiteSpace(GetFolderPicker.SelectedPath) Then
                     GetMainTabControl.SelectedTabIndex = 1
-                    GetHeaderPanel.Focus()
-                    ToastNotification.Show(GetHeaderPanel, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
+                    GetFolderPickerPanel.Focus()
+                    ToastNotification.Show(GetFolderPickerPanel, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
                     Exit Sub
                 End If
 
-                If Not GetMailOperation.IsFolderSelected Then
+                If Not GetFolderPicker.IsFolderSelected Then
                     GetMainTabControl.SelectedTabIndex = 1
-                    GetHeaderPanel.Focus()
-                    ToastNotification.Show(GetHeaderPanel, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
+                    GetFolderPickerPanel.Focus()
+                    ToastNotification.Show(GetFolderPickerPanel, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
                     Exit Sub
                 End If
             End If
@@ -216,12 +216,12 @@ Partial Public Class OptionsForm2
         Catch : End Try
 
         Try
-            If GetCompressCheck.Checked Then
+            If GetCertificateCheck.Checked Then
                 Using CertificateStore1 As New CertificateStore("My", CType(10, CertStoreType), Nothing)
                     Dim _Certificates As CertificateCollection = CertificateStore1.FindCertificates(GetEmailAddressTextBox.Text, CType(32, CertificateFields))
                     If _Certificates.Count = 0 OrElse Not _Certificates(0).HasPrivateKey Then
                         GetMainTabControl.SelectedTabIndex = 2
-                        GetCompressCheck.Focus()
+                        GetCertificateCheck.Focus()
                         DesktopAlert.Show("Client certificate " & GetEmailAddressTextBox.Text, ChrW(&HF0F3).ToString(), eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), CType(2, eAlertPosition), 3, 1L, AddressOf AppState.OnAlertClick)
                         Exit Sub
                     Else
@@ -286,25 +286,25 @@ Partial Public Class OptionsForm2
                         Using updateCommand As New OleDbCommand("", connection)
                             updateCommand.Parameters.AddWithValue("", GetAccountNameTextBox.Text)
                             updateCommand.Parameters.AddWithValue("", GetEmailAddressTextBox.Text)
-                            updateCommand.Parameters.AddWithValue("", GetFirstTextBox.Text)
-                            updateCommand.Parameters.AddWithValue("", GetSecondIntegerInput.Value.ToString())
+                            updateCommand.Parameters.AddWithValue("", GetIncomingServerTextBox.Text)
+                            updateCommand.Parameters.AddWithValue("", GetIncomingPortInput.Value.ToString())
                             updateCommand.Parameters.AddWithValue("", AppState.ToDbFlag(GetIncomingAuthCheck.Checked))
                             updateCommand.Parameters.AddWithValue("", GetIncomingUserTextBox.Text)
                             updateCommand.Parameters.AddWithValue("", HexCodec.Encode(GetIncomingPasswordTextBox.Text))
                             updateCommand.Parameters.AddWithValue("", TryCast(GetIncomingAuthCombo.SelectedItem, ComboItem).Value.ToString())
-                            updateCommand.Parameters.AddWithValue("", AppState.ToDbFlag(GetFourthCheckBox.Checked))
-                            updateCommand.Parameters.AddWithValue("", GetThirdTextBox.Text)
-                            updateCommand.Parameters.AddWithValue("", AppState.ToDbFlag(GetThirdCheckBox.Checked))
-                            updateCommand.Parameters.AddWithValue("", GetSecondTextBox.Text)
-                            updateCommand.Parameters.AddWithValue("", GetComboBox.Text)
-                            updateCommand.Parameters.AddWithValue("", GetFirstIntegerInput.Value.ToString())
+                            updateCommand.Parameters.AddWithValue("", AppState.ToDbFlag(GetIncomingHeloDomainCheck.Checked))
+                            updateCommand.Parameters.AddWithValue("", GetIncomingHeloDomainTextBox.Text)
+                            updateCommand.Parameters.AddWithValue("", AppState.ToDbFlag(GetIncomingAccountDomainCheck.Checked))
+                            updateCommand.Parameters.AddWithValue("", GetIncomingAccountDomainTextBox.Text)
+                            updateCommand.Parameters.AddWithValue("", GetIncomingLocalAddressCombo.Text)
+                            updateCommand.Parameters.AddWithValue("", GetIncomingLocalPortInput.Value.ToString())
 
                             Dim incomingSsl As SslStartupMode = SslStartupMode.OnConnect
                             Select Case GetIncomingStartTlsCheck.Checked
                                 Case False
                                     incomingSsl = SslStartupMode.OnConnect
                                 Case True
-                                    Select Case GetPreviewCheck.Checked
+                                    Select Case GetIncomingStartTlsIfSupportedCheck.Checked
                                         Case False
                                             incomingSsl = SslStartupMode.UseStartTls
                                         Case True
@@ -320,12 +320,12 @@ Partial Public Class OptionsForm2
                             updateCommand.Parameters.AddWithValue("", GetOutgoingUserTextBox.Text)
                             updateCommand.Parameters.AddWithValue("", HexCodec.Encode(GetOutgoingPasswordTextBox.Text))
                             updateCommand.Parameters.AddWithValue("", TryCast(GetOutgoingAuthCombo.SelectedItem, ComboItem).Value.ToString())
-                            updateCommand.Parameters.AddWithValue("", AppState.ToDbFlag(GetConfirmCheck.Checked))
-                            updateCommand.Parameters.AddWithValue("", GetPathTextBox2.Text)
-                            updateCommand.Parameters.AddWithValue("", AppState.ToDbFlag(GetOutgoingOptionCheck.Checked))
-                            updateCommand.Parameters.AddWithValue("", GetOutgoingOptionTextBox.Text)
+                            updateCommand.Parameters.AddWithValue("", AppState.ToDbFlag(GetOutgoingHeloDomainCheck.Checked))
+                            updateCommand.Parameters.AddWithValue("", GetOutgoingHeloDomainTextBox.Text)
+                            updateCommand.Parameters.AddWithValue("", AppState.ToDbFlag(GetOutgoingAccountDomainCheck.Checked))
+                            updateCommand.Parameters.AddWithValue("", GetOutgoingAccountDomainTextBox.Text)
                             updateCommand.Parameters.AddWithValue("", GetOutgoingHostCombo.Text)
-                            updateCommand.Parameters.AddWithValue("", GetOutgoingTimeoutInput.Value.ToString())
+                            updateCommand.Parameters.AddWithValue("", GetOutgoingLocalPortInput.Value.ToString())
 
                             Dim outgoingSsl As SslStartupMode = SslStartupMode.OnConnect
                             Select Case GetOutgoingStartTlsCheck.Checked
@@ -365,7 +365,7 @@ Partial Public Class OptionsForm2
 
                             updateCommand.Parameters.AddWithValue("", GetTargetTextBox.Text)
                             updateCommand.Parameters.AddWithValue("", GetTargetOptionBox.Text)
-                            updateCommand.Parameters.AddWithValue("", GetMailOperation.SelectedPath)
+                            updateCommand.Parameters.AddWithValue("", GetFolderPicker.SelectedPath)
 
                             If GetShowHelpCheck.Checked Then
                                 updateCommand.Parameters.AddWithValue("", "")
@@ -394,7 +394,7 @@ Partial Public Class OptionsForm2
                             updateCommand.Parameters.AddWithValue("", optionValue)
                             updateCommand.Parameters.AddWithValue("", AppState.ToDbFlag(GetFifthCheckBox.Checked))
                             updateCommand.Parameters.AddWithValue("", AppState.ToDbFlag(GetSixthCheckBox.Checked))
-                            updateCommand.Parameters.AddWithValue("", AppState.ToDbFlag(GetCompressCheck.Checked))
+                            updateCommand.Parameters.AddWithValue("", AppState.ToDbFlag(GetCertificateCheck.Checked))
                             updateCommand.Parameters.AddWithValue("", AppState.ToDbFlag(GetShowHintsCheck.Checked))
                             updateCommand.Parameters.AddWithValue("", AppState.ToDbFlag(GetAutoSaveCheck.Checked))
                             updateCommand.Parameters.AddWithValue("", AppState.ToDbFlag(GetReadOnlyCheck.Checked))
