@@ -18,7 +18,7 @@ Namespace interfax
 
         Private _hideFaxCallback As System.Threading.SendOrPostCallback
 
-        Private Sub OnHideFaxCompleted(ByVal state As Object)
+        Private Sub OnSendfaxExCompleted(ByVal state As Object)
             If (Not (Me.SendfaxExCompletedEvent) Is Nothing) Then
                 Dim eventArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(state, System.Web.Services.Protocols.InvokeCompletedEventArgs)
                 Dim handler As OperationCompletedEventHandler1 = Me.SendfaxExCompletedEvent
@@ -164,12 +164,12 @@ Namespace interfax
         '''<remarks/>
         Public Overloads Sub HideFaxAsync(ByVal Username As String, ByVal Password As String, ByVal TransactionID As Integer, ByVal userState As Object)
             If (Me._hideFaxCallback Is Nothing) Then
-                Me._hideFaxCallback = AddressOf Me.i
+                Me._hideFaxCallback = AddressOf Me.OnHideFaxCompleted
             End If
             Me.InvokeAsync("HideFax", New Object() {Username, Password, TransactionID}, Me._hideFaxCallback, userState)
         End Sub
 
-        Private Sub i(ByVal arg As Object)
+        Private Sub OnHideFaxCompleted(ByVal arg As Object)
             If (Not (Me.HideFaxCompletedEvent) Is Nothing) Then
                 Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg, System.Web.Services.Protocols.InvokeCompletedEventArgs)
                 RaiseEvent HideFaxCompleted(Me, New HideFaxCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))

@@ -177,7 +177,7 @@ Namespace interfax
 
         Public Overloads Sub SendfaxExAsync(ByVal Username As String, ByVal Password As String, ByVal FaxNumbers As String, ByVal FilesData() As Byte, ByVal FileTypes As String, ByVal FileSizes As String, ByVal Postpone As Date, ByVal IsHighResolution As Boolean, ByVal CSID As String, ByVal Subject As String, ByVal ReplyAddress As String, ByVal userState As Object)
             If (Me._onOperationCompleted18 Is Nothing) Then
-                Me._onOperationCompleted18 = AddressOf Me.OnHideFaxCompleted
+                Me._onOperationCompleted18 = AddressOf Me.OnSendfaxExCompleted
             End If
             Me.InvokeAsync("SendfaxEx", New Object() {Username, Password, FaxNumbers, FilesData, FileTypes, FileSizes, Postpone, IsHighResolution, CSID, Subject, ReplyAddress}, Me._onOperationCompleted18, userState)
         End Sub
