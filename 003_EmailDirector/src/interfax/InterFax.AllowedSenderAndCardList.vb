@@ -12,7 +12,7 @@ Namespace interfax
     Partial Public Class InterFax
         Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
         
-        Private _onOperationCompleted1 As System.Threading.SendOrPostCallback
+        Private _validateAllowedSenderCallback As System.Threading.SendOrPostCallback
         
         Private _getListPPCallback As System.Threading.SendOrPostCallback
         
@@ -72,10 +72,10 @@ Namespace interfax
         
         '''<remarks/>
         Public Overloads Sub ValidateAllowedSenderAsync(ByVal primaryUsername As String, ByVal primaryUserPassword As String, ByVal emailToValidate As String, ByVal userState As Object)
-            If (Me._onOperationCompleted1 Is Nothing) Then
-                Me._onOperationCompleted1 = AddressOf Me.OnValidateAllowedSenderCompleted
+            If (Me._validateAllowedSenderCallback Is Nothing) Then
+                Me._validateAllowedSenderCallback = AddressOf Me.OnValidateAllowedSenderCompleted
             End If
-            Me.InvokeAsync("ValidateAllowedSender", New Object() {primaryUsername, primaryUserPassword, emailToValidate}, Me._onOperationCompleted1, userState)
+            Me.InvokeAsync("ValidateAllowedSender", New Object() {primaryUsername, primaryUserPassword, emailToValidate}, Me._validateAllowedSenderCallback, userState)
         End Sub
         
         Private Sub OnValidateAllowedSenderCompleted(ByVal arg As Object)

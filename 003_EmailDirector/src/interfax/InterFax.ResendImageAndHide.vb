@@ -8,11 +8,11 @@ Namespace interfax
     Partial Public Class InterFax
         Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
 
-        Private _onOperationCompleted19 As System.Threading.SendOrPostCallback
+        Private _sendfaxEx2Callback As System.Threading.SendOrPostCallback
 
-        Private _onOperationCompleted20 As System.Threading.SendOrPostCallback
+        Private _resendBroadcastFaxCallback As System.Threading.SendOrPostCallback
 
-        Private _onOperationCompleted21 As System.Threading.SendOrPostCallback
+        Private _reSendFaxCallback As System.Threading.SendOrPostCallback
 
         Private _getFaxImageCallback As System.Threading.SendOrPostCallback
 
@@ -42,10 +42,10 @@ Namespace interfax
 
         '''<remarks/>
         Public Overloads Sub SendfaxEx_2Async(ByVal Username As String, ByVal Password As String, ByVal FaxNumbers As String, ByVal Contacts As String, ByVal FilesData() As Byte, ByVal FileTypes As String, ByVal FileSizes As String, ByVal Postpone As Date, ByVal RetriesToPerform As Integer, ByVal CSID As String, ByVal PageHeader As String, ByVal JobID As String, ByVal Subject As String, ByVal ReplyAddress As String, ByVal PageSize As String, ByVal PageOrientation As String, ByVal IsHighResolution As Boolean, ByVal IsFineRendering As Boolean, ByVal userState As Object)
-            If (Me._onOperationCompleted19 Is Nothing) Then
-                Me._onOperationCompleted19 = AddressOf Me.OnSendfaxEx2Completed
+            If (Me._sendfaxEx2Callback Is Nothing) Then
+                Me._sendfaxEx2Callback = AddressOf Me.OnSendfaxEx2Completed
             End If
-            Me.InvokeAsync("SendfaxEx_2", New Object() {Username, Password, FaxNumbers, Contacts, FilesData, FileTypes, FileSizes, Postpone, RetriesToPerform, CSID, PageHeader, JobID, Subject, ReplyAddress, PageSize, PageOrientation, IsHighResolution, IsFineRendering}, Me._onOperationCompleted19, userState)
+            Me.InvokeAsync("SendfaxEx_2", New Object() {Username, Password, FaxNumbers, Contacts, FilesData, FileTypes, FileSizes, Postpone, RetriesToPerform, CSID, PageHeader, JobID, Subject, ReplyAddress, PageSize, PageOrientation, IsHighResolution, IsFineRendering}, Me._sendfaxEx2Callback, userState)
         End Sub
 
         Private Sub OnSendfaxEx2Completed(ByVal state As Object)
@@ -72,10 +72,10 @@ Namespace interfax
 
         '''<remarks/>
         Public Overloads Sub ResendBroadcastFaxAsync(ByVal Username As String, ByVal Password As String, ByVal ParentTransactionID As Long, ByVal Subject As String, ByVal SendErrorsOnly As Boolean, ByVal userState As Object)
-            If (Me._onOperationCompleted20 Is Nothing) Then
-                Me._onOperationCompleted20 = AddressOf Me.OnResendBroadcastFaxCompleted
+            If (Me._resendBroadcastFaxCallback Is Nothing) Then
+                Me._resendBroadcastFaxCallback = AddressOf Me.OnResendBroadcastFaxCompleted
             End If
-            Me.InvokeAsync("ResendBroadcastFax", New Object() {Username, Password, ParentTransactionID, Subject, SendErrorsOnly}, Me._onOperationCompleted20, userState)
+            Me.InvokeAsync("ResendBroadcastFax", New Object() {Username, Password, ParentTransactionID, Subject, SendErrorsOnly}, Me._resendBroadcastFaxCallback, userState)
         End Sub
 
         Private Sub OnResendBroadcastFaxCompleted(ByVal state As Object)
@@ -102,10 +102,10 @@ Namespace interfax
 
         '''<remarks/>
         Public Overloads Sub ReSendFaxAsync(ByVal Username As String, ByVal Password As String, ByVal TransactionID As Long, ByVal FaxNumber As String, ByVal userState As Object)
-            If (Me._onOperationCompleted21 Is Nothing) Then
-                Me._onOperationCompleted21 = AddressOf Me.OnReSendFaxCompleted
+            If (Me._reSendFaxCallback Is Nothing) Then
+                Me._reSendFaxCallback = AddressOf Me.OnReSendFaxCompleted
             End If
-            Me.InvokeAsync("ReSendFax", New Object() {Username, Password, TransactionID, FaxNumber}, Me._onOperationCompleted21, userState)
+            Me.InvokeAsync("ReSendFax", New Object() {Username, Password, TransactionID, FaxNumber}, Me._reSendFaxCallback, userState)
         End Sub
 
         Private Sub OnReSendFaxCompleted(ByVal state As Object)

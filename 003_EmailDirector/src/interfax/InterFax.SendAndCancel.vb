@@ -10,15 +10,15 @@ Namespace interfax
 
         Private _faxStatusXmlCompletedCallback As System.Threading.SendOrPostCallback
 
-        Private _onOperationCompleted14 As System.Threading.SendOrPostCallback
+        Private _sendCharFaxCallback As System.Threading.SendOrPostCallback
 
-        Private _onOperationCompleted15 As System.Threading.SendOrPostCallback
+        Private _sendfaxCallback As System.Threading.SendOrPostCallback
 
         Private _cancelFaxCompletedCallback As System.Threading.SendOrPostCallback
 
         Private _cancelBatchCompletedCallback As System.Threading.SendOrPostCallback
 
-        Private _onOperationCompleted18 As System.Threading.SendOrPostCallback
+        Private _sendfaxExCallback As System.Threading.SendOrPostCallback
 
         Public Overloads Sub FaxStatusXMLAsync(ByVal Username As String, ByVal Password As String, ByVal TransactionID As Integer, ByVal CustomerTransactionID As Integer, ByVal ErrorCode As Integer, ByVal Status As Integer, ByVal PageCount As Integer, ByVal userState As Object)
             If (Me._faxStatusXmlCompletedCallback Is Nothing) Then
@@ -52,10 +52,10 @@ Namespace interfax
         End Sub
 
         Public Overloads Sub SendCharFaxAsync(ByVal Username As String, ByVal Password As String, ByVal FaxNumber As String, ByVal Data As String, ByVal FileType As String, ByVal userState As Object)
-            If (Me._onOperationCompleted14 Is Nothing) Then
-                Me._onOperationCompleted14 = AddressOf Me.OnSendCharFaxCompleted
+            If (Me._sendCharFaxCallback Is Nothing) Then
+                Me._sendCharFaxCallback = AddressOf Me.OnSendCharFaxCompleted
             End If
-            Me.InvokeAsync("SendCharFax", New Object() {Username, Password, FaxNumber, Data, FileType}, Me._onOperationCompleted14, userState)
+            Me.InvokeAsync("SendCharFax", New Object() {Username, Password, FaxNumber, Data, FileType}, Me._sendCharFaxCallback, userState)
         End Sub
 
         Private Sub OnSendCharFaxCompleted(ByVal arg As Object)
@@ -83,10 +83,10 @@ Namespace interfax
         End Sub
 
         Public Overloads Sub SendfaxAsync(ByVal Username As String, ByVal Password As String, ByVal FaxNumber As String, ByVal FileData() As Byte, ByVal FileType As String, ByVal userState As Object)
-            If (Me._onOperationCompleted15 Is Nothing) Then
-                Me._onOperationCompleted15 = AddressOf Me.OnSendfaxCompleted
+            If (Me._sendfaxCallback Is Nothing) Then
+                Me._sendfaxCallback = AddressOf Me.OnSendfaxCompleted
             End If
-            Me.InvokeAsync("Sendfax", New Object() {Username, Password, FaxNumber, FileData, FileType}, Me._onOperationCompleted15, userState)
+            Me.InvokeAsync("Sendfax", New Object() {Username, Password, FaxNumber, FileData, FileType}, Me._sendfaxCallback, userState)
         End Sub
 
         Private Sub OnSendfaxCompleted(ByVal arg As Object)
@@ -176,10 +176,10 @@ Namespace interfax
         End Sub
 
         Public Overloads Sub SendfaxExAsync(ByVal Username As String, ByVal Password As String, ByVal FaxNumbers As String, ByVal FilesData() As Byte, ByVal FileTypes As String, ByVal FileSizes As String, ByVal Postpone As Date, ByVal IsHighResolution As Boolean, ByVal CSID As String, ByVal Subject As String, ByVal ReplyAddress As String, ByVal userState As Object)
-            If (Me._onOperationCompleted18 Is Nothing) Then
-                Me._onOperationCompleted18 = AddressOf Me.OnSendfaxExCompleted
+            If (Me._sendfaxExCallback Is Nothing) Then
+                Me._sendfaxExCallback = AddressOf Me.OnSendfaxExCompleted
             End If
-            Me.InvokeAsync("SendfaxEx", New Object() {Username, Password, FaxNumbers, FilesData, FileTypes, FileSizes, Postpone, IsHighResolution, CSID, Subject, ReplyAddress}, Me._onOperationCompleted18, userState)
+            Me.InvokeAsync("SendfaxEx", New Object() {Username, Password, FaxNumbers, FilesData, FileTypes, FileSizes, Postpone, IsHighResolution, CSID, Subject, ReplyAddress}, Me._sendfaxExCallback, userState)
         End Sub
 
     End Class
