@@ -17,46 +17,46 @@ Namespace interfax
         Private _getListPPCallback As System.Threading.SendOrPostCallback
         
         '''<remarks/>
-        Public Event SendfaxExCompleted As OperationCompletedEventHandler1
+        Public Event SendfaxExCompleted As SendfaxExCompletedEventHandler
         
         '''<remarks/>
-        Public Event SendfaxEx_2Completed As OperationCompletedEventHandler2
+        Public Event SendfaxEx_2Completed As SendfaxEx2CompletedEventHandler
         
         '''<remarks/>
-        Public Event ResendBroadcastFaxCompleted As OperationCompletedEventHandler3
+        Public Event ResendBroadcastFaxCompleted As ResendBroadcastFaxCompletedEventHandler
         
         '''<remarks/>
-        Public Event ReSendFaxCompleted As OperationCompletedEventHandler4
+        Public Event ReSendFaxCompleted As ReSendFaxCompletedEventHandler
         
         '''<remarks/>
-        Public Event GetFaxImageCompleted As OperationCompletedEventHandler5
+        Public Event GetFaxImageCompleted As GetFaxImageCompletedEventHandler
         
         '''<remarks/>
-        Public Event HideFaxCompleted As OperationCompletedEventHandler6
+        Public Event HideFaxCompleted As HideFaxCompletedEventHandler
         
         '''<remarks/>
-        Public Event HideBatchCompleted As OperationCompletedEventHandler7
+        Public Event HideBatchCompleted As HideBatchCompletedEventHandler
         
         '''<remarks/>
-        Public Event GetSupportedFileTypesCompleted As OperationCompletedEventHandler8
+        Public Event GetSupportedFileTypesCompleted As GetSupportedFileTypesCompletedEventHandler
         
         '''<remarks/>
-        Public Event IsSupportedFileTypeCompleted As OperationCompletedEventHandler9
+        Public Event IsSupportedFileTypeCompleted As IsSupportedFileTypeCompletedEventHandler
         
         '''<remarks/>
-        Public Event GetAllErrorCodesCompleted As OperationCompletedEventHandler10
+        Public Event GetAllErrorCodesCompleted As GetAllErrorCodesCompletedEventHandler
         
         '''<remarks/>
-        Public Event GetErrorDescriptionCompleted As OperationCompletedEventHandler11
+        Public Event GetErrorDescriptionCompleted As GetErrorDescriptionCompletedEventHandler
         
         '''<remarks/>
-        Public Event StartFileUploadCompleted As OperationCompletedEventHandler12
+        Public Event StartFileUploadCompleted As StartFileUploadCompletedEventHandler
         
         '''<remarks/>
-        Public Event UploadFileChunkCompleted As OperationCompletedEventHandler13
+        Public Event UploadFileChunkCompleted As UploadFileChunkCompletedEventHandler
         
         '''<remarks/>
-        Public Event CancelFileUploadCompleted As OperationCompletedEventHandler14
+        Public Event CancelFileUploadCompleted As CancelFileUploadCompletedEventHandler
         
         '''<remarks/>
         <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://www.interfax.cc/ValidateAllowedSender", RequestNamespace:="http://www.interfax.cc", ResponseNamespace:="http://www.interfax.cc", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _

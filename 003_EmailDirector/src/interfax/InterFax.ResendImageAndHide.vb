@@ -21,7 +21,7 @@ Namespace interfax
         Private Sub OnSendfaxExCompleted(ByVal state As Object)
             If (Not (Me.SendfaxExCompletedEvent) Is Nothing) Then
                 Dim eventArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(state, System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                Dim handler As OperationCompletedEventHandler1 = Me.SendfaxExCompletedEvent
+                Dim handler As SendfaxExCompletedEventHandler = Me.SendfaxExCompletedEvent
                 If (Not (handler) Is Nothing) Then
                     handler.Invoke(Me, New LongValue3CompletedEventArgs(eventArgs.Results, eventArgs.Error, eventArgs.Cancelled, eventArgs.UserState))
                 End If
@@ -51,7 +51,7 @@ Namespace interfax
         Private Sub OnSendfaxEx2Completed(ByVal state As Object)
             If (Not (Me.SendfaxEx_2CompletedEvent) Is Nothing) Then
                 Dim eventArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(state, System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                Dim handler As OperationCompletedEventHandler2 = Me.SendfaxEx_2CompletedEvent
+                Dim handler As SendfaxEx2CompletedEventHandler = Me.SendfaxEx_2CompletedEvent
                 If (Not (handler) Is Nothing) Then
                     handler.Invoke(Me, New LongResultCompletedEventArgs(eventArgs.Results, eventArgs.Error, eventArgs.Cancelled, eventArgs.UserState))
                 End If
@@ -81,7 +81,7 @@ Namespace interfax
         Private Sub OnResendBroadcastFaxCompleted(ByVal state As Object)
             If (Not (Me.ResendBroadcastFaxCompletedEvent) Is Nothing) Then
                 Dim eventArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(state, System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                Dim handler As OperationCompletedEventHandler3 = Me.ResendBroadcastFaxCompletedEvent
+                Dim handler As ResendBroadcastFaxCompletedEventHandler = Me.ResendBroadcastFaxCompletedEvent
                 If (Not (handler) Is Nothing) Then
                     handler.Invoke(Me, New SecondLongResultCompletedEventArgs(eventArgs.Results, eventArgs.Error, eventArgs.Cancelled, eventArgs.UserState))
                 End If
@@ -111,7 +111,7 @@ Namespace interfax
         Private Sub OnReSendFaxCompleted(ByVal state As Object)
             If (Not (Me.ReSendFaxCompletedEvent) Is Nothing) Then
                 Dim eventArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(state, System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                Dim handler As OperationCompletedEventHandler4 = Me.ReSendFaxCompletedEvent
+                Dim handler As ReSendFaxCompletedEventHandler = Me.ReSendFaxCompletedEvent
                 If (Not (handler) Is Nothing) Then
                     handler.Invoke(Me, New ThirdLongResultCompletedEventArgs(eventArgs.Results, eventArgs.Error, eventArgs.Cancelled, eventArgs.UserState))
                 End If
@@ -142,7 +142,7 @@ Namespace interfax
         Private Sub OnGetFaxImageCompleted(ByVal state As Object)
             If (Not (Me.GetFaxImageCompletedEvent) Is Nothing) Then
                 Dim eventArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(state, System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                Dim handler As OperationCompletedEventHandler5 = Me.GetFaxImageCompletedEvent
+                Dim handler As GetFaxImageCompletedEventHandler = Me.GetFaxImageCompletedEvent
                 If (Not (handler) Is Nothing) Then
                     handler.Invoke(Me, New LongAndBytesCompletedEventArgs(eventArgs.Results, eventArgs.Error, eventArgs.Cancelled, eventArgs.UserState))
                 End If
