@@ -20,11 +20,11 @@ Namespace interfax
 
         Private _sendfaxExCallback As System.Threading.SendOrPostCallback
 
-        Public Overloads Sub FaxStatusXMLAsync(ByVal Username As String, ByVal Password As String, ByVal TransactionID As Integer, ByVal CustomerTransactionID As Integer, ByVal ErrorCode As Integer, ByVal Status As Integer, ByVal PageCount As Integer, ByVal userState As Object)
+        Public Overloads Sub FaxStatusXMLAsync(ByVal Username As String, ByVal Password As String, ByVal LastTransactionID As Integer, ByVal MaxItems As Integer, ByVal TotalCount As Integer, ByVal ListSize As Integer, ByVal ResultCode As Integer, ByVal userState As Object)
             If (Me._faxStatusXmlCompletedCallback Is Nothing) Then
                 Me._faxStatusXmlCompletedCallback = AddressOf Me.OnFaxStatusXmlCompleted
             End If
-            Me.InvokeAsync("FaxStatusXML", New Object() {Username, Password, TransactionID, CustomerTransactionID, ErrorCode, Status, PageCount}, Me._faxStatusXmlCompletedCallback, userState)
+            Me.InvokeAsync("FaxStatusXML", New Object() {Username, Password, LastTransactionID, MaxItems, TotalCount, ListSize, ResultCode}, Me._faxStatusXmlCompletedCallback, userState)
         End Sub
 
         Private Sub OnFaxStatusXmlCompleted(ByVal arg As Object)
