@@ -51,33 +51,33 @@ Namespace interfax
 
         Private CancelBatchCompleted_PDelegate As System.Threading.SendOrPostCallback
 
-        Private Operation1Completed_PDelegate As System.Threading.SendOrPostCallback
+        Private SendfaxExCompleted_PDelegate As System.Threading.SendOrPostCallback
 
-        Private Operation2Completed_PDelegate As System.Threading.SendOrPostCallback
+        Private SendfaxEx_2Completed_PDelegate As System.Threading.SendOrPostCallback
 
-        Private Operation3Completed_PDelegate As System.Threading.SendOrPostCallback
+        Private ResendBroadcastFaxCompleted_PDelegate As System.Threading.SendOrPostCallback
 
-        Private Operation4Completed_PDelegate As System.Threading.SendOrPostCallback
+        Private ReSendFaxCompleted_PDelegate As System.Threading.SendOrPostCallback
 
-        Private Operation5Completed_PDelegate As System.Threading.SendOrPostCallback
+        Private GetFaxImageCompleted_PDelegate As System.Threading.SendOrPostCallback
 
-        Private Operation6Completed_PDelegate As System.Threading.SendOrPostCallback
+        Private HideFaxCompleted_PDelegate As System.Threading.SendOrPostCallback
 
-        Private Operation7Completed_PDelegate As System.Threading.SendOrPostCallback
+        Private HideBatchCompleted_PDelegate As System.Threading.SendOrPostCallback
 
-        Private Operation8Completed_PDelegate As System.Threading.SendOrPostCallback
+        Private GetSupportedFileTypesCompleted_PDelegate As System.Threading.SendOrPostCallback
 
-        Private Operation9Completed_PDelegate As System.Threading.SendOrPostCallback
+        Private IsSupportedFileTypeCompleted_PDelegate As System.Threading.SendOrPostCallback
 
-        Private Operation10Completed_PDelegate As System.Threading.SendOrPostCallback
+        Private GetAllErrorCodesCompleted_PDelegate As System.Threading.SendOrPostCallback
 
-        Private Operation11Completed_PDelegate As System.Threading.SendOrPostCallback
+        Private GetErrorDescriptionCompleted_PDelegate As System.Threading.SendOrPostCallback
 
-        Private Operation12Completed_PDelegate As System.Threading.SendOrPostCallback
+        Private StartFileUploadCompleted_PDelegate As System.Threading.SendOrPostCallback
 
-        Private Operation13Completed_PDelegate As System.Threading.SendOrPostCallback
+        Private UploadFileChunkCompleted_PDelegate As System.Threading.SendOrPostCallback
 
-        Private Operation14Completed_PDelegate As System.Threading.SendOrPostCallback
+        Private CancelFileUploadCompleted_PDelegate As System.Threading.SendOrPostCallback
 
         Private useDefaultCredentialsSetExplicitly As Boolean
 
