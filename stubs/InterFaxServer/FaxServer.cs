@@ -80,70 +80,70 @@ namespace InterFaxServer
             ctx.Response.Close();
         }
 
-        static XName X(string name) => XName.Get(name, Ns);
+        static XName ServiceName(string name) => XName.Get(name, Ns);
 
-        XElement Call(string m, XElement call)
+        XElement Call(string method, XElement call)
         {
-            string A(string path) => (string)path.Split('/').Aggregate(call, (e, n) => e?.Element(X(n)));
-            int I(string path) => int.TryParse(A(path), out var v) ? v : 0;
-            XElement Reply(object result, params object[] outs) => new XElement(X(m + "Response"), new XElement(X(m + "Result"), result), outs);
-            XElement Out(string name, object value) => new XElement(X(name), value);
+            string Arg(string path) => (string)path.Split('/').Aggregate(call, (e, n) => e?.Element(ServiceName(n)));
+            int IntArg(string path) => int.TryParse(Arg(path), out var v) ? v : 0;
+            XElement Reply(object result, params object[] outs) => new XElement(ServiceName(method + "Response"), new XElement(ServiceName(method + "Result"), result), outs);
+            XElement Out(string name, object value) => new XElement(ServiceName(name), value);
 
-            string user = A("Username") ?? A("primaryUsername");
+            string user = Arg("Username") ?? Arg("primaryUsername");
             string[] account = null;
-            bool login = user != null && accounts.TryGetValue(user, out account) && account[0] == (A("Password") ?? A("primaryUserPassword"));
+            bool login = user != null && accounts.TryGetValue(user, out account) && account[0] == (Arg("Password") ?? Arg("primaryUserPassword"));
             var mine = faxes.Where(f => login && f.User == user && !f.Hidden).ToList();
-            var fax = mine.FirstOrDefault(f => f.Id == I("TransactionID"));
+            var fax = mine.FirstOrDefault(f => f.Id == IntArg("TransactionID"));
             int code = !login ? LoginRefused : fax == null ? NotFound : Ok;
-            switch (m)
+            switch (method)
             {
                 case "SendCharFax":
-                    return Reply(login ? Send(user, A("FaxNumber"), Encoding.UTF8.GetBytes(A("Data") ?? ""), A("FileType"), null, A("Subject")) : code);
+                    return Reply(login ? Send(user, Arg("FaxNumber"), Encoding.UTF8.GetBytes(Arg("Data") ?? ""), Arg("FileType"), null, Arg("Subject")) : code);
                 case "Sendfax":
                 case "SendfaxEx":
                 case "SendfaxEx_2":
-                    return Reply(login ? Send(user, A("FaxNumber") ?? A("FaxNumbers"), Convert.FromBase64String(A("FileData") ?? A("FilesData") ?? ""),
-                        A("FileType") ?? A("FileTypes"), A("FileSizes"), A("Subject")) : code);
+                    return Reply(login ? Send(user, Arg("FaxNumber") ?? Arg("FaxNumbers"), Convert.FromBase64String(Arg("FileData") ?? Arg("FilesData") ?? ""),
+                        Arg("FileType") ?? Arg("FileTypes"), Arg("FileSizes"), Arg("Subject")) : code);
                 case "ReSendFax":
-                    return Reply(code == Ok ? Send(user, string.IsNullOrEmpty(A("FaxNumber")) ? fax.Number : A("FaxNumber"), fax.Data, fax.Type, fax.Sizes, fax.Subject) : code);
+                    return Reply(code == Ok ? Send(user, string.IsNullOrEmpty(Arg("FaxNumber")) ? fax.Number : Arg("FaxNumber"), fax.Data, fax.Type, fax.Sizes, fax.Subject) : code);
                 case "ResendBroadcastFax":
-                    var batch = mine.Where(f => f.Parent == I("ParentTransactionID") && (A("SendErrorsOnly") != "true" || f.Status != Queued)).ToList();
+                    var batch = mine.Where(f => f.Parent == IntArg("ParentTransactionID") && (Arg("SendErrorsOnly") != "true" || f.Status != Queued)).ToList();
                     return Reply(!login ? code : batch.Count == 0 ? NotFound
-                        : Send(user, string.Join(";", batch.Select(f => f.Number)), batch[0].Data, batch[0].Type, batch[0].Sizes, A("Subject")));
+                        : Send(user, string.Join(";", batch.Select(f => f.Number)), batch[0].Data, batch[0].Type, batch[0].Sizes, Arg("Subject")));
                 case "FaxStatus":
                 case "FaxStatusEx":
                 case "FaxStatusXML":
-                    var page = mine.Where(f => f.Id > I("LastTransactionID")).Take(I("MaxItems")).Select(f => Item(f, m == "FaxStatusEx")).ToList();
-                    return Reply(m == "FaxStatusXML" ? new XElement("FaxItems", page).ToString() : (object)page,
+                    var page = mine.Where(f => f.Id > IntArg("LastTransactionID")).Take(IntArg("MaxItems")).Select(f => Item(f, method == "FaxStatusEx")).ToList();
+                    return Reply(method == "FaxStatusXML" ? new XElement("FaxItems", page).ToString() : (object)page,
                         Out("TotalCount", mine.Count), Out("ListSize", page.Count), Out("ResultCode", login ? Ok : code));
                 case "FaxQuery":
-                    var ids = (A("VerbData") ?? "").Split(',').Select(s => int.TryParse(s, out var v) ? v : 0).ToList();
-                    Func<Fax, bool> verb = A("Verb") == "GT" ? f => f.Id > ids[0] : A("Verb") == "LT" ? f => f.Id < ids[0]
-                        : A("Verb") == "EQ" || A("Verb") == "IN" ? f => ids.Contains(f.Id) : (Func<Fax, bool>)null;
-                    return Reply(verb == null ? null : mine.Where(verb).Take(I("MaxItems")).Select(f => Item(f, true)),
+                    var ids = (Arg("VerbData") ?? "").Split(',').Select(s => int.TryParse(s, out var v) ? v : 0).ToList();
+                    Func<Fax, bool> verb = Arg("Verb") == "GT" ? f => f.Id > ids[0] : Arg("Verb") == "LT" ? f => f.Id < ids[0]
+                        : Arg("Verb") == "EQ" || Arg("Verb") == "IN" ? f => ids.Contains(f.Id) : (Func<Fax, bool>)null;
+                    return Reply(verb == null ? null : mine.Where(verb).Take(IntArg("MaxItems")).Select(f => Item(f, true)),
                         Out("ResultCode", !login ? code : verb == null ? NotAllowed : Ok));
                 case "FaxQuery2":
                 case "FaxQuery3":
                 case "FaxQuery4":
-                    var found = mine.Where(f => (string.IsNullOrEmpty(A("QueryForm/FaxNumber")) || f.Number == A("QueryForm/FaxNumber"))
-                        && (I("QueryForm/Status") == 0 || f.Status == I("QueryForm/Status"))
-                        && (f.Subject ?? "").Contains(A("QueryForm/Subject") ?? "")).ToList();
-                    return Reply(new object[] { Out("FaxItems", found.Skip(I("QueryControl/FirstResult")).Take(I("QueryControl/NumOfResults")).Select(f => Item(f, true))),
+                    var found = mine.Where(f => (string.IsNullOrEmpty(Arg("QueryForm/FaxNumber")) || f.Number == Arg("QueryForm/FaxNumber"))
+                        && (IntArg("QueryForm/Status") == 0 || f.Status == IntArg("QueryForm/Status"))
+                        && (f.Subject ?? "").Contains(Arg("QueryForm/Subject") ?? "")).ToList();
+                    return Reply(new object[] { Out("FaxItems", found.Skip(IntArg("QueryControl/FirstResult")).Take(IntArg("QueryControl/NumOfResults")).Select(f => Item(f, true))),
                         Out("ResultCode", login ? Ok : code), Out("TotalCount", found.Count) });
                 case "CancelFax":
                 case "HideFax":
-                    if (code == Ok && m == "HideFax") fax.Hidden = true;
+                    if (code == Ok && method == "HideFax") fax.Hidden = true;
                     else if (code == Ok && fax.Status != Queued) code = NotAllowed;
                     else if (code == Ok) fax.Status = Cancelled;
                     return Reply(code);
                 case "CancelBatch":
-                    var queued = mine.Where(f => f.Parent == I("ParentTransactionID") && f.Status == Queued).ToList();
+                    var queued = mine.Where(f => f.Parent == IntArg("ParentTransactionID") && f.Status == Queued).ToList();
                     queued.ForEach(f => f.Status = Cancelled);
                     return Reply(!login ? code : queued.Count == 0 ? NotFound : Ok);
                 case "GetFaxImage":
                     return Reply(code, code == Ok ? Out("Image", Convert.ToBase64String(fax.Data)) : null);
                 case "ValidateAllowedSender":
-                    return Reply(Out("ResultCode", !login ? code : account.Skip(1).Contains(A("emailToValidate"), StringComparer.OrdinalIgnoreCase) ? Ok : NotAllowed));
+                    return Reply(Out("ResultCode", !login ? code : account.Skip(1).Contains(Arg("emailToValidate"), StringComparer.OrdinalIgnoreCase) ? Ok : NotAllowed));
                 case "GetListPP":
                 case "GetPPCardDetails":
                 case "GetPPCardTransactions":
@@ -151,7 +151,7 @@ namespace InterFaxServer
                 case "GetPPCardTransactionsAsByteArray":
                     return Reply(Out("ResultCode", login ? NotFound : code)); // unpaid: the account has no prepaid card
                 default:
-                    throw new NotSupportedException("The stand-in does not answer " + m);
+                    throw new NotSupportedException("The stand-in does not answer " + method);
             }
         }
 
@@ -185,8 +185,8 @@ namespace InterFaxServer
             return pages;
         }
 
-        static XElement Item(Fax f, bool ex) => new XElement(X(ex ? "FaxItemEx" : "FaxItem"), new XElement(X("TransactionID"), f.Id),
-            new XElement(X("FaxNumber"), f.Number), new XElement(X("Pages"), f.Pages), new XElement(X("Status"), f.Status),
-            ex ? new XElement(X("Subject"), f.Subject) : null);
+        static XElement Item(Fax f, bool ex) => new XElement(ServiceName(ex ? "FaxItemEx" : "FaxItem"), new XElement(ServiceName("TransactionID"), f.Id),
+            new XElement(ServiceName("FaxNumber"), f.Number), new XElement(ServiceName("Pages"), f.Pages), new XElement(ServiceName("Status"), f.Status),
+            ex ? new XElement(ServiceName("Subject"), f.Subject) : null);
     }
 }
