@@ -8,20 +8,20 @@ Namespace interfax
     Partial Public Class InterFax
         Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
 
-        Private _onOperationCompleted19 As System.Threading.SendOrPostCallback
+        Private _sendfaxEx2Callback As System.Threading.SendOrPostCallback
 
-        Private _onOperationCompleted20 As System.Threading.SendOrPostCallback
+        Private _resendBroadcastFaxCallback As System.Threading.SendOrPostCallback
 
-        Private _onOperationCompleted21 As System.Threading.SendOrPostCallback
+        Private _reSendFaxCallback As System.Threading.SendOrPostCallback
 
         Private _getFaxImageCallback As System.Threading.SendOrPostCallback
 
         Private _hideFaxCallback As System.Threading.SendOrPostCallback
 
-        Private Sub OnHideFaxCompleted(ByVal state As Object)
+        Private Sub OnSendfaxExCompleted(ByVal state As Object)
             If (Not (Me.SendfaxExCompletedEvent) Is Nothing) Then
                 Dim eventArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(state, System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                Dim handler As OperationCompletedEventHandler1 = Me.SendfaxExCompletedEvent
+                Dim handler As SendfaxExCompletedEventHandler = Me.SendfaxExCompletedEvent
                 If (Not (handler) Is Nothing) Then
                     handler.Invoke(Me, New LongValue3CompletedEventArgs(eventArgs.Results, eventArgs.Error, eventArgs.Cancelled, eventArgs.UserState))
                 End If
@@ -42,16 +42,16 @@ Namespace interfax
 
         '''<remarks/>
         Public Overloads Sub SendfaxEx_2Async(ByVal Username As String, ByVal Password As String, ByVal FaxNumbers As String, ByVal Contacts As String, ByVal FilesData() As Byte, ByVal FileTypes As String, ByVal FileSizes As String, ByVal Postpone As Date, ByVal RetriesToPerform As Integer, ByVal CSID As String, ByVal PageHeader As String, ByVal JobID As String, ByVal Subject As String, ByVal ReplyAddress As String, ByVal PageSize As String, ByVal PageOrientation As String, ByVal IsHighResolution As Boolean, ByVal IsFineRendering As Boolean, ByVal userState As Object)
-            If (Me._onOperationCompleted19 Is Nothing) Then
-                Me._onOperationCompleted19 = AddressOf Me.OnSendfaxEx2Completed
+            If (Me._sendfaxEx2Callback Is Nothing) Then
+                Me._sendfaxEx2Callback = AddressOf Me.OnSendfaxEx2Completed
             End If
-            Me.InvokeAsync("SendfaxEx_2", New Object() {Username, Password, FaxNumbers, Contacts, FilesData, FileTypes, FileSizes, Postpone, RetriesToPerform, CSID, PageHeader, JobID, Subject, ReplyAddress, PageSize, PageOrientation, IsHighResolution, IsFineRendering}, Me._onOperationCompleted19, userState)
+            Me.InvokeAsync("SendfaxEx_2", New Object() {Username, Password, FaxNumbers, Contacts, FilesData, FileTypes, FileSizes, Postpone, RetriesToPerform, CSID, PageHeader, JobID, Subject, ReplyAddress, PageSize, PageOrientation, IsHighResolution, IsFineRendering}, Me._sendfaxEx2Callback, userState)
         End Sub
 
         Private Sub OnSendfaxEx2Completed(ByVal state As Object)
             If (Not (Me.SendfaxEx_2CompletedEvent) Is Nothing) Then
                 Dim eventArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(state, System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                Dim handler As OperationCompletedEventHandler2 = Me.SendfaxEx_2CompletedEvent
+                Dim handler As SendfaxEx2CompletedEventHandler = Me.SendfaxEx_2CompletedEvent
                 If (Not (handler) Is Nothing) Then
                     handler.Invoke(Me, New LongResultCompletedEventArgs(eventArgs.Results, eventArgs.Error, eventArgs.Cancelled, eventArgs.UserState))
                 End If
@@ -72,16 +72,16 @@ Namespace interfax
 
         '''<remarks/>
         Public Overloads Sub ResendBroadcastFaxAsync(ByVal Username As String, ByVal Password As String, ByVal ParentTransactionID As Long, ByVal Subject As String, ByVal SendErrorsOnly As Boolean, ByVal userState As Object)
-            If (Me._onOperationCompleted20 Is Nothing) Then
-                Me._onOperationCompleted20 = AddressOf Me.OnResendBroadcastFaxCompleted
+            If (Me._resendBroadcastFaxCallback Is Nothing) Then
+                Me._resendBroadcastFaxCallback = AddressOf Me.OnResendBroadcastFaxCompleted
             End If
-            Me.InvokeAsync("ResendBroadcastFax", New Object() {Username, Password, ParentTransactionID, Subject, SendErrorsOnly}, Me._onOperationCompleted20, userState)
+            Me.InvokeAsync("ResendBroadcastFax", New Object() {Username, Password, ParentTransactionID, Subject, SendErrorsOnly}, Me._resendBroadcastFaxCallback, userState)
         End Sub
 
         Private Sub OnResendBroadcastFaxCompleted(ByVal state As Object)
             If (Not (Me.ResendBroadcastFaxCompletedEvent) Is Nothing) Then
                 Dim eventArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(state, System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                Dim handler As OperationCompletedEventHandler3 = Me.ResendBroadcastFaxCompletedEvent
+                Dim handler As ResendBroadcastFaxCompletedEventHandler = Me.ResendBroadcastFaxCompletedEvent
                 If (Not (handler) Is Nothing) Then
                     handler.Invoke(Me, New SecondLongResultCompletedEventArgs(eventArgs.Results, eventArgs.Error, eventArgs.Cancelled, eventArgs.UserState))
                 End If
@@ -102,16 +102,16 @@ Namespace interfax
 
         '''<remarks/>
         Public Overloads Sub ReSendFaxAsync(ByVal Username As String, ByVal Password As String, ByVal TransactionID As Long, ByVal FaxNumber As String, ByVal userState As Object)
-            If (Me._onOperationCompleted21 Is Nothing) Then
-                Me._onOperationCompleted21 = AddressOf Me.OnReSendFaxCompleted
+            If (Me._reSendFaxCallback Is Nothing) Then
+                Me._reSendFaxCallback = AddressOf Me.OnReSendFaxCompleted
             End If
-            Me.InvokeAsync("ReSendFax", New Object() {Username, Password, TransactionID, FaxNumber}, Me._onOperationCompleted21, userState)
+            Me.InvokeAsync("ReSendFax", New Object() {Username, Password, TransactionID, FaxNumber}, Me._reSendFaxCallback, userState)
         End Sub
 
         Private Sub OnReSendFaxCompleted(ByVal state As Object)
             If (Not (Me.ReSendFaxCompletedEvent) Is Nothing) Then
                 Dim eventArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(state, System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                Dim handler As OperationCompletedEventHandler4 = Me.ReSendFaxCompletedEvent
+                Dim handler As ReSendFaxCompletedEventHandler = Me.ReSendFaxCompletedEvent
                 If (Not (handler) Is Nothing) Then
                     handler.Invoke(Me, New ThirdLongResultCompletedEventArgs(eventArgs.Results, eventArgs.Error, eventArgs.Cancelled, eventArgs.UserState))
                 End If
@@ -142,7 +142,7 @@ Namespace interfax
         Private Sub OnGetFaxImageCompleted(ByVal state As Object)
             If (Not (Me.GetFaxImageCompletedEvent) Is Nothing) Then
                 Dim eventArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(state, System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                Dim handler As OperationCompletedEventHandler5 = Me.GetFaxImageCompletedEvent
+                Dim handler As GetFaxImageCompletedEventHandler = Me.GetFaxImageCompletedEvent
                 If (Not (handler) Is Nothing) Then
                     handler.Invoke(Me, New LongAndBytesCompletedEventArgs(eventArgs.Results, eventArgs.Error, eventArgs.Cancelled, eventArgs.UserState))
                 End If
@@ -164,12 +164,12 @@ Namespace interfax
         '''<remarks/>
         Public Overloads Sub HideFaxAsync(ByVal Username As String, ByVal Password As String, ByVal TransactionID As Integer, ByVal userState As Object)
             If (Me._hideFaxCallback Is Nothing) Then
-                Me._hideFaxCallback = AddressOf Me.i
+                Me._hideFaxCallback = AddressOf Me.OnHideFaxCompleted
             End If
             Me.InvokeAsync("HideFax", New Object() {Username, Password, TransactionID}, Me._hideFaxCallback, userState)
         End Sub
 
-        Private Sub i(ByVal arg As Object)
+        Private Sub OnHideFaxCompleted(ByVal arg As Object)
             If (Not (Me.HideFaxCompletedEvent) Is Nothing) Then
                 Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg, System.Web.Services.Protocols.InvokeCompletedEventArgs)
                 RaiseEvent HideFaxCompleted(Me, New HideFaxCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
