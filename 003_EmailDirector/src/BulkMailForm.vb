@@ -57,7 +57,7 @@ Partial Public Class BulkMailForm
 
             VoyagerAborted = False
 
-            Using connection As New OleDbConnection(AppState.ReportTitle)
+            Using connection As New OleDbConnection(AppState.SettingsConnectionString)
 
                 connection.Open()
 
@@ -148,13 +148,13 @@ Partial Public Class BulkMailForm
                         MailClient.DeliveryNotification.NotifyCondition = CType(Convert.ToInt32(sqlReader("")), DsnNotifyCondition)
                         MailClient.DeliveryNotification.ReturnPortion = CType(Convert.ToInt32(sqlReader("")), DsnReturnPortion)
 
-                        Using recipientConnection As New OleDbConnection(AppState.ReportFooter)
+                        Using recipientConnection As New OleDbConnection(AppState.DataConnectionString)
 
                             recipientConnection.Open()
 
                             Using tableCommand As New OleDbCommand("", recipientConnection)
 
-                                tableCommand.Parameters.AddWithValue("", AppState.DateFormat)
+                                tableCommand.Parameters.AddWithValue("", AppState.CurrentUserName)
 
                                 tableName = String.Empty
                                 filter = String.Empty

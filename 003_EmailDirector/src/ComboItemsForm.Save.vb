@@ -46,12 +46,12 @@ Partial Public Class ComboItemsForm
         Catch : End Try
         Try
 
-            Using connection As OleDbConnection = New OleDbConnection(AppState.ReportFooter)
+            Using connection As OleDbConnection = New OleDbConnection(AppState.DataConnectionString)
                 connection.Open()
                 Dim usernam As String = String.Empty
 
                 Using command As OleDbCommand = New OleDbCommand("", connection)
-                    command.Parameters.AddWithValue("", AppState.DateFormat)
+                    command.Parameters.AddWithValue("", AppState.CurrentUserName)
                     Using reader As OleDbDataReader = command.ExecuteReader()
                         If reader.Read() Then usernam = reader("").ToString()
                         reader.Close()
@@ -60,7 +60,7 @@ Partial Public Class ComboItemsForm
                 End Using
 
                 If String.IsNullOrWhiteSpace(usernam) Then
-                    DesktopAlert.Show("" & AppState.DateFormat, ChrW(&HF0F3).ToString, eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), eAlertPosition.BottomLeft, 3, 1L, AddressOf AppState.OnAlertClick)
+                    DesktopAlert.Show("" & AppState.CurrentUserName, ChrW(&HF0F3).ToString, eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), eAlertPosition.BottomLeft, 3, 1L, AddressOf AppState.OnAlertClick)
                     ToastNotification.Show(Me, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     connection.Close()
                     Exit Sub

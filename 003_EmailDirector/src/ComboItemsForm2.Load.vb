@@ -48,10 +48,10 @@ Partial Public Class ComboItemsForm2
         Catch ex As Exception
         End Try
         Try
-            Using connection As New OleDbConnection(AppState.ReportFooter)
+            Using connection As New OleDbConnection(AppState.DataConnectionString)
                 connection.Open()
                 Using command As New OleDbCommand(TextLookup.GetText("3045Mw==", 5), connection)
-                    command.Parameters.AddWithValue(TextLookup.GetText("qEbY1Q==", 5), AppState.DateFormat)
+                    command.Parameters.AddWithValue(TextLookup.GetText("qEbY1Q==", 5), AppState.CurrentUserName)
                     Using reader As OleDbDataReader = command.ExecuteReader()
                         reader.Read()
                         Dim fromID As String = reader(TextLookup.GetText("o5Pvpw==", 5)).ToString()

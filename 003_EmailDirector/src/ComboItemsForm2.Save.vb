@@ -38,12 +38,12 @@ Partial Public Class ComboItemsForm2
         End Try
 
         Try
-            Using Con As New OleDbConnection(AppState.ReportFooter)
+            Using Con As New OleDbConnection(AppState.DataConnectionString)
                 Con.Open()
                 Dim valid As String
                 valid = String.Empty
                 Using Command As OleDbCommand = New OleDbCommand("Select Valid from tbluserstamp where [User] = @User", Con)
-                    Command.Parameters.AddWithValue("User", AppState.DateFormat)
+                    Command.Parameters.AddWithValue("User", AppState.CurrentUserName)
                     Using Reader As OleDbDataReader = Command.ExecuteReader
                         If Reader.Read() Then valid = Reader("Valid").ToString
                         Reader.Close()
@@ -52,7 +52,7 @@ Partial Public Class ComboItemsForm2
                 End Using
 
                 If String.IsNullOrWhiteSpace(valid) Then
-                    DesktopAlert.Show("" & AppState.DateFormat, ChrW(&HF0F3).ToString(), eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), eAlertPosition.BottomLeft, 3, 1L, AddressOf AppState.OnAlertClick)
+                    DesktopAlert.Show("" & AppState.CurrentUserName, ChrW(&HF0F3).ToString(), eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), eAlertPosition.BottomLeft, 3, 1L, AddressOf AppState.OnAlertClick)
                     ToastNotification.Show(Me, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Con.Close()
                     Exit Sub

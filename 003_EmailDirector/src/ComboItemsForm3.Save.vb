@@ -43,14 +43,14 @@ Partial Public Class ComboItemsForm3
         End Try
 
         Try
-            Using cn As New OleDbConnection(AppState.ReportFooter)
+            Using cn As New OleDbConnection(AppState.DataConnectionString)
                 Dim strJobID As String
                 cn.Open()
                 strJobID = String.Empty
 
                 Using ocmdSQL As New OleDbCommand("SELECT JobID" & vbNullString & " FROM PatientEmail" _
                                          & vbNullString & " WHERE PatientDBID = ?", cn)
-                    ocmdSQL.Parameters.AddWithValue("@PatientDBID", AppState.DateFormat)
+                    ocmdSQL.Parameters.AddWithValue("@PatientDBID", AppState.CurrentUserName)
                     Using ordrTemp As OleDbDataReader = ocmdSQL.ExecuteReader
                         If ordrTemp.Read() Then strJobID = ordrTemp.Item("JobID").ToString
                         ordrTemp.Close()
@@ -59,7 +59,7 @@ Partial Public Class ComboItemsForm3
                 End Using
 
                 If String.IsNullOrWhiteSpace(strJobID) Then
-                    DesktopAlert.Show("" & AppState.DateFormat, ChrW(&HF0F3).ToString, eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), eAlertPosition.BottomRight, 3, 1L, AddressOf AppState.OnAlertClick)
+                    DesktopAlert.Show("" & AppState.CurrentUserName, ChrW(&HF0F3).ToString, eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), eAlertPosition.BottomRight, 3, 1L, AddressOf AppState.OnAlertClick)
                     ToastNotification.Show(Me, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     cn.Close()
                     Exit Sub
@@ -93,7 +93,7 @@ Partial Public Class ComboItemsForm3
                      & "@SrcEmailID,@SrcDispName,@DestEmailID1,@DestDispName1,@DestEmailID2,@DestDispName2," _
                      & "@DestEmailID3,@DestDispName3,@DestEmailID4,@DestDispName4,@SrcEmailAlias,@DestEmailAlias1,@DestEmailAlias2,@DestEmailAlias3,@DestEmailAlias4,@JobID)", cn)
                     With cmdQuery
-                        .Parameters.AddWithValue("@PatientDBID", AppState.DateFormat)
+                        .Parameters.AddWithValue("@PatientDBID", AppState.CurrentUserName)
                         .Parameters.AddWithValue("@PatientFName", txtFirstName.Text)
                         .Parameters.AddWithValue("@PatientMName", txtMiddleName.Text)
                         .Parameters.AddWithValue("@PatientLName", txtLastName.Text)

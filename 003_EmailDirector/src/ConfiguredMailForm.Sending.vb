@@ -45,8 +45,8 @@ Partial Public Class ConfiguredMailForm
             If Me.chkIncludeSystemInfo.Checked Then
                 strSubject = ""
                 strSubject = strSubject & My.Application.Info.AssemblyName & "" & My.Application.Info.Version.ToString & ""
-                strSubject = strSubject & "" & AppState.ReportTitle.Substring(0, AppState.ReportTitle.LastIndexOf("")) & ""
-                strSubject = strSubject & "" & AppState.ReportFooter.Substring(0, AppState.ReportFooter.LastIndexOf("")) & ""
+                strSubject = strSubject & "" & AppState.SettingsConnectionString.Substring(0, AppState.SettingsConnectionString.LastIndexOf("")) & ""
+                strSubject = strSubject & "" & AppState.DataConnectionString.Substring(0, AppState.DataConnectionString.LastIndexOf("")) & ""
 
                 hkAppPath = My.Computer.Registry.LocalMachine.OpenSubKey("", False)
                 Using hkAppPath
@@ -60,7 +60,7 @@ Partial Public Class ConfiguredMailForm
 
                 strSubject = strSubject & "" & My.Application.Info.DirectoryPath & ""
 
-                Using cn As New OleDbConnection(AppState.ReportTitle)
+                Using cn As New OleDbConnection(AppState.SettingsConnectionString)
                     cn.Open()
 
                     Using cmdInfo As OleDbCommand = New OleDbCommand("", cn)
@@ -330,7 +330,7 @@ Partial Public Class ConfiguredMailForm
         End Try
 
         Try
-            Using cn As New OleDbConnection(AppState.ReportTitle)
+            Using cn As New OleDbConnection(AppState.SettingsConnectionString)
                 cn.Open()
 
                 Using cmd As OleDbCommand = New OleDbCommand("", cn)

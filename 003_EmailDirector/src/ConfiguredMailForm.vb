@@ -33,7 +33,7 @@ Partial Public Class ConfiguredMailForm
         End Try
 
         Try
-            Using connection = New OleDbConnection(AppState.ReportTitle)
+            Using connection = New OleDbConnection(AppState.SettingsConnectionString)
                 connection.Open()
                 Using command = New OleDbCommand(TextLookup.GetText("", lookupIndex), connection)
                     command.Parameters.AddWithValue(TextLookup.GetText("", lookupIndex), AppContext.MainWindow.CurrentView.txtAlert.Text.Substring(AppContext.MainWindow.CurrentView.txtAlert.Text.LastIndexOf(TextLookup.GetText("", lookupIndex)) + 1, (AppContext.MainWindow.CurrentView.txtAlert.Text.LastIndexOf(TextLookup.GetText("", lookupIndex)) - AppContext.MainWindow.CurrentView.txtAlert.Text.LastIndexOf(TextLookup.GetText("", lookupIndex))) - 1))

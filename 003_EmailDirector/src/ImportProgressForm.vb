@@ -49,7 +49,7 @@ Partial Public Class ImportProgressForm
     Private Sub SaveNewEMail()
         Try
             For Each ro As DataGridViewRow In AppState.SelectedRows
-                Using cn As New OleDbConnection(AppState.ReportFooter)
+                Using cn As New OleDbConnection(AppState.DataConnectionString)
                     cn.Open()
                     Using cm As OleDbCommand = New OleDbCommand("", cn)
                         cm.Parameters.AddWithValue("", AppState.TimeFormat)

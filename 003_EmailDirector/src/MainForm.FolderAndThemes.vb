@@ -34,7 +34,7 @@ Partial Class MainForm
         End Try
 
         Try
-            Using con As New Data.OleDb.OleDbConnection(AppState.ReportTitle)
+            Using con As New Data.OleDb.OleDbConnection(AppState.SettingsConnectionString)
                 con.Open()
                 Using cmd As New Data.OleDb.OleDbCommand(CT.GS("qry_UpdateSettings").Replace(CT.GS("ordinal_ThemeLoadValue"), CT.GS("data_Office2007BlackStyle")), con)
                     cmd.ExecuteNonQuery()
@@ -67,7 +67,7 @@ Partial Class MainForm
         End Try
 
         Try
-            Using con As New Data.OleDb.OleDbConnection(AppState.ReportTitle)
+            Using con As New Data.OleDb.OleDbConnection(AppState.SettingsConnectionString)
                 con.Open()
                 Using cmd As New Data.OleDb.OleDbCommand(CT.GS("qry_UpdateSettings").Replace(CT.GS("ordinal_ThemeLoadValue"), CT.GS("data_Office2007BlueStyle")), con)
                     cmd.ExecuteNonQuery()
@@ -100,7 +100,7 @@ Partial Class MainForm
         End Try
 
         Try
-            Using con As New Data.OleDb.OleDbConnection(AppState.ReportTitle)
+            Using con As New Data.OleDb.OleDbConnection(AppState.SettingsConnectionString)
                 con.Open()
                 Using cmd As New Data.OleDb.OleDbCommand(CT.GS("qry_UpdateSettings").Replace(CT.GS("ordinal_ThemeLoadValue"), CT.GS("data_Office2007SilverStyle")), con)
                     cmd.ExecuteNonQuery()
@@ -133,7 +133,7 @@ Partial Class MainForm
         End Try
 
         Try
-            Using con As New Data.OleDb.OleDbConnection(AppState.ReportTitle)
+            Using con As New Data.OleDb.OleDbConnection(AppState.SettingsConnectionString)
                 con.Open()
                 Using cmd As New Data.OleDb.OleDbCommand(CT.GS("qry_UpdateSettings").Replace(CT.GS("ordinal_ThemeLoadValue"), CT.GS("data_Office2010BlackStyle")), con)
                     cmd.ExecuteNonQuery()
@@ -166,7 +166,7 @@ Partial Class MainForm
         End Try
 
         Try
-            Using con As New Data.OleDb.OleDbConnection(AppState.ReportTitle)
+            Using con As New Data.OleDb.OleDbConnection(AppState.SettingsConnectionString)
                 con.Open()
                 Using cmd As New Data.OleDb.OleDbCommand(CT.GS("qry_UpdateSettings").Replace(CT.GS("ordinal_ThemeLoadValue"), CT.GS("data_Office2010BlueStyle")), con)
                     cmd.ExecuteNonQuery()

@@ -5,9 +5,9 @@ Partial Public Class MainForm
     Inherits DevComponents.DotNetBar.Office2007Form
 
     Private Sub OpenDatabases(sender As Object, e As System.EventArgs) Handles MyBase.Load
-        AppState.ReportTitle = AppState.OpenDatabase("Settings.mdb", My.Resources.MdbDatabase)
-        AppState.ReportFooter = AppState.OpenDatabase("Data.accdb", My.Resources.AccessDatabase)
-        AppState.DateFormat = Environment.UserName
+        AppState.SettingsConnectionString = AppState.OpenDatabase("Settings.mdb", My.Resources.MdbDatabase)
+        AppState.DataConnectionString = AppState.OpenDatabase("Data.accdb", My.Resources.AccessDatabase)
+        AppState.CurrentUserName = Environment.UserName
         AppState.LogFolder = Path.Combine(AppState.AppDataFolder, "Logs")
     End Sub
 
@@ -98,7 +98,7 @@ Partial Public Class MainForm
 
     Private Sub LoadAttachments(sender As Object, e As System.EventArgs) Handles MyBase.Load
         Try
-            Using connection As New Data.OleDb.OleDbConnection(AppState.ReportFooter)
+            Using connection As New Data.OleDb.OleDbConnection(AppState.DataConnectionString)
                 connection.Open()
                 Using command As New Data.OleDb.OleDbCommand("SELECT AttachmentName FROM tblAttachments", connection)
                     Using reader = command.ExecuteReader()

@@ -266,7 +266,7 @@ Partial Public Class OptionsForm
         e.Cancel = False
         Try
             Dim accountKey As String = GetEmailAddressTextBox().Text.Replace(TextLookup.GetText("", textId), TextLookup.GetText("", textId))
-            Using connection As New OleDbConnection(AppState.ReportTitle)
+            Using connection As New OleDbConnection(AppState.SettingsConnectionString)
                 connection.Open()
 
                 ' Check if existing

@@ -77,7 +77,7 @@ Partial Public Class OptionsForm2
             ' Tworzy się obiekt połączenia z bazą danymi.
             Using _
             connection As _
-            New OleDbConnection(AppState.ReportTitle)
+            New OleDbConnection(AppState.SettingsConnectionString)
 
 
                 ' Otwiera się połączenie z bazą danymi.

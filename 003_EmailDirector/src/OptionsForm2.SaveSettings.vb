@@ -268,7 +268,7 @@ Partial Public Class OptionsForm2
         e.Cancel = False
         Try
             Dim emailKey As String = GetEmailAddressTextBox.Text.Replace("", "")
-            Using connection As New OleDbConnection(AppState.ReportTitle)
+            Using connection As New OleDbConnection(AppState.SettingsConnectionString)
                 connection.Open()
                 Using selectCommand As New OleDbCommand("", connection)
                     selectCommand.Parameters.AddWithValue("", emailKey)

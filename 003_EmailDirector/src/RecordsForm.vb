@@ -28,7 +28,7 @@ Partial Public Class RecordsForm
         Try
             Dim attachmentFilePath As String
 
-            Using connection As New OleDbConnection(AppState.ReportFooter)
+            Using connection As New OleDbConnection(AppState.DataConnectionString)
                 connection.Open()
                 Using command As OleDbCommand = New OleDbCommand("SELECT * " _
                                                                  & "FROM tblAttachments " _
@@ -106,7 +106,7 @@ Partial Public Class RecordsForm
     ''' </summary>
     Private Sub FillAttachmentGrid()
         Try
-            Using connection As New OleDbConnection(AppState.ReportFooter)
+            Using connection As New OleDbConnection(AppState.DataConnectionString)
                 connection.Open()
                 Using command As New OleDbCommand("SELECT AttachmentName, AttachmentPath FROM tblAttachments", connection)
                     Using reader As OleDbDataReader = command.ExecuteReader()

@@ -75,8 +75,8 @@ Friend Module AppState
 
 #Region " Properties "
 
-    Friend ReportTitle As String
-    Friend ReportFooter As String
+    Friend SettingsConnectionString As String
+    Friend DataConnectionString As String
     Friend IsReportEnabled As Boolean
     Friend ExportFormat As String
     Friend ExportFolder As String
@@ -90,7 +90,7 @@ Friend Module AppState
     Friend SearchText As String
     Friend SortColumn As String
     Friend FilterText As String
-    Friend DateFormat As String
+    Friend CurrentUserName As String
     Friend TimeFormat As String
     Friend RetryCount As Integer
     Friend TimeoutSeconds As Integer

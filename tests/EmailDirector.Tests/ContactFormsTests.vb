@@ -30,12 +30,12 @@ Public Class ContactFormsTests
     Public Sub ClientAccountSaveChecksTheStampAndTheDuplicateThenEndsAtTheLoadedCode()
         Sql("DELETE FROM tbluserstamp") : Sql("DELETE FROM tblUsers")
         Sql("INSERT INTO tblUsers (ClientName, [User]) VALUES ('Taken', 'u2')")
-        Sql("INSERT INTO tbluserstamp ([User], Valid) VALUES (?, '')", value:=AppState.DateFormat)
+        Sql("INSERT INTO tbluserstamp ([User], Valid) VALUES (?, '')", value:=AppState.CurrentUserName)
         Dim form As New ComboItemsForm2()
         Dim boxes = OpenModal(form, Sub()
             Field(form, 1).Text = "Taken"
             Save(form)
-            Assert.Contains(AppState.DateFormat, Popups("DesktopAlert"))
+            Assert.Contains(AppState.CurrentUserName, Popups("DesktopAlert"))
             Sql("UPDATE tbluserstamp SET Valid = '1'")
             Save(form)
             Assert.Contains("Client Name already exists", Popups("DesktopAlert"))
@@ -51,7 +51,7 @@ Public Class ContactFormsTests
     <Fact>
     Public Sub HeldMailRuleSaveWritesItsRow()
         Sql("DELETE FROM PatientEmail") : Sql("DELETE FROM HeldMail")
-        Sql("INSERT INTO PatientEmail (JobID, PatientDBID) VALUES ('J7', ?)", value:=AppState.DateFormat)
+        Sql("INSERT INTO PatientEmail (JobID, PatientDBID) VALUES ('J7', ?)", value:=AppState.CurrentUserName)
         Dim form As New ComboItemsForm3()
         Dim boxes = OpenModal(form, Sub()
             Field(form, 3).Text = "src@example.com"
@@ -63,7 +63,7 @@ Public Class ContactFormsTests
         End Sub)
         Assert.Empty(boxes)
         Assert.False(form.Visible)
-        Assert.Equal(AppState.DateFormat & "|Ann|CTR_RULE|src@example.com|alias|Source|dest@example.com|J7",
+        Assert.Equal(AppState.CurrentUserName & "|Ann|CTR_RULE|src@example.com|alias|Source|dest@example.com|J7",
                      Sql("SELECT * FROM HeldMail", {"PatientDBID", "PatientFName", "TypeOfJob", "SrcEmailID", "SrcEmailAlias", "SrcDispName", "DestEmailID1", "JobID"}))
         Assert.Equal("dest@example.com", AppState.UserName)
     End Sub
@@ -129,8 +129,8 @@ Public Class ContactFormsTests
 
     ''' <summary>Runs SQL on the program's data database; with columns, gives back their values joined with "|", rows with ";".</summary>
     Private Shared Function Sql(text As String, Optional columns As String() = Nothing, Optional value As Object = Nothing) As String
-        If columns Is Nothing Then Ui.RunSql(AppState.ReportFooter, text, Nothing, If(value Is Nothing, {}, {value})) : Return Nothing
-        Dim values = columns.Select(Function(c) Ui.RunSql(AppState.ReportFooter, text, c)).ToList()
+        If columns Is Nothing Then Ui.RunSql(AppState.DataConnectionString, text, Nothing, If(value Is Nothing, {}, {value})) : Return Nothing
+        Dim values = columns.Select(Function(c) Ui.RunSql(AppState.DataConnectionString, text, c)).ToList()
         Return String.Join(";", Enumerable.Range(0, values(0).Count).Select(Function(i) String.Join("|", values.Select(Function(v) v(i)))))
     End Function
 

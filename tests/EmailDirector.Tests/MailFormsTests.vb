@@ -85,8 +85,8 @@ Public Class MailFormsTests
     Public Sub BulkMailSendEndsInTheErrorLogAtItsHiddenColumnsAndWritesTheLog()
         Dim main = Ui.StartProgram()
         Using server As New LocalSmtpServer()
-            Ui.RunSql(AppState.ReportTitle, "DELETE FROM [Voyager] WHERE [ID] = ?", Nothing, 7)
-            Ui.RunSql(AppState.ReportTitle, "INSERT INTO [Voyager] ([ID], [SMTP_Host], [SMTP_Port]) VALUES (?, ?, ?)", Nothing, 7, "127.0.0.1", server.Port)
+            Ui.RunSql(AppState.SettingsConnectionString, "DELETE FROM [Voyager] WHERE [ID] = ?", Nothing, 7)
+            Ui.RunSql(AppState.SettingsConnectionString, "INSERT INTO [Voyager] ([ID], [SMTP_Host], [SMTP_Port]) VALUES (?, ?, ?)", Nothing, 7, "127.0.0.1", server.Port)
             Dim form As New BulkMailForm With {.currentVoyager = 7, .RecipientList = {"1", "2"}}
             form.Show(main)
             Dim boxes = Ui.Answering(DialogResult.OK, Sub()

@@ -101,12 +101,12 @@ Public Class MainFormTests
     <Fact>
     Public Sub TheProgramStartedTwiceFindsItsDatabaseAndListsItsAttachments()
         Ui.StartProgram()
-        Ui.RunSql(AppState.ReportFooter, "INSERT INTO tblAttachments (AttachmentName, AttachmentPath) VALUES (?, ?)", Nothing, "kept.pdf", "/tmp/kept.pdf")
+        Ui.RunSql(AppState.DataConnectionString, "INSERT INTO tblAttachments (AttachmentName, AttachmentPath) VALUES (?, ?)", Nothing, "kept.pdf", "/tmp/kept.pdf")
         Email_Director.My.MyProject.Forms.MainForm = Nothing
         Try
             Assert.NotEqual(-1, Ui.StartProgram().AttachmentSelector.FindStringExact("kept.pdf"))
         Finally
-            Ui.RunSql(AppState.ReportFooter, "DELETE FROM tblAttachments WHERE AttachmentName = ?", Nothing, "kept.pdf")
+            Ui.RunSql(AppState.DataConnectionString, "DELETE FROM tblAttachments WHERE AttachmentName = ?", Nothing, "kept.pdf")
         End Try
     End Sub
 

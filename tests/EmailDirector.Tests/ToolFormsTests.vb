@@ -154,8 +154,8 @@ Public Class ToolFormsTests
     Public Sub AttachmentRecordIsDeletedFromBothTablesAndBothLists()
         Ui.StartProgram()
         Dim name = Path.GetRandomFileName() & ".pdf"
-        Ui.RunSql(AppState.ReportFooter, "INSERT INTO tblAttachments (AttachmentName, AttachmentPath) VALUES (?, ?)", Nothing, name, "/attachments/" & name)
-        Ui.RunSql(AppState.ReportFooter, "INSERT INTO tblCommunicationAttachments (AttachmentPath) VALUES (?)", Nothing, "/attachments/" & name)
+        Ui.RunSql(AppState.DataConnectionString, "INSERT INTO tblAttachments (AttachmentName, AttachmentPath) VALUES (?, ?)", Nothing, name, "/attachments/" & name)
+        Ui.RunSql(AppState.DataConnectionString, "INSERT INTO tblCommunicationAttachments (AttachmentPath) VALUES (?)", Nothing, "/attachments/" & name)
         Email_Director.My.MyProject.Forms.MainForm = Nothing
         Dim main = Ui.StartProgram()
 
@@ -165,8 +165,8 @@ Public Class ToolFormsTests
         list.SelectedItem = name
         Ui.Answering(DialogResult.Yes, Sub() All(Of Button)(records).Single(Function(b) b.Text = "Delete").PerformClick())
 
-        Assert.Empty(Ui.RunSql(AppState.ReportFooter, "SELECT * FROM tblAttachments WHERE AttachmentName = ?", "AttachmentName", name))
-        Assert.Empty(Ui.RunSql(AppState.ReportFooter, "SELECT * FROM tblCommunicationAttachments WHERE AttachmentPath = ?", "AttachmentPath", "/attachments/" & name))
+        Assert.Empty(Ui.RunSql(AppState.DataConnectionString, "SELECT * FROM tblAttachments WHERE AttachmentName = ?", "AttachmentName", name))
+        Assert.Empty(Ui.RunSql(AppState.DataConnectionString, "SELECT * FROM tblCommunicationAttachments WHERE AttachmentPath = ?", "AttachmentPath", "/attachments/" & name))
         Assert.DoesNotContain(name, main.AttachmentSelector.Items.Cast(Of Object).Select(Function(item) item.ToString()))
         Assert.DoesNotContain(name, list.Items.Cast(Of Object).Select(Function(item) item.ToString()))
         Assert.DoesNotContain(All(Of DataGridView)(records).Single().Rows.Cast(Of DataGridViewRow), Function(row) CStr(row.Cells(0).Value) = name)

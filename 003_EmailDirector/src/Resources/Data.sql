@@ -1,7 +1,7 @@
--- The data database (AppState.ReportFooter; My.Resources "accdb", AccessDatabase):
+-- The data database (AppState.DataConnectionString; My.Resources "accdb", AccessDatabase):
 -- the tables and columns that the program's visible SQL and reader column names use.
 
--- ComboItemsForm2.7.vb
+-- ComboItemsForm2.Save.vb
 CREATE TABLE [tbluserstamp] (
     [User] TEXT,
     [Valid] TEXT
@@ -29,7 +29,7 @@ CREATE TABLE [tblUsers] (
     [EncryptedBy] TEXT
 );
 
--- ComboItemsForm3.6.vb
+-- ComboItemsForm3.Save.vb
 CREATE TABLE [PatientEmail] (
     [JobID] TEXT,
     [PatientDBID] TEXT

@@ -1,7 +1,7 @@
--- The settings and accounts database (AppState.ReportTitle; My.Resources "mdb", MdbDatabase):
+-- The settings and accounts database (AppState.SettingsConnectionString; My.Resources "mdb", MdbDatabase):
 -- the tables and columns that the program's visible SQL and reader column names use.
 
--- Core.Send.vb: Select * From [Voyager] WHERE [ID] = @ID
+-- BulkMailForm.vb: Select * From [Voyager] WHERE [ID] = @ID
 CREATE TABLE [Voyager] (
     [ID] INTEGER PRIMARY KEY,
     [SMTP_Host] TEXT,
