@@ -576,7 +576,7 @@ Partial Public Class BulkMailForm
     ' A new message: which recipient of how many, and its own bar empty.
     Private Sub UpdateSendStatus()
         If InvokeRequired Then
-            Invoke(New GeneratedMethodHolder(AddressOf UpdateSendStatus))
+            Invoke(New MethodInvoker(AddressOf UpdateSendStatus))
             Return
         End If
         lblRecipients.Text = "Sending " & (intCurrentCount + 1).ToString() & " of " & RecipientProgressBar.Maximum.ToString()
@@ -595,7 +595,7 @@ Partial Public Class BulkMailForm
 
     Private Sub ShowErrorLog()
         If InvokeRequired Then
-            Invoke(New GeneratedMethodHolder(AddressOf ShowErrorLog))
+            Invoke(New MethodInvoker(AddressOf ShowErrorLog))
             Return
         End If
         MessageBoxEx.Show(Me, txtLog.Text, Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -613,7 +613,7 @@ Partial Public Class BulkMailForm
 
     Private Sub RefreshRecipients()
         If InvokeRequired Then
-            Invoke(New GeneratedMethodHolder(AddressOf RefreshRecipients))
+            Invoke(New MethodInvoker(AddressOf RefreshRecipients))
             Return
         End If
         lblRecipients.Text = "Recipients: " & RecipientList.Length.ToString()
@@ -621,7 +621,7 @@ Partial Public Class BulkMailForm
 
     Private Sub RefreshStatistics()
         If InvokeRequired Then
-            Invoke(New GeneratedMethodHolder(AddressOf RefreshStatistics))
+            Invoke(New MethodInvoker(AddressOf RefreshStatistics))
             Return
         End If
         lblStatistics.Text = "Sent: " & intSent.ToString() & "   Failed: " & intFailed.ToString()
@@ -629,7 +629,7 @@ Partial Public Class BulkMailForm
 
     Private Sub ResetProgress()
         If InvokeRequired Then
-            Invoke(New GeneratedMethodHolder(AddressOf ResetProgress))
+            Invoke(New MethodInvoker(AddressOf ResetProgress))
             Return
         End If
         MessageProgressBar.Value = 0
@@ -641,7 +641,7 @@ Partial Public Class BulkMailForm
     End Sub
 
     Private Sub CloseApplication()
-        Invoke(New GeneratedMethodHolder(AddressOf System.Windows.Forms.Application.Exit))
+        Invoke(New MethodInvoker(AddressOf System.Windows.Forms.Application.Exit))
     End Sub
 
 End Class

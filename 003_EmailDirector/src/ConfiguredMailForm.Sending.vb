@@ -454,7 +454,7 @@ Partial Public Class ConfiguredMailForm
             If blStatus = True Then
                 Me.ShowMessageBox(Me, "", MessageBoxIcon.Asterisk, "")
             Else
-                Me.Invoke(New GeneratedMethodHolder(AddressOf AskForConfirmation))
+                Me.Invoke(New MethodInvoker(AddressOf AskForConfirmation))
 
                 If _dialogResult = DialogResult.Yes Then
                     ProcessLauncher.LaunchProcess5()

@@ -36,7 +36,7 @@ Partial Public Class ConfiguredMailForm
             Using connection = New OleDbConnection(AppState.SettingsConnectionString)
                 connection.Open()
                 Using command = New OleDbCommand(TextLookup.GetText("", lookupIndex), connection)
-                    command.Parameters.AddWithValue(TextLookup.GetText("", lookupIndex), AppContext.MainWindow.CurrentView.txtAlert.Text.Substring(AppContext.MainWindow.CurrentView.txtAlert.Text.LastIndexOf(TextLookup.GetText("", lookupIndex)) + 1, (AppContext.MainWindow.CurrentView.txtAlert.Text.LastIndexOf(TextLookup.GetText("", lookupIndex)) - AppContext.MainWindow.CurrentView.txtAlert.Text.LastIndexOf(TextLookup.GetText("", lookupIndex))) - 1))
+                    command.Parameters.AddWithValue(TextLookup.GetText("", lookupIndex), My.Forms.MainForm.CurrentView.txtAlert.Text.Substring(My.Forms.MainForm.CurrentView.txtAlert.Text.LastIndexOf(TextLookup.GetText("", lookupIndex)) + 1, (My.Forms.MainForm.CurrentView.txtAlert.Text.LastIndexOf(TextLookup.GetText("", lookupIndex)) - My.Forms.MainForm.CurrentView.txtAlert.Text.LastIndexOf(TextLookup.GetText("", lookupIndex))) - 1))
                     Using reader As OleDbDataReader = command.ExecuteReader
                         reader.Read()
                         txtSenderName.Text = reader(TextLookup.GetText("", lookupIndex)).ToString
@@ -69,7 +69,7 @@ Partial Public Class ConfiguredMailForm
 
     ' Before the send: the form's controls are disabled and the status cleared, on the window's thread.
     Private Sub PrepareForSending()
-        For Each prepare As GeneratedMethodHolder In New GeneratedMethodHolder() {
+        For Each prepare As MethodInvoker In New MethodInvoker() {
                 AddressOf DisableSenderNameLabel, AddressOf DisableAddressLabel, AddressOf DisableAlertLabel, AddressOf DisableReferenceLabel,
                 AddressOf DisableAlert, AddressOf DisableAttachLabel, AddressOf DisableHeading, AddressOf DisableCCLabel,
                 AddressOf DisableSenderAddress, AddressOf DisableAlertGroup, AddressOf DisableSenderName, AddressOf DisableSenderGroup,
@@ -81,24 +81,24 @@ Partial Public Class ConfiguredMailForm
 
     Private Sub ShowMessageBox(ByVal owner As IWin32Window, ByVal text As String, ByVal icon As MessageBoxIcon, ByVal caption As String)
         Dim message As New MessageBoxState(Nothing) With {.Owner = owner, .MessageText = text, .Icon = icon, .Caption = caption}
-        Me.Invoke(New GeneratedMethodHolder(AddressOf message.ShowMessage))
+        Me.Invoke(New MethodInvoker(AddressOf message.ShowMessage))
     End Sub
 
     ' Asks for the confirmation on the window's thread; the answer is kept in _dialogResult.
     Private Sub AskForConfirmation(ByVal owner As IWin32Window)
         Dim confirmation As New ConfirmationState(Nothing) With {.Owner = owner, .Host = Me}
-        Me.Invoke(New GeneratedMethodHolder(AddressOf confirmation.ShowConfirmation))
+        Me.Invoke(New MethodInvoker(AddressOf confirmation.ShowConfirmation))
     End Sub
 
     ' A failed send: the progress bar stands full in the paused colour.
     Private Sub OnSendError()
-        Me.Invoke(New GeneratedMethodHolder(AddressOf SetProgressColorTable))
-        Me.Invoke(New GeneratedMethodHolder(AddressOf CompleteProgress))
+        Me.Invoke(New MethodInvoker(AddressOf SetProgressColorTable))
+        Me.Invoke(New MethodInvoker(AddressOf CompleteProgress))
     End Sub
 
     Private Sub ResetSendProgress()
         If Me.InvokeRequired Then
-            Me.Invoke(New GeneratedMethodHolder(AddressOf ResetSendProgress))
+            Me.Invoke(New MethodInvoker(AddressOf ResetSendProgress))
             Return
         End If
         pbAttach.ColorTable = eProgressBarItemColor.Normal
@@ -108,7 +108,7 @@ Partial Public Class ConfiguredMailForm
     ' After the send: what PrepareForSending disabled is enabled again.
     Private Sub RestoreControls()
         If Me.InvokeRequired Then
-            Me.Invoke(New GeneratedMethodHolder(AddressOf RestoreControls))
+            Me.Invoke(New MethodInvoker(AddressOf RestoreControls))
             Return
         End If
         For Each control As Control In New Control() {lblSenderName, aj, lblAlert, lblReference, txtAlert, lblAttach, lblHeading, lblCC, txtSenderAddress, grpAlert, txtSenderName, grpSender, txtReference, lblMessage, grpMessage, grpOptions, ButtonThree, btnClose}

@@ -56,7 +56,7 @@ Partial Public Class MailServerTestForm
 
 	Private Sub FinishTest()
 		If Me.InvokeRequired Then
-			Me.Invoke(New GeneratedMethodHolder(AddressOf Me.FinishTest))
+			Me.Invoke(New MethodInvoker(AddressOf Me.FinishTest))
 			Return
 		End If
 		Me.btnTest.Focus()

@@ -19,8 +19,3 @@ Friend Module ModuleEnums
     End Enum
 
 End Module
-
-''' <summary>
-''' A parameterless method, handed to Control.Invoke to run on the window's thread.
-''' </summary>
-Friend Delegate Sub GeneratedMethodHolder()
