@@ -262,7 +262,7 @@ Partial Public Class OptionsForm2
             End If
 
         Catch ex As MailBee.MailBeeException
-            If MessageBoxEx.Show(Me, TextLookup.GetText("", iErrMsg) & ex.ErrorCode.ToString() & TextLookup.GetText("", iErrMsg) & LogTextModule.a(ex.ErrorCode) & TextLookup.GetText("", iErrMsg), Me._testButton.Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.Yes Then
+            If MessageBoxEx.Show(Me, TextLookup.GetText("", iErrMsg) & ex.ErrorCode.ToString() & TextLookup.GetText("", iErrMsg) & LogTextModule.GetErrorCodeText(ex.ErrorCode) & TextLookup.GetText("", iErrMsg), Me._testButton.Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = System.Windows.Forms.DialogResult.Yes Then
                 ' get log
                 Me.StoreSmtpLog(Me.GetSmtpClient.Log)
                 Using frmError As New TextExportForm

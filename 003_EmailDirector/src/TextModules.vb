@@ -50,7 +50,7 @@ End Module
 ''' </summary>
 Friend Module LogTextModule
 
-    Friend Function a(ByVal errorCode As Integer) As String
+    Friend Function GetErrorCodeText(ByVal errorCode As Integer) As String
         Return TextLookup.GetText("", 0)
     End Function
 
