@@ -220,7 +220,7 @@ Partial Public Class OptionsForm
                         GetMainTabControl().SelectedTabIndex = 2
                         GetCertificateCheck().Focus()
                         alertSymbol = ChrW(&HF0F3)
-                        DesktopAlert.Show(TextLookup.GetText("", textId) & GetEmailAddressTextBox().Text, alertSymbol.ToString, eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), CType(2, eAlertPosition), 3, 1L, New Action(Of Long)(AddressOf AppState.OnAlertClick))
+                        DesktopAlert.Show(TextLookup.GetText("", textId) & GetEmailAddressTextBox().Text, alertSymbol.ToString, eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), eAlertPosition.BottomRight, 3, 1L, New Action(Of Long)(AddressOf AppState.OnAlertClick))
                         Exit Sub
                     End If
                     CachedTextModule.UseCertificates(certificates)
@@ -405,7 +405,7 @@ Partial Public Class OptionsForm
                             reader.Close()
                         Else
                             alertSymbol = ChrW(&HF0F3)
-                            DesktopAlert.Show(TextLookup.GetText("", textId) & GetEmailAddressTextBox().Text.Trim, alertSymbol.ToString, eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), CType(2, eAlertPosition), 3, 1L, New Action(Of Long)(AddressOf AppState.OnAlertClick))
+                            DesktopAlert.Show(TextLookup.GetText("", textId) & GetEmailAddressTextBox().Text.Trim, alertSymbol.ToString, eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), eAlertPosition.BottomRight, 3, 1L, New Action(Of Long)(AddressOf AppState.OnAlertClick))
                             e.Cancel = True
                             reader.Close()
                             connection.Close()

@@ -34,7 +34,7 @@ Partial Public Class OptionsForm2
                 GetMainTabControl.SelectedTabIndex = 0
                 GetTabControl.SelectedTabIndex = 0
                 GetAccountNameTextBox.Focus()
-                ToastNotification.Show(GetAccountNameTextBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
+                ToastNotification.Show(GetAccountNameTextBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                 Exit Sub
             End If
 
@@ -45,7 +45,7 @@ Partial Public Class OptionsForm2
                 GetMainTabControl.SelectedTabIndex = 0
                 GetTabControl.SelectedTabIndex = 0
                 GetEmailAddressTextBox.Focus()
-                ToastNotification.Show(GetEmailAddressTextBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
+                ToastNotification.Show(GetEmailAddressTextBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                 Exit Sub
             End If
 
@@ -53,7 +53,7 @@ Partial Public Class OptionsForm2
                 GetMainTabControl.SelectedTabIndex = 0
                 GetTabControl.SelectedTabIndex = 0
                 GetEmailAddressTextBox.Focus()
-                ToastNotification.Show(GetEmailAddressTextBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
+                ToastNotification.Show(GetEmailAddressTextBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                 Exit Sub
             End If
 
@@ -61,7 +61,7 @@ Partial Public Class OptionsForm2
                 GetMainTabControl.SelectedTabIndex = 0
                 GetTabControl.SelectedTabIndex = 0
                 GetIncomingServerTextBox.Focus()
-                ToastNotification.Show(GetIncomingServerTextBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
+                ToastNotification.Show(GetIncomingServerTextBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                 Exit Sub
             End If
 
@@ -70,7 +70,7 @@ Partial Public Class OptionsForm2
                     GetMainTabControl.SelectedTabIndex = 0
                     GetTabControl.SelectedTabIndex = 0
                     GetIncomingUserTextBox.Focus()
-                    ToastNotification.Show(GetIncomingUserTextBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
+                    ToastNotification.Show(GetIncomingUserTextBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
 
@@ -78,7 +78,7 @@ Partial Public Class OptionsForm2
                     GetMainTabControl.SelectedTabIndex = 0
                     GetTabControl.SelectedTabIndex = 0
                     GetIncomingPasswordTextBox.Focus()
-                    ToastNotification.Show(GetIncomingPasswordTextBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
+                    ToastNotification.Show(GetIncomingPasswordTextBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
             End If
@@ -88,7 +88,7 @@ Partial Public Class OptionsForm2
                     GetMainTabControl.SelectedTabIndex = 0
                     GetTabControl.SelectedTabIndex = 0
                     GetIncomingHeloDomainTextBox.Focus()
-                    ToastNotification.Show(GetIncomingHeloDomainTextBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
+                    ToastNotification.Show(GetIncomingHeloDomainTextBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
             End If
@@ -98,7 +98,7 @@ Partial Public Class OptionsForm2
                     GetMainTabControl.SelectedTabIndex = 0
                     GetTabControl.SelectedTabIndex = 0
                     GetIncomingLocalAddressCombo.Focus()
-                    ToastNotification.Show(GetIncomingLocalAddressCombo, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
+                    ToastNotification.Show(GetIncomingLocalAddressCombo, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
 
@@ -106,7 +106,7 @@ Partial Public Class OptionsForm2
                     GetMainTabControl.SelectedTabIndex = 0
                     GetTabControl.SelectedTabIndex = 0
                     GetIncomingLocalAddressCombo.Focus()
-                    ToastNotification.Show(GetIncomingLocalAddressCombo, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
+                    ToastNotification.Show(GetIncomingLocalAddressCombo, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
             End If
@@ -116,7 +116,7 @@ Partial Public Class OptionsForm2
                     GetMainTabControl.SelectedTabIndex = 0
                     GetTabControl.SelectedTabIndex = 1
                     GetOutgoingUserTextBox.Focus()
-                    ToastNotification.Show(GetOutgoingUserTextBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
+                    ToastNotification.Show(GetOutgoingUserTextBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
 
@@ -124,7 +124,7 @@ Partial Public Class OptionsForm2
                     GetMainTabControl.SelectedTabIndex = 0
                     GetTabControl.SelectedTabIndex = 1
                     GetOutgoingPasswordTextBox.Focus()
-                    ToastNotification.Show(GetOutgoingPasswordTextBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
+                    ToastNotification.Show(GetOutgoingPasswordTextBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
             End If
@@ -134,7 +134,7 @@ Partial Public Class OptionsForm2
                     GetMainTabControl.SelectedTabIndex = 0
                     GetTabControl.SelectedTabIndex = 1
                     GetOutgoingHeloDomainTextBox.Focus()
-                    ToastNotification.Show(GetOutgoingHeloDomainTextBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
+                    ToastNotification.Show(GetOutgoingHeloDomainTextBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
             End If
@@ -144,7 +144,7 @@ Partial Public Class OptionsForm2
                     GetMainTabControl.SelectedTabIndex = 0
                     GetTabControl.SelectedTabIndex = 1
                     GetOutgoingHostCombo.Focus()
-                    ToastNotification.Show(GetOutgoingHostCombo, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
+                    ToastNotification.Show(GetOutgoingHostCombo, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
 
@@ -152,7 +152,7 @@ Partial Public Class OptionsForm2
                     GetMainTabControl.SelectedTabIndex = 0
                     GetTabControl.SelectedTabIndex = 1
                     GetOutgoingHostCombo.Focus()
-                    ToastNotification.Show(GetOutgoingHostCombo, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
+                    ToastNotification.Show(GetOutgoingHostCombo, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
             End If
@@ -161,7 +161,7 @@ Partial Public Class OptionsForm2
                 If String.IsNullOrWhiteSpace(GetTargetTextBox.Text) Then
                     GetMainTabControl.SelectedTabIndex = 1
                     GetTargetTextBox.Focus()
-                    ToastNotification.Show(GetTargetTextBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
+                    ToastNotification.Show(GetTargetTextBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
             End If
@@ -170,14 +170,14 @@ Partial Public Class OptionsForm2
                 If String.IsNullOrWhiteSpace(GetFolderPicker.SelectedPath) Then
                     GetMainTabControl.SelectedTabIndex = 1
                     GetFolderPickerPanel.Focus()
-                    ToastNotification.Show(GetFolderPickerPanel, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
+                    ToastNotification.Show(GetFolderPickerPanel, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
 
                 If Not GetFolderPicker.IsFolderSelected Then
                     GetMainTabControl.SelectedTabIndex = 1
                     GetFolderPickerPanel.Focus()
-                    ToastNotification.Show(GetFolderPickerPanel, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
+                    ToastNotification.Show(GetFolderPickerPanel, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
             End If
@@ -186,14 +186,14 @@ Partial Public Class OptionsForm2
                 If String.IsNullOrWhiteSpace(GetRelayHostTextBox.Text) Then
                     GetMainTabControl.SelectedTabIndex = 1
                     GetRelayHostTextBox.Focus()
-                    ToastNotification.Show(GetRelayHostTextBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
+                    ToastNotification.Show(GetRelayHostTextBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
 
                 If Not BannerTextModule.IsValidHost(GetRelayHostTextBox.Text) Then
                     GetMainTabControl.SelectedTabIndex = 1
                     GetRelayHostTextBox.Focus()
-                    ToastNotification.Show(GetRelayHostTextBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
+                    ToastNotification.Show(GetRelayHostTextBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
             End If
@@ -202,14 +202,14 @@ Partial Public Class OptionsForm2
                 If String.IsNullOrWhiteSpace(GetCategoryComboBox.Text) Then
                     GetMainTabControl.SelectedTabIndex = 1
                     GetCategoryComboBox.Focus()
-                    ToastNotification.Show(GetCategoryComboBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
+                    ToastNotification.Show(GetCategoryComboBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
 
                 If Not BannerTextModule.IsValidHost(GetCategoryComboBox.Text) Then
                     GetMainTabControl.SelectedTabIndex = 1
                     GetCategoryComboBox.Focus()
-                    ToastNotification.Show(GetCategoryComboBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
+                    ToastNotification.Show(GetCategoryComboBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
             End If
@@ -222,7 +222,7 @@ Partial Public Class OptionsForm2
                     If _Certificates.Count = 0 OrElse Not _Certificates(0).HasPrivateKey Then
                         GetMainTabControl.SelectedTabIndex = 2
                         GetCertificateCheck.Focus()
-                        DesktopAlert.Show("Client certificate " & GetEmailAddressTextBox.Text, ChrW(&HF0F3).ToString(), eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), CType(2, eAlertPosition), 3, 1L, AddressOf AppState.OnAlertClick)
+                        DesktopAlert.Show("Client certificate " & GetEmailAddressTextBox.Text, ChrW(&HF0F3).ToString(), eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), eAlertPosition.BottomRight, 3, 1L, AddressOf AppState.OnAlertClick)
                         Exit Sub
                     Else
                         CachedTextModule.UseCertificates(_Certificates)
@@ -238,28 +238,28 @@ Partial Public Class OptionsForm2
             If Not String.IsNullOrWhiteSpace(GetUserTextBox.Text) AndAlso String.IsNullOrWhiteSpace(GetServerTextBox.Text) Then
                 GetMainTabControl.SelectedTabIndex = 2
                 GetServerTextBox.Focus()
-                ToastNotification.Show(GetServerTextBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
+                ToastNotification.Show(GetServerTextBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                 Exit Sub
             End If
 
             If Not String.IsNullOrWhiteSpace(GetServerTextBox.Text) AndAlso String.IsNullOrWhiteSpace(GetUserTextBox.Text) Then
                 GetMainTabControl.SelectedTabIndex = 2
                 GetUserTextBox.Focus()
-                ToastNotification.Show(GetUserTextBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
+                ToastNotification.Show(GetUserTextBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                 Exit Sub
             End If
 
             If Not String.IsNullOrWhiteSpace(GetPathTextBox.Text) AndAlso Not BannerTextModule.IsValidEmail(GetPathTextBox.Text) Then
                 GetMainTabControl.SelectedTabIndex = 2
                 GetPathTextBox.Focus()
-                ToastNotification.Show(GetPathTextBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
+                ToastNotification.Show(GetPathTextBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                 Exit Sub
             End If
 
             If Not String.IsNullOrWhiteSpace(GetPortTextBox.Text) AndAlso Not BannerTextModule.IsValidEmail(GetPortTextBox.Text) Then
                 GetMainTabControl.SelectedTabIndex = 2
                 GetPortTextBox.Focus()
-                ToastNotification.Show(GetPortTextBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), CType(4, eToastPosition))
+                ToastNotification.Show(GetPortTextBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                 Exit Sub
             End If
         Catch : End Try
@@ -275,7 +275,7 @@ Partial Public Class OptionsForm2
                     Using reader As OleDbDataReader = selectCommand.ExecuteReader()
                         While reader.Read()
                             If reader("").ToString() <> _profileName Then
-                                DesktopAlert.Show("" & GetEmailAddressTextBox.Text.Trim(), ChrW(&HF0F3).ToString(), eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), CType(2, eAlertPosition), 3, 1L, AddressOf AppState.OnAlertClick)
+                                DesktopAlert.Show("" & GetEmailAddressTextBox.Text.Trim(), ChrW(&HF0F3).ToString(), eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), eAlertPosition.BottomRight, 3, 1L, AddressOf AppState.OnAlertClick)
                                 e.Cancel = True
                                 reader.Close()
                                 connection.Close()
