@@ -79,8 +79,8 @@ Partial Class ImportForm
         Me.cmioInterfaceSelect = New DevComponents.DotNetBar.Controls.ComboBoxEx()
         Me.DescriptionPanel = New DevComponents.DotNetBar.Controls.GroupPanel()
         Me.PanelEx5 = New DevComponents.DotNetBar.PanelEx()
-        Me.lblStatus = New DevComponents.DotNetBar.ButtonX()
-        Me.btnStatus = New DevComponents.DotNetBar.Controls.TextBoxX()
+        Me.btnStatus = New DevComponents.DotNetBar.ButtonX()
+        Me.txtStatus = New DevComponents.DotNetBar.Controls.TextBoxX()
         Me.btnCancelForm = New DevComponents.DotNetBar.ButtonX()
         Me.btnRunScan = New DevComponents.DotNetBar.ButtonX()
         Me.ProgressPanel.SuspendLayout()
@@ -947,8 +947,8 @@ Partial Class ImportForm
         '
         Me.PanelEx5.CanvasColor = System.Drawing.SystemColors.Control
         Me.PanelEx5.ColorSchemeStyle = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
-        Me.PanelEx5.Controls.Add(Me.lblStatus)
         Me.PanelEx5.Controls.Add(Me.btnStatus)
+        Me.PanelEx5.Controls.Add(Me.txtStatus)
         Me.PanelEx5.DisabledBackColor = System.Drawing.Color.Empty
         Me.PanelEx5.Location = New System.Drawing.Point(13, 11)
         Me.PanelEx5.Name = "PanelEx5"
@@ -965,36 +965,36 @@ Partial Class ImportForm
         Me.PanelEx5.Style.GradientAngle = 90
         Me.PanelEx5.TabIndex = 4
         '
+        'txtStatus
+        '
+        '
+        '
+        '
+        Me.txtStatus.Border.BorderRightWidth = -1
+        Me.txtStatus.Border.Class = ""
+        Me.txtStatus.Border.CornerType = DevComponents.DotNetBar.eCornerType.Square
+        Me.txtStatus.Location = New System.Drawing.Point(0, 0)
+        Me.txtStatus.MinimumSize = New System.Drawing.Size(0, 31)
+        Me.txtStatus.Name = "txtStatus"
+        Me.txtStatus.ReadOnly = True
+        Me.txtStatus.Size = New System.Drawing.Size(439, 31)
+        Me.txtStatus.TabIndex = 5
+        '
         'btnStatus
         '
-        '
-        '
-        '
-        Me.btnStatus.Border.BorderRightWidth = -1
-        Me.btnStatus.Border.Class = ""
-        Me.btnStatus.Border.CornerType = DevComponents.DotNetBar.eCornerType.Square
-        Me.btnStatus.Location = New System.Drawing.Point(0, 0)
-        Me.btnStatus.MinimumSize = New System.Drawing.Size(0, 31)
+        Me.btnStatus.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
+        Me.btnStatus.BackColor = System.Drawing.Color.Transparent
+        Me.btnStatus.ColorTable = DevComponents.DotNetBar.eButtonColor.BlueOrb
+        Me.btnStatus.FocusCuesEnabled = False
+        Me.btnStatus.Location = New System.Drawing.Point(441, 3)
         Me.btnStatus.Name = "btnStatus"
-        Me.btnStatus.ReadOnly = True
-        Me.btnStatus.Size = New System.Drawing.Size(439, 31)
-        Me.btnStatus.TabIndex = 5
-        '
-        'lblStatus
-        '
-        Me.lblStatus.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
-        Me.lblStatus.BackColor = System.Drawing.Color.Transparent
-        Me.lblStatus.ColorTable = DevComponents.DotNetBar.eButtonColor.BlueOrb
-        Me.lblStatus.FocusCuesEnabled = False
-        Me.lblStatus.Location = New System.Drawing.Point(441, 3)
-        Me.lblStatus.Name = "lblStatus"
-        Me.lblStatus.Shape = New DevComponents.DotNetBar.RoundRectangleShapeDescriptor()
-        Me.lblStatus.Size = New System.Drawing.Size(23, 25)
-        Me.lblStatus.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
-        Me.lblStatus.Symbol = ""
-        Me.lblStatus.SymbolSet = DevComponents.DotNetBar.eSymbolSet.Material
-        Me.lblStatus.SymbolSize = 10.0!
-        Me.lblStatus.TabIndex = 6
+        Me.btnStatus.Shape = New DevComponents.DotNetBar.RoundRectangleShapeDescriptor()
+        Me.btnStatus.Size = New System.Drawing.Size(23, 25)
+        Me.btnStatus.Style = DevComponents.DotNetBar.eDotNetBarStyle.StyleManagerControlled
+        Me.btnStatus.Symbol = ""
+        Me.btnStatus.SymbolSet = DevComponents.DotNetBar.eSymbolSet.Material
+        Me.btnStatus.SymbolSize = 10.0!
+        Me.btnStatus.TabIndex = 6
         '
         'btnCancelForm
         '
@@ -1117,8 +1117,8 @@ Partial Class ImportForm
     Private WithEvents cmioInterfaceSelect As DevComponents.DotNetBar.Controls.ComboBoxEx
     Private WithEvents DescriptionPanel As DevComponents.DotNetBar.Controls.GroupPanel
     Private WithEvents PanelEx5 As DevComponents.DotNetBar.PanelEx
-    Private WithEvents lblStatus As DevComponents.DotNetBar.ButtonX
-    Private WithEvents btnStatus As DevComponents.DotNetBar.Controls.TextBoxX
+    Private WithEvents btnStatus As DevComponents.DotNetBar.ButtonX
+    Private WithEvents txtStatus As DevComponents.DotNetBar.Controls.TextBoxX
     Private WithEvents btnCancelForm As DevComponents.DotNetBar.ButtonX
     Private WithEvents btnRunScan As DevComponents.DotNetBar.ButtonX
 End Class
