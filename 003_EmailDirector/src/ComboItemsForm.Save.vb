@@ -48,18 +48,18 @@ Partial Public Class ComboItemsForm
 
             Using connection As OleDbConnection = New OleDbConnection(AppState.DataConnectionString)
                 connection.Open()
-                Dim usernam As String = String.Empty
+                Dim userName As String = String.Empty
 
                 Using command As OleDbCommand = New OleDbCommand("", connection)
                     command.Parameters.AddWithValue("", AppState.CurrentUserName)
                     Using reader As OleDbDataReader = command.ExecuteReader()
-                        If reader.Read() Then usernam = reader("").ToString()
+                        If reader.Read() Then userName = reader("").ToString()
                         reader.Close()
                     End Using
                     command.Parameters.Clear()
                 End Using
 
-                If String.IsNullOrWhiteSpace(usernam) Then
+                If String.IsNullOrWhiteSpace(userName) Then
                     DesktopAlert.Show("" & AppState.CurrentUserName, ChrW(&HF0F3).ToString, eSymbolSet.Awesome, Color.Empty, AppState.GetDesktopAlertColor(), eAlertPosition.BottomLeft, 3, 1L, AddressOf AppState.OnAlertClick)
                     ToastNotification.Show(Me, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     connection.Close()
@@ -67,7 +67,7 @@ Partial Public Class ComboItemsForm
                 End If
 
                 Using checkCommand As OleDbCommand = New OleDbCommand("", connection)
-                    checkCommand.Parameters.AddWithValue("", usernam)
+                    checkCommand.Parameters.AddWithValue("", userName)
                     checkCommand.Parameters.AddWithValue("", InputTextBox.Text)
                     Using reader As OleDbDataReader = checkCommand.ExecuteReader()
                         reader.Read()
@@ -84,7 +84,7 @@ Partial Public Class ComboItemsForm
                 End Using
 
                 Using insertCommand As OleDbCommand = New OleDbCommand("", connection)
-                    insertCommand.Parameters.AddWithValue("", usernam)
+                    insertCommand.Parameters.AddWithValue("", userName)
                     insertCommand.Parameters.AddWithValue("", InputTextBox.Text)
                     insertCommand.Parameters.AddWithValue("", drpType.Text)
                     insertCommand.Parameters.AddWithValue("", txtJobTitle.Text)
