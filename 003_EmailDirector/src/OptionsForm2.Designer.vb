@@ -55,7 +55,7 @@ Partial Class OptionsForm2
         Me._useSslCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
         Me._rememberPasswordCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
         Me._cipherLabel = New DevComponents.DotNetBar.LabelX()
-        Me._cipherComboBox = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me._incomingSslProtocolCombo = New DevComponents.DotNetBar.Controls.ComboBoxEx()
         Me._logPathTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
         Me._keepAliveInput = New DevComponents.Editors.IntegerInput()
         Me._ntlmCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
@@ -66,8 +66,8 @@ Partial Class OptionsForm2
         Me._logMaxSizeTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
         Me._htmlBodyCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
         Me._logRotateTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
-        Me._keepAliveCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
-        Me._hostComboBox = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me._outgoingLocalAddressCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me._outgoingLocalAddressCombo = New DevComponents.DotNetBar.Controls.ComboBoxEx()
         Me._timeoutInput = New DevComponents.Editors.IntegerInput()
         Me._proxyEnabledCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
         Me._autoReconnectCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
@@ -85,12 +85,12 @@ Partial Class OptionsForm2
         Me._targetOptionBox = New DevComponents.DotNetBar.Controls.TextBoxX()
         Me.ShowHelpCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
         Me.EnableTraceCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
-        Me._fromComboBox = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me._relayHostCombo = New DevComponents.DotNetBar.Controls.ComboBoxEx()
         Me._logDebugCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
         Me._logFlushCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
-        Me.EnabledCheckBox = New DevComponents.DotNetBar.Controls.CheckBoxX()
-        Me.CategoryComboBox = New DevComponents.DotNetBar.Controls.ComboBoxEx()
-        Me.LimitInput = New DevComponents.Editors.IntegerInput()
+        Me.ForwardCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
+        Me.ForwardServerCombo = New DevComponents.DotNetBar.Controls.ComboBoxEx()
+        Me.ForwardPortInput = New DevComponents.Editors.IntegerInput()
         Me._logCompressCheck = New DevComponents.DotNetBar.Controls.CheckBoxX()
         Me._logPathLabel = New DevComponents.DotNetBar.LabelX()
         Me._secondaryTextBox = New DevComponents.DotNetBar.Controls.TextBoxX()
@@ -133,12 +133,12 @@ Partial Class OptionsForm2
         AddFolderPicker(Me._folderPickerPanel, Me._folderPicker)
         AddItems(Me._authMethodComboBox, AuthMethodValues)
         AddItems(Me._certComboBox, AuthMethodValues)
-        AddItems(Me._cipherComboBox, SslProtocolValues)
+        AddItems(Me._incomingSslProtocolCombo, SslProtocolValues)
         AddItems(Me._userComboBox, SslProtocolValues)
         For Each combo As DevComponents.DotNetBar.Controls.ComboBoxEx In {Me._delayComboBox, Me._replyComboBox, Me._recipientComboBox, Me._proxyTypeComboBox, Me.ProfileCombo}
             AddItems(combo, 0, 1, 2)
         Next
-        For Each field As System.Windows.Forms.Control In {Me._targetTextBox, Me._targetOptionBox, Me._folderPickerPanel, Me.ShowHelpCheck, Me.EnableTraceCheck, Me._fromComboBox, Me._logDebugCheck, Me._logFlushCheck}
+        For Each field As System.Windows.Forms.Control In {Me._targetTextBox, Me._targetOptionBox, Me._folderPickerPanel, Me.ShowHelpCheck, Me.EnableTraceCheck, Me._relayHostCombo, Me._logDebugCheck, Me._logFlushCheck}
             field.Enabled = False
         Next
         AddChoices(Me._proxyGroup, "Mode 1", Me.EnableSslCheck, "Mode 2", Me.EnableProxyCheck, "Mode 3", Me.EnableLogCheck, "Mode 4", Me.EnableCacheCheck)
@@ -152,15 +152,15 @@ Partial Class OptionsForm2
         AddRows(Me._detailPanelOne, 8, "Account name", Me.TitleTextBox, "Email address", Me._domainTextBox, "Server", Me._firstTextBox, "Port", Me._bypassPortInput,
                 "Authentication", Me._requireAuthCheck, "User", Me._proxyUserTextBox, "Password", Me._proxyPasswordTextBox, "Method", Me._authMethodComboBox)
         AddRows(Me._detailPanelOne, 330, "HELO domain", Me._fourthCheckBox, Me._proxyDomainTextBox, "Account domain", Me._proxyBypassCheck, Me._proxyPortTextBox,
-                "Local address", Me._bypassLocalCheck, Me._comboBox, "Local port", Me._firstIntegerInput, "SSL", Me._useSslCheck, "STARTTLS", Me._rememberPasswordCheck, Me._cipherLabel, Me._cipherComboBox)
+                "Local address", Me._bypassLocalCheck, Me._comboBox, "Local port", Me._firstIntegerInput, "SSL", Me._useSslCheck, "STARTTLS", Me._rememberPasswordCheck, Me._cipherLabel, Me._incomingSslProtocolCombo)
         AddRows(Me._detailPanelTwo, 8, "Server", Me._logPathTextBox, "Port", Me._keepAliveInput, "Authentication", Me._ntlmCheck, "User", Me._logFileTextBox,
                 "Password", Me._keyTextBox, "Method", Me._certComboBox)
         AddRows(Me._detailPanelTwo, 330, "HELO domain", Me._confirmCheck, Me._logMaxSizeTextBox, "Account domain", Me._htmlBodyCheck, Me._logRotateTextBox,
-                "Local address", Me._keepAliveCheck, Me._hostComboBox, "Local port", Me._timeoutInput, "SSL", Me._proxyEnabledCheck, "STARTTLS", Me._autoReconnectCheck, Me._certLabel, Me._userComboBox)
+                "Local address", Me._outgoingLocalAddressCheck, Me._outgoingLocalAddressCombo, "Local port", Me._timeoutInput, "SSL", Me._proxyEnabledCheck, "STARTTLS", Me._autoReconnectCheck, Me._certLabel, Me._userComboBox)
         AddRows(Me._securityTabPanel, 8, "Mode", Me._proxyGroup, "Mode format", Me._delayComboBox, "Option", Me._logGroup, "Mode 2 text", Me._targetTextBox,
                 "Mode 2 detail", Me._targetOptionBox, "Mode 3 folder", Me._folderPickerPanel)
-        AddRows(Me._securityTabPanel, 330, "Delivery", Me._sendGroup, "Relay server", Me._fromComboBox, "Relay login", Me._logDebugCheck, "Relay SSL", Me._logFlushCheck,
-                "Forward", Me.EnabledCheckBox, Me.CategoryComboBox, "Forward port", Me.LimitInput, "Filter", Me._logCompressCheck, Me._logPathLabel, Me._secondaryTextBox,
+        AddRows(Me._securityTabPanel, 330, "Delivery", Me._sendGroup, "Relay server", Me._relayHostCombo, "Relay login", Me._logDebugCheck, "Relay SSL", Me._logFlushCheck,
+                "Forward", Me.ForwardCheck, Me.ForwardServerCombo, "Forward port", Me.ForwardPortInput, "Filter", Me._logCompressCheck, Me._logPathLabel, Me._secondaryTextBox,
                 Me._timeoutLabel, Me.CategoryInput, "Filter pattern", Me._secondaryNameTextBox, "Filter action", Me._replyComboBox, Me._delayLabel, Me._recipientComboBox,
                 "DNS server", Me.cboIPAddress)
         AddRows(Me._advancedTabPanel, 8, "Protocol", Me._charsetComboBox, "Sign messages", Me._certRequiredCheck, "System", Me._certValidateCheck,
@@ -255,7 +255,7 @@ Partial Class OptionsForm2
     Private WithEvents _testButton As DevComponents.DotNetBar.ButtonX
     Private _helpButton As DevComponents.DotNetBar.ButtonX
     Private _hostLabel As DevComponents.DotNetBar.LabelX
-    Private _hostComboBox As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Private _outgoingLocalAddressCombo As DevComponents.DotNetBar.Controls.ComboBoxEx
     Private _userComboBox As DevComponents.DotNetBar.Controls.ComboBoxEx
     Private _passwordComboBox As DevComponents.DotNetBar.Controls.ComboBoxEx
     Private _useSslCheck As DevComponents.DotNetBar.Controls.CheckBoxX
@@ -268,7 +268,7 @@ Partial Class OptionsForm2
     Private _delayLabel As DevComponents.DotNetBar.LabelX
     Private _delayComboBox As DevComponents.DotNetBar.Controls.ComboBoxEx
     Private _fromLabel As DevComponents.DotNetBar.LabelX
-    Private _fromComboBox As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Private _relayHostCombo As DevComponents.DotNetBar.Controls.ComboBoxEx
     Private _replyLabel As DevComponents.DotNetBar.LabelX
     Private _replyComboBox As DevComponents.DotNetBar.Controls.ComboBoxEx
     Private _recipientLabel As DevComponents.DotNetBar.LabelX
@@ -309,7 +309,7 @@ Partial Class OptionsForm2
     Private _certLabel As DevComponents.DotNetBar.LabelX
     Private _certRequiredCheck As DevComponents.DotNetBar.Controls.CheckBoxX
     Private _certValidateCheck As DevComponents.DotNetBar.Controls.CheckBoxX
-    Private _cipherComboBox As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Private _incomingSslProtocolCombo As DevComponents.DotNetBar.Controls.ComboBoxEx
     Private CipherItem1 As DevComponents.Editors.ComboItem
     Private CipherItem2 As DevComponents.Editors.ComboItem
     Private CipherItem3 As DevComponents.Editors.ComboItem
@@ -395,8 +395,8 @@ Partial Class OptionsForm2
     Friend Function GetIncomingEncryptionLabel() As DevComponents.DotNetBar.LabelX
         Return _cipherLabel
     End Function
-    Friend Function GetFormatComboBox() As DevComponents.DotNetBar.Controls.ComboBoxEx
-        Return _cipherComboBox
+    Friend Function GetIncomingSslProtocolCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return _incomingSslProtocolCombo
     End Function
     Friend Function GetOutgoingServerTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _logPathTextBox
@@ -428,11 +428,11 @@ Partial Class OptionsForm2
     Friend Function GetOutgoingAccountDomainTextBox() As DevComponents.DotNetBar.Controls.TextBoxX
         Return _logRotateTextBox
     End Function
-    Friend Function GetOutgoingHostCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
-        Return _keepAliveCheck
+    Friend Function GetOutgoingLocalAddressCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return _outgoingLocalAddressCheck
     End Function
-    Friend Function GetOutgoingHostCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
-        Return _hostComboBox
+    Friend Function GetOutgoingLocalAddressCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return _outgoingLocalAddressCombo
     End Function
     Friend Function GetOutgoingLocalPortInput() As DevComponents.Editors.IntegerInput
         Return _timeoutInput
@@ -491,8 +491,8 @@ Partial Class OptionsForm2
     Friend Function GetEnableTraceCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return EnableTraceCheck
     End Function
-    Friend Function GetRelayHostTextBox() As DevComponents.DotNetBar.Controls.ComboBoxEx
-        Return _fromComboBox
+    Friend Function GetRelayHostCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return _relayHostCombo
     End Function
     Friend Function GetRelayFirstCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _logDebugCheck
@@ -500,14 +500,14 @@ Partial Class OptionsForm2
     Friend Function GetRelaySecondCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _logFlushCheck
     End Function
-    Friend Function GetEnabledCheckBox() As DevComponents.DotNetBar.Controls.CheckBoxX
-        Return EnabledCheckBox
+    Friend Function GetForwardCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
+        Return ForwardCheck
     End Function
-    Friend Function GetCategoryComboBox() As DevComponents.DotNetBar.Controls.ComboBoxEx
-        Return CategoryComboBox
+    Friend Function GetForwardServerCombo() As DevComponents.DotNetBar.Controls.ComboBoxEx
+        Return ForwardServerCombo
     End Function
-    Friend Function GetLimitInput() As DevComponents.Editors.IntegerInput
-        Return LimitInput
+    Friend Function GetForwardPortInput() As DevComponents.Editors.IntegerInput
+        Return ForwardPortInput
     End Function
     Friend Function GetSecondaryCheck() As DevComponents.DotNetBar.Controls.CheckBoxX
         Return _logCompressCheck

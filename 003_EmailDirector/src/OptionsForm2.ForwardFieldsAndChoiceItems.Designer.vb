@@ -5,13 +5,13 @@ Partial Class OptionsForm2
 
     Private WithEvents TitleLabel2 As DevComponents.DotNetBar.LabelX
 
-    Private WithEvents CategoryComboBox As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Private WithEvents ForwardServerCombo As DevComponents.DotNetBar.Controls.ComboBoxEx
 
     Private WithEvents CategoryLabel As DevComponents.DotNetBar.LabelX
 
-    Private WithEvents LimitInput As DevComponents.Editors.IntegerInput
+    Private WithEvents ForwardPortInput As DevComponents.Editors.IntegerInput
 
-    Private WithEvents EnabledCheckBox As DevComponents.DotNetBar.Controls.CheckBoxX
+    Private WithEvents ForwardCheck As DevComponents.DotNetBar.Controls.CheckBoxX
 
     Private WithEvents ChoiceItem1 As DevComponents.Editors.ComboItem
 

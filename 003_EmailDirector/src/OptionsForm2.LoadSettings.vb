@@ -48,12 +48,12 @@ Partial Public Class OptionsForm2
             GetOutgoingHeloDomainTextBox().ContextMenuStrip = New ContextMenuStrip
             GetOutgoingAccountDomainTextBox().ContextMenu = New ContextMenu
             GetOutgoingAccountDomainTextBox().ContextMenuStrip = New ContextMenuStrip
-            GetOutgoingHostCombo().ContextMenu = New ContextMenu
-            GetOutgoingHostCombo().ContextMenuStrip = New ContextMenuStrip
+            GetOutgoingLocalAddressCombo().ContextMenu = New ContextMenu
+            GetOutgoingLocalAddressCombo().ContextMenuStrip = New ContextMenuStrip
             GetTargetTextBox().ContextMenu = New ContextMenu
             GetTargetTextBox().ContextMenuStrip = New ContextMenuStrip
-            GetRelayHostTextBox().ContextMenu = New ContextMenu
-            GetRelayHostTextBox().ContextMenuStrip = New ContextMenuStrip
+            GetRelayHostCombo().ContextMenu = New ContextMenu
+            GetRelayHostCombo().ContextMenuStrip = New ContextMenuStrip
             GetServerTextBox().ContextMenu = New ContextMenu
             GetServerTextBox().ContextMenuStrip = New ContextMenuStrip
             GetUserTextBox().ContextMenu = New ContextMenu
@@ -209,12 +209,12 @@ Partial Public Class OptionsForm2
                         End Select
 
 
-                        For Each item As Object In GetFormatComboBox().Items
+                        For Each item As Object In GetIncomingSslProtocolCombo().Items
 
                             If Convert.ToInt32(reader.Item(TextLookup.GetText("", 9))) = _
                                Convert.ToInt32(TryCast(item, ComboItem).Value) Then
 
-                                GetFormatComboBox().SelectedItem = item
+                                GetIncomingSslProtocolCombo().SelectedItem = item
 
                             End If
 
@@ -226,15 +226,15 @@ Partial Public Class OptionsForm2
                             Case False
 
                                 GetIncomingEncryptionLabel().Enabled = False
-                                GetFormatComboBox().SelectedIndex = 1
-                                GetFormatComboBox().Enabled = False
+                                GetIncomingSslProtocolCombo().SelectedIndex = 1
+                                GetIncomingSslProtocolCombo().Enabled = False
                                 GetIncomingStartTlsIfSupportedCheck().Checked = False
                                 GetIncomingStartTlsIfSupportedCheck().Enabled = False
 
                             Case True
 
                                 GetIncomingEncryptionLabel().Enabled = True
-                                GetFormatComboBox().Enabled = True
+                                GetIncomingSslProtocolCombo().Enabled = True
                                 GetIncomingStartTlsIfSupportedCheck().Enabled = True
 
                         End Select
@@ -295,19 +295,19 @@ Partial Public Class OptionsForm2
                         For Each address As IPAddress In Dns.GetHostEntry(Dns.GetHostName()).AddressList
 
                             If address.AddressFamily = AddressFamily.InterNetwork AndAlso _
-                               GetOutgoingHostCombo().FindStringExact(address.ToString) = -1 Then
+                               GetOutgoingLocalAddressCombo().FindStringExact(address.ToString) = -1 Then
 
-                                GetOutgoingHostCombo().Items.Add(address.ToString)
+                                GetOutgoingLocalAddressCombo().Items.Add(address.ToString)
 
                             End If
 
                         Next
 
 
-                        GetOutgoingHostCheck().Checked = _
+                        GetOutgoingLocalAddressCheck().Checked = _
                         Not String.IsNullOrWhiteSpace(reader.Item(TextLookup.GetText("", 9)).ToString)
 
-                        GetOutgoingHostCombo().Text = reader.Item(TextLookup.GetText("", 9)).ToString
+                        GetOutgoingLocalAddressCombo().Text = reader.Item(TextLookup.GetText("", 9)).ToString
 
 
                         If Convert.ToInt32(reader.Item(TextLookup.GetText("", 9))) > 0 Then
@@ -481,14 +481,14 @@ Partial Public Class OptionsForm2
                         Next
 
 
-                        If GetRelayHostTextBox().FindStringExact(reader.Item(TextLookup.GetText("", 9)).ToString) = -1 Then
+                        If GetRelayHostCombo().FindStringExact(reader.Item(TextLookup.GetText("", 9)).ToString) = -1 Then
 
-                            GetRelayHostTextBox().Items.Add(reader.Item(TextLookup.GetText("", 9)).ToString)
+                            GetRelayHostCombo().Items.Add(reader.Item(TextLookup.GetText("", 9)).ToString)
 
                         End If
 
 
-                        GetRelayHostTextBox().Text = reader.Item(TextLookup.GetText("", 9)).ToString
+                        GetRelayHostCombo().Text = reader.Item(TextLookup.GetText("", 9)).ToString
 
                         GetRelayFirstCheck().Checked = _
                         Convert.ToBoolean(reader.Item(TextLookup.GetText("", 9)))
@@ -496,20 +496,20 @@ Partial Public Class OptionsForm2
                         GetRelaySecondCheck().Checked = _
                         Convert.ToBoolean(reader.Item(TextLookup.GetText("", 9)))
 
-                        GetEnabledCheckBox().Checked = _
+                        GetForwardCheck().Checked = _
                         Not String.IsNullOrWhiteSpace(reader.Item(TextLookup.GetText("", 9)).ToString)
 
-                        GetCategoryComboBox().Text = reader.Item(TextLookup.GetText("", 9)).ToString
+                        GetForwardServerCombo().Text = reader.Item(TextLookup.GetText("", 9)).ToString
 
 
                         If Convert.ToInt32(reader.Item(TextLookup.GetText("", 9))) > 0 Then
 
-                            GetLimitInput().LockUpdateChecked = True
+                            GetForwardPortInput().LockUpdateChecked = True
 
                         End If
 
 
-                        GetLimitInput().Value = _
+                        GetForwardPortInput().Value = _
                         Convert.ToInt32(reader.Item(TextLookup.GetText("", 9)))
 
                         GetSecondaryTextBox().Text = reader.Item(TextLookup.GetText("", 9)).ToString

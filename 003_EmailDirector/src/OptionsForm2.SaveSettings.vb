@@ -21,7 +21,7 @@ Partial Public Class OptionsForm2
             GetOutgoingServerTextBox.Text = GetOutgoingServerTextBox.Text.Trim
             GetOutgoingUserTextBox.Text = GetOutgoingUserTextBox.Text.Trim
             GetOutgoingAccountDomainTextBox.Text = GetOutgoingAccountDomainTextBox.Text.Trim
-            GetOutgoingHostCombo.Text = GetOutgoingHostCombo.Text.Trim
+            GetOutgoingLocalAddressCombo.Text = GetOutgoingLocalAddressCombo.Text.Trim
             GetTargetTextBox.Text = GetTargetTextBox.Text.Trim
             GetServerTextBox.Text = GetServerTextBox.Text.Trim
             GetUserTextBox.Text = GetUserTextBox.Text.Trim
@@ -139,20 +139,20 @@ Partial Public Class OptionsForm2
                 End If
             End If
 
-            If GetOutgoingHostCheck.Checked Then
-                If String.IsNullOrWhiteSpace(GetOutgoingHostCombo.Text) Then
+            If GetOutgoingLocalAddressCheck.Checked Then
+                If String.IsNullOrWhiteSpace(GetOutgoingLocalAddressCombo.Text) Then
                     GetMainTabControl.SelectedTabIndex = 0
                     GetTabControl.SelectedTabIndex = 1
-                    GetOutgoingHostCombo.Focus()
-                    ToastNotification.Show(GetOutgoingHostCombo, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
+                    GetOutgoingLocalAddressCombo.Focus()
+                    ToastNotification.Show(GetOutgoingLocalAddressCombo, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
 
-                If Not BannerTextModule.IsValidHost(GetOutgoingHostCombo.Text) Then
+                If Not BannerTextModule.IsValidHost(GetOutgoingLocalAddressCombo.Text) Then
                     GetMainTabControl.SelectedTabIndex = 0
                     GetTabControl.SelectedTabIndex = 1
-                    GetOutgoingHostCombo.Focus()
-                    ToastNotification.Show(GetOutgoingHostCombo, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
+                    GetOutgoingLocalAddressCombo.Focus()
+                    ToastNotification.Show(GetOutgoingLocalAddressCombo, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
             End If
@@ -183,33 +183,33 @@ Partial Public Class OptionsForm2
             End If
 
             If GetEnableCacheCheck.Checked AndAlso GetEnableTraceCheck.Checked Then
-                If String.IsNullOrWhiteSpace(GetRelayHostTextBox.Text) Then
+                If String.IsNullOrWhiteSpace(GetRelayHostCombo.Text) Then
                     GetMainTabControl.SelectedTabIndex = 1
-                    GetRelayHostTextBox.Focus()
-                    ToastNotification.Show(GetRelayHostTextBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
+                    GetRelayHostCombo.Focus()
+                    ToastNotification.Show(GetRelayHostCombo, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
 
-                If Not BannerTextModule.IsValidHost(GetRelayHostTextBox.Text) Then
+                If Not BannerTextModule.IsValidHost(GetRelayHostCombo.Text) Then
                     GetMainTabControl.SelectedTabIndex = 1
-                    GetRelayHostTextBox.Focus()
-                    ToastNotification.Show(GetRelayHostTextBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
+                    GetRelayHostCombo.Focus()
+                    ToastNotification.Show(GetRelayHostCombo, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
             End If
 
-            If GetEnabledCheckBox.Checked Then
-                If String.IsNullOrWhiteSpace(GetCategoryComboBox.Text) Then
+            If GetForwardCheck.Checked Then
+                If String.IsNullOrWhiteSpace(GetForwardServerCombo.Text) Then
                     GetMainTabControl.SelectedTabIndex = 1
-                    GetCategoryComboBox.Focus()
-                    ToastNotification.Show(GetCategoryComboBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
+                    GetForwardServerCombo.Focus()
+                    ToastNotification.Show(GetForwardServerCombo, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
 
-                If Not BannerTextModule.IsValidHost(GetCategoryComboBox.Text) Then
+                If Not BannerTextModule.IsValidHost(GetForwardServerCombo.Text) Then
                     GetMainTabControl.SelectedTabIndex = 1
-                    GetCategoryComboBox.Focus()
-                    ToastNotification.Show(GetCategoryComboBox, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
+                    GetForwardServerCombo.Focus()
+                    ToastNotification.Show(GetForwardServerCombo, "", My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Exit Sub
                 End If
             End If
@@ -313,7 +313,7 @@ Partial Public Class OptionsForm2
                             End Select
 
                             updateCommand.Parameters.AddWithValue("", incomingSsl)
-                            updateCommand.Parameters.AddWithValue("", TryCast(GetFormatComboBox.SelectedItem, ComboItem).Value.ToString())
+                            updateCommand.Parameters.AddWithValue("", TryCast(GetIncomingSslProtocolCombo.SelectedItem, ComboItem).Value.ToString())
                             updateCommand.Parameters.AddWithValue("", GetOutgoingServerTextBox.Text)
                             updateCommand.Parameters.AddWithValue("", GetOutgoingPortInput.Value.ToString())
                             updateCommand.Parameters.AddWithValue("", AppState.ToDbFlag(GetOutgoingAuthCheck.Checked))
@@ -324,7 +324,7 @@ Partial Public Class OptionsForm2
                             updateCommand.Parameters.AddWithValue("", GetOutgoingHeloDomainTextBox.Text)
                             updateCommand.Parameters.AddWithValue("", AppState.ToDbFlag(GetOutgoingAccountDomainCheck.Checked))
                             updateCommand.Parameters.AddWithValue("", GetOutgoingAccountDomainTextBox.Text)
-                            updateCommand.Parameters.AddWithValue("", GetOutgoingHostCombo.Text)
+                            updateCommand.Parameters.AddWithValue("", GetOutgoingLocalAddressCombo.Text)
                             updateCommand.Parameters.AddWithValue("", GetOutgoingLocalPortInput.Value.ToString())
 
                             Dim outgoingSsl As SslStartupMode = SslStartupMode.OnConnect
@@ -373,11 +373,11 @@ Partial Public Class OptionsForm2
                                 updateCommand.Parameters.AddWithValue("", "")
                             End If
 
-                            updateCommand.Parameters.AddWithValue("", GetRelayHostTextBox.Text)
+                            updateCommand.Parameters.AddWithValue("", GetRelayHostCombo.Text)
                             updateCommand.Parameters.AddWithValue("", AppState.ToDbFlag(GetRelayFirstCheck.Checked))
                             updateCommand.Parameters.AddWithValue("", AppState.ToDbFlag(GetRelaySecondCheck.Checked))
-                            updateCommand.Parameters.AddWithValue("", GetCategoryComboBox.Text)
-                            updateCommand.Parameters.AddWithValue("", GetLimitInput.Value.ToString())
+                            updateCommand.Parameters.AddWithValue("", GetForwardServerCombo.Text)
+                            updateCommand.Parameters.AddWithValue("", GetForwardPortInput.Value.ToString())
                             updateCommand.Parameters.AddWithValue("", AppState.ToDbFlag(GetSecondaryCheck.Checked))
                             updateCommand.Parameters.AddWithValue("", GetSecondaryTextBox.Text)
                             updateCommand.Parameters.AddWithValue("", GetSecondaryInput.Value.ToString())

@@ -8,7 +8,7 @@ Partial Class OptionsForm2
     Private WithEvents _comboBox As DevComponents.DotNetBar.Controls.ComboBoxEx
     Private WithEvents _firstLabel As DevComponents.DotNetBar.LabelX
     Private WithEvents _firstIntegerInput As DevComponents.Editors.IntegerInput
-    Private WithEvents _keepAliveCheck As DevComponents.DotNetBar.Controls.CheckBoxX
+    Private WithEvents _outgoingLocalAddressCheck As DevComponents.DotNetBar.Controls.CheckBoxX
     Private WithEvents _keepAliveInput As DevComponents.Editors.IntegerInput
     Private WithEvents _keepAliveLabel As DevComponents.DotNetBar.LabelX
     Private WithEvents _firstTextBox As DevComponents.DotNetBar.Controls.TextBoxX

@@ -22,7 +22,7 @@ Partial Public Class OptionsForm2
             Me.GetOutgoingUserTextBox.Text = Me.GetOutgoingUserTextBox.Text.Trim
             Me.GetOutgoingHeloDomainTextBox.Text = Me.GetOutgoingHeloDomainTextBox.Text.Trim
             Me.GetOutgoingAccountDomainTextBox.Text = Me.GetOutgoingAccountDomainTextBox.Text.Trim
-            Me.GetOutgoingHostCombo.Text = Me.GetOutgoingHostCombo.Text.Trim
+            Me.GetOutgoingLocalAddressCombo.Text = Me.GetOutgoingLocalAddressCombo.Text.Trim
             Me.GetTargetTextBox.Text = Me.GetTargetTextBox.Text.Trim
             Me.GetServerTextBox.Text = Me.GetServerTextBox.Text.Trim
             Me.GetUserTextBox.Text = Me.GetUserTextBox.Text.Trim
@@ -112,19 +112,19 @@ Partial Public Class OptionsForm2
                 End If
             End If
 
-            If Me.GetOutgoingHostCheck.Checked Then
-                If String.IsNullOrWhiteSpace(Me.GetOutgoingHostCombo.Text) Then
+            If Me.GetOutgoingLocalAddressCheck.Checked Then
+                If String.IsNullOrWhiteSpace(Me.GetOutgoingLocalAddressCombo.Text) Then
                     Me.GetMainTabControl.SelectedTabIndex = 0
                     Me.GetTabControl.SelectedTabIndex = 1
-                    Me.GetOutgoingHostCombo.Focus()
-                    ToastNotification.Show(Me.GetOutgoingHostCombo, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
+                    Me.GetOutgoingLocalAddressCombo.Focus()
+                    ToastNotification.Show(Me.GetOutgoingLocalAddressCombo, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Return
                 End If
-                If Not BannerTextModule.IsValidHost(Me.GetOutgoingHostCombo.Text) Then
+                If Not BannerTextModule.IsValidHost(Me.GetOutgoingLocalAddressCombo.Text) Then
                     Me.GetMainTabControl.SelectedTabIndex = 0
                     Me.GetTabControl.SelectedTabIndex = 1
-                    Me.GetOutgoingHostCombo.Focus()
-                    ToastNotification.Show(Me.GetOutgoingHostCombo, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
+                    Me.GetOutgoingLocalAddressCombo.Focus()
+                    ToastNotification.Show(Me.GetOutgoingLocalAddressCombo, TextLookup.GetText("", iErrMsg), My.Resources.XTWarn, 1500, AppState.GetToastGlowColor(), eToastPosition.MiddleCenter)
                     Return
                 End If
             End If
@@ -182,7 +182,7 @@ Partial Public Class OptionsForm2
                 Else
                     server1.SslMode = MailBee.Security.SslStartupMode.OnConnect
                 End If
-                server1.SslProtocol = CType(Convert.ToInt32(TryCast(Me.GetFormatComboBox.SelectedItem, DevComponents.Editors.ComboItem).Value), MailBee.Security.SecurityProtocol)
+                server1.SslProtocol = CType(Convert.ToInt32(TryCast(Me.GetIncomingSslProtocolCombo.SelectedItem, DevComponents.Editors.ComboItem).Value), MailBee.Security.SecurityProtocol)
             Else
                 server1.SslMode = MailBee.Security.SslStartupMode.Manual
             End If
@@ -225,8 +225,8 @@ Partial Public Class OptionsForm2
                     server2.AccountDomain = Me.GetOutgoingAccountDomainTextBox.Text
                 End If
 
-                If Me.GetOutgoingHostCheck.Checked AndAlso BannerTextModule.IsValidHost(Me.GetOutgoingHostCombo.Text) Then
-                    server2.LocalEndPoint = New System.Net.IPEndPoint(System.Net.IPAddress.Parse(Me.GetOutgoingHostCombo.Text), Me.GetOutgoingLocalPortInput.Value)
+                If Me.GetOutgoingLocalAddressCheck.Checked AndAlso BannerTextModule.IsValidHost(Me.GetOutgoingLocalAddressCombo.Text) Then
+                    server2.LocalEndPoint = New System.Net.IPEndPoint(System.Net.IPAddress.Parse(Me.GetOutgoingLocalAddressCombo.Text), Me.GetOutgoingLocalPortInput.Value)
                 End If
 
                 If Me.GetOutgoingStartTlsCheck.Checked Then

@@ -54,7 +54,7 @@ Partial Public Class OptionsForm2
     Private Sub EnableCacheCheckChanged(ByVal sender As Object, ByVal e As EventArgs) Handles EnableCacheCheck.CheckedChanged
         GetShowHelpCheck.Enabled = GetEnableCacheCheck.Checked
         GetEnableTraceCheck.Enabled = GetEnableCacheCheck.Checked
-        GetRelayHostTextBox.Enabled = GetEnableCacheCheck.Checked
+        GetRelayHostCombo.Enabled = GetEnableCacheCheck.Checked
         GetRelayFirstCheck.Enabled = GetEnableCacheCheck.Checked
         GetRelaySecondCheck.Enabled = GetEnableCacheCheck.Checked
     End Sub

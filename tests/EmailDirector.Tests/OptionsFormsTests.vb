@@ -163,7 +163,7 @@ Public Class OptionsFormsTests
         Dim form As New OptionsForm2
         Showing(form, Sub()
                           Dim modes = {form.GetEnableSslCheck, form.GetEnableProxyCheck, form.GetEnableLogCheck, form.GetEnableCacheCheck}
-                          Dim fields = {form.GetFirstModeCheck, form.GetTargetTextBox, form.GetFolderPickerPanel, form.GetRelayHostTextBox}
+                          Dim fields = {form.GetFirstModeCheck, form.GetTargetTextBox, form.GetFolderPickerPanel, form.GetRelayHostCombo}
                           For i = 0 To modes.Length - 1
                               modes(i).Checked = True
                               Assert.Equal(Enumerable.Range(0, 4).Select(Function(j) j = i), fields.Select(Function(f) CType(f, Control).Enabled))
@@ -217,7 +217,7 @@ Public Class OptionsFormsTests
         Dim missing = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString())
         Dim fill = Sub()
                        FillAccount(form.GetAccountNameTextBox, form.GetEmailAddressTextBox, form.GetIncomingServerTextBox, form.GetIncomingAuthCheck, form.GetIncomingHeloDomainCheck,
-                                   form.GetIncomingLocalAddressCheck, form.GetOutgoingAuthCheck, form.GetOutgoingHeloDomainCheck, form.GetOutgoingHostCheck, form.GetEnabledCheckBox,
+                                   form.GetIncomingLocalAddressCheck, form.GetOutgoingAuthCheck, form.GetOutgoingHeloDomainCheck, form.GetOutgoingLocalAddressCheck, form.GetForwardCheck,
                                    form.GetServerTextBox, form.GetUserTextBox, form.GetPathTextBox, form.GetPortTextBox)
                        form.GetEnableSslCheck.Checked = True
                    End Sub
@@ -231,8 +231,8 @@ Public Class OptionsFormsTests
             {form.GetOutgoingAuthCheck, True, form.GetOutgoingUserTextBox, "", form.GetOutgoingUserTextBox},
             {form.GetOutgoingAuthCheck, True, form.GetOutgoingUserTextBox, "u", form.GetOutgoingPasswordTextBox, "", form.GetOutgoingPasswordTextBox},
             {form.GetOutgoingHeloDomainCheck, True, form.GetOutgoingHeloDomainTextBox, "", form.GetOutgoingHeloDomainTextBox},
-            {form.GetOutgoingHostCheck, True, form.GetOutgoingHostCombo, "", form.GetOutgoingHostCombo},
-            {form.GetOutgoingHostCheck, True, form.GetOutgoingHostCombo, "10.0.0", form.GetOutgoingHostCombo})
+            {form.GetOutgoingLocalAddressCheck, True, form.GetOutgoingLocalAddressCombo, "", form.GetOutgoingLocalAddressCombo},
+            {form.GetOutgoingLocalAddressCheck, True, form.GetOutgoingLocalAddressCombo, "10.0.0", form.GetOutgoingLocalAddressCombo})
         Showing(form, Sub()
                           ExpectToasts(fill, Sub() CType(form.Controls.Find("_testButton", True)(0), Button).PerformClick(), serverCases)
                           ExpectToasts(fill, Sub() CloseKeepsOpen(form), serverCases.Concat(Cases(
@@ -241,10 +241,10 @@ Public Class OptionsFormsTests
                               {form.GetEnableProxyCheck, True, form.GetTargetTextBox, "", form.GetTargetTextBox},
                               {form.GetEnableLogCheck, True, form.GetFolderPicker, "", form.GetFolderPickerPanel},
                               {form.GetEnableLogCheck, True, form.GetFolderPicker, missing, form.GetFolderPickerPanel},
-                              {form.GetEnableCacheCheck, True, form.GetEnableTraceCheck, True, form.GetRelayHostTextBox, "", form.GetRelayHostTextBox},
-                              {form.GetEnableCacheCheck, True, form.GetEnableTraceCheck, True, form.GetRelayHostTextBox, "10.0.0", form.GetRelayHostTextBox},
-                              {form.GetEnabledCheckBox, True, form.GetCategoryComboBox, "", form.GetCategoryComboBox},
-                              {form.GetEnabledCheckBox, True, form.GetCategoryComboBox, "10.0.0", form.GetCategoryComboBox},
+                              {form.GetEnableCacheCheck, True, form.GetEnableTraceCheck, True, form.GetRelayHostCombo, "", form.GetRelayHostCombo},
+                              {form.GetEnableCacheCheck, True, form.GetEnableTraceCheck, True, form.GetRelayHostCombo, "10.0.0", form.GetRelayHostCombo},
+                              {form.GetForwardCheck, True, form.GetForwardServerCombo, "", form.GetForwardServerCombo},
+                              {form.GetForwardCheck, True, form.GetForwardServerCombo, "10.0.0", form.GetForwardServerCombo},
                               {form.GetUserTextBox, "u", form.GetServerTextBox},
                               {form.GetServerTextBox, "s", form.GetUserTextBox},
                               {form.GetPathTextBox, "x", form.GetPathTextBox},
